@@ -1,0 +1,4 @@
+Partial Public Class fasescostesvisado
+    Inherits System.Data.Objects.DataClasses.EntityObject
+
+End Class
