@@ -1,4 +1,4 @@
-Imports System.Data.Objects
+Imports System.Data.Entity.Core.Objects
 Imports System.Linq.Dynamic.Core
 
 Public Class AgrupacionDocumentosExtendidos

@@ -1,7 +1,7 @@
 Imports System
 Imports System.Collections.Generic
 Imports System.ComponentModel
-Imports System.Data.Objects.DataClasses
+Imports System.Data.Entity.Core.Objects.DataClasses
 Imports System.Runtime.Serialization
 Imports System.Xml.Serialization
 
@@ -13,7 +13,7 @@ Imports System.Xml.Serialization
 <Serializable()> _
 <DataContractAttribute(IsReference:=True)> _
 Public Class Asociados
-    Inherits System.Data.Objects.DataClasses.EntityObject
+    Inherits System.Data.Entity.Core.Objects.DataClasses.EntityObject
 
 #Region "Factory Method"
 
@@ -169,23 +169,23 @@ Public Class Asociados
     <XmlIgnoreAttribute(), SoapIgnoreAttribute(), DataMemberAttribute(), EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_Asociados_Cargo", "Enumeraciones")> _
     Public Property Enumeraciones() As Enumeraciones
         Get
-            Return CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_Asociados_Cargo", "Enumeraciones").Value
+            Return CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_Asociados_Cargo", "Enumeraciones").Value
         End Get
         Set(ByVal value As Enumeraciones)
-            CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_Asociados_Cargo", "Enumeraciones").Value = value
+            CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_Asociados_Cargo", "Enumeraciones").Value = value
         End Set
     End Property
 
     <BrowsableAttribute(False), DataMemberAttribute()> _
     Public Property EnumeracionesReference() As EntityReference(Of Enumeraciones)
         Get
-            Return CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_Asociados_Cargo", "Enumeraciones")
+            Return CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_Asociados_Cargo", "Enumeraciones")
         End Get
         Set(ByVal value As EntityReference(Of Enumeraciones))
             ' A Nothing value is ignored, so this setter cannot detach the relation. To clear it,
             ' assign Nothing to the navigation property itself.
             If Not value Is Nothing Then
-                CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_Asociados_Cargo", "Enumeraciones", value)
+                CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_Asociados_Cargo", "Enumeraciones", value)
             End If
         End Set
     End Property
@@ -193,21 +193,21 @@ Public Class Asociados
     <XmlIgnoreAttribute(), SoapIgnoreAttribute(), DataMemberAttribute(), EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_Asociados_Colegiados", "Colegiados")> _
     Public Property Colegiados() As Colegiados
         Get
-            Return CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Colegiados)("BRISATRAModel.FK_Asociados_Colegiados", "Colegiados").Value
+            Return CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Colegiados)("BRISATRAModel.FK_Asociados_Colegiados", "Colegiados").Value
         End Get
         Set(ByVal value As Colegiados)
-            CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Colegiados)("BRISATRAModel.FK_Asociados_Colegiados", "Colegiados").Value = value
+            CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Colegiados)("BRISATRAModel.FK_Asociados_Colegiados", "Colegiados").Value = value
         End Set
     End Property
 
     <BrowsableAttribute(False), DataMemberAttribute()> _
     Public Property ColegiadosReference() As EntityReference(Of Colegiados)
         Get
-            Return CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Colegiados)("BRISATRAModel.FK_Asociados_Colegiados", "Colegiados")
+            Return CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Colegiados)("BRISATRAModel.FK_Asociados_Colegiados", "Colegiados")
         End Get
         Set(ByVal value As EntityReference(Of Colegiados))
             If Not value Is Nothing Then
-                CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Colegiados)("BRISATRAModel.FK_Asociados_Colegiados", "Colegiados", value)
+                CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Colegiados)("BRISATRAModel.FK_Asociados_Colegiados", "Colegiados", value)
             End If
         End Set
     End Property
@@ -215,21 +215,21 @@ Public Class Asociados
     <XmlIgnoreAttribute(), SoapIgnoreAttribute(), DataMemberAttribute(), EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_Asociados_Entidad", "Entidades")> _
     Public Property Entidades() As Entidades
         Get
-            Return CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Entidades)("BRISATRAModel.FK_Asociados_Entidad", "Entidades").Value
+            Return CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Entidades)("BRISATRAModel.FK_Asociados_Entidad", "Entidades").Value
         End Get
         Set(ByVal value As Entidades)
-            CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Entidades)("BRISATRAModel.FK_Asociados_Entidad", "Entidades").Value = value
+            CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Entidades)("BRISATRAModel.FK_Asociados_Entidad", "Entidades").Value = value
         End Set
     End Property
 
     <BrowsableAttribute(False), DataMemberAttribute()> _
     Public Property EntidadesReference() As EntityReference(Of Entidades)
         Get
-            Return CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Entidades)("BRISATRAModel.FK_Asociados_Entidad", "Entidades")
+            Return CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Entidades)("BRISATRAModel.FK_Asociados_Entidad", "Entidades")
         End Get
         Set(ByVal value As EntityReference(Of Entidades))
             If Not value Is Nothing Then
-                CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Entidades)("BRISATRAModel.FK_Asociados_Entidad", "Entidades", value)
+                CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Entidades)("BRISATRAModel.FK_Asociados_Entidad", "Entidades", value)
             End If
         End Set
     End Property
@@ -241,21 +241,21 @@ Public Class Asociados
     <XmlIgnoreAttribute(), SoapIgnoreAttribute(), DataMemberAttribute(), EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_Asociados_Profesion", "Enumeraciones")> _
     Public Property Enumeraciones1() As Enumeraciones
         Get
-            Return CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_Asociados_Profesion", "Enumeraciones").Value
+            Return CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_Asociados_Profesion", "Enumeraciones").Value
         End Get
         Set(ByVal value As Enumeraciones)
-            CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_Asociados_Profesion", "Enumeraciones").Value = value
+            CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_Asociados_Profesion", "Enumeraciones").Value = value
         End Set
     End Property
 
     <BrowsableAttribute(False), DataMemberAttribute()> _
     Public Property Enumeraciones1Reference() As EntityReference(Of Enumeraciones)
         Get
-            Return CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_Asociados_Profesion", "Enumeraciones")
+            Return CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_Asociados_Profesion", "Enumeraciones")
         End Get
         Set(ByVal value As EntityReference(Of Enumeraciones))
             If Not value Is Nothing Then
-                CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_Asociados_Profesion", "Enumeraciones", value)
+                CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_Asociados_Profesion", "Enumeraciones", value)
             End If
         End Set
     End Property
@@ -263,21 +263,21 @@ Public Class Asociados
     <XmlIgnoreAttribute(), SoapIgnoreAttribute(), DataMemberAttribute(), EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_Asociados_Sociedades", "Sociedades")> _
     Public Property Sociedades() As Sociedades
         Get
-            Return CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Sociedades)("BRISATRAModel.FK_Asociados_Sociedades", "Sociedades").Value
+            Return CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Sociedades)("BRISATRAModel.FK_Asociados_Sociedades", "Sociedades").Value
         End Get
         Set(ByVal value As Sociedades)
-            CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Sociedades)("BRISATRAModel.FK_Asociados_Sociedades", "Sociedades").Value = value
+            CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Sociedades)("BRISATRAModel.FK_Asociados_Sociedades", "Sociedades").Value = value
         End Set
     End Property
 
     <BrowsableAttribute(False), DataMemberAttribute()> _
     Public Property SociedadesReference() As EntityReference(Of Sociedades)
         Get
-            Return CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Sociedades)("BRISATRAModel.FK_Asociados_Sociedades", "Sociedades")
+            Return CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Sociedades)("BRISATRAModel.FK_Asociados_Sociedades", "Sociedades")
         End Get
         Set(ByVal value As EntityReference(Of Sociedades))
             If Not value Is Nothing Then
-                CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Sociedades)("BRISATRAModel.FK_Asociados_Sociedades", "Sociedades", value)
+                CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Sociedades)("BRISATRAModel.FK_Asociados_Sociedades", "Sociedades", value)
             End If
         End Set
     End Property
@@ -285,21 +285,21 @@ Public Class Asociados
     <XmlIgnoreAttribute(), SoapIgnoreAttribute(), DataMemberAttribute(), EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_Asociados_TipoAsociado", "Enumeraciones")> _
     Public Property Enumeraciones2() As Enumeraciones
         Get
-            Return CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_Asociados_TipoAsociado", "Enumeraciones").Value
+            Return CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_Asociados_TipoAsociado", "Enumeraciones").Value
         End Get
         Set(ByVal value As Enumeraciones)
-            CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_Asociados_TipoAsociado", "Enumeraciones").Value = value
+            CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_Asociados_TipoAsociado", "Enumeraciones").Value = value
         End Set
     End Property
 
     <BrowsableAttribute(False), DataMemberAttribute()> _
     Public Property Enumeraciones2Reference() As EntityReference(Of Enumeraciones)
         Get
-            Return CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_Asociados_TipoAsociado", "Enumeraciones")
+            Return CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_Asociados_TipoAsociado", "Enumeraciones")
         End Get
         Set(ByVal value As EntityReference(Of Enumeraciones))
             If Not value Is Nothing Then
-                CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_Asociados_TipoAsociado", "Enumeraciones", value)
+                CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_Asociados_TipoAsociado", "Enumeraciones", value)
             End If
         End Set
     End Property

@@ -1,7 +1,7 @@
 Imports System
 Imports System.ComponentModel
-Imports System.Data.Objects
-Imports System.Data.Objects.DataClasses
+Imports System.Data.Entity.Core.Objects
+Imports System.Data.Entity.Core.Objects.DataClasses
 Imports System.Linq
 Imports System.Runtime.Serialization
 Imports System.Xml.Serialization

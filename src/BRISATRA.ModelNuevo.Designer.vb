@@ -3,10 +3,10 @@ Option Explicit On
 
 
 <Global.System.Serializable(),  _
-    Global.System.Data.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="celdasinformescontables"),  _
+    Global.System.Data.Entity.Core.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="celdasinformescontables"),  _
     Global.System.Runtime.Serialization.DataContractAttribute(IsReference:=true)>  _
 Public Class celdasinformescontables
-   Inherits Global.System.Data.Objects.DataClasses.EntityObject
+   Inherits Global.System.Data.Entity.Core.Objects.DataClasses.EntityObject
 
    #Region "Factory Method"
    
@@ -37,7 +37,7 @@ Public Class celdasinformescontables
    ''' <summary>
    ''' No Metadata Documentation available.
    ''' </summary>
-   <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false),  _
+   <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false),  _
     Global.System.Runtime.Serialization.DataMemberAttribute()>  _
    Public Property idCelda() As Integer
        Get
@@ -46,7 +46,7 @@ Public Class celdasinformescontables
        Set
            If (Me._idCelda <> value) Then
                Me.ReportPropertyChanging("idCelda")
-               Me._idCelda = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idCelda")
+               Me._idCelda = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idCelda")
                Me.ReportPropertyChanged("idCelda")
            End If
        End Set
@@ -56,7 +56,7 @@ Public Class celdasinformescontables
    ''' <summary>
    ''' No Metadata Documentation available.
    ''' </summary>
-   <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
+   <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
     Global.System.Runtime.Serialization.DataMemberAttribute()>  _
    Public Property Hoja() As Integer
        Get
@@ -64,7 +64,7 @@ Public Class celdasinformescontables
        End Get
        Set
            Me.ReportPropertyChanging("Hoja")
-           Me._Hoja = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "Hoja")
+           Me._Hoja = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "Hoja")
            Me.ReportPropertyChanged("Hoja")
        End Set
    End Property
@@ -73,7 +73,7 @@ Public Class celdasinformescontables
    ''' <summary>
    ''' No Metadata Documentation available.
    ''' </summary>
-   <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
+   <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
     Global.System.Runtime.Serialization.DataMemberAttribute()>  _
    Public Property Fila() As Integer
        Get
@@ -81,7 +81,7 @@ Public Class celdasinformescontables
        End Get
        Set
            Me.ReportPropertyChanging("Fila")
-           Me._Fila = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "Fila")
+           Me._Fila = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "Fila")
            Me.ReportPropertyChanged("Fila")
        End Set
    End Property
@@ -90,7 +90,7 @@ Public Class celdasinformescontables
    ''' <summary>
    ''' No Metadata Documentation available.
    ''' </summary>
-   <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
+   <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
     Global.System.Runtime.Serialization.DataMemberAttribute()>  _
    Public Property Columna() As String
        Get
@@ -98,7 +98,7 @@ Public Class celdasinformescontables
        End Get
        Set
            Me.ReportPropertyChanging("Columna")
-           Me._Columna = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, false, "Columna")
+           Me._Columna = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, false, "Columna")
            Me.ReportPropertyChanged("Columna")
        End Set
    End Property
@@ -107,7 +107,7 @@ Public Class celdasinformescontables
    ''' <summary>
    ''' No Metadata Documentation available.
    ''' </summary>
-   <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
+   <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
     Global.System.Runtime.Serialization.DataMemberAttribute()>  _
    Public Property idInformeContable() As Integer
        Get
@@ -115,7 +115,7 @@ Public Class celdasinformescontables
        End Get
        Set
            Me.ReportPropertyChanging("idInformeContable")
-           Me._idInformeContable = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idInformeContable")
+           Me._idInformeContable = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idInformeContable")
            Me.ReportPropertyChanged("idInformeContable")
        End Set
    End Property
@@ -124,7 +124,7 @@ Public Class celdasinformescontables
    ''' <summary>
    ''' No Metadata Documentation available.
    ''' </summary>
-   <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+   <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
     Global.System.Runtime.Serialization.DataMemberAttribute()>  _
    Public Property Observaciones() As String
        Get
@@ -132,7 +132,7 @@ Public Class celdasinformescontables
        End Get
        Set
            Me.ReportPropertyChanging("Observaciones")
-           Me._Observaciones = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Observaciones")
+           Me._Observaciones = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Observaciones")
            Me.ReportPropertyChanged("Observaciones")
        End Set
    End Property
@@ -141,7 +141,7 @@ Public Class celdasinformescontables
    ''' <summary>
    ''' No Metadata Documentation available.
    ''' </summary>
-   <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
+   <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
     Global.System.Runtime.Serialization.DataMemberAttribute()>  _
    Public Property NombreCampo() As String
        Get
@@ -149,7 +149,7 @@ Public Class celdasinformescontables
        End Get
        Set
            Me.ReportPropertyChanging("NombreCampo")
-           Me._NombreCampo = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, false, "NombreCampo")
+           Me._NombreCampo = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, false, "NombreCampo")
            Me.ReportPropertyChanged("NombreCampo")
        End Set
    End Property
@@ -162,25 +162,25 @@ Public Class celdasinformescontables
    <Global.System.Xml.Serialization.XmlIgnoreAttribute(),  _
     Global.System.Xml.Serialization.SoapIgnoreAttribute(),  _
     Global.System.Runtime.Serialization.DataMemberAttribute(),  _
-    Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_celdasinformescontables_informescontables", "informescontables")>  _
+    Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_celdasinformescontables_informescontables", "informescontables")>  _
    Public Property informescontables() As informescontables
        Get
-           Return CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of informescontables)("BRISATRAModel.FK_celdasinformescontables_informescontables", "informescontables").Value
+           Return CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of informescontables)("BRISATRAModel.FK_celdasinformescontables_informescontables", "informescontables").Value
        End Get
        Set
-           CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of informescontables)("BRISATRAModel.FK_celdasinformescontables_informescontables", "informescontables").Value = value
+           CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of informescontables)("BRISATRAModel.FK_celdasinformescontables_informescontables", "informescontables").Value = value
        End Set
    End Property
    
    <Global.System.ComponentModel.BrowsableAttribute(false),  _
     Global.System.Runtime.Serialization.DataMemberAttribute()>  _
-   Public Property informescontablesReference() As Global.System.Data.Objects.DataClasses.EntityReference(Of informescontables)
+   Public Property informescontablesReference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of informescontables)
        Get
-           Return CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of informescontables)("BRISATRAModel.FK_celdasinformescontables_informescontables", "informescontables")
+           Return CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of informescontables)("BRISATRAModel.FK_celdasinformescontables_informescontables", "informescontables")
        End Get
        Set
            If (value IsNot Nothing) Then
-               CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of informescontables)("BRISATRAModel.FK_celdasinformescontables_informescontables", "informescontables", value)
+               CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of informescontables)("BRISATRAModel.FK_celdasinformescontables_informescontables", "informescontables", value)
            End If
        End Set
    End Property
@@ -188,14 +188,14 @@ Public Class celdasinformescontables
    <Global.System.Xml.Serialization.XmlIgnoreAttribute(),  _
     Global.System.Xml.Serialization.SoapIgnoreAttribute(),  _
     Global.System.Runtime.Serialization.DataMemberAttribute(),  _
-    Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_cuentasceldasinformescontables_celdasinformescontables", "cuentasceldasinformescontables")>  _
-   Public Property cuentasceldasinformescontables() As Global.System.Data.Objects.DataClasses.EntityCollection(Of cuentasceldasinformescontables)
+    Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_cuentasceldasinformescontables_celdasinformescontables", "cuentasceldasinformescontables")>  _
+   Public Property cuentasceldasinformescontables() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of cuentasceldasinformescontables)
        Get
-           Return CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of cuentasceldasinformescontables)("BRISATRAModel.FK_cuentasceldasinformescontables_celdasinformescontables", "cuentasceldasinformescontables")
+           Return CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of cuentasceldasinformescontables)("BRISATRAModel.FK_cuentasceldasinformescontables_celdasinformescontables", "cuentasceldasinformescontables")
        End Get
        Set
            If (value IsNot Nothing) Then
-               CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of cuentasceldasinformescontables)("BRISATRAModel.FK_cuentasceldasinformescontables_celdasinformescontables", "cuentasceldasinformescontables", value)
+               CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of cuentasceldasinformescontables)("BRISATRAModel.FK_cuentasceldasinformescontables_celdasinformescontables", "cuentasceldasinformescontables", value)
            End If
        End Set
    End Property
@@ -206,10 +206,10 @@ End Class
 
 	
 	<Global.System.Serializable(),  _
-    Global.System.Data.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="CertificadosPublicos"),  _
+    Global.System.Data.Entity.Core.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="CertificadosPublicos"),  _
     Global.System.Runtime.Serialization.DataContractAttribute(IsReference:=true)>  _
    Public Class CertificadosPublicos
-       Inherits Global.System.Data.Objects.DataClasses.EntityObject
+       Inherits Global.System.Data.Entity.Core.Objects.DataClasses.EntityObject
        
    #Region "Factory Method"
    
@@ -230,7 +230,7 @@ End Class
        ''' <summary>
        ''' No Metadata Documentation available.
        ''' </summary>
-       <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false),  _
+       <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false),  _
         Global.System.Runtime.Serialization.DataMemberAttribute()>  _
        Public Property idCertificado() As Integer
            Get
@@ -239,7 +239,7 @@ End Class
            Set
                If (Me._idCertificado <> value) Then
                    Me.ReportPropertyChanging("idCertificado")
-                   Me._idCertificado = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idCertificado")
+                   Me._idCertificado = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idCertificado")
                    Me.ReportPropertyChanged("idCertificado")
                End If
            End Set
@@ -249,7 +249,7 @@ End Class
        ''' <summary>
        ''' No Metadata Documentation available.
        ''' </summary>
-       <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+       <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
         Global.System.Runtime.Serialization.DataMemberAttribute()>  _
        Public Property Codigo() As String
            Get
@@ -257,7 +257,7 @@ End Class
            End Get
            Set
                Me.ReportPropertyChanging("Codigo")
-               Me._Codigo = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Codigo")
+               Me._Codigo = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Codigo")
                Me.ReportPropertyChanged("Codigo")
            End Set
        End Property
@@ -266,7 +266,7 @@ End Class
        ''' <summary>
        ''' No Metadata Documentation available.
        ''' </summary>
-       <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+       <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
         Global.System.Runtime.Serialization.DataMemberAttribute()>  _
        Public Property CIF() As String
            Get
@@ -274,7 +274,7 @@ End Class
            End Get
            Set
                Me.ReportPropertyChanging("CIF")
-               Me._CIF = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "CIF")
+               Me._CIF = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "CIF")
                Me.ReportPropertyChanged("CIF")
            End Set
        End Property
@@ -283,7 +283,7 @@ End Class
        ''' <summary>
        ''' No Metadata Documentation available.
        ''' </summary>
-       <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+       <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
         Global.System.Runtime.Serialization.DataMemberAttribute()>  _
        Public Property CodigoPersonal() As String
            Get
@@ -291,7 +291,7 @@ End Class
            End Get
            Set
                Me.ReportPropertyChanging("CodigoPersonal")
-               Me._CodigoPersonal = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "CodigoPersonal")
+               Me._CodigoPersonal = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "CodigoPersonal")
                Me.ReportPropertyChanged("CodigoPersonal")
            End Set
        End Property
@@ -300,7 +300,7 @@ End Class
        ''' <summary>
        ''' No Metadata Documentation available.
        ''' </summary>
-       <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+       <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
         Global.System.Runtime.Serialization.DataMemberAttribute()>  _
        Public Property Nombre() As String
            Get
@@ -308,7 +308,7 @@ End Class
            End Get
            Set
                Me.ReportPropertyChanging("Nombre")
-               Me._Nombre = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Nombre")
+               Me._Nombre = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Nombre")
                Me.ReportPropertyChanged("Nombre")
            End Set
        End Property
@@ -317,7 +317,7 @@ End Class
        ''' <summary>
        ''' No Metadata Documentation available.
        ''' </summary>
-       <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+       <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
         Global.System.Runtime.Serialization.DataMemberAttribute()>  _
        Public Property Apellidos() As String
            Get
@@ -325,7 +325,7 @@ End Class
            End Get
            Set
                Me.ReportPropertyChanging("Apellidos")
-               Me._Apellidos = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Apellidos")
+               Me._Apellidos = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Apellidos")
                Me.ReportPropertyChanged("Apellidos")
            End Set
        End Property
@@ -334,7 +334,7 @@ End Class
        ''' <summary>
        ''' No Metadata Documentation available.
        ''' </summary>
-       <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+       <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
         Global.System.Runtime.Serialization.DataMemberAttribute()>  _
        Public Property Tipo() As String
            Get
@@ -342,7 +342,7 @@ End Class
            End Get
            Set
                Me.ReportPropertyChanging("Tipo")
-               Me._Tipo = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Tipo")
+               Me._Tipo = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Tipo")
                Me.ReportPropertyChanged("Tipo")
            End Set
        End Property
@@ -351,7 +351,7 @@ End Class
        ''' <summary>
        ''' No Metadata Documentation available.
        ''' </summary>
-       <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+       <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
         Global.System.Runtime.Serialization.DataMemberAttribute()>  _
        Public Property Titulo() As String
            Get
@@ -359,7 +359,7 @@ End Class
            End Get
            Set
                Me.ReportPropertyChanging("Titulo")
-               Me._Titulo = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Titulo")
+               Me._Titulo = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Titulo")
                Me.ReportPropertyChanged("Titulo")
            End Set
        End Property
@@ -368,7 +368,7 @@ End Class
        ''' <summary>
        ''' No Metadata Documentation available.
        ''' </summary>
-       <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+       <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
         Global.System.Runtime.Serialization.DataMemberAttribute()>  _
        Public Property TipoContenido() As String
            Get
@@ -376,7 +376,7 @@ End Class
            End Get
            Set
                Me.ReportPropertyChanging("TipoContenido")
-               Me._TipoContenido = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "TipoContenido")
+               Me._TipoContenido = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "TipoContenido")
                Me.ReportPropertyChanged("TipoContenido")
            End Set
        End Property
@@ -385,7 +385,7 @@ End Class
        ''' <summary>
        ''' No Metadata Documentation available.
        ''' </summary>
-       <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+       <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
         Global.System.Runtime.Serialization.DataMemberAttribute()>  _
        Public Property CERT_ID() As String
            Get
@@ -393,7 +393,7 @@ End Class
            End Get
            Set
                Me.ReportPropertyChanging("CERT_ID")
-               Me._CERT_ID = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "CERT_ID")
+               Me._CERT_ID = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "CERT_ID")
                Me.ReportPropertyChanged("CERT_ID")
            End Set
        End Property
@@ -402,7 +402,7 @@ End Class
        ''' <summary>
        ''' No Metadata Documentation available.
        ''' </summary>
-       <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+       <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
         Global.System.Runtime.Serialization.DataMemberAttribute()>  _
        Public Property CERT_ID_Relacionado() As String
            Get
@@ -410,7 +410,7 @@ End Class
            End Get
            Set
                Me.ReportPropertyChanging("CERT_ID_Relacionado")
-               Me._CERT_ID_Relacionado = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "CERT_ID_Relacionado")
+               Me._CERT_ID_Relacionado = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "CERT_ID_Relacionado")
                Me.ReportPropertyChanged("CERT_ID_Relacionado")
            End Set
        End Property
@@ -419,7 +419,7 @@ End Class
        ''' <summary>
        ''' No Metadata Documentation available.
        ''' </summary>
-       <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+       <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
         Global.System.Runtime.Serialization.DataMemberAttribute()>  _
        Public Property FechaValidez() As Global.System.Nullable(Of Date)
            Get
@@ -427,7 +427,7 @@ End Class
            End Get
            Set
                Me.ReportPropertyChanging("FechaValidez")
-               Me._FechaValidez = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaValidez")
+               Me._FechaValidez = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaValidez")
                Me.ReportPropertyChanged("FechaValidez")
            End Set
        End Property
@@ -436,7 +436,7 @@ End Class
        ''' <summary>
        ''' No Metadata Documentation available.
        ''' </summary>
-       <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+       <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
         Global.System.Runtime.Serialization.DataMemberAttribute()>  _
        Public Property FechaCreacion() As Global.System.Nullable(Of Date)
            Get
@@ -444,7 +444,7 @@ End Class
            End Get
            Set
                Me.ReportPropertyChanging("FechaCreacion")
-               Me._FechaCreacion = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaCreacion")
+               Me._FechaCreacion = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaCreacion")
                Me.ReportPropertyChanged("FechaCreacion")
            End Set
        End Property
@@ -453,7 +453,7 @@ End Class
        ''' <summary>
        ''' No Metadata Documentation available.
        ''' </summary>
-       <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+       <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
         Global.System.Runtime.Serialization.DataMemberAttribute()>  _
        Public Property FechaCaducidad() As Global.System.Nullable(Of Date)
            Get
@@ -461,7 +461,7 @@ End Class
            End Get
            Set
                Me.ReportPropertyChanging("FechaCaducidad")
-               Me._FechaCaducidad = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaCaducidad")
+               Me._FechaCaducidad = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaCaducidad")
                Me.ReportPropertyChanged("FechaCaducidad")
            End Set
        End Property
@@ -470,7 +470,7 @@ End Class
        ''' <summary>
        ''' No Metadata Documentation available.
        ''' </summary>
-       <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+       <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
         Global.System.Runtime.Serialization.DataMemberAttribute()>  _
        Public Property FechaPeticionRevocacion() As Global.System.Nullable(Of Date)
            Get
@@ -478,7 +478,7 @@ End Class
            End Get
            Set
                Me.ReportPropertyChanging("FechaPeticionRevocacion")
-               Me._FechaPeticionRevocacion = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaPeticionRevocacion")
+               Me._FechaPeticionRevocacion = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaPeticionRevocacion")
                Me.ReportPropertyChanged("FechaPeticionRevocacion")
            End Set
        End Property
@@ -487,7 +487,7 @@ End Class
        ''' <summary>
        ''' No Metadata Documentation available.
        ''' </summary>
-       <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+       <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
         Global.System.Runtime.Serialization.DataMemberAttribute()>  _
        Public Property FechaRevocacion() As Global.System.Nullable(Of Date)
            Get
@@ -495,7 +495,7 @@ End Class
            End Get
            Set
                Me.ReportPropertyChanging("FechaRevocacion")
-               Me._FechaRevocacion = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaRevocacion")
+               Me._FechaRevocacion = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaRevocacion")
                Me.ReportPropertyChanged("FechaRevocacion")
            End Set
        End Property
@@ -504,7 +504,7 @@ End Class
        ''' <summary>
        ''' No Metadata Documentation available.
        ''' </summary>
-       <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+       <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
         Global.System.Runtime.Serialization.DataMemberAttribute()>  _
        Public Property CausaRevocacion() As String
            Get
@@ -512,7 +512,7 @@ End Class
            End Get
            Set
                Me.ReportPropertyChanging("CausaRevocacion")
-               Me._CausaRevocacion = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "CausaRevocacion")
+               Me._CausaRevocacion = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "CausaRevocacion")
                Me.ReportPropertyChanged("CausaRevocacion")
            End Set
        End Property
@@ -521,7 +521,7 @@ End Class
        ''' <summary>
        ''' No Metadata Documentation available.
        ''' </summary>
-       <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+       <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
         Global.System.Runtime.Serialization.DataMemberAttribute()>  _
        Public Property Observaciones() As String
            Get
@@ -529,7 +529,7 @@ End Class
            End Get
            Set
                Me.ReportPropertyChanging("Observaciones")
-               Me._Observaciones = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Observaciones")
+               Me._Observaciones = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Observaciones")
                Me.ReportPropertyChanged("Observaciones")
            End Set
        End Property
@@ -538,15 +538,15 @@ End Class
        ''' <summary>
        ''' No Metadata Documentation available.
        ''' </summary>
-       <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+       <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
         Global.System.Runtime.Serialization.DataMemberAttribute()>  _
        Public Property ContenedorClaves() As Byte()
            Get
-               Return Global.System.Data.Objects.DataClasses.StructuralObject.GetValidValue(Me._ContenedorClaves)
+               Return Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.GetValidValue(Me._ContenedorClaves)
            End Get
            Set
                Me.ReportPropertyChanging("ContenedorClaves")
-               Me._ContenedorClaves = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "ContenedorClaves")
+               Me._ContenedorClaves = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "ContenedorClaves")
                Me.ReportPropertyChanged("ContenedorClaves")
            End Set
        End Property

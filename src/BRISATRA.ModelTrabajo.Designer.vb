@@ -2,10 +2,10 @@ Option Strict On
 Option Explicit On
 
 <Global.System.Serializable(), _
- Global.System.Data.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="categoriaspublicaciones"), _
+ Global.System.Data.Entity.Core.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="categoriaspublicaciones"), _
  Global.System.Runtime.Serialization.DataContractAttribute(IsReference:=True)> _
 Public Class categoriaspublicaciones
-    Inherits Global.System.Data.Objects.DataClasses.EntityObject
+    Inherits Global.System.Data.Entity.Core.Objects.DataClasses.EntityObject
 
 #Region "Factory Method"
 
@@ -26,7 +26,7 @@ Public Class categoriaspublicaciones
     ''' <summary>
     ''' No Metadata Documentation available.
     ''' </summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False), _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False), _
      Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property idCategoriaPublicacion() As Integer
         Get
@@ -35,7 +35,7 @@ Public Class categoriaspublicaciones
         Set(ByVal value As Integer)
             If Me._idCategoriaPublicacion <> value Then
                 Me.ReportPropertyChanging("idCategoriaPublicacion")
-                Me._idCategoriaPublicacion = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idCategoriaPublicacion")
+                Me._idCategoriaPublicacion = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idCategoriaPublicacion")
                 Me.ReportPropertyChanged("idCategoriaPublicacion")
             End If
         End Set
@@ -45,7 +45,7 @@ Public Class categoriaspublicaciones
     ''' <summary>
     ''' No Metadata Documentation available.
     ''' </summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), _
      Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property idPublicacion() As Global.System.Nullable(Of Integer)
         Get
@@ -53,7 +53,7 @@ Public Class categoriaspublicaciones
         End Get
         Set(ByVal value As Global.System.Nullable(Of Integer))
             Me.ReportPropertyChanging("idPublicacion")
-            Me._idPublicacion = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idPublicacion")
+            Me._idPublicacion = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idPublicacion")
             Me.ReportPropertyChanged("idPublicacion")
         End Set
     End Property
@@ -62,7 +62,7 @@ Public Class categoriaspublicaciones
     ''' <summary>
     ''' No Metadata Documentation available.
     ''' </summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), _
      Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property idCategoria() As Global.System.Nullable(Of Integer)
         Get
@@ -70,7 +70,7 @@ Public Class categoriaspublicaciones
         End Get
         Set(ByVal value As Global.System.Nullable(Of Integer))
             Me.ReportPropertyChanging("idCategoria")
-            Me._idCategoria = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idCategoria")
+            Me._idCategoria = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idCategoria")
             Me.ReportPropertyChanged("idCategoria")
         End Set
     End Property
@@ -86,13 +86,13 @@ Public Class categoriaspublicaciones
     <Global.System.Xml.Serialization.XmlIgnoreAttribute(), _
      Global.System.Xml.Serialization.SoapIgnoreAttribute(), _
      Global.System.Runtime.Serialization.DataMemberAttribute(), _
-     Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_categoriaspublicaciones_Enumeraciones", "Enumeraciones")> _
+     Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_categoriaspublicaciones_Enumeraciones", "Enumeraciones")> _
     Public Property Enumeraciones As Enumeraciones
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_categoriaspublicaciones_Enumeraciones", "Enumeraciones").Value
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_categoriaspublicaciones_Enumeraciones", "Enumeraciones").Value
         End Get
         Set(ByVal value As Enumeraciones)
-            CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_categoriaspublicaciones_Enumeraciones", "Enumeraciones").Value = value
+            CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_categoriaspublicaciones_Enumeraciones", "Enumeraciones").Value = value
         End Set
     End Property
 
@@ -101,13 +101,13 @@ Public Class categoriaspublicaciones
     ''' </summary>
     <Global.System.ComponentModel.BrowsableAttribute(False), _
      Global.System.Runtime.Serialization.DataMemberAttribute()> _
-    Public Property EnumeracionesReference() As Global.System.Data.Objects.DataClasses.EntityReference(Of Enumeraciones)
+    Public Property EnumeracionesReference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of Enumeraciones)
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_categoriaspublicaciones_Enumeraciones", "Enumeraciones")
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_categoriaspublicaciones_Enumeraciones", "Enumeraciones")
         End Get
-        Set(ByVal value As Global.System.Data.Objects.DataClasses.EntityReference(Of Enumeraciones))
+        Set(ByVal value As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of Enumeraciones))
             If value IsNot Nothing Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_categoriaspublicaciones_Enumeraciones", "Enumeraciones", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_categoriaspublicaciones_Enumeraciones", "Enumeraciones", value)
             End If
         End Set
     End Property
@@ -118,13 +118,13 @@ Public Class categoriaspublicaciones
     <Global.System.Xml.Serialization.XmlIgnoreAttribute(), _
      Global.System.Xml.Serialization.SoapIgnoreAttribute(), _
      Global.System.Runtime.Serialization.DataMemberAttribute(), _
-     Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_categoriaspublicaciones_publicaciones", "publicaciones")> _
+     Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_categoriaspublicaciones_publicaciones", "publicaciones")> _
     Public Property publicaciones As publicaciones
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of publicaciones)("BRISATRAModel.FK_categoriaspublicaciones_publicaciones", "publicaciones").Value
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of publicaciones)("BRISATRAModel.FK_categoriaspublicaciones_publicaciones", "publicaciones").Value
         End Get
         Set(ByVal value As publicaciones)
-            CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of publicaciones)("BRISATRAModel.FK_categoriaspublicaciones_publicaciones", "publicaciones").Value = value
+            CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of publicaciones)("BRISATRAModel.FK_categoriaspublicaciones_publicaciones", "publicaciones").Value = value
         End Set
     End Property
 
@@ -133,13 +133,13 @@ Public Class categoriaspublicaciones
     ''' </summary>
     <Global.System.ComponentModel.BrowsableAttribute(False), _
      Global.System.Runtime.Serialization.DataMemberAttribute()> _
-    Public Property publicacionesReference() As Global.System.Data.Objects.DataClasses.EntityReference(Of publicaciones)
+    Public Property publicacionesReference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of publicaciones)
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of publicaciones)("BRISATRAModel.FK_categoriaspublicaciones_publicaciones", "publicaciones")
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of publicaciones)("BRISATRAModel.FK_categoriaspublicaciones_publicaciones", "publicaciones")
         End Get
-        Set(ByVal value As Global.System.Data.Objects.DataClasses.EntityReference(Of publicaciones))
+        Set(ByVal value As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of publicaciones))
             If value IsNot Nothing Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of publicaciones)("BRISATRAModel.FK_categoriaspublicaciones_publicaciones", "publicaciones", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of publicaciones)("BRISATRAModel.FK_categoriaspublicaciones_publicaciones", "publicaciones", value)
             End If
         End Set
     End Property

@@ -6,10 +6,10 @@ Imports tsl5.Extensiones
 '''<summary>
 '''No Metadoc yet.
 '''</summary>
-<Global.System.Serializable(), Global.System.Data.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="certificadosrelacionados"), Global.System.Runtime.Serialization.DataContractAttribute(IsReference:=True)> _
+<Global.System.Serializable(), Global.System.Data.Entity.Core.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="certificadosrelacionados"), Global.System.Runtime.Serialization.DataContractAttribute(IsReference:=True)> _
 Public Class certificadosrelacionados
 
-    Inherits Global.System.Data.Objects.DataClasses.EntityObject
+    Inherits Global.System.Data.Entity.Core.Objects.DataClasses.EntityObject
 
     '''<summary>
     '''Create a new certificadosrelacionados object.
@@ -33,7 +33,7 @@ Public Class certificadosrelacionados
     '''<summary>
     '''No Metadoc yet.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False), Global.System.Runtime.Serialization.DataMemberAttribute()> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False), Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property idCertificado() As Integer
         Get
             Return Me._idCertificado
@@ -41,7 +41,7 @@ Public Class certificadosrelacionados
         Set(ByVal value As Integer)
             If (Me._idCertificado <> value) Then
                 Me.ReportPropertyChanging("idCertificado")
-                Me._idCertificado = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idCertificado")
+                Me._idCertificado = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idCertificado")
                 Me.ReportPropertyChanged("idCertificado")
             End If
         End Set
@@ -51,14 +51,14 @@ Public Class certificadosrelacionados
     '''<summary>
     '''No Metadoc yet.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=False), Global.System.Runtime.Serialization.DataMemberAttribute()> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=False), Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property Codigo() As String
         Get
             Return Me._Codigo
         End Get
         Set(ByVal value As String)
             Me.ReportPropertyChanging("Codigo")
-            Me._Codigo = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, False, "Codigo")
+            Me._Codigo = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, False, "Codigo")
             Me.ReportPropertyChanged("Codigo")
         End Set
     End Property
@@ -67,14 +67,14 @@ Public Class certificadosrelacionados
     '''<summary>
     '''No Metadoc yet.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=False), Global.System.Runtime.Serialization.DataMemberAttribute()> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=False), Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property CIF() As String
         Get
             Return Me._CIF
         End Get
         Set(ByVal value As String)
             Me.ReportPropertyChanging("CIF")
-            Me._CIF = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, False, "CIF")
+            Me._CIF = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, False, "CIF")
             Me.ReportPropertyChanged("CIF")
         End Set
     End Property
@@ -83,14 +83,14 @@ Public Class certificadosrelacionados
     '''<summary>
     '''No Metadoc yet.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=False), Global.System.Runtime.Serialization.DataMemberAttribute()> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=False), Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property CodigoPersonal() As String
         Get
             Return Me._CodigoPersonal
         End Get
         Set(ByVal value As String)
             Me.ReportPropertyChanging("CodigoPersonal")
-            Me._CodigoPersonal = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, False, "CodigoPersonal")
+            Me._CodigoPersonal = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, False, "CodigoPersonal")
             Me.ReportPropertyChanged("CodigoPersonal")
         End Set
     End Property
@@ -99,14 +99,14 @@ Public Class certificadosrelacionados
     '''<summary>
     '''No Metadoc yet.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=False), Global.System.Runtime.Serialization.DataMemberAttribute()> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=False), Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property Nombre() As String
         Get
             Return Me._Nombre
         End Get
         Set(ByVal value As String)
             Me.ReportPropertyChanging("Nombre")
-            Me._Nombre = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, False, "Nombre")
+            Me._Nombre = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, False, "Nombre")
             Me.ReportPropertyChanged("Nombre")
         End Set
     End Property
@@ -115,14 +115,14 @@ Public Class certificadosrelacionados
     '''<summary>
     '''No Metadoc yet.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=False), Global.System.Runtime.Serialization.DataMemberAttribute()> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=False), Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property Apellidos() As String
         Get
             Return Me._Apellidos
         End Get
         Set(ByVal value As String)
             Me.ReportPropertyChanging("Apellidos")
-            Me._Apellidos = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, False, "Apellidos")
+            Me._Apellidos = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, False, "Apellidos")
             Me.ReportPropertyChanged("Apellidos")
         End Set
     End Property
@@ -131,14 +131,14 @@ Public Class certificadosrelacionados
     '''<summary>
     '''No Metadoc yet.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=False), Global.System.Runtime.Serialization.DataMemberAttribute()> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=False), Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property Tipo() As String
         Get
             Return Me._Tipo
         End Get
         Set(ByVal value As String)
             Me.ReportPropertyChanging("Tipo")
-            Me._Tipo = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, False, "Tipo")
+            Me._Tipo = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, False, "Tipo")
             Me.ReportPropertyChanged("Tipo")
         End Set
     End Property
@@ -147,14 +147,14 @@ Public Class certificadosrelacionados
     '''<summary>
     '''No Metadoc yet.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=False), Global.System.Runtime.Serialization.DataMemberAttribute()> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=False), Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property Titulo() As String
         Get
             Return Me._Titulo
         End Get
         Set(ByVal value As String)
             Me.ReportPropertyChanging("Titulo")
-            Me._Titulo = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, False, "Titulo")
+            Me._Titulo = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, False, "Titulo")
             Me.ReportPropertyChanged("Titulo")
         End Set
     End Property
@@ -163,14 +163,14 @@ Public Class certificadosrelacionados
     '''<summary>
     '''No Metadoc yet.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=False), Global.System.Runtime.Serialization.DataMemberAttribute()> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=False), Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property TipoContenido() As String
         Get
             Return Me._TipoContenido
         End Get
         Set(ByVal value As String)
             Me.ReportPropertyChanging("TipoContenido")
-            Me._TipoContenido = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, False, "TipoContenido")
+            Me._TipoContenido = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, False, "TipoContenido")
             Me.ReportPropertyChanged("TipoContenido")
         End Set
     End Property
@@ -179,14 +179,14 @@ Public Class certificadosrelacionados
     '''<summary>
     '''No Metadoc yet.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=False), Global.System.Runtime.Serialization.DataMemberAttribute()> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=False), Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property CERT_ID() As String
         Get
             Return Me._CERT_ID
         End Get
         Set(ByVal value As String)
             Me.ReportPropertyChanging("CERT_ID")
-            Me._CERT_ID = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, False, "CERT_ID")
+            Me._CERT_ID = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, False, "CERT_ID")
             Me.ReportPropertyChanged("CERT_ID")
         End Set
     End Property
@@ -195,14 +195,14 @@ Public Class certificadosrelacionados
     '''<summary>
     '''No Metadoc yet.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property CERT_ID_Relacionado() As String
         Get
             Return Me._CERT_ID_Relacionado
         End Get
         Set(ByVal value As String)
             Me.ReportPropertyChanging("CERT_ID_Relacionado")
-            Me._CERT_ID_Relacionado = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "CERT_ID_Relacionado")
+            Me._CERT_ID_Relacionado = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "CERT_ID_Relacionado")
             Me.ReportPropertyChanged("CERT_ID_Relacionado")
         End Set
     End Property
@@ -211,14 +211,14 @@ Public Class certificadosrelacionados
     '''<summary>
     '''No Metadoc yet.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property FechaValidez() As Global.System.Nullable(Of Date)
         Get
             Return Me._FechaValidez
         End Get
         Set(ByVal value As Global.System.Nullable(Of Date))
             Me.ReportPropertyChanging("FechaValidez")
-            Me._FechaValidez = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaValidez")
+            Me._FechaValidez = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaValidez")
             Me.ReportPropertyChanged("FechaValidez")
         End Set
     End Property
@@ -227,14 +227,14 @@ Public Class certificadosrelacionados
     '''<summary>
     '''No Metadoc yet.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property FechaCreacion() As Global.System.Nullable(Of Date)
         Get
             Return Me._FechaCreacion
         End Get
         Set(ByVal value As Global.System.Nullable(Of Date))
             Me.ReportPropertyChanging("FechaCreacion")
-            Me._FechaCreacion = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaCreacion")
+            Me._FechaCreacion = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaCreacion")
             Me.ReportPropertyChanged("FechaCreacion")
         End Set
     End Property
@@ -243,14 +243,14 @@ Public Class certificadosrelacionados
     '''<summary>
     '''No Metadoc yet.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property FechaCaducidad() As Global.System.Nullable(Of Date)
         Get
             Return Me._FechaCaducidad
         End Get
         Set(ByVal value As Global.System.Nullable(Of Date))
             Me.ReportPropertyChanging("FechaCaducidad")
-            Me._FechaCaducidad = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaCaducidad")
+            Me._FechaCaducidad = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaCaducidad")
             Me.ReportPropertyChanged("FechaCaducidad")
         End Set
     End Property
@@ -259,14 +259,14 @@ Public Class certificadosrelacionados
     '''<summary>
     '''No Metadoc yet.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property FechaPeticionRevocacion() As Global.System.Nullable(Of Date)
         Get
             Return Me._FechaPeticionRevocacion
         End Get
         Set(ByVal value As Global.System.Nullable(Of Date))
             Me.ReportPropertyChanging("FechaPeticionRevocacion")
-            Me._FechaPeticionRevocacion = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaPeticionRevocacion")
+            Me._FechaPeticionRevocacion = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaPeticionRevocacion")
             Me.ReportPropertyChanged("FechaPeticionRevocacion")
         End Set
     End Property
@@ -275,14 +275,14 @@ Public Class certificadosrelacionados
     '''<summary>
     '''No Metadoc yet.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property FechaRevocacion() As Global.System.Nullable(Of Date)
         Get
             Return Me._FechaRevocacion
         End Get
         Set(ByVal value As Global.System.Nullable(Of Date))
             Me.ReportPropertyChanging("FechaRevocacion")
-            Me._FechaRevocacion = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaRevocacion")
+            Me._FechaRevocacion = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaRevocacion")
             Me.ReportPropertyChanged("FechaRevocacion")
         End Set
     End Property
@@ -291,14 +291,14 @@ Public Class certificadosrelacionados
     '''<summary>
     '''No Metadoc yet.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property CausaRevocacion() As String
         Get
             Return Me._CausaRevocacion
         End Get
         Set(ByVal value As String)
             Me.ReportPropertyChanging("CausaRevocacion")
-            Me._CausaRevocacion = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "CausaRevocacion")
+            Me._CausaRevocacion = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "CausaRevocacion")
             Me.ReportPropertyChanged("CausaRevocacion")
         End Set
     End Property
@@ -307,14 +307,14 @@ Public Class certificadosrelacionados
     '''<summary>
     '''No Metadoc yet.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property Observaciones() As String
         Get
             Return Me._Observaciones
         End Get
         Set(ByVal value As String)
             Me.ReportPropertyChanging("Observaciones")
-            Me._Observaciones = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "Observaciones")
+            Me._Observaciones = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "Observaciones")
             Me.ReportPropertyChanged("Observaciones")
         End Set
     End Property
@@ -323,14 +323,14 @@ Public Class certificadosrelacionados
     '''<summary>
     '''No Metadoc yet.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=False), Global.System.Runtime.Serialization.DataMemberAttribute()> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=False), Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property idColegiadoRelacionado() As Integer
         Get
             Return Me._idColegiadoRelacionado
         End Get
         Set(ByVal value As Integer)
             Me.ReportPropertyChanging("idColegiadoRelacionado")
-            Me._idColegiadoRelacionado = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idColegiadoRelacionado")
+            Me._idColegiadoRelacionado = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idColegiadoRelacionado")
             Me.ReportPropertyChanged("idColegiadoRelacionado")
         End Set
     End Property
@@ -339,13 +339,13 @@ Public Class certificadosrelacionados
     '''<summary>
     '''No Metadoc yet.
     '''</summary>
-    <Global.System.Xml.Serialization.XmlIgnoreAttribute(), Global.System.Xml.Serialization.SoapIgnoreAttribute(), Global.System.Runtime.Serialization.DataMemberAttribute(), Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_certificadosrelacionados_colegiadosrelacionados", "colegiadosrelacionados")> _
+    <Global.System.Xml.Serialization.XmlIgnoreAttribute(), Global.System.Xml.Serialization.SoapIgnoreAttribute(), Global.System.Runtime.Serialization.DataMemberAttribute(), Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_certificadosrelacionados_colegiadosrelacionados", "colegiadosrelacionados")> _
     Public Property colegiadosrelacionados() As colegiadosrelacionados
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of colegiadosrelacionados)("BRISATRAModel.FK_certificadosrelacionados_colegiadosrelacionados", "colegiadosrelacionados").Value
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of colegiadosrelacionados)("BRISATRAModel.FK_certificadosrelacionados_colegiadosrelacionados", "colegiadosrelacionados").Value
         End Get
         Set(ByVal value As colegiadosrelacionados)
-            CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of colegiadosrelacionados)("BRISATRAModel.FK_certificadosrelacionados_colegiadosrelacionados", "colegiadosrelacionados").Value = value
+            CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of colegiadosrelacionados)("BRISATRAModel.FK_certificadosrelacionados_colegiadosrelacionados", "colegiadosrelacionados").Value = value
         End Set
     End Property
 
@@ -353,13 +353,13 @@ Public Class certificadosrelacionados
     '''No Metadoc yet.
     '''</summary>
     <Global.System.ComponentModel.BrowsableAttribute(False), Global.System.Runtime.Serialization.DataMemberAttribute()> _
-    Public Property colegiadosrelacionadosReference() As Global.System.Data.Objects.DataClasses.EntityReference(Of colegiadosrelacionados)
+    Public Property colegiadosrelacionadosReference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of colegiadosrelacionados)
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of colegiadosrelacionados)("BRISATRAModel.FK_certificadosrelacionados_colegiadosrelacionados", "colegiadosrelacionados")
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of colegiadosrelacionados)("BRISATRAModel.FK_certificadosrelacionados_colegiadosrelacionados", "colegiadosrelacionados")
         End Get
-        Set(ByVal value As Global.System.Data.Objects.DataClasses.EntityReference(Of colegiadosrelacionados))
+        Set(ByVal value As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of colegiadosrelacionados))
             If (Not (value) Is Nothing) Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of colegiadosrelacionados)("BRISATRAModel.FK_certificadosrelacionados_colegiadosrelacionados", "colegiadosrelacionados", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of colegiadosrelacionados)("BRISATRAModel.FK_certificadosrelacionados_colegiadosrelacionados", "colegiadosrelacionados", value)
             End If
         End Set
     End Property
@@ -377,9 +377,9 @@ End Class
 '<summary>
 'No Metadoc yet.
 '</summary>
-<Global.System.Serializable(), Global.System.Data.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="citasprevias"), Global.System.Runtime.Serialization.DataContractAttribute(IsReference:=True)> _
+<Global.System.Serializable(), Global.System.Data.Entity.Core.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="citasprevias"), Global.System.Runtime.Serialization.DataContractAttribute(IsReference:=True)> _
 Public Class citasprevias
-    Inherits Global.System.Data.Objects.DataClasses.EntityObject
+    Inherits Global.System.Data.Entity.Core.Objects.DataClasses.EntityObject
 
     '''<summary>
     '''Create a new citasprevias object.
@@ -400,7 +400,7 @@ Public Class citasprevias
     '''<summary>
     '''Clave primaria y autoincrement
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False), Global.System.Runtime.Serialization.DataMemberAttribute()> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False), Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property idCita() As Integer
         Get
             Return Me._idCita
@@ -408,7 +408,7 @@ Public Class citasprevias
         Set(ByVal value As Integer)
             If (Me._idCita <> value) Then
                 Me.ReportPropertyChanging("idCita")
-                Me._idCita = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idCita")
+                Me._idCita = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idCita")
                 Me.ReportPropertyChanged("idCita")
             End If
         End Set
@@ -418,14 +418,14 @@ Public Class citasprevias
     '''<summary>
     '''id del colegiado, si el tipo es cita
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property idColegiado() As Global.System.Nullable(Of Integer)
         Get
             Return Me._idColegiado
         End Get
         Set(ByVal value As Global.System.Nullable(Of Integer))
             Me.ReportPropertyChanging("idColegiado")
-            Me._idColegiado = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idColegiado")
+            Me._idColegiado = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idColegiado")
             Me.ReportPropertyChanged("idColegiado")
         End Set
     End Property
@@ -434,14 +434,14 @@ Public Class citasprevias
     '''<summary>
     '''id del departamento al que se quiere acudir
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=False), Global.System.Runtime.Serialization.DataMemberAttribute()> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=False), Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property idDepartamento() As Integer
         Get
             Return Me._idDepartamento
         End Get
         Set(ByVal value As Integer)
             Me.ReportPropertyChanging("idDepartamento")
-            Me._idDepartamento = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idDepartamento")
+            Me._idDepartamento = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idDepartamento")
             Me.ReportPropertyChanged("idDepartamento")
         End Set
     End Property
@@ -450,14 +450,14 @@ Public Class citasprevias
     '''<summary>
     '''asunto de la cita
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property Asunto() As String
         Get
             Return Me._Asunto
         End Get
         Set(ByVal value As String)
             Me.ReportPropertyChanging("Asunto")
-            Me._Asunto = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "Asunto")
+            Me._Asunto = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "Asunto")
             Me.ReportPropertyChanged("Asunto")
         End Set
     End Property
@@ -466,14 +466,14 @@ Public Class citasprevias
     '''<summary>
     '''Fecha y hora del inicio de la cita
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=False), Global.System.Runtime.Serialization.DataMemberAttribute()> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=False), Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property FechaHoraInicio() As Date
         Get
             Return Me._FechaHoraInicio
         End Get
         Set(ByVal value As Date)
             Me.ReportPropertyChanging("FechaHoraInicio")
-            Me._FechaHoraInicio = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaHoraInicio")
+            Me._FechaHoraInicio = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaHoraInicio")
             Me.ReportPropertyChanged("FechaHoraInicio")
         End Set
     End Property
@@ -482,14 +482,14 @@ Public Class citasprevias
     '''<summary>
     '''Fecha y hora del final de la cita
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=False), Global.System.Runtime.Serialization.DataMemberAttribute()> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=False), Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property FechaHoraFin() As Date
         Get
             Return Me._FechaHoraFin
         End Get
         Set(ByVal value As Date)
             Me.ReportPropertyChanging("FechaHoraFin")
-            Me._FechaHoraFin = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaHoraFin")
+            Me._FechaHoraFin = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaHoraFin")
             Me.ReportPropertyChanged("FechaHoraFin")
         End Set
     End Property
@@ -500,14 +500,14 @@ Public Class citasprevias
     '''1.- Cita
     '''2.- Reserva
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=False), Global.System.Runtime.Serialization.DataMemberAttribute()> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=False), Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property Tipo() As Integer
         Get
             Return Me._Tipo
         End Get
         Set(ByVal value As Integer)
             Me.ReportPropertyChanging("Tipo")
-            Me._Tipo = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "Tipo")
+            Me._Tipo = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "Tipo")
             Me.ReportPropertyChanged("Tipo")
         End Set
     End Property
@@ -516,14 +516,14 @@ Public Class citasprevias
     '''<summary>
     '''Usuario que realiza la reserva o cita
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property idUsuario() As Global.System.Nullable(Of Integer)
         Get
             Return Me._idUsuario
         End Get
         Set(ByVal value As Global.System.Nullable(Of Integer))
             Me.ReportPropertyChanging("idUsuario")
-            Me._idUsuario = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idUsuario")
+            Me._idUsuario = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idUsuario")
             Me.ReportPropertyChanged("idUsuario")
         End Set
     End Property
@@ -532,14 +532,14 @@ Public Class citasprevias
     '''<summary>
     '''Fecha de creación o reserva
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=False), Global.System.Runtime.Serialization.DataMemberAttribute()> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=False), Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property FechaCreacion() As Date
         Get
             Return Me._FechaCreacion
         End Get
         Set(ByVal value As Date)
             Me.ReportPropertyChanging("FechaCreacion")
-            Me._FechaCreacion = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaCreacion")
+            Me._FechaCreacion = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaCreacion")
             Me.ReportPropertyChanged("FechaCreacion")
         End Set
     End Property
@@ -548,14 +548,14 @@ Public Class citasprevias
     '''<summary>
     '''Fecha de cancelación de la cita
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property FechaCancelacion() As Global.System.Nullable(Of Date)
         Get
             Return Me._FechaCancelacion
         End Get
         Set(ByVal value As Global.System.Nullable(Of Date))
             Me.ReportPropertyChanging("FechaCancelacion")
-            Me._FechaCancelacion = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaCancelacion")
+            Me._FechaCancelacion = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaCancelacion")
             Me.ReportPropertyChanged("FechaCancelacion")
         End Set
     End Property
@@ -564,14 +564,14 @@ Public Class citasprevias
     '''<summary>
     '''Correo de cancelación de la cita
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property idCorreoCancelacion() As Global.System.Nullable(Of Integer)
         Get
             Return Me._idCorreoCancelacion
         End Get
         Set(ByVal value As Global.System.Nullable(Of Integer))
             Me.ReportPropertyChanging("idCorreoCancelacion")
-            Me._idCorreoCancelacion = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idCorreoCancelacion")
+            Me._idCorreoCancelacion = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idCorreoCancelacion")
             Me.ReportPropertyChanged("idCorreoCancelacion")
         End Set
     End Property
@@ -581,14 +581,14 @@ Public Class citasprevias
     '''Esta propiedad sirve para saber si la cita la ha cancelado un administrador del sistema.
     '''Necesario para eliminar registros de la tabla correosprogramados
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=False), Global.System.Runtime.Serialization.DataMemberAttribute()> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=False), Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property CanceladoPorSOLDEREL() As Boolean
         Get
             Return Me._CanceladoPorSOLDEREL
         End Get
         Set(ByVal value As Boolean)
             Me.ReportPropertyChanging("CanceladoPorSOLDEREL")
-            Me._CanceladoPorSOLDEREL = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "CanceladoPorSOLDEREL")
+            Me._CanceladoPorSOLDEREL = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "CanceladoPorSOLDEREL")
             Me.ReportPropertyChanged("CanceladoPorSOLDEREL")
         End Set
     End Property
@@ -597,14 +597,14 @@ Public Class citasprevias
     '''<summary>
     '''Indica el tipo de cita, telefónica o presencial
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=False), Global.System.Runtime.Serialization.DataMemberAttribute()> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=False), Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property CitaTelefonica() As Boolean
         Get
             Return Me._CitaTelefonica
         End Get
         Set(ByVal value As Boolean)
             Me.ReportPropertyChanging("CitaTelefonica")
-            Me._CitaTelefonica = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "CitaTelefonica")
+            Me._CitaTelefonica = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "CitaTelefonica")
             Me.ReportPropertyChanged("CitaTelefonica")
         End Set
     End Property
@@ -614,14 +614,14 @@ Public Class citasprevias
     ''' Referencia interna interna
     ''' </summary>
     ''' <returns></returns>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property NumeroExpediente() As String
         Get
             Return Me._NumeroExpediente
         End Get
         Set(ByVal value As String)
             Me.ReportPropertyChanging("NumeroExpediente")
-            Me._NumeroExpediente = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NumeroExpediente")
+            Me._NumeroExpediente = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NumeroExpediente")
             Me.ReportPropertyChanged("NumeroExpediente")
         End Set
     End Property
@@ -631,14 +631,14 @@ Public Class citasprevias
     ''' Nombre y apellido de la persona del servicio que ha bloqueado la cita
     ''' </summary>
     ''' <returns></returns>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property Persona() As String
         Get
             Return Me._Persona
         End Get
         Set(ByVal value As String)
             Me.ReportPropertyChanging("Persona")
-            Me._Persona = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "Persona")
+            Me._Persona = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "Persona")
             Me.ReportPropertyChanged("Persona")
         End Set
     End Property
@@ -647,13 +647,13 @@ Public Class citasprevias
     '''<summary>
     '''No Metadoc yet.
     '''</summary>
-    <Global.System.Xml.Serialization.XmlIgnoreAttribute(), Global.System.Xml.Serialization.SoapIgnoreAttribute(), Global.System.Runtime.Serialization.DataMemberAttribute(), Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_citasprevias_Colegiados", "Colegiados")> _
+    <Global.System.Xml.Serialization.XmlIgnoreAttribute(), Global.System.Xml.Serialization.SoapIgnoreAttribute(), Global.System.Runtime.Serialization.DataMemberAttribute(), Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_citasprevias_Colegiados", "Colegiados")> _
     Public Property Colegiados() As Colegiados
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Colegiados)("BRISATRAModel.FK_citasprevias_Colegiados", "Colegiados").Value
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Colegiados)("BRISATRAModel.FK_citasprevias_Colegiados", "Colegiados").Value
         End Get
         Set(ByVal value As Colegiados)
-            CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Colegiados)("BRISATRAModel.FK_citasprevias_Colegiados", "Colegiados").Value = value
+            CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Colegiados)("BRISATRAModel.FK_citasprevias_Colegiados", "Colegiados").Value = value
         End Set
     End Property
 
@@ -661,13 +661,13 @@ Public Class citasprevias
     '''No Metadoc yet.
     '''</summary>
     <Global.System.ComponentModel.BrowsableAttribute(False), Global.System.Runtime.Serialization.DataMemberAttribute()> _
-    Public Property ColegiadosReference() As Global.System.Data.Objects.DataClasses.EntityReference(Of Colegiados)
+    Public Property ColegiadosReference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of Colegiados)
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Colegiados)("BRISATRAModel.FK_citasprevias_Colegiados", "Colegiados")
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Colegiados)("BRISATRAModel.FK_citasprevias_Colegiados", "Colegiados")
         End Get
-        Set(ByVal value As Global.System.Data.Objects.DataClasses.EntityReference(Of Colegiados))
+        Set(ByVal value As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of Colegiados))
             If (Not (value) Is Nothing) Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Colegiados)("BRISATRAModel.FK_citasprevias_Colegiados", "Colegiados", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Colegiados)("BRISATRAModel.FK_citasprevias_Colegiados", "Colegiados", value)
             End If
         End Set
     End Property
@@ -675,13 +675,13 @@ Public Class citasprevias
     '''<summary>
     '''No Metadoc yet.
     '''</summary>
-    <Global.System.Xml.Serialization.XmlIgnoreAttribute(), Global.System.Xml.Serialization.SoapIgnoreAttribute(), Global.System.Runtime.Serialization.DataMemberAttribute(), Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_citasprevias_Correos", "Correos")> _
+    <Global.System.Xml.Serialization.XmlIgnoreAttribute(), Global.System.Xml.Serialization.SoapIgnoreAttribute(), Global.System.Runtime.Serialization.DataMemberAttribute(), Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_citasprevias_Correos", "Correos")> _
     Public Property Correos() As Correos
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Correos)("BRISATRAModel.FK_citasprevias_Correos", "Correos").Value
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Correos)("BRISATRAModel.FK_citasprevias_Correos", "Correos").Value
         End Get
         Set(ByVal value As Correos)
-            CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Correos)("BRISATRAModel.FK_citasprevias_Correos", "Correos").Value = value
+            CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Correos)("BRISATRAModel.FK_citasprevias_Correos", "Correos").Value = value
         End Set
     End Property
 
@@ -689,13 +689,13 @@ Public Class citasprevias
     '''No Metadoc yet.
     '''</summary>
     <Global.System.ComponentModel.BrowsableAttribute(False), Global.System.Runtime.Serialization.DataMemberAttribute()> _
-    Public Property CorreosReference() As Global.System.Data.Objects.DataClasses.EntityReference(Of Correos)
+    Public Property CorreosReference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of Correos)
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Correos)("BRISATRAModel.FK_citasprevias_Correos", "Correos")
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Correos)("BRISATRAModel.FK_citasprevias_Correos", "Correos")
         End Get
-        Set(ByVal value As Global.System.Data.Objects.DataClasses.EntityReference(Of Correos))
+        Set(ByVal value As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of Correos))
             If (Not (value) Is Nothing) Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Correos)("BRISATRAModel.FK_citasprevias_Correos", "Correos", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Correos)("BRISATRAModel.FK_citasprevias_Correos", "Correos", value)
             End If
         End Set
     End Property
@@ -703,13 +703,13 @@ Public Class citasprevias
     '''<summary>
     '''No Metadoc yet.
     '''</summary>
-    <Global.System.Xml.Serialization.XmlIgnoreAttribute(), Global.System.Xml.Serialization.SoapIgnoreAttribute(), Global.System.Runtime.Serialization.DataMemberAttribute(), Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_citasprevias_Departamentos", "Departamentos")> _
+    <Global.System.Xml.Serialization.XmlIgnoreAttribute(), Global.System.Xml.Serialization.SoapIgnoreAttribute(), Global.System.Runtime.Serialization.DataMemberAttribute(), Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_citasprevias_Departamentos", "Departamentos")> _
     Public Property Departamentos() As Departamentos
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Departamentos)("BRISATRAModel.FK_citasprevias_Departamentos", "Departamentos").Value
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Departamentos)("BRISATRAModel.FK_citasprevias_Departamentos", "Departamentos").Value
         End Get
         Set(ByVal value As Departamentos)
-            CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Departamentos)("BRISATRAModel.FK_citasprevias_Departamentos", "Departamentos").Value = value
+            CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Departamentos)("BRISATRAModel.FK_citasprevias_Departamentos", "Departamentos").Value = value
         End Set
     End Property
 
@@ -717,13 +717,13 @@ Public Class citasprevias
     '''No Metadoc yet.
     '''</summary>
     <Global.System.ComponentModel.BrowsableAttribute(False), Global.System.Runtime.Serialization.DataMemberAttribute()> _
-    Public Property DepartamentosReference() As Global.System.Data.Objects.DataClasses.EntityReference(Of Departamentos)
+    Public Property DepartamentosReference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of Departamentos)
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Departamentos)("BRISATRAModel.FK_citasprevias_Departamentos", "Departamentos")
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Departamentos)("BRISATRAModel.FK_citasprevias_Departamentos", "Departamentos")
         End Get
-        Set(ByVal value As Global.System.Data.Objects.DataClasses.EntityReference(Of Departamentos))
+        Set(ByVal value As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of Departamentos))
             If (Not (value) Is Nothing) Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Departamentos)("BRISATRAModel.FK_citasprevias_Departamentos", "Departamentos", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Departamentos)("BRISATRAModel.FK_citasprevias_Departamentos", "Departamentos", value)
             End If
         End Set
     End Property
@@ -731,13 +731,13 @@ Public Class citasprevias
     '''<summary>
     '''No Metadoc yet.
     '''</summary>
-    <Global.System.Xml.Serialization.XmlIgnoreAttribute(), Global.System.Xml.Serialization.SoapIgnoreAttribute(), Global.System.Runtime.Serialization.DataMemberAttribute(), Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_citasprevias_usuarios", "usuarios")> _
+    <Global.System.Xml.Serialization.XmlIgnoreAttribute(), Global.System.Xml.Serialization.SoapIgnoreAttribute(), Global.System.Runtime.Serialization.DataMemberAttribute(), Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_citasprevias_usuarios", "usuarios")> _
     Public Property usuarios() As usuarios
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of usuarios)("BRISATRAModel.FK_citasprevias_usuarios", "usuarios").Value
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of usuarios)("BRISATRAModel.FK_citasprevias_usuarios", "usuarios").Value
         End Get
         Set(ByVal value As usuarios)
-            CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of usuarios)("BRISATRAModel.FK_citasprevias_usuarios", "usuarios").Value = value
+            CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of usuarios)("BRISATRAModel.FK_citasprevias_usuarios", "usuarios").Value = value
         End Set
     End Property
 
@@ -745,13 +745,13 @@ Public Class citasprevias
     '''No Metadoc yet.
     '''</summary>
     <Global.System.ComponentModel.BrowsableAttribute(False), Global.System.Runtime.Serialization.DataMemberAttribute()> _
-    Public Property usuariosReference() As Global.System.Data.Objects.DataClasses.EntityReference(Of usuarios)
+    Public Property usuariosReference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of usuarios)
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of usuarios)("BRISATRAModel.FK_citasprevias_usuarios", "usuarios")
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of usuarios)("BRISATRAModel.FK_citasprevias_usuarios", "usuarios")
         End Get
-        Set(ByVal value As Global.System.Data.Objects.DataClasses.EntityReference(Of usuarios))
+        Set(ByVal value As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of usuarios))
             If (Not (value) Is Nothing) Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of usuarios)("BRISATRAModel.FK_citasprevias_usuarios", "usuarios", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of usuarios)("BRISATRAModel.FK_citasprevias_usuarios", "usuarios", value)
             End If
         End Set
     End Property

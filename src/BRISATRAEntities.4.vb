@@ -1,5 +1,5 @@
 Imports norviVan.DTO
-Imports System.Data.Objects
+Imports System.Data.Entity.Core.Objects
 Imports System.Data.Entity
 Imports System.Web.HttpUtility
 Imports System.Linq.Dynamic.Core

@@ -1,5 +1,5 @@
 Option Strict Off
-Imports System.Data.Objects
+Imports System.Data.Entity.Core.Objects
 
 Partial Public Class BRISATRAEntities
     Inherits ObjectContext

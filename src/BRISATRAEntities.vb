@@ -2,8 +2,8 @@ Imports System
 Imports System.Data.Entity
 Imports System.Data.Entity.Infrastructure
 Imports System.Collections.Generic
-Imports System.Data.Objects
-Imports System.Data.Objects.DataClasses
+Imports System.Data.Entity.Core.Objects
+Imports System.Data.Entity.Core.Objects.DataClasses
 Imports System.Windows.Forms
 
 Partial Public Class BRISATRAEntities
@@ -337,7 +337,7 @@ Partial Public Class BRISATRAEntities
         OnContextCreated()
     End Sub
 
-    Public Sub New(ByVal connection As System.Data.EntityClient.EntityConnection)
+    Public Sub New(ByVal connection As System.Data.Entity.Core.EntityClient.EntityConnection)
         ' The metadata of the given EntityConnection must describe the BRISATRAEntities container,
         ' or the set names below will not resolve.
         MyBase.New(connection, "BRISATRAEntities")

@@ -1,12 +1,12 @@
 Partial Public Class BRISATRAEntities
-    Inherits System.Data.Objects.ObjectContext
+    Inherits System.Data.Entity.Core.Objects.ObjectContext
 
 #Region "ObjectSet Properties"
 
     ''' <summary>
     ''' There are no comments for Bloqueos in the schema.
     ''' </summary>
-    Public ReadOnly Property Bloqueos() As System.Data.Objects.ObjectSet(Of Bloqueos)
+    Public ReadOnly Property Bloqueos() As System.Data.Entity.Core.Objects.ObjectSet(Of Bloqueos)
         Get
             ' The set is created on the first read and kept in the field. Every later read on this
             ' context returns that same ObjectSet instance, so one metadata lookup serves the
@@ -26,7 +26,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for cajas in the schema.
     ''' </summary>
-    Public ReadOnly Property cajas() As System.Data.Objects.ObjectSet(Of cajas)
+    Public ReadOnly Property cajas() As System.Data.Entity.Core.Objects.ObjectSet(Of cajas)
         Get
             If _cajas Is Nothing Then
                 ' The string is the conceptual entity set name. Which store table it reaches is
@@ -40,7 +40,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for cajasautorizadas in the schema.
     ''' </summary>
-    Public ReadOnly Property cajasautorizadas() As System.Data.Objects.ObjectSet(Of cajasautorizadas)
+    Public ReadOnly Property cajasautorizadas() As System.Data.Entity.Core.Objects.ObjectSet(Of cajasautorizadas)
         Get
             If _cajasautorizadas Is Nothing Then
                 ' Entities added through the returned set with AddObject are tracked by this
@@ -54,7 +54,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for calculoscostesvisado in the schema.
     ''' </summary>
-    Public ReadOnly Property calculoscostesvisado() As System.Data.Objects.ObjectSet(Of calculoscostesvisado)
+    Public ReadOnly Property calculoscostesvisado() As System.Data.Entity.Core.Objects.ObjectSet(Of calculoscostesvisado)
         Get
             If _calculoscostesvisado Is Nothing Then
                 ' A failed lookup here throws on each read. The Nothing check means only a
@@ -68,7 +68,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for CategoriaPublicacionesWeb in the schema.
     ''' </summary>
-    Public ReadOnly Property CategoriaPublicacionesWeb() As System.Data.Objects.ObjectSet(Of CategoriaPublicacionesWeb)
+    Public ReadOnly Property CategoriaPublicacionesWeb() As System.Data.Entity.Core.Objects.ObjectSet(Of CategoriaPublicacionesWeb)
         Get
             If _CategoriaPublicacionesWeb Is Nothing Then
                 ' The literal must stay equal to the entity set name in the model. Renaming the
@@ -82,7 +82,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for categoriaspublicaciones in the schema.
     ''' </summary>
-    Public ReadOnly Property categoriaspublicaciones() As System.Data.Objects.ObjectSet(Of categoriaspublicaciones)
+    Public ReadOnly Property categoriaspublicaciones() As System.Data.Entity.Core.Objects.ObjectSet(Of categoriaspublicaciones)
         Get
             If _categoriaspublicaciones Is Nothing Then
                 ' This entity set is separate from CategoriaPublicacionesWeb above; each has its
@@ -96,7 +96,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for celdasinformescontables in the schema.
     ''' </summary>
-    Public ReadOnly Property celdasinformescontables() As System.Data.Objects.ObjectSet(Of celdasinformescontables)
+    Public ReadOnly Property celdasinformescontables() As System.Data.Entity.Core.Objects.ObjectSet(Of celdasinformescontables)
         Get
             If _celdasinformescontables Is Nothing Then
                 _celdasinformescontables = MyBase.CreateObjectSet(Of celdasinformescontables)("celdasinformescontables")
@@ -110,7 +110,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for CertificadosPublicos in the schema.
     ''' </summary>
-    Public ReadOnly Property CertificadosPublicos() As System.Data.Objects.ObjectSet(Of CertificadosPublicos)
+    Public ReadOnly Property CertificadosPublicos() As System.Data.Entity.Core.Objects.ObjectSet(Of CertificadosPublicos)
         Get
             If _CertificadosPublicos Is Nothing Then
                 ' The type argument and the set name must agree. Passing a set whose entity type
@@ -124,7 +124,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for certificadosrelacionados in the schema.
     ''' </summary>
-    Public ReadOnly Property certificadosrelacionados() As System.Data.Objects.ObjectSet(Of certificadosrelacionados)
+    Public ReadOnly Property certificadosrelacionados() As System.Data.Entity.Core.Objects.ObjectSet(Of certificadosrelacionados)
         Get
             If _certificadosrelacionados Is Nothing Then
                 ' LINQ operators and Include called on the returned set build new queries. The
@@ -138,7 +138,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for citasprevias in the schema.
     ''' </summary>
-    Public ReadOnly Property citasprevias() As System.Data.Objects.ObjectSet(Of citasprevias)
+    Public ReadOnly Property citasprevias() As System.Data.Entity.Core.Objects.ObjectSet(Of citasprevias)
         Get
             If _citasprevias Is Nothing Then
                 _citasprevias = MyBase.CreateObjectSet(Of citasprevias)("citasprevias")
@@ -152,7 +152,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for clavesacceso in the schema.
     ''' </summary>
-    Public ReadOnly Property clavesacceso() As System.Data.Objects.ObjectSet(Of clavesacceso)
+    Public ReadOnly Property clavesacceso() As System.Data.Entity.Core.Objects.ObjectSet(Of clavesacceso)
         Get
             If _clavesacceso Is Nothing Then
                 ' The set name is matched against the model by exact name, so changing its case or
@@ -166,7 +166,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for clavescaja in the schema.
     ''' </summary>
-    Public ReadOnly Property clavescaja() As System.Data.Objects.ObjectSet(Of clavescaja)
+    Public ReadOnly Property clavescaja() As System.Data.Entity.Core.Objects.ObjectSet(Of clavescaja)
         Get
             If _clavescaja Is Nothing Then
                 _clavescaja = MyBase.CreateObjectSet(Of clavescaja)("clavescaja")
@@ -180,7 +180,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for CodigosPostales in the schema.
     ''' </summary>
-    Public ReadOnly Property CodigosPostales() As System.Data.Objects.ObjectSet(Of CodigosPostales)
+    Public ReadOnly Property CodigosPostales() As System.Data.Entity.Core.Objects.ObjectSet(Of CodigosPostales)
         Get
             If _CodigosPostales Is Nothing Then
                 ' Until this line first succeeds, the context holds no set object for
@@ -194,7 +194,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for Colaboradores in the schema.
     ''' </summary>
-    Public ReadOnly Property Colaboradores() As System.Data.Objects.ObjectSet(Of Colaboradores)
+    Public ReadOnly Property Colaboradores() As System.Data.Entity.Core.Objects.ObjectSet(Of Colaboradores)
         Get
             If _Colaboradores Is Nothing Then
                 _Colaboradores = MyBase.CreateObjectSet(Of Colaboradores)("Colaboradores")
@@ -208,7 +208,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for ColeccionesFicherosWeb in the schema.
     ''' </summary>
-    Public ReadOnly Property ColeccionesFicherosWeb() As System.Data.Objects.ObjectSet(Of ColeccionesFicherosWeb)
+    Public ReadOnly Property ColeccionesFicherosWeb() As System.Data.Entity.Core.Objects.ObjectSet(Of ColeccionesFicherosWeb)
         Get
             If _ColeccionesFicherosWeb Is Nothing Then
                 ' The entity set name here must match the model's entity container. This class
@@ -222,7 +222,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for Colegiados in the schema.
     ''' </summary>
-    Public ReadOnly Property Colegiados() As System.Data.Objects.ObjectSet(Of Colegiados)
+    Public ReadOnly Property Colegiados() As System.Data.Entity.Core.Objects.ObjectSet(Of Colegiados)
         Get
             If _Colegiados Is Nothing Then
                 ' Colegiados entities read through this set are attached to this context and
@@ -236,7 +236,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for colegiadosrelacionados in the schema.
     ''' </summary>
-    Public ReadOnly Property colegiadosrelacionados() As System.Data.Objects.ObjectSet(Of colegiadosrelacionados)
+    Public ReadOnly Property colegiadosrelacionados() As System.Data.Entity.Core.Objects.ObjectSet(Of colegiadosrelacionados)
         Get
             If _colegiadosrelacionados Is Nothing Then
                 ' A renamed entity set in the model needs the same rename in this literal.
@@ -250,7 +250,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for colegiadosssociados in the schema.
     ''' </summary>
-    Public ReadOnly Property colegiadosssociados() As System.Data.Objects.ObjectSet(Of colegiadosssociados)
+    Public ReadOnly Property colegiadosssociados() As System.Data.Entity.Core.Objects.ObjectSet(Of colegiadosssociados)
         Get
             If _colegiadosssociados Is Nothing Then
                 ' The literal matches the property and type name character for character. All
@@ -264,7 +264,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for Comarcas in the schema.
     ''' </summary>
-    Public ReadOnly Property Comarcas() As System.Data.Objects.ObjectSet(Of Comarcas)
+    Public ReadOnly Property Comarcas() As System.Data.Entity.Core.Objects.ObjectSet(Of Comarcas)
         Get
             If _Comarcas Is Nothing Then
                 _Comarcas = MyBase.CreateObjectSet(Of Comarcas)("Comarcas")
@@ -278,7 +278,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for compulsas in the schema.
     ''' </summary>
-    Public ReadOnly Property compulsas() As System.Data.Objects.ObjectSet(Of compulsas)
+    Public ReadOnly Property compulsas() As System.Data.Entity.Core.Objects.ObjectSet(Of compulsas)
         Get
             If _compulsas Is Nothing Then
                 ' A misspelled or absent set name only surfaces here, at first read, not when the
@@ -292,7 +292,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for comunicacionesinternas in the schema.
     ''' </summary>
-    Public ReadOnly Property comunicacionesinternas() As System.Data.Objects.ObjectSet(Of comunicacionesinternas)
+    Public ReadOnly Property comunicacionesinternas() As System.Data.Entity.Core.Objects.ObjectSet(Of comunicacionesinternas)
         Get
             If _comunicacionesinternas Is Nothing Then
                 ' Nothing in this class creates the set early. A context that never reads this
@@ -306,7 +306,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for conceptosapuntes in the schema.
     ''' </summary>
-    Public ReadOnly Property conceptosapuntes() As System.Data.Objects.ObjectSet(Of conceptosapuntes)
+    Public ReadOnly Property conceptosapuntes() As System.Data.Entity.Core.Objects.ObjectSet(Of conceptosapuntes)
         Get
             If _conceptosapuntes Is Nothing Then
                 ' The type argument fixes the element type of the returned set. Queries on it
@@ -320,7 +320,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for conceptosfacturas in the schema.
     ''' </summary>
-    Public ReadOnly Property conceptosfacturas() As System.Data.Objects.ObjectSet(Of conceptosfacturas)
+    Public ReadOnly Property conceptosfacturas() As System.Data.Entity.Core.Objects.ObjectSet(Of conceptosfacturas)
         Get
             If _conceptosfacturas Is Nothing Then
                 ' Changes made to entities from this set are written back only on this context's
@@ -334,7 +334,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for conceptosliquidaciones in the schema.
     ''' </summary>
-    Public ReadOnly Property conceptosliquidaciones() As System.Data.Objects.ObjectSet(Of conceptosliquidaciones)
+    Public ReadOnly Property conceptosliquidaciones() As System.Data.Entity.Core.Objects.ObjectSet(Of conceptosliquidaciones)
         Get
             If _conceptosliquidaciones Is Nothing Then
                 ' As with the other sets, CreateObjectSet is reached only while the field is
@@ -348,7 +348,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for conciliacionesbancarias in the schema.
     ''' </summary>
-    Public ReadOnly Property conciliacionesbancarias() As System.Data.Objects.ObjectSet(Of conciliacionesbancarias)
+    Public ReadOnly Property conciliacionesbancarias() As System.Data.Entity.Core.Objects.ObjectSet(Of conciliacionesbancarias)
         Get
             If _conciliacionesbancarias Is Nothing Then
                 ' The entity set name is resolved against the model's metadata, not the database.
@@ -362,7 +362,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for Consultas in the schema.
     ''' </summary>
-    Public ReadOnly Property Consultas() As System.Data.Objects.ObjectSet(Of Consultas)
+    Public ReadOnly Property Consultas() As System.Data.Entity.Core.Objects.ObjectSet(Of Consultas)
         Get
             If _Consultas Is Nothing Then
                 ' Consultas is a separate set from consultasaarchivo and consultasweb below, each
@@ -376,7 +376,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for consultasaarchivo in the schema.
     ''' </summary>
-    Public ReadOnly Property consultasaarchivo() As System.Data.Objects.ObjectSet(Of consultasaarchivo)
+    Public ReadOnly Property consultasaarchivo() As System.Data.Entity.Core.Objects.ObjectSet(Of consultasaarchivo)
         Get
             If _consultasaarchivo Is Nothing Then
                 ' The literal must equal the model's entity set name exactly. The property name is
@@ -390,7 +390,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for consultasweb in the schema.
     ''' </summary>
-    Public ReadOnly Property consultasweb() As System.Data.Objects.ObjectSet(Of consultasweb)
+    Public ReadOnly Property consultasweb() As System.Data.Entity.Core.Objects.ObjectSet(Of consultasweb)
         Get
             If _consultasweb Is Nothing Then
                 ' This set is created independently of the Consultas set; reading one does not
@@ -404,7 +404,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for contactosmunicipios in the schema.
     ''' </summary>
-    Public ReadOnly Property contactosmunicipios() As System.Data.Objects.ObjectSet(Of contactosmunicipios)
+    Public ReadOnly Property contactosmunicipios() As System.Data.Entity.Core.Objects.ObjectSet(Of contactosmunicipios)
         Get
             If _contactosmunicipios Is Nothing Then
                 _contactosmunicipios = MyBase.CreateObjectSet(Of contactosmunicipios)("contactosmunicipios")
@@ -418,7 +418,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for Correos in the schema.
     ''' </summary>
-    Public ReadOnly Property Correos() As System.Data.Objects.ObjectSet(Of Correos)
+    Public ReadOnly Property Correos() As System.Data.Entity.Core.Objects.ObjectSet(Of Correos)
         Get
             If _Correos Is Nothing Then
                 ' Entities added here are tracked by this context and inserted on its SaveChanges,
@@ -432,7 +432,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for CRL in the schema.
     ''' </summary>
-    Public ReadOnly Property CRL() As System.Data.Objects.ObjectSet(Of CRL)
+    Public ReadOnly Property CRL() As System.Data.Entity.Core.Objects.ObjectSet(Of CRL)
         Get
             If _CRL Is Nothing Then
                 ' The name string and the type argument must both match the model, or the call
@@ -446,7 +446,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for cuentas in the schema.
     ''' </summary>
-    Public ReadOnly Property cuentas() As System.Data.Objects.ObjectSet(Of cuentas)
+    Public ReadOnly Property cuentas() As System.Data.Entity.Core.Objects.ObjectSet(Of cuentas)
         Get
             If _cuentas Is Nothing Then
                 ' Enumerating the returned set runs a store query. Holding the set reference alone
@@ -460,7 +460,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for cuentasceldasinformescontables in the schema.
     ''' </summary>
-    Public ReadOnly Property cuentasceldasinformescontables() As System.Data.Objects.ObjectSet(Of cuentasceldasinformescontables)
+    Public ReadOnly Property cuentasceldasinformescontables() As System.Data.Entity.Core.Objects.ObjectSet(Of cuentasceldasinformescontables)
         Get
             If _cuentasceldasinformescontables Is Nothing Then
                 ' The literal is the full entity set name; no container or schema prefix is added.
@@ -473,7 +473,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for cuentascorreo in the schema.
     ''' </summary>
-    Public ReadOnly Property cuentascorreo() As System.Data.Objects.ObjectSet(Of cuentascorreo)
+    Public ReadOnly Property cuentascorreo() As System.Data.Entity.Core.Objects.ObjectSet(Of cuentascorreo)
         Get
             If _cuentascorreo Is Nothing Then
                 ' A failure here leaves the field Nothing, so a later read retries the lookup
@@ -487,7 +487,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for datosadicionalesdocumentos in the schema.
     ''' </summary>
-    Public ReadOnly Property datosadicionalesdocumentos() As System.Data.Objects.ObjectSet(Of datosadicionalesdocumentos)
+    Public ReadOnly Property datosadicionalesdocumentos() As System.Data.Entity.Core.Objects.ObjectSet(Of datosadicionalesdocumentos)
         Get
             If _datosadicionalesdocumentos Is Nothing Then
                 ' The entity set name must exist in the model's default entity container.
@@ -500,7 +500,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for datospartidosjudiciales in the schema.
     ''' </summary>
-    Public ReadOnly Property datospartidosjudiciales() As System.Data.Objects.ObjectSet(Of datospartidosjudiciales)
+    Public ReadOnly Property datospartidosjudiciales() As System.Data.Entity.Core.Objects.ObjectSet(Of datospartidosjudiciales)
         Get
             If _datospartidosjudiciales Is Nothing Then
                 ' Entities read through this set are tracked by this context until it is disposed
@@ -514,7 +514,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for datosperitos in the schema.
     ''' </summary>
-    Public ReadOnly Property datosperitos() As System.Data.Objects.ObjectSet(Of datosperitos)
+    Public ReadOnly Property datosperitos() As System.Data.Entity.Core.Objects.ObjectSet(Of datosperitos)
         Get
             If _datosperitos Is Nothing Then
                 ' A rename of the datosperitos entity set in the model needs the same rename in
@@ -528,7 +528,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for delegacionesvotos in the schema.
     ''' </summary>
-    Public ReadOnly Property delegacionesvotos() As System.Data.Objects.ObjectSet(Of delegacionesvotos)
+    Public ReadOnly Property delegacionesvotos() As System.Data.Entity.Core.Objects.ObjectSet(Of delegacionesvotos)
         Get
             If _delegacionesvotos Is Nothing Then
                 ' The set is created once per context; each new context instance builds its own.
@@ -541,7 +541,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for Departamentos in the schema.
     ''' </summary>
-    Public ReadOnly Property Departamentos() As System.Data.Objects.ObjectSet(Of Departamentos)
+    Public ReadOnly Property Departamentos() As System.Data.Entity.Core.Objects.ObjectSet(Of Departamentos)
         Get
             If _Departamentos Is Nothing Then
                 ' Queries on this set merge into tracked entities using the set's MergeOption,
@@ -555,7 +555,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for DescargasOrganismos in the schema.
     ''' </summary>
-    Public ReadOnly Property DescargasOrganismos() As System.Data.Objects.ObjectSet(Of DescargasOrganismos)
+    Public ReadOnly Property DescargasOrganismos() As System.Data.Entity.Core.Objects.ObjectSet(Of DescargasOrganismos)
         Get
             If _DescargasOrganismos Is Nothing Then
                 ' The string must name the set as declared in the model, not the underlying table.
@@ -568,7 +568,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for desglosecontenidodocumento in the schema.
     ''' </summary>
-    Public ReadOnly Property desglosecontenidodocumento() As System.Data.Objects.ObjectSet(Of desglosecontenidodocumento)
+    Public ReadOnly Property desglosecontenidodocumento() As System.Data.Entity.Core.Objects.ObjectSet(Of desglosecontenidodocumento)
         Get
             If _desglosecontenidodocumento Is Nothing Then
                 ' Reading this property never queries the database; only enumeration of a query
@@ -582,7 +582,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for desglosedocumentos in the schema.
     ''' </summary>
-    Public ReadOnly Property desglosedocumentos() As System.Data.Objects.ObjectSet(Of desglosedocumentos)
+    Public ReadOnly Property desglosedocumentos() As System.Data.Entity.Core.Objects.ObjectSet(Of desglosedocumentos)
         Get
             If _desglosedocumentos Is Nothing Then
                 ' Objects added through this set are inserted on this context's SaveChanges.
@@ -595,7 +595,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for desgloseficherocolegiado in the schema.
     ''' </summary>
-    Public ReadOnly Property desgloseficherocolegiado() As System.Data.Objects.ObjectSet(Of desgloseficherocolegiado)
+    Public ReadOnly Property desgloseficherocolegiado() As System.Data.Entity.Core.Objects.ObjectSet(Of desgloseficherocolegiado)
         Get
             If _desgloseficherocolegiado Is Nothing Then
                 ' The type argument must be the entity type of the named set, or CreateObjectSet
@@ -609,7 +609,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for desglosetiposdocumentoscoas in the schema.
     ''' </summary>
-    Public ReadOnly Property desglosetiposdocumentoscoas() As System.Data.Objects.ObjectSet(Of desglosetiposdocumentoscoas)
+    Public ReadOnly Property desglosetiposdocumentoscoas() As System.Data.Entity.Core.Objects.ObjectSet(Of desglosetiposdocumentoscoas)
         Get
             If _desglosetiposdocumentoscoas Is Nothing Then
                 ' The literal follows the model's entity set name exactly and must be updated with
@@ -623,7 +623,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for desgloseusos in the schema.
     ''' </summary>
-    Public ReadOnly Property desgloseusos() As System.Data.Objects.ObjectSet(Of desgloseusos)
+    Public ReadOnly Property desgloseusos() As System.Data.Entity.Core.Objects.ObjectSet(Of desgloseusos)
         Get
             If _desgloseusos Is Nothing Then
                 ' Once created, this set is returned unchanged for the life of the context.
@@ -636,7 +636,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for destinatarioscomunicacioninterna in the schema.
     ''' </summary>
-    Public ReadOnly Property destinatarioscomunicacioninterna() As System.Data.Objects.ObjectSet(Of destinatarioscomunicacioninterna)
+    Public ReadOnly Property destinatarioscomunicacioninterna() As System.Data.Entity.Core.Objects.ObjectSet(Of destinatarioscomunicacioninterna)
         Get
             If _destinatarioscomunicacioninterna Is Nothing Then
                 ' The string must match an entity set in the default container; case and spelling
@@ -650,7 +650,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for destinatariosnotificaciones in the schema.
     ''' </summary>
-    Public ReadOnly Property destinatariosnotificaciones() As System.Data.Objects.ObjectSet(Of destinatariosnotificaciones)
+    Public ReadOnly Property destinatariosnotificaciones() As System.Data.Entity.Core.Objects.ObjectSet(Of destinatariosnotificaciones)
         Get
             If _destinatariosnotificaciones Is Nothing Then
                 ' Entities read or added through this set belong to this context's change tracker.
@@ -663,7 +663,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for DestinatariosRegEnt in the schema.
     ''' </summary>
-    Public ReadOnly Property DestinatariosRegEnt() As System.Data.Objects.ObjectSet(Of DestinatariosRegEnt)
+    Public ReadOnly Property DestinatariosRegEnt() As System.Data.Entity.Core.Objects.ObjectSet(Of DestinatariosRegEnt)
         Get
             If _DestinatariosRegEnt Is Nothing Then
                 ' DestinatariosRegEnt and DestinatariosTipoRegEnt below are separate sets with
@@ -677,7 +677,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for DestinatariosTipoRegEnt in the schema.
     ''' </summary>
-    Public ReadOnly Property DestinatariosTipoRegEnt() As System.Data.Objects.ObjectSet(Of DestinatariosTipoRegEnt)
+    Public ReadOnly Property DestinatariosTipoRegEnt() As System.Data.Entity.Core.Objects.ObjectSet(Of DestinatariosTipoRegEnt)
         Get
             If _DestinatariosTipoRegEnt Is Nothing Then
                 ' A name absent from the model throws here at first read, and every read until it
@@ -691,7 +691,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for detalleminutas in the schema.
     ''' </summary>
-    Public ReadOnly Property detalleminutas() As System.Data.Objects.ObjectSet(Of detalleminutas)
+    Public ReadOnly Property detalleminutas() As System.Data.Entity.Core.Objects.ObjectSet(Of detalleminutas)
         Get
             If _detalleminutas Is Nothing Then
                 ' Deleting through this set takes effect in the store only on this context's
@@ -705,7 +705,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for detallesfacturasemitidas in the schema.
     ''' </summary>
-    Public ReadOnly Property detallesfacturasemitidas() As System.Data.Objects.ObjectSet(Of detallesfacturasemitidas)
+    Public ReadOnly Property detallesfacturasemitidas() As System.Data.Entity.Core.Objects.ObjectSet(Of detallesfacturasemitidas)
         Get
             If _detallesfacturasemitidas Is Nothing Then
                 ' The returned set carries no filter; each LINQ query built on it is a new query
@@ -719,7 +719,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for DetallesFacturasRecibidas in the schema.
     ''' </summary>
-    Public ReadOnly Property DetallesFacturasRecibidas() As System.Data.Objects.ObjectSet(Of DetallesFacturasRecibidas)
+    Public ReadOnly Property DetallesFacturasRecibidas() As System.Data.Entity.Core.Objects.ObjectSet(Of DetallesFacturasRecibidas)
         Get
             If _DetallesFacturasRecibidas Is Nothing Then
                 ' detallesfacturasemitidas above and this set are independent; reading one does
@@ -733,7 +733,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for detallesliquidaciones in the schema.
     ''' </summary>
-    Public ReadOnly Property detallesliquidaciones() As System.Data.Objects.ObjectSet(Of detallesliquidaciones)
+    Public ReadOnly Property detallesliquidaciones() As System.Data.Entity.Core.Objects.ObjectSet(Of detallesliquidaciones)
         Get
             If _detallesliquidaciones Is Nothing Then
                 ' The literal is resolved against model metadata, so a missing store table fails
@@ -747,7 +747,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for detallesmovimientoscaja in the schema.
     ''' </summary>
-    Public ReadOnly Property detallesmovimientoscaja() As System.Data.Objects.ObjectSet(Of detallesmovimientoscaja)
+    Public ReadOnly Property detallesmovimientoscaja() As System.Data.Entity.Core.Objects.ObjectSet(Of detallesmovimientoscaja)
         Get
             If _detallesmovimientoscaja Is Nothing Then
                 ' Creation is deferred until this property is read, so contexts that never touch
@@ -761,7 +761,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for direcciones in the schema.
     ''' </summary>
-    Public ReadOnly Property direcciones() As System.Data.Objects.ObjectSet(Of direcciones)
+    Public ReadOnly Property direcciones() As System.Data.Entity.Core.Objects.ObjectSet(Of direcciones)
         Get
             If _direcciones Is Nothing Then
                 ' After the first successful call, the field keeps the set for the life of the
@@ -775,7 +775,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for Documentos in the schema.
     ''' </summary>
-    Public ReadOnly Property Documentos() As System.Data.Objects.ObjectSet(Of Documentos)
+    Public ReadOnly Property Documentos() As System.Data.Entity.Core.Objects.ObjectSet(Of Documentos)
         Get
             If _Documentos Is Nothing Then
                 ' The set name and type must agree with the model's entity set, or CreateObjectSet
@@ -789,7 +789,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for documentosadjuntos in the schema.
     ''' </summary>
-    Public ReadOnly Property documentosadjuntos() As System.Data.Objects.ObjectSet(Of documentosadjuntos)
+    Public ReadOnly Property documentosadjuntos() As System.Data.Entity.Core.Objects.ObjectSet(Of documentosadjuntos)
         Get
             If _documentosadjuntos Is Nothing Then
                 ' Entities added through this set are tracked and inserted on SaveChanges of this
@@ -803,7 +803,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for documentosconsultas in the schema.
     ''' </summary>
-    Public ReadOnly Property documentosconsultas() As System.Data.Objects.ObjectSet(Of documentosconsultas)
+    Public ReadOnly Property documentosconsultas() As System.Data.Entity.Core.Objects.ObjectSet(Of documentosconsultas)
         Get
             If _documentosconsultas Is Nothing Then
                 ' The literal must match the entity set name exactly as the model declares it.
@@ -816,7 +816,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for duplicidades in the schema.
     ''' </summary>
-    Public ReadOnly Property duplicidades() As System.Data.Objects.ObjectSet(Of duplicidades)
+    Public ReadOnly Property duplicidades() As System.Data.Entity.Core.Objects.ObjectSet(Of duplicidades)
         Get
             If _duplicidades Is Nothing Then
                 ' A failed creation does not populate the field, so each read retries until it
@@ -830,7 +830,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for ejercicioscontables in the schema.
     ''' </summary>
-    Public ReadOnly Property ejercicioscontables() As System.Data.Objects.ObjectSet(Of ejercicioscontables)
+    Public ReadOnly Property ejercicioscontables() As System.Data.Entity.Core.Objects.ObjectSet(Of ejercicioscontables)
         Get
             If _ejercicioscontables Is Nothing Then
                 ' Queries from this set use its MergeOption; already tracked rows are kept unless
@@ -844,7 +844,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for elecciones in the schema.
     ''' </summary>
-    Public ReadOnly Property elecciones() As System.Data.Objects.ObjectSet(Of elecciones)
+    Public ReadOnly Property elecciones() As System.Data.Entity.Core.Objects.ObjectSet(Of elecciones)
         Get
             If _elecciones Is Nothing Then
                 ' Creating the set needs only model metadata; no connection is opened here.
@@ -857,7 +857,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for Empresas in the schema.
     ''' </summary>
-    Public ReadOnly Property Empresas() As System.Data.Objects.ObjectSet(Of Empresas)
+    Public ReadOnly Property Empresas() As System.Data.Entity.Core.Objects.ObjectSet(Of Empresas)
         Get
             If _Empresas Is Nothing Then
                 ' The string names the conceptual set; the store table behind it comes from the
@@ -871,7 +871,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for Entidades in the schema.
     ''' </summary>
-    Public ReadOnly Property Entidades() As System.Data.Objects.ObjectSet(Of Entidades)
+    Public ReadOnly Property Entidades() As System.Data.Entity.Core.Objects.ObjectSet(Of Entidades)
         Get
             If _Entidades Is Nothing Then
                 ' The type argument fixes the element type of queries run on this set.
@@ -884,7 +884,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for Enumeraciones in the schema.
     ''' </summary>
-    Public ReadOnly Property Enumeraciones() As System.Data.Objects.ObjectSet(Of Enumeraciones)
+    Public ReadOnly Property Enumeraciones() As System.Data.Entity.Core.Objects.ObjectSet(Of Enumeraciones)
         Get
             If _Enumeraciones Is Nothing Then
                 ' The same set instance is returned on each read, so options applied to it persist
@@ -898,7 +898,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for Errores in the schema.
     ''' </summary>
-    Public ReadOnly Property Errores() As System.Data.Objects.ObjectSet(Of Errores)
+    Public ReadOnly Property Errores() As System.Data.Entity.Core.Objects.ObjectSet(Of Errores)
         Get
             If _Errores Is Nothing Then
                 ' Errores entities added through this set are inserted on this context's
@@ -912,7 +912,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for estadosap in the schema.
     ''' </summary>
-    Public ReadOnly Property estadosap() As System.Data.Objects.ObjectSet(Of estadosap)
+    Public ReadOnly Property estadosap() As System.Data.Entity.Core.Objects.ObjectSet(Of estadosap)
         Get
             If _estadosap Is Nothing Then
                 ' Renaming the estadosap set in the model requires the same change in this
@@ -926,7 +926,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for estadoscolegio in the schema.
     ''' </summary>
-    Public ReadOnly Property estadoscolegio() As System.Data.Objects.ObjectSet(Of estadoscolegio)
+    Public ReadOnly Property estadoscolegio() As System.Data.Entity.Core.Objects.ObjectSet(Of estadoscolegio)
         Get
             If _estadoscolegio Is Nothing Then
                 ' The entity set name must exist in the default container; a mismatch throws at
@@ -940,7 +940,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for EstructuraDocumentoBase in the schema.
     ''' </summary>
-    Public ReadOnly Property EstructuraDocumentoBase() As System.Data.Objects.ObjectSet(Of EstructuraDocumentoBase)
+    Public ReadOnly Property EstructuraDocumentoBase() As System.Data.Entity.Core.Objects.ObjectSet(Of EstructuraDocumentoBase)
         Get
             If _EstructuraDocumentoBase Is Nothing Then
                 ' EstructuraDocumentoBase and estructurasdocumentos below are separate sets with
@@ -954,7 +954,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for estructurasdocumentos in the schema.
     ''' </summary>
-    Public ReadOnly Property estructurasdocumentos() As System.Data.Objects.ObjectSet(Of estructurasdocumentos)
+    Public ReadOnly Property estructurasdocumentos() As System.Data.Entity.Core.Objects.ObjectSet(Of estructurasdocumentos)
         Get
             If _estructurasdocumentos Is Nothing Then
                 ' The literal must be spelled exactly as the model's entity set name.
@@ -967,7 +967,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for etiquetaspublicacionesweb in the schema.
     ''' </summary>
-    Public ReadOnly Property etiquetaspublicacionesweb() As System.Data.Objects.ObjectSet(Of etiquetaspublicacionesweb)
+    Public ReadOnly Property etiquetaspublicacionesweb() As System.Data.Entity.Core.Objects.ObjectSet(Of etiquetaspublicacionesweb)
         Get
             If _etiquetaspublicacionesweb Is Nothing Then
                 ' Until this line succeeds once, no set object exists for this property.
@@ -980,7 +980,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for ExcepcionesHorarios in the schema.
     ''' </summary>
-    Public ReadOnly Property ExcepcionesHorarios() As System.Data.Objects.ObjectSet(Of ExcepcionesHorarios)
+    Public ReadOnly Property ExcepcionesHorarios() As System.Data.Entity.Core.Objects.ObjectSet(Of ExcepcionesHorarios)
         Get
             If _ExcepcionesHorarios Is Nothing Then
                 ' ExcepcionesHorarios and excepcioneshorariosdepartamentos below are independent
@@ -994,7 +994,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for excepcioneshorariosdepartamentos in the schema.
     ''' </summary>
-    Public ReadOnly Property excepcioneshorariosdepartamentos() As System.Data.Objects.ObjectSet(Of excepcioneshorariosdepartamentos)
+    Public ReadOnly Property excepcioneshorariosdepartamentos() As System.Data.Entity.Core.Objects.ObjectSet(Of excepcioneshorariosdepartamentos)
         Get
             If _excepcioneshorariosdepartamentos Is Nothing Then
                 ' The set is created only when this property is first read on this context.
@@ -1007,7 +1007,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for expedientescolegiados in the schema.
     ''' </summary>
-    Public ReadOnly Property expedientescolegiados() As System.Data.Objects.ObjectSet(Of expedientescolegiados)
+    Public ReadOnly Property expedientescolegiados() As System.Data.Entity.Core.Objects.ObjectSet(Of expedientescolegiados)
         Get
             If _expedientescolegiados Is Nothing Then
                 ' Entities read through this set stay tracked by this context until it is disposed
@@ -1021,7 +1021,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for extractosbancarios in the schema.
     ''' </summary>
-    Public ReadOnly Property extractosbancarios() As System.Data.Objects.ObjectSet(Of extractosbancarios)
+    Public ReadOnly Property extractosbancarios() As System.Data.Entity.Core.Objects.ObjectSet(Of extractosbancarios)
         Get
             If _extractosbancarios Is Nothing Then
                 ' Holding the returned set runs no query; enumeration does.
@@ -1034,7 +1034,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for facturasemitidas in the schema.
     ''' </summary>
-    Public ReadOnly Property facturasemitidas() As System.Data.Objects.ObjectSet(Of facturasemitidas)
+    Public ReadOnly Property facturasemitidas() As System.Data.Entity.Core.Objects.ObjectSet(Of facturasemitidas)
         Get
             If _facturasemitidas Is Nothing Then
                 ' facturasemitidas and FacturasRecibidas below are separate sets, each with its
@@ -1048,7 +1048,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for FacturasRecibidas in the schema.
     ''' </summary>
-    Public ReadOnly Property FacturasRecibidas() As System.Data.Objects.ObjectSet(Of FacturasRecibidas)
+    Public ReadOnly Property FacturasRecibidas() As System.Data.Entity.Core.Objects.ObjectSet(Of FacturasRecibidas)
         Get
             If _FacturasRecibidas Is Nothing Then
                 ' The type argument must be the entity type of this set, or CreateObjectSet
@@ -1062,7 +1062,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for Fases in the schema.
     ''' </summary>
-    Public ReadOnly Property Fases() As System.Data.Objects.ObjectSet(Of Fases)
+    Public ReadOnly Property Fases() As System.Data.Entity.Core.Objects.ObjectSet(Of Fases)
         Get
             If _Fases Is Nothing Then
                 ' Fases and fasescostesvisado below are independent sets created on separate
@@ -1076,7 +1076,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for fasescostesvisado in the schema.
     ''' </summary>
-    Public ReadOnly Property fasescostesvisado() As System.Data.Objects.ObjectSet(Of fasescostesvisado)
+    Public ReadOnly Property fasescostesvisado() As System.Data.Entity.Core.Objects.ObjectSet(Of fasescostesvisado)
         Get
             If _fasescostesvisado Is Nothing Then
                 ' The literal must follow any rename of this entity set in the model.
@@ -1089,7 +1089,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for Favoritos in the schema.
     ''' </summary>
-    Public ReadOnly Property Favoritos() As System.Data.Objects.ObjectSet(Of Favoritos)
+    Public ReadOnly Property Favoritos() As System.Data.Entity.Core.Objects.ObjectSet(Of Favoritos)
         Get
             If _Favoritos Is Nothing Then
                 ' Once created, the set is reused on every later read of this property.
@@ -1102,7 +1102,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for Ficheros in the schema.
     ''' </summary>
-    Public ReadOnly Property Ficheros() As System.Data.Objects.ObjectSet(Of Ficheros)
+    Public ReadOnly Property Ficheros() As System.Data.Entity.Core.Objects.ObjectSet(Of Ficheros)
         Get
             If _Ficheros Is Nothing Then
                 ' Entities added through this set are inserted on this context's SaveChanges.
@@ -1115,7 +1115,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for FicherosColegiados in the schema.
     ''' </summary>
-    Public ReadOnly Property FicherosColegiados() As System.Data.Objects.ObjectSet(Of FicherosColegiados)
+    Public ReadOnly Property FicherosColegiados() As System.Data.Entity.Core.Objects.ObjectSet(Of FicherosColegiados)
         Get
             If _FicherosColegiados Is Nothing Then
                 ' The name must match the model exactly; FicherosColegiados and
@@ -1129,7 +1129,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for FicherosColegiadosSolicitados in the schema.
     ''' </summary>
-    Public ReadOnly Property FicherosColegiadosSolicitados() As System.Data.Objects.ObjectSet(Of FicherosColegiadosSolicitados)
+    Public ReadOnly Property FicherosColegiadosSolicitados() As System.Data.Entity.Core.Objects.ObjectSet(Of FicherosColegiadosSolicitados)
         Get
             If _FicherosColegiadosSolicitados Is Nothing Then
                 ' A failed lookup leaves the field Nothing, and the next read repeats the attempt.
@@ -1142,7 +1142,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for FicherosColegio in the schema.
     ''' </summary>
-    Public ReadOnly Property FicherosColegio() As System.Data.Objects.ObjectSet(Of FicherosColegio)
+    Public ReadOnly Property FicherosColegio() As System.Data.Entity.Core.Objects.ObjectSet(Of FicherosColegio)
         Get
             If _FicherosColegio Is Nothing Then
                 ' FicherosColegio and FicherosColegioSolicitados below are separate sets with
@@ -1156,7 +1156,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for FicherosColegioSolicitados in the schema.
     ''' </summary>
-    Public ReadOnly Property FicherosColegioSolicitados() As System.Data.Objects.ObjectSet(Of FicherosColegioSolicitados)
+    Public ReadOnly Property FicherosColegioSolicitados() As System.Data.Entity.Core.Objects.ObjectSet(Of FicherosColegioSolicitados)
         Get
             If _FicherosColegioSolicitados Is Nothing Then
                 ' The string names an entity set in the default container and must match it
@@ -1170,7 +1170,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for ficherosconfiguracion in the schema.
     ''' </summary>
-    Public ReadOnly Property ficherosconfiguracion() As System.Data.Objects.ObjectSet(Of ficherosconfiguracion)
+    Public ReadOnly Property ficherosconfiguracion() As System.Data.Entity.Core.Objects.ObjectSet(Of ficherosconfiguracion)
         Get
             If _ficherosconfiguracion Is Nothing Then
                 ' The set name is resolved against model metadata, not against the database.
@@ -1183,7 +1183,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for FicherosWeb in the schema.
     ''' </summary>
-    Public ReadOnly Property FicherosWeb() As System.Data.Objects.ObjectSet(Of FicherosWeb)
+    Public ReadOnly Property FicherosWeb() As System.Data.Entity.Core.Objects.ObjectSet(Of FicherosWeb)
         Get
             If _FicherosWeb Is Nothing Then
                 ' The type argument fixes the element type; queries on the set yield FicherosWeb
@@ -1197,7 +1197,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for Fiestas in the schema.
     ''' </summary>
-    Public ReadOnly Property Fiestas() As System.Data.Objects.ObjectSet(Of Fiestas)
+    Public ReadOnly Property Fiestas() As System.Data.Entity.Core.Objects.ObjectSet(Of Fiestas)
         Get
             If _Fiestas Is Nothing Then
                 ' Creating the set opens no connection; only enumeration of a query does.
@@ -1210,7 +1210,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for Firmantes in the schema.
     ''' </summary>
-    Public ReadOnly Property Firmantes() As System.Data.Objects.ObjectSet(Of Firmantes)
+    Public ReadOnly Property Firmantes() As System.Data.Entity.Core.Objects.ObjectSet(Of Firmantes)
         Get
             If _Firmantes Is Nothing Then
                 ' Firmantes and FirmantesRegistro below are independent sets, each lazily created.
@@ -1223,7 +1223,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for FirmantesRegistro in the schema.
     ''' </summary>
-    Public ReadOnly Property FirmantesRegistro() As System.Data.Objects.ObjectSet(Of FirmantesRegistro)
+    Public ReadOnly Property FirmantesRegistro() As System.Data.Entity.Core.Objects.ObjectSet(Of FirmantesRegistro)
         Get
             If _FirmantesRegistro Is Nothing Then
                 ' The literal must equal the model's entity set name for FirmantesRegistro.
@@ -1236,7 +1236,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for gestionescolegiados in the schema.
     ''' </summary>
-    Public ReadOnly Property gestionescolegiados() As System.Data.Objects.ObjectSet(Of gestionescolegiados)
+    Public ReadOnly Property gestionescolegiados() As System.Data.Entity.Core.Objects.ObjectSet(Of gestionescolegiados)
         Get
             If _gestionescolegiados Is Nothing Then
                 ' Entities read through this set are attached to and tracked by this context.
@@ -1249,7 +1249,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for gestionesdocumentos in the schema.
     ''' </summary>
-    Public ReadOnly Property gestionesdocumentos() As System.Data.Objects.ObjectSet(Of gestionesdocumentos)
+    Public ReadOnly Property gestionesdocumentos() As System.Data.Entity.Core.Objects.ObjectSet(Of gestionesdocumentos)
         Get
             If _gestionesdocumentos Is Nothing Then
                 ' The same set instance is returned on every read after the first.
@@ -1262,7 +1262,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for gestionesexpediente in the schema.
     ''' </summary>
-    Public ReadOnly Property gestionesexpediente() As System.Data.Objects.ObjectSet(Of gestionesexpediente)
+    Public ReadOnly Property gestionesexpediente() As System.Data.Entity.Core.Objects.ObjectSet(Of gestionesexpediente)
         Get
             If _gestionesexpediente Is Nothing Then
                 ' A name not found in the model makes CreateObjectSet throw at first read.
@@ -1275,7 +1275,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for gestionestramites in the schema.
     ''' </summary>
-    Public ReadOnly Property gestionestramites() As System.Data.Objects.ObjectSet(Of gestionestramites)
+    Public ReadOnly Property gestionestramites() As System.Data.Entity.Core.Objects.ObjectSet(Of gestionestramites)
         Get
             If _gestionestramites Is Nothing Then
                 ' Objects deleted through this set are removed only on this context's SaveChanges.
@@ -1288,7 +1288,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for gruposcostesvisado in the schema.
     ''' </summary>
-    Public ReadOnly Property gruposcostesvisado() As System.Data.Objects.ObjectSet(Of gruposcostesvisado)
+    Public ReadOnly Property gruposcostesvisado() As System.Data.Entity.Core.Objects.ObjectSet(Of gruposcostesvisado)
         Get
             If _gruposcostesvisado Is Nothing Then
                 ' The string names the conceptual set; the store table behind it is chosen by the
@@ -1302,7 +1302,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for GruposEnumeraciones in the schema.
     ''' </summary>
-    Public ReadOnly Property GruposEnumeraciones() As System.Data.Objects.ObjectSet(Of GruposEnumeraciones)
+    Public ReadOnly Property GruposEnumeraciones() As System.Data.Entity.Core.Objects.ObjectSet(Of GruposEnumeraciones)
         Get
             If _GruposEnumeraciones Is Nothing Then
                 ' The type argument and the set name must refer to the same entity set.
@@ -1315,7 +1315,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for gruposmenus in the schema.
     ''' </summary>
-    Public ReadOnly Property gruposmenus() As System.Data.Objects.ObjectSet(Of gruposmenus)
+    Public ReadOnly Property gruposmenus() As System.Data.Entity.Core.Objects.ObjectSet(Of gruposmenus)
         Get
             If _gruposmenus Is Nothing Then
                 ' This set is created only when first read; unused sets are never built.
@@ -1328,7 +1328,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for gruposnotasvisado in the schema.
     ''' </summary>
-    Public ReadOnly Property gruposnotasvisado() As System.Data.Objects.ObjectSet(Of gruposnotasvisado)
+    Public ReadOnly Property gruposnotasvisado() As System.Data.Entity.Core.Objects.ObjectSet(Of gruposnotasvisado)
         Get
             If _gruposnotasvisado Is Nothing Then
                 ' The literal must be changed together with any rename of this set in the model.
@@ -1341,7 +1341,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for GruposTrabajo in the schema.
     ''' </summary>
-    Public ReadOnly Property GruposTrabajo() As System.Data.Objects.ObjectSet(Of GruposTrabajo)
+    Public ReadOnly Property GruposTrabajo() As System.Data.Entity.Core.Objects.ObjectSet(Of GruposTrabajo)
         Get
             If _GruposTrabajo Is Nothing Then
                 ' Queries on this set use its MergeOption, AppendOnly unless changed on the cached
@@ -1355,7 +1355,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for gruposusuarios in the schema.
     ''' </summary>
-    Public ReadOnly Property gruposusuarios() As System.Data.Objects.ObjectSet(Of gruposusuarios)
+    Public ReadOnly Property gruposusuarios() As System.Data.Entity.Core.Objects.ObjectSet(Of gruposusuarios)
         Get
             If _gruposusuarios Is Nothing Then
                 ' gruposusuarios and gruposusuariosaetas below are separate sets with their own
@@ -1369,7 +1369,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for gruposusuariosaetas in the schema.
     ''' </summary>
-    Public ReadOnly Property gruposusuariosaetas() As System.Data.Objects.ObjectSet(Of gruposusuariosaetas)
+    Public ReadOnly Property gruposusuariosaetas() As System.Data.Entity.Core.Objects.ObjectSet(Of gruposusuariosaetas)
         Get
             If _gruposusuariosaetas Is Nothing Then
                 ' The entity set name must match the model exactly, or each read throws.
@@ -1382,7 +1382,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for historicoestadostramites in the schema.
     ''' </summary>
-    Public ReadOnly Property historicoestadostramites() As System.Data.Objects.ObjectSet(Of historicoestadostramites)
+    Public ReadOnly Property historicoestadostramites() As System.Data.Entity.Core.Objects.ObjectSet(Of historicoestadostramites)
         Get
             If _historicoestadostramites Is Nothing Then
                 ' historicoestadostramites and historicosestados below are independent sets.
@@ -1395,7 +1395,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for historicosestados in the schema.
     ''' </summary>
-    Public ReadOnly Property historicosestados() As System.Data.Objects.ObjectSet(Of historicosestados)
+    Public ReadOnly Property historicosestados() As System.Data.Entity.Core.Objects.ObjectSet(Of historicosestados)
         Get
             If _historicosestados Is Nothing Then
                 ' Entities added here are inserted when this context's SaveChanges runs.
@@ -1408,7 +1408,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for HistoricoWeb in the schema.
     ''' </summary>
-    Public ReadOnly Property HistoricoWeb() As System.Data.Objects.ObjectSet(Of HistoricoWeb)
+    Public ReadOnly Property HistoricoWeb() As System.Data.Entity.Core.Objects.ObjectSet(Of HistoricoWeb)
         Get
             If _HistoricoWeb Is Nothing Then
                 ' The returned set carries no filter; LINQ queries built on it are new objects.
@@ -1421,7 +1421,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for Horarios in the schema.
     ''' </summary>
-    Public ReadOnly Property Horarios() As System.Data.Objects.ObjectSet(Of Horarios)
+    Public ReadOnly Property Horarios() As System.Data.Entity.Core.Objects.ObjectSet(Of Horarios)
         Get
             If _Horarios Is Nothing Then
                 ' Horarios and HorariosPersonas below are separate sets, each created on its own
@@ -1435,7 +1435,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for HorariosPersonas in the schema.
     ''' </summary>
-    Public ReadOnly Property HorariosPersonas() As System.Data.Objects.ObjectSet(Of HorariosPersonas)
+    Public ReadOnly Property HorariosPersonas() As System.Data.Entity.Core.Objects.ObjectSet(Of HorariosPersonas)
         Get
             If _HorariosPersonas Is Nothing Then
                 ' The literal must be spelled exactly as the model's entity set name.
@@ -1448,7 +1448,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for HorasExtras in the schema.
     ''' </summary>
-    Public ReadOnly Property HorasExtras() As System.Data.Objects.ObjectSet(Of HorasExtras)
+    Public ReadOnly Property HorasExtras() As System.Data.Entity.Core.Objects.ObjectSet(Of HorasExtras)
         Get
             If _HorasExtras Is Nothing Then
                 ' The set is cached once per context, and each context instance has its own.
@@ -1461,7 +1461,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for HorasMes in the schema.
     ''' </summary>
-    Public ReadOnly Property HorasMes() As System.Data.Objects.ObjectSet(Of HorasMes)
+    Public ReadOnly Property HorasMes() As System.Data.Entity.Core.Objects.ObjectSet(Of HorasMes)
         Get
             If _HorasMes Is Nothing Then
                 ' Creation uses only model metadata; the database is first reached on enumeration.
@@ -1474,7 +1474,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for IncidenciasControlHorario in the schema.
     ''' </summary>
-    Public ReadOnly Property IncidenciasControlHorario() As System.Data.Objects.ObjectSet(Of IncidenciasControlHorario)
+    Public ReadOnly Property IncidenciasControlHorario() As System.Data.Entity.Core.Objects.ObjectSet(Of IncidenciasControlHorario)
         Get
             If _IncidenciasControlHorario Is Nothing Then
                 ' The type argument must match the entity type of this set, or the call throws.
@@ -1487,7 +1487,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for informescontables in the schema.
     ''' </summary>
-    Public ReadOnly Property informescontables() As System.Data.Objects.ObjectSet(Of informescontables)
+    Public ReadOnly Property informescontables() As System.Data.Entity.Core.Objects.ObjectSet(Of informescontables)
         Get
             If _informescontables Is Nothing Then
                 ' Entities read through this set are tracked by this context until it is disposed
@@ -1501,7 +1501,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for inscripcionesperitosyforenses in the schema.
     ''' </summary>
-    Public ReadOnly Property inscripcionesperitosyforenses() As System.Data.Objects.ObjectSet(Of inscripcionesperitosyforenses)
+    Public ReadOnly Property inscripcionesperitosyforenses() As System.Data.Entity.Core.Objects.ObjectSet(Of inscripcionesperitosyforenses)
         Get
             If _inscripcionesperitosyforenses Is Nothing Then
                 ' A rename of this entity set in the model must be mirrored in the literal.
@@ -1514,7 +1514,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for InventarioArchivo in the schema.
     ''' </summary>
-    Public ReadOnly Property InventarioArchivo() As System.Data.Objects.ObjectSet(Of InventarioArchivo)
+    Public ReadOnly Property InventarioArchivo() As System.Data.Entity.Core.Objects.ObjectSet(Of InventarioArchivo)
         Get
             If _InventarioArchivo Is Nothing Then
                 ' After the first success, the field holds the set for the context's lifetime.
@@ -1527,7 +1527,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for liquidaciones in the schema.
     ''' </summary>
-    Public ReadOnly Property liquidaciones() As System.Data.Objects.ObjectSet(Of liquidaciones)
+    Public ReadOnly Property liquidaciones() As System.Data.Entity.Core.Objects.ObjectSet(Of liquidaciones)
         Get
             If _liquidaciones Is Nothing Then
                 ' Objects added through this set are inserted on this context's SaveChanges.
@@ -1540,7 +1540,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for LoginWeb in the schema.
     ''' </summary>
-    Public ReadOnly Property LoginWeb() As System.Data.Objects.ObjectSet(Of LoginWeb)
+    Public ReadOnly Property LoginWeb() As System.Data.Entity.Core.Objects.ObjectSet(Of LoginWeb)
         Get
             If _LoginWeb Is Nothing Then
                 ' The string must name an entity set in the default container, matched exactly.
@@ -1553,7 +1553,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for Logs in the schema.
     ''' </summary>
-    Public ReadOnly Property Logs() As System.Data.Objects.ObjectSet(Of Logs)
+    Public ReadOnly Property Logs() As System.Data.Entity.Core.Objects.ObjectSet(Of Logs)
         Get
             If _Logs Is Nothing Then
                 ' Logs and logsaccesos below are separate sets with separate cached instances.
@@ -1566,7 +1566,7 @@ Partial Public Class BRISATRAEntities
     ''' <summary>
     ''' There are no comments for logsaccesos in the schema.
     ''' </summary>
-    Public ReadOnly Property logsaccesos() As System.Data.Objects.ObjectSet(Of logsaccesos)
+    Public ReadOnly Property logsaccesos() As System.Data.Entity.Core.Objects.ObjectSet(Of logsaccesos)
         Get
             If _logsaccesos Is Nothing Then
                 ' As with every set here, creation happens once, on the first read, and a failure

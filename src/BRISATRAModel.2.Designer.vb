@@ -1,8 +1,8 @@
 <Global.System.Serializable()>  _
-<Global.System.Data.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="avisoscolegiados")>  _
+<Global.System.Data.Entity.Core.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="avisoscolegiados")>  _
 <Global.System.Runtime.Serialization.DataContractAttribute(IsReference:=True)>  _
 Public Class avisoscolegiados
-    Inherits Global.System.Data.Objects.DataClasses.EntityObject
+    Inherits Global.System.Data.Entity.Core.Objects.DataClasses.EntityObject
     '''<summary>
     ''' Crear un nuevo objeto avisoscolegiados.
     '''</summary>
@@ -20,7 +20,7 @@ Public Class avisoscolegiados
     ''' No hay documentación disponible.
     ''' </summary>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>  _
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false)>  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false)>  _
     Public Property idAviso() As Integer
         Get
             Return Me._idAviso
@@ -28,7 +28,7 @@ Public Class avisoscolegiados
         Set
             If (Me._idAviso <> value) Then
                 Me.ReportPropertyChanging("idAviso")
-                Me._idAviso = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idAviso")
+                Me._idAviso = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idAviso")
                 Me.ReportPropertyChanged("idAviso")
             End If
         End Set
@@ -38,14 +38,14 @@ Public Class avisoscolegiados
     ''' No hay documentación disponible.
     ''' </summary>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>  _
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>  _
     Public Property idTipo() As Global.System.Nullable(Of Integer)
         Get
             Return Me._idTipo
         End Get
         Set
             Me.ReportPropertyChanging("idTipo")
-            Me._idTipo = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idTipo")
+            Me._idTipo = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idTipo")
             Me.ReportPropertyChanged("idTipo")
         End Set
     End Property
@@ -54,14 +54,14 @@ Public Class avisoscolegiados
     ''' No hay documentación disponible.
     ''' </summary>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>  _
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>  _
     Public Property Fecha() As Global.System.Nullable(Of Date)
         Get
             Return Me._Fecha
         End Get
         Set
             Me.ReportPropertyChanging("Fecha")
-            Me._Fecha = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "Fecha")
+            Me._Fecha = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "Fecha")
             Me.ReportPropertyChanged("Fecha")
         End Set
     End Property
@@ -70,14 +70,14 @@ Public Class avisoscolegiados
     ''' No hay documentación disponible.
     ''' </summary>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>  _
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>  _
     Public Property CIFPropiedad() As String
         Get
             Return Me._CIFPropiedad
         End Get
         Set
             Me.ReportPropertyChanging("CIFPropiedad")
-            Me._CIFPropiedad = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "CIFPropiedad")
+            Me._CIFPropiedad = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "CIFPropiedad")
             Me.ReportPropertyChanged("CIFPropiedad")
         End Set
     End Property
@@ -86,14 +86,14 @@ Public Class avisoscolegiados
     ''' No hay documentación disponible.
     ''' </summary>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>  _
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>  _
     Public Property CodigoMunicipio() As String
         Get
             Return Me._CodigoMunicipio
         End Get
         Set
             Me.ReportPropertyChanging("CodigoMunicipio")
-            Me._CodigoMunicipio = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "CodigoMunicipio")
+            Me._CodigoMunicipio = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "CodigoMunicipio")
             Me.ReportPropertyChanged("CodigoMunicipio")
         End Set
     End Property
@@ -102,14 +102,14 @@ Public Class avisoscolegiados
     ''' No hay documentación disponible.
     ''' </summary>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>  _
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false)>  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false)>  _
     Public Property idColegiado() As Integer
         Get
             Return Me._idColegiado
         End Get
         Set
             Me.ReportPropertyChanging("idColegiado")
-            Me._idColegiado = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idColegiado")
+            Me._idColegiado = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idColegiado")
             Me.ReportPropertyChanged("idColegiado")
         End Set
     End Property
@@ -118,14 +118,14 @@ Public Class avisoscolegiados
     ''' No hay documentación disponible.
     ''' </summary>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>  _
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>  _
     Public Property FechaInicio() As Global.System.Nullable(Of Date)
         Get
             Return Me._FechaInicio
         End Get
         Set
             Me.ReportPropertyChanging("FechaInicio")
-            Me._FechaInicio = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaInicio")
+            Me._FechaInicio = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaInicio")
             Me.ReportPropertyChanged("FechaInicio")
         End Set
     End Property
@@ -134,14 +134,14 @@ Public Class avisoscolegiados
     ''' No hay documentación disponible.
     ''' </summary>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>  _
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>  _
     Public Property FechaFin() As Global.System.Nullable(Of Date)
         Get
             Return Me._FechaFin
         End Get
         Set
             Me.ReportPropertyChanging("FechaFin")
-            Me._FechaFin = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaFin")
+            Me._FechaFin = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaFin")
             Me.ReportPropertyChanged("FechaFin")
         End Set
     End Property
@@ -150,14 +150,14 @@ Public Class avisoscolegiados
     ''' No hay documentación disponible.
     ''' </summary>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>  _
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false)>  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false)>  _
     Public Property Aviso() As String
         Get
             Return Me._Aviso
         End Get
         Set
             Me.ReportPropertyChanging("Aviso")
-            Me._Aviso = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, false, "Aviso")
+            Me._Aviso = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, false, "Aviso")
             Me.ReportPropertyChanged("Aviso")
         End Set
     End Property
@@ -166,14 +166,14 @@ Public Class avisoscolegiados
     ''' No hay documentación disponible.
     ''' </summary>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>  _
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>  _
     Public Property idUsuario() As Global.System.Nullable(Of Integer)
         Get
             Return Me._idUsuario
         End Get
         Set
             Me.ReportPropertyChanging("idUsuario")
-            Me._idUsuario = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idUsuario")
+            Me._idUsuario = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idUsuario")
             Me.ReportPropertyChanged("idUsuario")
         End Set
     End Property
@@ -184,13 +184,13 @@ Public Class avisoscolegiados
     <Global.System.Xml.Serialization.XmlIgnoreAttribute(),  _
      Global.System.Xml.Serialization.SoapIgnoreAttribute(),  _
      Global.System.Runtime.Serialization.DataMemberAttribute(),  _
-     Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_avisoscolegiados_Colegiados", "Colegiados")>  _
+     Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_avisoscolegiados_Colegiados", "Colegiados")>  _
     Public Property Colegiados() As Colegiados
         Get
-            Return CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Colegiados)("BRISATRAModel.FK_avisoscolegiados_Colegiados", "Colegiados").Value
+            Return CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Colegiados)("BRISATRAModel.FK_avisoscolegiados_Colegiados", "Colegiados").Value
         End Get
         Set
-            CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Colegiados)("BRISATRAModel.FK_avisoscolegiados_Colegiados", "Colegiados").Value = value
+            CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Colegiados)("BRISATRAModel.FK_avisoscolegiados_Colegiados", "Colegiados").Value = value
         End Set
     End Property
     ''' <summary>
@@ -198,13 +198,13 @@ Public Class avisoscolegiados
     ''' </summary>
     <Global.System.ComponentModel.BrowsableAttribute(false),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
-    Public Property ColegiadosReference() As Global.System.Data.Objects.DataClasses.EntityReference(Of Colegiados)
+    Public Property ColegiadosReference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of Colegiados)
         Get
-            Return CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Colegiados)("BRISATRAModel.FK_avisoscolegiados_Colegiados", "Colegiados")
+            Return CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Colegiados)("BRISATRAModel.FK_avisoscolegiados_Colegiados", "Colegiados")
         End Get
         Set
             If (Not (value) Is Nothing) Then
-                CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Colegiados)("BRISATRAModel.FK_avisoscolegiados_Colegiados", "Colegiados", value)
+                CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Colegiados)("BRISATRAModel.FK_avisoscolegiados_Colegiados", "Colegiados", value)
             End If
         End Set
     End Property
@@ -214,13 +214,13 @@ Public Class avisoscolegiados
     <Global.System.Xml.Serialization.XmlIgnoreAttribute(),  _
      Global.System.Xml.Serialization.SoapIgnoreAttribute(),  _
      Global.System.Runtime.Serialization.DataMemberAttribute(),  _
-     Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_avisoscolegiados_Enumeraciones", "Enumeraciones")>  _
+     Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_avisoscolegiados_Enumeraciones", "Enumeraciones")>  _
     Public Property Enumeraciones() As Enumeraciones
         Get
-            Return CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_avisoscolegiados_Enumeraciones", "Enumeraciones").Value
+            Return CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_avisoscolegiados_Enumeraciones", "Enumeraciones").Value
         End Get
         Set
-            CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_avisoscolegiados_Enumeraciones", "Enumeraciones").Value = value
+            CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_avisoscolegiados_Enumeraciones", "Enumeraciones").Value = value
         End Set
     End Property
     ''' <summary>
@@ -228,13 +228,13 @@ Public Class avisoscolegiados
     ''' </summary>
     <Global.System.ComponentModel.BrowsableAttribute(false),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
-    Public Property EnumeracionesReference() As Global.System.Data.Objects.DataClasses.EntityReference(Of Enumeraciones)
+    Public Property EnumeracionesReference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of Enumeraciones)
         Get
-            Return CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_avisoscolegiados_Enumeraciones", "Enumeraciones")
+            Return CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_avisoscolegiados_Enumeraciones", "Enumeraciones")
         End Get
         Set
             If (Not (value) Is Nothing) Then
-                CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_avisoscolegiados_Enumeraciones", "Enumeraciones", value)
+                CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_avisoscolegiados_Enumeraciones", "Enumeraciones", value)
             End If
         End Set
     End Property
@@ -244,13 +244,13 @@ Public Class avisoscolegiados
     <Global.System.Xml.Serialization.XmlIgnoreAttribute(),  _
      Global.System.Xml.Serialization.SoapIgnoreAttribute(),  _
      Global.System.Runtime.Serialization.DataMemberAttribute(),  _
-     Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_avisoscolegiados_Municipios", "Municipios")>  _
+     Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_avisoscolegiados_Municipios", "Municipios")>  _
     Public Property Municipios() As Municipios
         Get
-            Return CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Municipios)("BRISATRAModel.FK_avisoscolegiados_Municipios", "Municipios").Value
+            Return CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Municipios)("BRISATRAModel.FK_avisoscolegiados_Municipios", "Municipios").Value
         End Get
         Set
-            CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Municipios)("BRISATRAModel.FK_avisoscolegiados_Municipios", "Municipios").Value = value
+            CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Municipios)("BRISATRAModel.FK_avisoscolegiados_Municipios", "Municipios").Value = value
         End Set
     End Property
     ''' <summary>
@@ -258,13 +258,13 @@ Public Class avisoscolegiados
     ''' </summary>
     <Global.System.ComponentModel.BrowsableAttribute(false),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
-    Public Property MunicipiosReference() As Global.System.Data.Objects.DataClasses.EntityReference(Of Municipios)
+    Public Property MunicipiosReference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of Municipios)
         Get
-            Return CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Municipios)("BRISATRAModel.FK_avisoscolegiados_Municipios", "Municipios")
+            Return CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Municipios)("BRISATRAModel.FK_avisoscolegiados_Municipios", "Municipios")
         End Get
         Set
             If (Not (value) Is Nothing) Then
-                CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Municipios)("BRISATRAModel.FK_avisoscolegiados_Municipios", "Municipios", value)
+                CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Municipios)("BRISATRAModel.FK_avisoscolegiados_Municipios", "Municipios", value)
             End If
         End Set
     End Property
@@ -274,13 +274,13 @@ Public Class avisoscolegiados
     <Global.System.Xml.Serialization.XmlIgnoreAttribute(),  _
      Global.System.Xml.Serialization.SoapIgnoreAttribute(),  _
      Global.System.Runtime.Serialization.DataMemberAttribute(),  _
-     Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_avisoscolegiados_usuarios", "usuarios")>  _
+     Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_avisoscolegiados_usuarios", "usuarios")>  _
     Public Property usuarios() As usuarios
         Get
-            Return CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of usuarios)("BRISATRAModel.FK_avisoscolegiados_usuarios", "usuarios").Value
+            Return CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of usuarios)("BRISATRAModel.FK_avisoscolegiados_usuarios", "usuarios").Value
         End Get
         Set
-            CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of usuarios)("BRISATRAModel.FK_avisoscolegiados_usuarios", "usuarios").Value = value
+            CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of usuarios)("BRISATRAModel.FK_avisoscolegiados_usuarios", "usuarios").Value = value
         End Set
     End Property
     ''' <summary>
@@ -288,22 +288,22 @@ Public Class avisoscolegiados
     ''' </summary>
     <Global.System.ComponentModel.BrowsableAttribute(false),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
-    Public Property usuariosReference() As Global.System.Data.Objects.DataClasses.EntityReference(Of usuarios)
+    Public Property usuariosReference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of usuarios)
         Get
-            Return CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of usuarios)("BRISATRAModel.FK_avisoscolegiados_usuarios", "usuarios")
+            Return CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of usuarios)("BRISATRAModel.FK_avisoscolegiados_usuarios", "usuarios")
         End Get
         Set
             If (Not (value) Is Nothing) Then
-                CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of usuarios)("BRISATRAModel.FK_avisoscolegiados_usuarios", "usuarios", value)
+                CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of usuarios)("BRISATRAModel.FK_avisoscolegiados_usuarios", "usuarios", value)
             End If
         End Set
     End Property
 End Class
 <Global.System.Serializable()>  _
-<Global.System.Data.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="avisossociedades")>  _
+<Global.System.Data.Entity.Core.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="avisossociedades")>  _
 <Global.System.Runtime.Serialization.DataContractAttribute(IsReference:=True)>  _
 Public Class avisossociedades
-    Inherits Global.System.Data.Objects.DataClasses.EntityObject
+    Inherits Global.System.Data.Entity.Core.Objects.DataClasses.EntityObject
     '''<summary>
     ''' Crear un nuevo objeto avisossociedades.
     '''</summary>
@@ -321,7 +321,7 @@ Public Class avisossociedades
     ''' No hay documentación disponible.
     ''' </summary>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>  _
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false)>  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false)>  _
     Public Property idAviso() As Integer
         Get
             Return Me._idAviso
@@ -329,7 +329,7 @@ Public Class avisossociedades
         Set
             If (Me._idAviso <> value) Then
                 Me.ReportPropertyChanging("idAviso")
-                Me._idAviso = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idAviso")
+                Me._idAviso = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idAviso")
                 Me.ReportPropertyChanged("idAviso")
             End If
         End Set
@@ -339,14 +339,14 @@ Public Class avisossociedades
     ''' No hay documentación disponible.
     ''' </summary>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>  _
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>  _
     Public Property idTipo() As Global.System.Nullable(Of Integer)
         Get
             Return Me._idTipo
         End Get
         Set
             Me.ReportPropertyChanging("idTipo")
-            Me._idTipo = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idTipo")
+            Me._idTipo = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idTipo")
             Me.ReportPropertyChanged("idTipo")
         End Set
     End Property
@@ -355,14 +355,14 @@ Public Class avisossociedades
     ''' No hay documentación disponible.
     ''' </summary>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>  _
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>  _
     Public Property Fecha() As Global.System.Nullable(Of Date)
         Get
             Return Me._Fecha
         End Get
         Set
             Me.ReportPropertyChanging("Fecha")
-            Me._Fecha = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "Fecha")
+            Me._Fecha = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "Fecha")
             Me.ReportPropertyChanged("Fecha")
         End Set
     End Property
@@ -371,14 +371,14 @@ Public Class avisossociedades
     ''' No hay documentación disponible.
     ''' </summary>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>  _
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>  _
     Public Property CIFPropiedad() As String
         Get
             Return Me._CIFPropiedad
         End Get
         Set
             Me.ReportPropertyChanging("CIFPropiedad")
-            Me._CIFPropiedad = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "CIFPropiedad")
+            Me._CIFPropiedad = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "CIFPropiedad")
             Me.ReportPropertyChanged("CIFPropiedad")
         End Set
     End Property
@@ -387,14 +387,14 @@ Public Class avisossociedades
     ''' No hay documentación disponible.
     ''' </summary>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>  _
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>  _
     Public Property CodigoMunicipio() As String
         Get
             Return Me._CodigoMunicipio
         End Get
         Set
             Me.ReportPropertyChanging("CodigoMunicipio")
-            Me._CodigoMunicipio = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "CodigoMunicipio")
+            Me._CodigoMunicipio = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "CodigoMunicipio")
             Me.ReportPropertyChanged("CodigoMunicipio")
         End Set
     End Property
@@ -403,14 +403,14 @@ Public Class avisossociedades
     ''' No hay documentación disponible.
     ''' </summary>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>  _
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false)>  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false)>  _
     Public Property idSociedad() As Integer
         Get
             Return Me._idSociedad
         End Get
         Set
             Me.ReportPropertyChanging("idSociedad")
-            Me._idSociedad = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idSociedad")
+            Me._idSociedad = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idSociedad")
             Me.ReportPropertyChanged("idSociedad")
         End Set
     End Property
@@ -419,14 +419,14 @@ Public Class avisossociedades
     ''' No hay documentación disponible.
     ''' </summary>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>  _
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>  _
     Public Property FechaInicio() As Global.System.Nullable(Of Date)
         Get
             Return Me._FechaInicio
         End Get
         Set
             Me.ReportPropertyChanging("FechaInicio")
-            Me._FechaInicio = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaInicio")
+            Me._FechaInicio = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaInicio")
             Me.ReportPropertyChanged("FechaInicio")
         End Set
     End Property
@@ -435,14 +435,14 @@ Public Class avisossociedades
     ''' No hay documentación disponible.
     ''' </summary>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>  _
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>  _
     Public Property FechaFin() As Global.System.Nullable(Of Date)
         Get
             Return Me._FechaFin
         End Get
         Set
             Me.ReportPropertyChanging("FechaFin")
-            Me._FechaFin = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaFin")
+            Me._FechaFin = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaFin")
             Me.ReportPropertyChanged("FechaFin")
         End Set
     End Property
@@ -451,14 +451,14 @@ Public Class avisossociedades
     ''' No hay documentación disponible.
     ''' </summary>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>  _
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false)>  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false)>  _
     Public Property Aviso() As String
         Get
             Return Me._Aviso
         End Get
         Set
             Me.ReportPropertyChanging("Aviso")
-            Me._Aviso = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, false, "Aviso")
+            Me._Aviso = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, false, "Aviso")
             Me.ReportPropertyChanged("Aviso")
         End Set
     End Property
@@ -467,14 +467,14 @@ Public Class avisossociedades
     ''' No hay documentación disponible.
     ''' </summary>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>  _
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>  _
     Public Property idUsuario() As Global.System.Nullable(Of Integer)
         Get
             Return Me._idUsuario
         End Get
         Set
             Me.ReportPropertyChanging("idUsuario")
-            Me._idUsuario = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idUsuario")
+            Me._idUsuario = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idUsuario")
             Me.ReportPropertyChanged("idUsuario")
         End Set
     End Property
@@ -485,13 +485,13 @@ Public Class avisossociedades
     <Global.System.Xml.Serialization.XmlIgnoreAttribute(),  _
      Global.System.Xml.Serialization.SoapIgnoreAttribute(),  _
      Global.System.Runtime.Serialization.DataMemberAttribute(),  _
-     Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_avisossociedades_Enumeraciones", "Enumeraciones")>  _
+     Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_avisossociedades_Enumeraciones", "Enumeraciones")>  _
     Public Property Enumeraciones() As Enumeraciones
         Get
-            Return CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_avisossociedades_Enumeraciones", "Enumeraciones").Value
+            Return CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_avisossociedades_Enumeraciones", "Enumeraciones").Value
         End Get
         Set
-            CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_avisossociedades_Enumeraciones", "Enumeraciones").Value = value
+            CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_avisossociedades_Enumeraciones", "Enumeraciones").Value = value
         End Set
     End Property
     ''' <summary>
@@ -499,13 +499,13 @@ Public Class avisossociedades
     ''' </summary>
     <Global.System.ComponentModel.BrowsableAttribute(false),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
-    Public Property EnumeracionesReference() As Global.System.Data.Objects.DataClasses.EntityReference(Of Enumeraciones)
+    Public Property EnumeracionesReference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of Enumeraciones)
         Get
-            Return CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_avisossociedades_Enumeraciones", "Enumeraciones")
+            Return CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_avisossociedades_Enumeraciones", "Enumeraciones")
         End Get
         Set
             If (Not (value) Is Nothing) Then
-                CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_avisossociedades_Enumeraciones", "Enumeraciones", value)
+                CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_avisossociedades_Enumeraciones", "Enumeraciones", value)
             End If
         End Set
     End Property
@@ -515,13 +515,13 @@ Public Class avisossociedades
     <Global.System.Xml.Serialization.XmlIgnoreAttribute(),  _
      Global.System.Xml.Serialization.SoapIgnoreAttribute(),  _
      Global.System.Runtime.Serialization.DataMemberAttribute(),  _
-     Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_avisossociedades_Municipios", "Municipios")>  _
+     Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_avisossociedades_Municipios", "Municipios")>  _
     Public Property Municipios() As Municipios
         Get
-            Return CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Municipios)("BRISATRAModel.FK_avisossociedades_Municipios", "Municipios").Value
+            Return CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Municipios)("BRISATRAModel.FK_avisossociedades_Municipios", "Municipios").Value
         End Get
         Set
-            CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Municipios)("BRISATRAModel.FK_avisossociedades_Municipios", "Municipios").Value = value
+            CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Municipios)("BRISATRAModel.FK_avisossociedades_Municipios", "Municipios").Value = value
         End Set
     End Property
     ''' <summary>
@@ -529,13 +529,13 @@ Public Class avisossociedades
     ''' </summary>
     <Global.System.ComponentModel.BrowsableAttribute(false),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
-    Public Property MunicipiosReference() As Global.System.Data.Objects.DataClasses.EntityReference(Of Municipios)
+    Public Property MunicipiosReference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of Municipios)
         Get
-            Return CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Municipios)("BRISATRAModel.FK_avisossociedades_Municipios", "Municipios")
+            Return CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Municipios)("BRISATRAModel.FK_avisossociedades_Municipios", "Municipios")
         End Get
         Set
             If (Not (value) Is Nothing) Then
-                CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Municipios)("BRISATRAModel.FK_avisossociedades_Municipios", "Municipios", value)
+                CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Municipios)("BRISATRAModel.FK_avisossociedades_Municipios", "Municipios", value)
             End If
         End Set
     End Property
@@ -545,13 +545,13 @@ Public Class avisossociedades
     <Global.System.Xml.Serialization.XmlIgnoreAttribute(),  _
      Global.System.Xml.Serialization.SoapIgnoreAttribute(),  _
      Global.System.Runtime.Serialization.DataMemberAttribute(),  _
-     Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_avisossociedades_sociedades", "Sociedades")>  _
+     Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_avisossociedades_sociedades", "Sociedades")>  _
     Public Property Sociedades() As Sociedades
         Get
-            Return CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Sociedades)("BRISATRAModel.FK_avisossociedades_sociedades", "Sociedades").Value
+            Return CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Sociedades)("BRISATRAModel.FK_avisossociedades_sociedades", "Sociedades").Value
         End Get
         Set
-            CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Sociedades)("BRISATRAModel.FK_avisossociedades_sociedades", "Sociedades").Value = value
+            CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Sociedades)("BRISATRAModel.FK_avisossociedades_sociedades", "Sociedades").Value = value
         End Set
     End Property
     ''' <summary>
@@ -559,13 +559,13 @@ Public Class avisossociedades
     ''' </summary>
     <Global.System.ComponentModel.BrowsableAttribute(false),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
-    Public Property SociedadesReference() As Global.System.Data.Objects.DataClasses.EntityReference(Of Sociedades)
+    Public Property SociedadesReference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of Sociedades)
         Get
-            Return CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Sociedades)("BRISATRAModel.FK_avisossociedades_sociedades", "Sociedades")
+            Return CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Sociedades)("BRISATRAModel.FK_avisossociedades_sociedades", "Sociedades")
         End Get
         Set
             If (Not (value) Is Nothing) Then
-                CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Sociedades)("BRISATRAModel.FK_avisossociedades_sociedades", "Sociedades", value)
+                CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Sociedades)("BRISATRAModel.FK_avisossociedades_sociedades", "Sociedades", value)
             End If
         End Set
     End Property
@@ -575,13 +575,13 @@ Public Class avisossociedades
     <Global.System.Xml.Serialization.XmlIgnoreAttribute(),  _
      Global.System.Xml.Serialization.SoapIgnoreAttribute(),  _
      Global.System.Runtime.Serialization.DataMemberAttribute(),  _
-     Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_avisossociedades_usuarios", "usuarios")>  _
+     Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_avisossociedades_usuarios", "usuarios")>  _
     Public Property usuarios() As usuarios
         Get
-            Return CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of usuarios)("BRISATRAModel.FK_avisossociedades_usuarios", "usuarios").Value
+            Return CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of usuarios)("BRISATRAModel.FK_avisossociedades_usuarios", "usuarios").Value
         End Get
         Set
-            CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of usuarios)("BRISATRAModel.FK_avisossociedades_usuarios", "usuarios").Value = value
+            CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of usuarios)("BRISATRAModel.FK_avisossociedades_usuarios", "usuarios").Value = value
         End Set
     End Property
     ''' <summary>
@@ -589,22 +589,22 @@ Public Class avisossociedades
     ''' </summary>
     <Global.System.ComponentModel.BrowsableAttribute(false),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
-    Public Property usuariosReference() As Global.System.Data.Objects.DataClasses.EntityReference(Of usuarios)
+    Public Property usuariosReference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of usuarios)
         Get
-            Return CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of usuarios)("BRISATRAModel.FK_avisossociedades_usuarios", "usuarios")
+            Return CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of usuarios)("BRISATRAModel.FK_avisossociedades_usuarios", "usuarios")
         End Get
         Set
             If (Not (value) Is Nothing) Then
-                CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of usuarios)("BRISATRAModel.FK_avisossociedades_usuarios", "usuarios", value)
+                CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of usuarios)("BRISATRAModel.FK_avisossociedades_usuarios", "usuarios", value)
             End If
         End Set
     End Property
 End Class
 <Global.System.Serializable()>  _
-<Global.System.Data.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="Bloqueos")>  _
+<Global.System.Data.Entity.Core.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="Bloqueos")>  _
 <Global.System.Runtime.Serialization.DataContractAttribute(IsReference:=True)>  _
 Public Class Bloqueos
-    Inherits Global.System.Data.Objects.DataClasses.EntityObject
+    Inherits Global.System.Data.Entity.Core.Objects.DataClasses.EntityObject
     '''<summary>
     ''' Crear un nuevo objeto Bloqueos.
     '''</summary>
@@ -620,7 +620,7 @@ Public Class Bloqueos
     ''' No hay documentación disponible.
     ''' </summary>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>  _
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false)>  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false)>  _
     Public Property idBloqueo() As Integer
         Get
             Return Me._idBloqueo
@@ -628,7 +628,7 @@ Public Class Bloqueos
         Set
             If (Me._idBloqueo <> value) Then
                 Me.ReportPropertyChanging("idBloqueo")
-                Me._idBloqueo = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idBloqueo")
+                Me._idBloqueo = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idBloqueo")
                 Me.ReportPropertyChanged("idBloqueo")
             End If
         End Set
@@ -638,14 +638,14 @@ Public Class Bloqueos
     ''' No hay documentación disponible.
     ''' </summary>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>  _
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>  _
     Public Property idSesion() As Global.System.Nullable(Of Integer)
         Get
             Return Me._idSesion
         End Get
         Set
             Me.ReportPropertyChanging("idSesion")
-            Me._idSesion = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idSesion")
+            Me._idSesion = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idSesion")
             Me.ReportPropertyChanged("idSesion")
         End Set
     End Property
@@ -654,14 +654,14 @@ Public Class Bloqueos
     ''' No hay documentación disponible.
     ''' </summary>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>  _
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>  _
     Public Property Aplicacion() As String
         Get
             Return Me._Aplicacion
         End Get
         Set
             Me.ReportPropertyChanging("Aplicacion")
-            Me._Aplicacion = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Aplicacion")
+            Me._Aplicacion = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Aplicacion")
             Me.ReportPropertyChanged("Aplicacion")
         End Set
     End Property
@@ -670,14 +670,14 @@ Public Class Bloqueos
     ''' No hay documentación disponible.
     ''' </summary>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>  _
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>  _
     Public Property idRegistroBloqueado() As Global.System.Nullable(Of Integer)
         Get
             Return Me._idRegistroBloqueado
         End Get
         Set
             Me.ReportPropertyChanging("idRegistroBloqueado")
-            Me._idRegistroBloqueado = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idRegistroBloqueado")
+            Me._idRegistroBloqueado = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idRegistroBloqueado")
             Me.ReportPropertyChanged("idRegistroBloqueado")
         End Set
     End Property
@@ -686,14 +686,14 @@ Public Class Bloqueos
     ''' No hay documentación disponible.
     ''' </summary>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>  _
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false)>  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false)>  _
     Public Property VersionBloqueada() As Integer
         Get
             Return Me._VersionBloqueada
         End Get
         Set
             Me.ReportPropertyChanging("VersionBloqueada")
-            Me._VersionBloqueada = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "VersionBloqueada")
+            Me._VersionBloqueada = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "VersionBloqueada")
             Me.ReportPropertyChanged("VersionBloqueada")
         End Set
     End Property
@@ -704,13 +704,13 @@ Public Class Bloqueos
     <Global.System.Xml.Serialization.XmlIgnoreAttribute(),  _
      Global.System.Xml.Serialization.SoapIgnoreAttribute(),  _
      Global.System.Runtime.Serialization.DataMemberAttribute(),  _
-     Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_Bloqueos_Sesiones", "Sesiones")>  _
+     Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_Bloqueos_Sesiones", "Sesiones")>  _
     Public Property Sesiones() As Sesiones
         Get
-            Return CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Sesiones)("BRISATRAModel.FK_Bloqueos_Sesiones", "Sesiones").Value
+            Return CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Sesiones)("BRISATRAModel.FK_Bloqueos_Sesiones", "Sesiones").Value
         End Get
         Set
-            CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Sesiones)("BRISATRAModel.FK_Bloqueos_Sesiones", "Sesiones").Value = value
+            CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Sesiones)("BRISATRAModel.FK_Bloqueos_Sesiones", "Sesiones").Value = value
         End Set
     End Property
     ''' <summary>
@@ -718,13 +718,13 @@ Public Class Bloqueos
     ''' </summary>
     <Global.System.ComponentModel.BrowsableAttribute(false),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
-    Public Property SesionesReference() As Global.System.Data.Objects.DataClasses.EntityReference(Of Sesiones)
+    Public Property SesionesReference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of Sesiones)
         Get
-            Return CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Sesiones)("BRISATRAModel.FK_Bloqueos_Sesiones", "Sesiones")
+            Return CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Sesiones)("BRISATRAModel.FK_Bloqueos_Sesiones", "Sesiones")
         End Get
         Set
             If (Not (value) Is Nothing) Then
-                CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Sesiones)("BRISATRAModel.FK_Bloqueos_Sesiones", "Sesiones", value)
+                CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Sesiones)("BRISATRAModel.FK_Bloqueos_Sesiones", "Sesiones", value)
             End If
         End Set
     End Property

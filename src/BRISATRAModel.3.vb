@@ -2,7 +2,7 @@ Imports System
 Imports System.ComponentModel
 Imports System.Runtime.Serialization
 Imports System.Xml.Serialization
-Imports System.Data.Objects.DataClasses
+Imports System.Data.Entity.Core.Objects.DataClasses
 
 '''<summary>
 ''' No Metadata Documentation available.

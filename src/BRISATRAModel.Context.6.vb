@@ -2,8 +2,8 @@ Option Strict Off
 Imports System
 Imports System.Data.Entity
 Imports System.Data.Entity.Infrastructure
-Imports System.Data.Objects
-Imports System.Data.Objects.DataClasses
+Imports System.Data.Entity.Core.Objects
+Imports System.Data.Entity.Core.Objects.DataClasses
 Imports System.Data.SqlClient
 Imports System.Data.Entity.Core.Objects
 

@@ -2,7 +2,7 @@ Imports tsl5
 Imports System.Data.Entity.Core.EntityClient
 Imports PKICOAS
 Imports tsl5.Extensiones
-Imports System.Data.Objects
+Imports System.Data.Entity.Core.Objects
 Imports SolderelCrypt
 Imports System.Security.Cryptography.X509Certificates
 Imports System.Web

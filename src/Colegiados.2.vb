@@ -3,10 +3,10 @@ Option Explicit On
 
 Imports System
 Imports System.Data.SqlClient
-Imports System.Data.Objects
-Imports System.Data.Objects.DataClasses
-Imports System.Data.EntityClient
-Imports System.Data.Metadata.Edm
+Imports System.Data.Entity.Core.Objects
+Imports System.Data.Entity.Core.Objects.DataClasses
+Imports System.Data.Entity.Core.EntityClient
+Imports System.Data.Entity.Core.Metadata.Edm
 
 Imports System.ComponentModel
 Imports System.Runtime.Serialization

@@ -1,7 +1,7 @@
 Imports PKICOAS
 Imports tsl5
 Imports tsl5.Extensiones
-Imports System.Data.Objects.DataClasses
+Imports System.Data.Entity.Core.Objects.DataClasses
 Partial Public Class Colegiados
     Inherits EntityObject
 
@@ -46,8 +46,8 @@ Partial Public Class Colegiados
     End Sub
 
     Friend Shared Sub GuardandoCambios(ByVal bd As BRISATRAEntities)
-        Dim nModificados As IEnumerable(Of System.Data.Objects.ObjectStateEntry) = Nothing
-        nModificados = bd.ObjectStateManager.GetObjectStateEntries(System.Data.EntityState.Modified).Where(Function(x) x.EntitySet.Name.ToLower = "colegiados")
+        Dim nModificados As IEnumerable(Of System.Data.Entity.Core.Objects.ObjectStateEntry) = Nothing
+        nModificados = bd.ObjectStateManager.GetObjectStateEntries(System.Data.Entity.EntityState.Modified).Where(Function(x) x.EntitySet.Name.ToLower = "colegiados")
 
         Try
             ' Skips opening the second connection when no member was modified.

@@ -1,10 +1,10 @@
 Imports tsl5.Extensiones
-Imports System.Data.Objects.DataClasses
+Imports System.Data.Entity.Core.Objects.DataClasses
 Imports System.ComponentModel
-Imports System.Data.Objects
+Imports System.Data.Entity.Core.Objects
 
 Partial Public Class Colegiados
-    Inherits System.Data.Objects.DataClasses.EntityObject
+    Inherits System.Data.Entity.Core.Objects.DataClasses.EntityObject
 
     Enum SexoENUM
         HOMBRE = 0

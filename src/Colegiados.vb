@@ -1,8 +1,8 @@
 <Global.System.Serializable()>
-<Global.System.Data.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="Colegiados")>
+<Global.System.Data.Entity.Core.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="Colegiados")>
 <Global.System.Runtime.Serialization.DataContractAttribute(IsReference:=True)>
 Partial Public Class Colegiados
-    Inherits Global.System.Data.Objects.DataClasses.EntityObject
+    Inherits Global.System.Data.Entity.Core.Objects.DataClasses.EntityObject
 	#Region "Constructor de objetos"
 	''' <summary>
 	''' Crear un nuevo objeto Colegiados.
@@ -47,7 +47,7 @@ Partial Public Class Colegiados
 	''' <summary>
 	''' No hay ninguna documentación disponible.
 	''' </summary>
-	<Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false)>
+	<Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false)>
 	<Global.System.Runtime.Serialization.DataMemberAttribute()>
 	Public Property idColegiado() As Integer
 		Get
@@ -65,7 +65,7 @@ Partial Public Class Colegiados
 				Me.ReportPropertyChanging("idColegiado")
 				' Keep the Changing/Changed pair inside the guard. Outside it, even re-assigning
 				' an unchanged id on a tracked entity would hit the key-modification exception.
-				Me._idColegiado = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(Value, "idColegiado")
+				Me._idColegiado = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(Value, "idColegiado")
 				Me.ReportPropertyChanged("idColegiado")
 			End If
 		End Set
@@ -80,7 +80,7 @@ Partial Public Class Colegiados
 	''' <summary>
 	''' No hay ninguna documentación disponible.
 	''' </summary>
-	<Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false)>
+	<Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false)>
 	<Global.System.Runtime.Serialization.DataMemberAttribute()>
 	Public Property NIF() As String
 		Get
@@ -95,7 +95,7 @@ Partial Public Class Colegiados
 			' Passing false makes SetValidValue throw a ConstraintException when the value is
 			' Nothing. This matches IsNullable:=false on the attribute, so the error surfaces at
 			' assignment rather than at save.
-			Me._NIF = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, false, "NIF")
+			Me._NIF = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, false, "NIF")
 			Me.ReportPropertyChanged("NIF")
 		End Set
 	End Property
@@ -104,7 +104,7 @@ Partial Public Class Colegiados
 	''' <summary>
 	''' No hay ninguna documentación disponible.
 	''' </summary>
-	<Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false)>
+	<Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false)>
 	<Global.System.Runtime.Serialization.DataMemberAttribute()>
 	Public Property NumeroColegiado() As String
 		Get
@@ -114,7 +114,7 @@ Partial Public Class Colegiados
 			Me.ReportPropertyChanging("NumeroColegiado")
 			' Same non-null rule as NIF. When Nothing is rejected here, ReportPropertyChanging has
 			' already run on the line above, but the field keeps its old value.
-			Me._NumeroColegiado = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, false, "NumeroColegiado")
+			Me._NumeroColegiado = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, false, "NumeroColegiado")
 			Me.ReportPropertyChanged("NumeroColegiado")
 		End Set
 	End Property
@@ -123,7 +123,7 @@ Partial Public Class Colegiados
 	''' <summary>
 	''' No hay ninguna documentación disponible.
 	''' </summary>
-	<Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+	<Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
 	<Global.System.Runtime.Serialization.DataMemberAttribute()>
 	Public Property Apellidos() As String
 		Get
@@ -132,7 +132,7 @@ Partial Public Class Colegiados
 		Set
 			Me.ReportPropertyChanging("Apellidos")
 			' Passing true lets Nothing through; it is saved as a database NULL.
-			Me._Apellidos = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Apellidos")
+			Me._Apellidos = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Apellidos")
 			Me.ReportPropertyChanged("Apellidos")
 		End Set
 	End Property
@@ -141,7 +141,7 @@ Partial Public Class Colegiados
 	''' <summary>
 	''' No hay ninguna documentación disponible.
 	''' </summary>
-	<Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+	<Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
 	<Global.System.Runtime.Serialization.DataMemberAttribute()>
 	Public Property Nombre() As String
 		Get
@@ -150,7 +150,7 @@ Partial Public Class Colegiados
 		Set
 			Me.ReportPropertyChanging("Nombre")
 			' Nothing is accepted, so a member can be saved without a first name.
-			Me._Nombre = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Nombre")
+			Me._Nombre = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Nombre")
 			Me.ReportPropertyChanged("Nombre")
 		End Set
 	End Property
@@ -159,7 +159,7 @@ Partial Public Class Colegiados
 	''' <summary>
 	''' No hay ninguna documentación disponible.
 	''' </summary>
-	<Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+	<Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
 	<Global.System.Runtime.Serialization.DataMemberAttribute()>
 	Public Property idColegioResidencia() As Global.System.Nullable(Of Integer)
 		Get
@@ -169,7 +169,7 @@ Partial Public Class Colegiados
 			Me.ReportPropertyChanging("idColegioResidencia")
 			' A Nullable(Of Integer) gets no range or null check in SetValidValue. Every Integer
 			' value and Nothing are stored unchanged.
-			Me._idColegioResidencia = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idColegioResidencia")
+			Me._idColegioResidencia = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idColegioResidencia")
 			Me.ReportPropertyChanged("idColegioResidencia")
 		End Set
 	End Property
@@ -178,7 +178,7 @@ Partial Public Class Colegiados
 	''' <summary>
 	''' No hay ninguna documentación disponible.
 	''' </summary>
-	<Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+	<Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
 	<Global.System.Runtime.Serialization.DataMemberAttribute()>
 	Public Property SHA1Passwd() As String
 		Get
@@ -188,7 +188,7 @@ Partial Public Class Colegiados
 			Me.ReportPropertyChanging("SHA1Passwd")
 			' Optional like the other nullable strings. The setter stores exactly the text it
 			' receives, with no transformation.
-			Me._SHA1Passwd = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "SHA1Passwd")
+			Me._SHA1Passwd = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "SHA1Passwd")
 			Me.ReportPropertyChanged("SHA1Passwd")
 		End Set
 	End Property
@@ -197,7 +197,7 @@ Partial Public Class Colegiados
 	''' <summary>
 	''' No hay ninguna documentación disponible.
 	''' </summary>
-	<Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+	<Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
 	<Global.System.Runtime.Serialization.DataMemberAttribute()>
 	Public Property [Alias]() As String
 		Get
@@ -207,7 +207,7 @@ Partial Public Class Colegiados
 			Me.ReportPropertyChanging("Alias")
 			' The VB property is bracketed only because Alias is a keyword. The name reported to
 			' the change tracker is the plain "Alias", matching the EdmScalarProperty it maps to.
-			Me._Alias = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Alias")
+			Me._Alias = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Alias")
 			Me.ReportPropertyChanged("Alias")
 		End Set
 	End Property
@@ -216,7 +216,7 @@ Partial Public Class Colegiados
 	''' <summary>
 	''' No hay ninguna documentación disponible.
 	''' </summary>
-	<Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+	<Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
 	<Global.System.Runtime.Serialization.DataMemberAttribute()>
 	Public Property NumeroInstalacion() As String
 		Get
@@ -225,7 +225,7 @@ Partial Public Class Colegiados
 		Set
 			Me.ReportPropertyChanging("NumeroInstalacion")
 			' Optional text. Nothing is stored and saved as NULL.
-			Me._NumeroInstalacion = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "NumeroInstalacion")
+			Me._NumeroInstalacion = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "NumeroInstalacion")
 			Me.ReportPropertyChanged("NumeroInstalacion")
 		End Set
 	End Property
@@ -234,7 +234,7 @@ Partial Public Class Colegiados
 	''' <summary>
 	''' No hay ninguna documentación disponible.
 	''' </summary>
-	<Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+	<Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
 	<Global.System.Runtime.Serialization.DataMemberAttribute()>
 	Public Property ContadorTrabajos() As Global.System.Nullable(Of Integer)
 		Get
@@ -245,7 +245,7 @@ Partial Public Class Colegiados
 			' Nothing and 0 are different stored values here. In VB, arithmetic on a Nothing
 			' Nullable(Of Integer) yields Nothing, so code that increments the counter must handle
 			' Nothing first.
-			Me._ContadorTrabajos = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "ContadorTrabajos")
+			Me._ContadorTrabajos = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "ContadorTrabajos")
 			Me.ReportPropertyChanged("ContadorTrabajos")
 		End Set
 	End Property
@@ -254,7 +254,7 @@ Partial Public Class Colegiados
 	''' <summary>
 	''' No hay ninguna documentación disponible.
 	''' </summary>
-	<Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+	<Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
 	<Global.System.Runtime.Serialization.DataMemberAttribute()>
 	Public Property ClaveServidorFTP() As String
 		Get
@@ -263,7 +263,7 @@ Partial Public Class Colegiados
 		Set
 			Me.ReportPropertyChanging("ClaveServidorFTP")
 			' Stored exactly as received. Nothing clears it.
-			Me._ClaveServidorFTP = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "ClaveServidorFTP")
+			Me._ClaveServidorFTP = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "ClaveServidorFTP")
 			Me.ReportPropertyChanged("ClaveServidorFTP")
 		End Set
 	End Property
@@ -272,7 +272,7 @@ Partial Public Class Colegiados
 	''' <summary>
 	''' No hay ninguna documentación disponible.
 	''' </summary>
-	<Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+	<Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
 	<Global.System.Runtime.Serialization.DataMemberAttribute()>
 	Public Property FechaBaja() As Global.System.Nullable(Of Date)
 		Get
@@ -281,7 +281,7 @@ Partial Public Class Colegiados
 		Set
 			Me.ReportPropertyChanging("FechaBaja")
 			' Date values pass through unchanged. Nothing clears the date and is saved as NULL.
-			Me._FechaBaja = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaBaja")
+			Me._FechaBaja = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaBaja")
 			Me.ReportPropertyChanged("FechaBaja")
 		End Set
 	End Property
@@ -290,7 +290,7 @@ Partial Public Class Colegiados
 	''' <summary>
 	''' No hay ninguna documentación disponible.
 	''' </summary>
-	<Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+	<Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
 	<Global.System.Runtime.Serialization.DataMemberAttribute()>
 	Public Property DirectorioFTP() As String
 		Get
@@ -299,7 +299,7 @@ Partial Public Class Colegiados
 		Set
 			Me.ReportPropertyChanging("DirectorioFTP")
 			' Stored as given. No path or format checks happen in this setter.
-			Me._DirectorioFTP = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "DirectorioFTP")
+			Me._DirectorioFTP = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "DirectorioFTP")
 			Me.ReportPropertyChanged("DirectorioFTP")
 		End Set
 	End Property
@@ -308,7 +308,7 @@ Partial Public Class Colegiados
 	''' <summary>
 	''' No hay ninguna documentación disponible.
 	''' </summary>
-	<Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+	<Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
 	<Global.System.Runtime.Serialization.DataMemberAttribute()>
 	Public Property PermisosFTP() As String
 		Get
@@ -316,7 +316,7 @@ Partial Public Class Colegiados
 		End Get
 		Set
 			Me.ReportPropertyChanging("PermisosFTP")
-			Me._PermisosFTP = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "PermisosFTP")
+			Me._PermisosFTP = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "PermisosFTP")
 			Me.ReportPropertyChanged("PermisosFTP")
 		End Set
 	End Property
@@ -325,7 +325,7 @@ Partial Public Class Colegiados
 	''' <summary>
 	''' No hay ninguna documentación disponible.
 	''' </summary>
-	<Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+	<Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
 	<Global.System.Runtime.Serialization.DataMemberAttribute()>
 	Public Property TipoPassword() As Global.System.Nullable(Of Integer)
 		Get
@@ -334,7 +334,7 @@ Partial Public Class Colegiados
 		Set
 			Me.ReportPropertyChanging("TipoPassword")
 			' Any Integer is accepted. No range is enforced here.
-			Me._TipoPassword = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "TipoPassword")
+			Me._TipoPassword = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "TipoPassword")
 			Me.ReportPropertyChanged("TipoPassword")
 		End Set
 	End Property
@@ -343,7 +343,7 @@ Partial Public Class Colegiados
 	''' <summary>
 	''' No hay ninguna documentación disponible.
 	''' </summary>
-	<Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+	<Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
 	<Global.System.Runtime.Serialization.DataMemberAttribute()>
 	Public Property SKEY() As String
 		Get
@@ -353,7 +353,7 @@ Partial Public Class Colegiados
 			Me.ReportPropertyChanging("SKEY")
 			' Optional string. Like the others, every assignment reports a change, even with the
 			' same value.
-			Me._SKEY = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "SKEY")
+			Me._SKEY = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "SKEY")
 			Me.ReportPropertyChanged("SKEY")
 		End Set
 	End Property
@@ -362,7 +362,7 @@ Partial Public Class Colegiados
 	''' <summary>
 	''' No hay ninguna documentación disponible.
 	''' </summary>
-	<Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+	<Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
 	<Global.System.Runtime.Serialization.DataMemberAttribute()>
 	Public Property idTema() As Global.System.Nullable(Of Integer)
 		Get
@@ -370,7 +370,7 @@ Partial Public Class Colegiados
 		End Get
 		Set
 			Me.ReportPropertyChanging("idTema")
-			Me._idTema = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idTema")
+			Me._idTema = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idTema")
 			Me.ReportPropertyChanged("idTema")
 		End Set
 	End Property
@@ -379,7 +379,7 @@ Partial Public Class Colegiados
 	''' <summary>
 	''' No hay ninguna documentación disponible.
 	''' </summary>
-	<Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+	<Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
 	<Global.System.Runtime.Serialization.DataMemberAttribute()>
 	Public Property idTipoDomicilio() As Global.System.Nullable(Of Integer)
 		Get
@@ -389,7 +389,7 @@ Partial Public Class Colegiados
 			Me.ReportPropertyChanging("idTipoDomicilio")
 			' Nullable like the other type ids. Nothing means no type is recorded for the
 			' unsuffixed address set.
-			Me._idTipoDomicilio = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idTipoDomicilio")
+			Me._idTipoDomicilio = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idTipoDomicilio")
 			Me.ReportPropertyChanged("idTipoDomicilio")
 		End Set
 	End Property
@@ -398,7 +398,7 @@ Partial Public Class Colegiados
 	''' <summary>
 	''' No hay ninguna documentación disponible.
 	''' </summary>
-	<Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+	<Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
 	<Global.System.Runtime.Serialization.DataMemberAttribute()>
 	Public Property Domicilio() As String
 		Get
@@ -408,7 +408,7 @@ Partial Public Class Colegiados
 			Me.ReportPropertyChanging("Domicilio")
 			' Each address field is independent. Clearing Domicilio leaves CodigoPostal, Provincia
 			' and the rest of the set untouched.
-			Me._Domicilio = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Domicilio")
+			Me._Domicilio = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Domicilio")
 			Me.ReportPropertyChanged("Domicilio")
 		End Set
 	End Property
@@ -417,7 +417,7 @@ Partial Public Class Colegiados
 	''' <summary>
 	''' No hay ninguna documentación disponible.
 	''' </summary>
-	<Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+	<Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
 	<Global.System.Runtime.Serialization.DataMemberAttribute()>
 	Public Property CodigoPostal() As String
 		Get
@@ -425,7 +425,7 @@ Partial Public Class Colegiados
 		End Get
 		Set
 			Me.ReportPropertyChanging("CodigoPostal")
-			Me._CodigoPostal = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "CodigoPostal")
+			Me._CodigoPostal = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "CodigoPostal")
 			Me.ReportPropertyChanged("CodigoPostal")
 		End Set
 	End Property
@@ -434,7 +434,7 @@ Partial Public Class Colegiados
 	''' <summary>
 	''' No hay ninguna documentación disponible.
 	''' </summary>
-	<Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+	<Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
 	<Global.System.Runtime.Serialization.DataMemberAttribute()>
 	Public Property Provincia() As String
 		Get
@@ -442,7 +442,7 @@ Partial Public Class Colegiados
 		End Get
 		Set
 			Me.ReportPropertyChanging("Provincia")
-			Me._Provincia = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Provincia")
+			Me._Provincia = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Provincia")
 			Me.ReportPropertyChanged("Provincia")
 		End Set
 	End Property
@@ -451,7 +451,7 @@ Partial Public Class Colegiados
 	''' <summary>
 	''' No hay ninguna documentación disponible.
 	''' </summary>
-	<Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+	<Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
 	<Global.System.Runtime.Serialization.DataMemberAttribute()>
 	Public Property Poblacion() As String
 		Get
@@ -459,7 +459,7 @@ Partial Public Class Colegiados
 		End Get
 		Set
 			Me.ReportPropertyChanging("Poblacion")
-			Me._Poblacion = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Poblacion")
+			Me._Poblacion = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Poblacion")
 			Me.ReportPropertyChanged("Poblacion")
 		End Set
 	End Property
@@ -468,7 +468,7 @@ Partial Public Class Colegiados
 	''' <summary>
 	''' No hay ninguna documentación disponible.
 	''' </summary>
-	<Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+	<Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
 	<Global.System.Runtime.Serialization.DataMemberAttribute()>
 	Public Property Nacion() As String
 		Get
@@ -476,7 +476,7 @@ Partial Public Class Colegiados
 		End Get
 		Set
 			Me.ReportPropertyChanging("Nacion")
-			Me._Nacion = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Nacion")
+			Me._Nacion = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Nacion")
 			Me.ReportPropertyChanged("Nacion")
 		End Set
 	End Property
@@ -485,7 +485,7 @@ Partial Public Class Colegiados
 	''' <summary>
 	''' No hay ninguna documentación disponible.
 	''' </summary>
-	<Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+	<Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
 	<Global.System.Runtime.Serialization.DataMemberAttribute()>
 	Public Property Telefono1() As String
 		Get
@@ -493,7 +493,7 @@ Partial Public Class Colegiados
 		End Get
 		Set
 			Me.ReportPropertyChanging("Telefono1")
-			Me._Telefono1 = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Telefono1")
+			Me._Telefono1 = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Telefono1")
 			Me.ReportPropertyChanged("Telefono1")
 		End Set
 	End Property
@@ -502,7 +502,7 @@ Partial Public Class Colegiados
 	''' <summary>
 	''' No hay ninguna documentación disponible.
 	''' </summary>
-	<Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+	<Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
 	<Global.System.Runtime.Serialization.DataMemberAttribute()>
 	Public Property Telefono2() As String
 		Get
@@ -510,7 +510,7 @@ Partial Public Class Colegiados
 		End Get
 		Set
 			Me.ReportPropertyChanging("Telefono2")
-			Me._Telefono2 = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Telefono2")
+			Me._Telefono2 = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Telefono2")
 			Me.ReportPropertyChanged("Telefono2")
 		End Set
 	End Property
@@ -519,7 +519,7 @@ Partial Public Class Colegiados
 	''' <summary>
 	''' No hay ninguna documentación disponible.
 	''' </summary>
-	<Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+	<Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
 	<Global.System.Runtime.Serialization.DataMemberAttribute()>
 	Public Property Email() As String
 		Get
@@ -528,7 +528,7 @@ Partial Public Class Colegiados
 		Set
 			Me.ReportPropertyChanging("Email")
 			' No format check on the address happens here. Any string or Nothing is stored.
-			Me._Email = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Email")
+			Me._Email = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Email")
 			Me.ReportPropertyChanged("Email")
 		End Set
 	End Property
@@ -537,7 +537,7 @@ Partial Public Class Colegiados
 	''' <summary>
 	''' No hay ninguna documentación disponible.
 	''' </summary>
-	<Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+	<Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
 	<Global.System.Runtime.Serialization.DataMemberAttribute()>
 	Public Property idTipoDomicilio1() As Global.System.Nullable(Of Integer)
 		Get
@@ -546,7 +546,7 @@ Partial Public Class Colegiados
 		Set
 			Me.ReportPropertyChanging("idTipoDomicilio1")
 			' Set 1 counterpart of idTipoDomicilio. The same suffix rule applies to sets 2 to 4.
-			Me._idTipoDomicilio1 = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idTipoDomicilio1")
+			Me._idTipoDomicilio1 = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idTipoDomicilio1")
 			Me.ReportPropertyChanged("idTipoDomicilio1")
 		End Set
 	End Property
@@ -555,7 +555,7 @@ Partial Public Class Colegiados
 	''' <summary>
 	''' No hay ninguna documentación disponible.
 	''' </summary>
-	<Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+	<Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
 	<Global.System.Runtime.Serialization.DataMemberAttribute()>
 	Public Property Domicilio1() As String
 		Get
@@ -563,7 +563,7 @@ Partial Public Class Colegiados
 		End Get
 		Set
 			Me.ReportPropertyChanging("Domicilio1")
-			Me._Domicilio1 = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Domicilio1")
+			Me._Domicilio1 = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Domicilio1")
 			Me.ReportPropertyChanged("Domicilio1")
 		End Set
 	End Property
@@ -572,7 +572,7 @@ Partial Public Class Colegiados
 	''' <summary>
 	''' No hay ninguna documentación disponible.
 	''' </summary>
-	<Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+	<Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
 	<Global.System.Runtime.Serialization.DataMemberAttribute()>
 	Public Property CodigoPostal1() As String
 		Get
@@ -580,7 +580,7 @@ Partial Public Class Colegiados
 		End Get
 		Set
 			Me.ReportPropertyChanging("CodigoPostal1")
-			Me._CodigoPostal1 = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "CodigoPostal1")
+			Me._CodigoPostal1 = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "CodigoPostal1")
 			Me.ReportPropertyChanged("CodigoPostal1")
 		End Set
 	End Property
@@ -589,7 +589,7 @@ Partial Public Class Colegiados
 	''' <summary>
 	''' No hay ninguna documentación disponible.
 	''' </summary>
-	<Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+	<Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
 	<Global.System.Runtime.Serialization.DataMemberAttribute()>
 	Public Property Provincia1() As String
 		Get
@@ -597,7 +597,7 @@ Partial Public Class Colegiados
 		End Get
 		Set
 			Me.ReportPropertyChanging("Provincia1")
-			Me._Provincia1 = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Provincia1")
+			Me._Provincia1 = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Provincia1")
 			Me.ReportPropertyChanged("Provincia1")
 		End Set
 	End Property
@@ -606,7 +606,7 @@ Partial Public Class Colegiados
 	''' <summary>
 	''' No hay ninguna documentación disponible.
 	''' </summary>
-	<Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+	<Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
 	<Global.System.Runtime.Serialization.DataMemberAttribute()>
 	Public Property Poblacion1() As String
 		Get
@@ -614,7 +614,7 @@ Partial Public Class Colegiados
 		End Get
 		Set
 			Me.ReportPropertyChanging("Poblacion1")
-			Me._Poblacion1 = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Poblacion1")
+			Me._Poblacion1 = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Poblacion1")
 			Me.ReportPropertyChanged("Poblacion1")
 		End Set
 	End Property
@@ -623,7 +623,7 @@ Partial Public Class Colegiados
 	''' <summary>
 	''' No hay ninguna documentación disponible.
 	''' </summary>
-	<Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+	<Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
 	<Global.System.Runtime.Serialization.DataMemberAttribute()>
 	Public Property Nacion1() As String
 		Get
@@ -631,7 +631,7 @@ Partial Public Class Colegiados
 		End Get
 		Set
 			Me.ReportPropertyChanging("Nacion1")
-			Me._Nacion1 = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Nacion1")
+			Me._Nacion1 = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Nacion1")
 			Me.ReportPropertyChanged("Nacion1")
 		End Set
 	End Property
@@ -640,7 +640,7 @@ Partial Public Class Colegiados
 	''' <summary>
 	''' No hay ninguna documentación disponible.
 	''' </summary>
-	<Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+	<Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
 	<Global.System.Runtime.Serialization.DataMemberAttribute()>
 	Public Property Telefono11() As String
 		Get
@@ -651,7 +651,7 @@ Partial Public Class Colegiados
 			' appended to the base name, so Telefono1 of set 1 is Telefono11, not an eleventh
 			' phone. Likewise Telefono2 of set 2 is Telefono22.
 			Me.ReportPropertyChanging("Telefono11")
-			Me._Telefono11 = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Telefono11")
+			Me._Telefono11 = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Telefono11")
 			Me.ReportPropertyChanged("Telefono11")
 		End Set
 	End Property
@@ -660,7 +660,7 @@ Partial Public Class Colegiados
 	''' <summary>
 	''' No hay ninguna documentación disponible.
 	''' </summary>
-	<Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+	<Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
 	<Global.System.Runtime.Serialization.DataMemberAttribute()>
 	Public Property Telefono21() As String
 		Get
@@ -668,7 +668,7 @@ Partial Public Class Colegiados
 		End Get
 		Set
 			Me.ReportPropertyChanging("Telefono21")
-			Me._Telefono21 = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Telefono21")
+			Me._Telefono21 = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Telefono21")
 			Me.ReportPropertyChanged("Telefono21")
 		End Set
 	End Property
@@ -677,7 +677,7 @@ Partial Public Class Colegiados
 	''' <summary>
 	''' No hay ninguna documentación disponible.
 	''' </summary>
-	<Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+	<Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
 	<Global.System.Runtime.Serialization.DataMemberAttribute()>
 	Public Property Email1() As String
 		Get
@@ -686,7 +686,7 @@ Partial Public Class Colegiados
 		Set
 			Me.ReportPropertyChanging("Email1")
 			' Set 1 e-mail, independent of Email in the unsuffixed set.
-			Me._Email1 = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Email1")
+			Me._Email1 = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Email1")
 			Me.ReportPropertyChanged("Email1")
 		End Set
 	End Property
@@ -695,7 +695,7 @@ Partial Public Class Colegiados
 	''' <summary>
 	''' No hay ninguna documentación disponible.
 	''' </summary>
-	<Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+	<Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
 	<Global.System.Runtime.Serialization.DataMemberAttribute()>
 	Public Property idTipoDireccion1() As Global.System.Nullable(Of Integer)
 		Get
@@ -705,7 +705,7 @@ Partial Public Class Colegiados
 			Me.ReportPropertyChanging("idTipoDireccion1")
 			' Only the numbered sets carry an idTipoDireccion. The unsuffixed set has
 			' idTipoDomicilio alone.
-			Me._idTipoDireccion1 = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idTipoDireccion1")
+			Me._idTipoDireccion1 = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idTipoDireccion1")
 			Me.ReportPropertyChanged("idTipoDireccion1")
 		End Set
 	End Property
@@ -714,7 +714,7 @@ Partial Public Class Colegiados
 	''' <summary>
 	''' No hay ninguna documentación disponible.
 	''' </summary>
-	<Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+	<Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
 	<Global.System.Runtime.Serialization.DataMemberAttribute()>
 	Public Property idTipoDomicilio2() As Global.System.Nullable(Of Integer)
 		Get
@@ -722,7 +722,7 @@ Partial Public Class Colegiados
 		End Get
 		Set
 			Me.ReportPropertyChanging("idTipoDomicilio2")
-			Me._idTipoDomicilio2 = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idTipoDomicilio2")
+			Me._idTipoDomicilio2 = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idTipoDomicilio2")
 			Me.ReportPropertyChanged("idTipoDomicilio2")
 		End Set
 	End Property
@@ -731,7 +731,7 @@ Partial Public Class Colegiados
 	''' <summary>
 	''' No hay ninguna documentación disponible.
 	''' </summary>
-	<Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+	<Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
 	<Global.System.Runtime.Serialization.DataMemberAttribute()>
 	Public Property Domicilio2() As String
 		Get
@@ -739,7 +739,7 @@ Partial Public Class Colegiados
 		End Get
 		Set
 			Me.ReportPropertyChanging("Domicilio2")
-			Me._Domicilio2 = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Domicilio2")
+			Me._Domicilio2 = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Domicilio2")
 			Me.ReportPropertyChanged("Domicilio2")
 		End Set
 	End Property
@@ -748,7 +748,7 @@ Partial Public Class Colegiados
 	''' <summary>
 	''' No hay ninguna documentación disponible.
 	''' </summary>
-	<Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+	<Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
 	<Global.System.Runtime.Serialization.DataMemberAttribute()>
 	Public Property CodigoPostal2() As String
 		Get
@@ -756,7 +756,7 @@ Partial Public Class Colegiados
 		End Get
 		Set
 			Me.ReportPropertyChanging("CodigoPostal2")
-			Me._CodigoPostal2 = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "CodigoPostal2")
+			Me._CodigoPostal2 = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "CodigoPostal2")
 			Me.ReportPropertyChanged("CodigoPostal2")
 		End Set
 	End Property
@@ -765,7 +765,7 @@ Partial Public Class Colegiados
 	''' <summary>
 	''' No hay ninguna documentación disponible.
 	''' </summary>
-	<Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+	<Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
 	<Global.System.Runtime.Serialization.DataMemberAttribute()>
 	Public Property Provincia2() As String
 		Get
@@ -773,7 +773,7 @@ Partial Public Class Colegiados
 		End Get
 		Set
 			Me.ReportPropertyChanging("Provincia2")
-			Me._Provincia2 = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Provincia2")
+			Me._Provincia2 = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Provincia2")
 			Me.ReportPropertyChanged("Provincia2")
 		End Set
 	End Property
@@ -782,7 +782,7 @@ Partial Public Class Colegiados
 	''' <summary>
 	''' No hay ninguna documentación disponible.
 	''' </summary>
-	<Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+	<Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
 	<Global.System.Runtime.Serialization.DataMemberAttribute()>
 	Public Property Poblacion2() As String
 		Get
@@ -790,7 +790,7 @@ Partial Public Class Colegiados
 		End Get
 		Set
 			Me.ReportPropertyChanging("Poblacion2")
-			Me._Poblacion2 = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Poblacion2")
+			Me._Poblacion2 = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Poblacion2")
 			Me.ReportPropertyChanged("Poblacion2")
 		End Set
 	End Property
@@ -799,7 +799,7 @@ Partial Public Class Colegiados
 	''' <summary>
 	''' No hay ninguna documentación disponible.
 	''' </summary>
-	<Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+	<Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
 	<Global.System.Runtime.Serialization.DataMemberAttribute()>
 	Public Property Nacion2() As String
 		Get
@@ -807,7 +807,7 @@ Partial Public Class Colegiados
 		End Get
 		Set
 			Me.ReportPropertyChanging("Nacion2")
-			Me._Nacion2 = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Nacion2")
+			Me._Nacion2 = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Nacion2")
 			Me.ReportPropertyChanged("Nacion2")
 		End Set
 	End Property
@@ -816,7 +816,7 @@ Partial Public Class Colegiados
 	''' <summary>
 	''' No hay ninguna documentación disponible.
 	''' </summary>
-	<Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+	<Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
 	<Global.System.Runtime.Serialization.DataMemberAttribute()>
 	Public Property Telefono12() As String
 		Get
@@ -824,7 +824,7 @@ Partial Public Class Colegiados
 		End Get
 		Set
 			Me.ReportPropertyChanging("Telefono12")
-			Me._Telefono12 = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Telefono12")
+			Me._Telefono12 = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Telefono12")
 			Me.ReportPropertyChanged("Telefono12")
 		End Set
 	End Property
@@ -833,7 +833,7 @@ Partial Public Class Colegiados
 	''' <summary>
 	''' No hay ninguna documentación disponible.
 	''' </summary>
-	<Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+	<Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
 	<Global.System.Runtime.Serialization.DataMemberAttribute()>
 	Public Property Telefono22() As String
 		Get
@@ -841,7 +841,7 @@ Partial Public Class Colegiados
 		End Get
 		Set
 			Me.ReportPropertyChanging("Telefono22")
-			Me._Telefono22 = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Telefono22")
+			Me._Telefono22 = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Telefono22")
 			Me.ReportPropertyChanged("Telefono22")
 		End Set
 	End Property
@@ -850,7 +850,7 @@ Partial Public Class Colegiados
 	''' <summary>
 	''' No hay ninguna documentación disponible.
 	''' </summary>
-	<Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+	<Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
 	<Global.System.Runtime.Serialization.DataMemberAttribute()>
 	Public Property Email2() As String
 		Get
@@ -859,7 +859,7 @@ Partial Public Class Colegiados
 		Set
 			Me.ReportPropertyChanging("Email2")
 			' Set 2 e-mail. The setters run no check of their own on it.
-			Me._Email2 = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Email2")
+			Me._Email2 = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Email2")
 			Me.ReportPropertyChanged("Email2")
 		End Set
 	End Property
@@ -868,7 +868,7 @@ Partial Public Class Colegiados
 	''' <summary>
 	''' No hay ninguna documentación disponible.
 	''' </summary>
-	<Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+	<Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
 	<Global.System.Runtime.Serialization.DataMemberAttribute()>
 	Public Property idTipoDireccion2() As Global.System.Nullable(Of Integer)
 		Get
@@ -877,7 +877,7 @@ Partial Public Class Colegiados
 		Set
 			Me.ReportPropertyChanging("idTipoDireccion2")
 			' Set 2 address type. Nothing leaves it unset.
-			Me._idTipoDireccion2 = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idTipoDireccion2")
+			Me._idTipoDireccion2 = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idTipoDireccion2")
 			Me.ReportPropertyChanged("idTipoDireccion2")
 		End Set
 	End Property
@@ -886,7 +886,7 @@ Partial Public Class Colegiados
 	''' <summary>
 	''' No hay ninguna documentación disponible.
 	''' </summary>
-	<Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+	<Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
 	<Global.System.Runtime.Serialization.DataMemberAttribute()>
 	Public Property idTipoDomicilio3() As Global.System.Nullable(Of Integer)
 		Get
@@ -896,7 +896,7 @@ Partial Public Class Colegiados
 			Me.ReportPropertyChanging("idTipoDomicilio3")
 			' Set 3 domicile type. The remaining set 3 and set 4 members keep the same layout as
 			' sets 1 and 2.
-			Me._idTipoDomicilio3 = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idTipoDomicilio3")
+			Me._idTipoDomicilio3 = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idTipoDomicilio3")
 			Me.ReportPropertyChanged("idTipoDomicilio3")
 		End Set
 	End Property
@@ -905,7 +905,7 @@ Partial Public Class Colegiados
 	''' <summary>
 	''' No hay ninguna documentación disponible.
 	''' </summary>
-	<Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+	<Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
 	<Global.System.Runtime.Serialization.DataMemberAttribute()>
 	Public Property Domicilio3() As String
 		Get
@@ -913,7 +913,7 @@ Partial Public Class Colegiados
 		End Get
 		Set
 			Me.ReportPropertyChanging("Domicilio3")
-			Me._Domicilio3 = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Domicilio3")
+			Me._Domicilio3 = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Domicilio3")
 			Me.ReportPropertyChanged("Domicilio3")
 		End Set
 	End Property
@@ -922,7 +922,7 @@ Partial Public Class Colegiados
 	''' <summary>
 	''' No hay ninguna documentación disponible.
 	''' </summary>
-	<Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+	<Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
 	<Global.System.Runtime.Serialization.DataMemberAttribute()>
 	Public Property CodigoPostal3() As String
 		Get
@@ -930,7 +930,7 @@ Partial Public Class Colegiados
 		End Get
 		Set
 			Me.ReportPropertyChanging("CodigoPostal3")
-			Me._CodigoPostal3 = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "CodigoPostal3")
+			Me._CodigoPostal3 = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "CodigoPostal3")
 			Me.ReportPropertyChanged("CodigoPostal3")
 		End Set
 	End Property
@@ -939,7 +939,7 @@ Partial Public Class Colegiados
 	''' <summary>
 	''' No hay ninguna documentación disponible.
 	''' </summary>
-	<Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+	<Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
 	<Global.System.Runtime.Serialization.DataMemberAttribute()>
 	Public Property Provincia3() As String
 		Get
@@ -947,7 +947,7 @@ Partial Public Class Colegiados
 		End Get
 		Set
 			Me.ReportPropertyChanging("Provincia3")
-			Me._Provincia3 = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Provincia3")
+			Me._Provincia3 = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Provincia3")
 			Me.ReportPropertyChanged("Provincia3")
 		End Set
 	End Property
@@ -956,7 +956,7 @@ Partial Public Class Colegiados
 	''' <summary>
 	''' No hay ninguna documentación disponible.
 	''' </summary>
-	<Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+	<Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
 	<Global.System.Runtime.Serialization.DataMemberAttribute()>
 	Public Property Poblacion3() As String
 		Get
@@ -964,7 +964,7 @@ Partial Public Class Colegiados
 		End Get
 		Set
 			Me.ReportPropertyChanging("Poblacion3")
-			Me._Poblacion3 = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Poblacion3")
+			Me._Poblacion3 = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Poblacion3")
 			Me.ReportPropertyChanged("Poblacion3")
 		End Set
 	End Property
@@ -973,7 +973,7 @@ Partial Public Class Colegiados
 	''' <summary>
 	''' No hay ninguna documentación disponible.
 	''' </summary>
-	<Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+	<Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
 	<Global.System.Runtime.Serialization.DataMemberAttribute()>
 	Public Property Nacion3() As String
 		Get
@@ -981,7 +981,7 @@ Partial Public Class Colegiados
 		End Get
 		Set
 			Me.ReportPropertyChanging("Nacion3")
-			Me._Nacion3 = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Nacion3")
+			Me._Nacion3 = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Nacion3")
 			Me.ReportPropertyChanged("Nacion3")
 		End Set
 	End Property

@@ -1,13 +1,13 @@
 Option Strict Off
 Imports System
 Imports System.Collections.Generic
-Imports System.Data.Objects.DataClasses
+Imports System.Data.Entity.Core.Objects.DataClasses
 
-<Global.System.Data.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="Correos"),
+<Global.System.Data.Entity.Core.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="Correos"),
  Global.System.Serializable(),
  Global.System.Runtime.Serialization.DataContractAttribute(IsReference:=True)>
 Partial Public Class Correos
-    Inherits System.Data.Objects.DataClasses.EntityObject
+    Inherits System.Data.Entity.Core.Objects.DataClasses.EntityObject
 
 #Region "Factory Method"
 
@@ -31,7 +31,7 @@ Partial Public Class Correos
     ''' <summary>
     ''' No Metadata Documentation available.
     ''' </summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False),
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False),
      Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property idCorreo As Global.System.Int32
         Get
@@ -61,7 +61,7 @@ Partial Public Class Correos
     ''' <summary>
     ''' No Metadata Documentation available.
     ''' </summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True),
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True),
      Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property idcuenta As Global.System.Nullable(Of Global.System.Int32)
         Get
@@ -86,7 +86,7 @@ Partial Public Class Correos
     ''' <summary>
     ''' No Metadata Documentation available.
     ''' </summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True),
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True),
      Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property Remitente As Global.System.String
         Get
@@ -111,7 +111,7 @@ Partial Public Class Correos
     ''' <summary>
     ''' No Metadata Documentation available.
     ''' </summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True),
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True),
      Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property Destinatario As Global.System.String
         Get
@@ -134,7 +134,7 @@ Partial Public Class Correos
     ''' <summary>
     ''' No Metadata Documentation available.
     ''' </summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True),
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True),
      Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property DireccionRespuesta As Global.System.String
         Get
@@ -157,7 +157,7 @@ Partial Public Class Correos
     ''' <summary>
     ''' No Metadata Documentation available.
     ''' </summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True),
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True),
      Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property Asunto As Global.System.String
         Get
@@ -180,7 +180,7 @@ Partial Public Class Correos
     ''' <summary>
     ''' No Metadata Documentation available.
     ''' </summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True),
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True),
      Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property Cuerpo As Global.System.String
         Get
@@ -203,7 +203,7 @@ Partial Public Class Correos
     ''' <summary>
     ''' No Metadata Documentation available.
     ''' </summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True),
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True),
      Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property idFicheroAdjunto As Global.System.Nullable(Of Global.System.Int32)
         Get
@@ -226,7 +226,7 @@ Partial Public Class Correos
     ''' <summary>
     ''' No Metadata Documentation available.
     ''' </summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True),
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True),
      Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property FechaCreacion As Global.System.Nullable(Of Global.System.DateTime)
         Get
@@ -249,7 +249,7 @@ Partial Public Class Correos
     ''' <summary>
     ''' No Metadata Documentation available.
     ''' </summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True),
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True),
      Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property FechaEnvio As Global.System.Nullable(Of Global.System.DateTime)
         Get
@@ -272,7 +272,7 @@ Partial Public Class Correos
     ''' <summary>
     ''' No Metadata Documentation available.
     ''' </summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True),
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True),
      Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property FechaUltimoIntento As Global.System.Nullable(Of Global.System.DateTime)
         Get
@@ -295,7 +295,7 @@ Partial Public Class Correos
     ''' <summary>
     ''' No Metadata Documentation available.
     ''' </summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True),
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True),
      Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property FechaAnulacion As Global.System.Nullable(Of Global.System.DateTime)
         Get
@@ -318,7 +318,7 @@ Partial Public Class Correos
     ''' <summary>
     ''' No Metadata Documentation available.
     ''' </summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True),
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True),
      Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property FechaAvisoError As Global.System.Nullable(Of Global.System.DateTime)
         Get
@@ -341,7 +341,7 @@ Partial Public Class Correos
     ''' <summary>
     ''' No Metadata Documentation available.
     ''' </summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True),
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True),
      Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property Copia As Global.System.String
         Get
@@ -364,7 +364,7 @@ Partial Public Class Correos
     ''' <summary>
     ''' No Metadata Documentation available.
     ''' </summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True),
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True),
      Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property CopiaOculta As Global.System.String
         Get
@@ -387,7 +387,7 @@ Partial Public Class Correos
     ''' <summary>
     ''' Property para guardar el último error obtenido en el envío
     ''' </summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True),
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True),
      Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property MensajeError As Global.System.String
         Get
@@ -410,7 +410,7 @@ Partial Public Class Correos
     ''' <summary>
     ''' No Metadata Documentation available.
     ''' </summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True),
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True),
      Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property RutaFichero As Global.System.String
         Get
@@ -433,7 +433,7 @@ Partial Public Class Correos
     ''' <summary>
     ''' Id de la aplicación que genera el correo
     ''' </summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True),
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True),
      Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property idAplicacion As Global.System.Nullable(Of Global.System.Int32)
         Get
@@ -456,7 +456,7 @@ Partial Public Class Correos
     ''' <summary>
     ''' No Metadata Documentation available.
     ''' </summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True),
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True),
      Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property Tipo As Global.System.String
         Get
@@ -479,7 +479,7 @@ Partial Public Class Correos
     ''' <summary>
     ''' Id del destinatario Colegiado, PersonalSOLDEREL, etc..
     ''' </summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True),
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True),
      Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property idDestinatario As Global.System.Nullable(Of Global.System.Int32)
         Get
@@ -502,7 +502,7 @@ Partial Public Class Correos
     ''' <summary>
     ''' Tipo destinatario COLEGIADO, PERSONAL SOLDEREL, etc.. Es necesario porque el campo idDestinatario no permite saber si es un colegiado o el personal del solderel, por ejemplo, ya que podrían ser el mismo id pero de tablas diferentes
     ''' </summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True),
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True),
      Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property TipoDestinatario As Global.System.Nullable(Of Global.System.Int32)
         Get
@@ -525,7 +525,7 @@ Partial Public Class Correos
     ''' <summary>
     ''' No Metadata Documentation available.
     ''' </summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=False),
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=False),
      Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property Estado As Global.System.Int32
         Get
@@ -548,7 +548,7 @@ Partial Public Class Correos
     ''' <summary>
     ''' No Metadata Documentation available.
     ''' </summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True),
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True),
      Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property FechaEstado As Global.System.Nullable(Of Global.System.DateTime)
         Get
@@ -571,7 +571,7 @@ Partial Public Class Correos
     ''' <summary>
     ''' No Metadata Documentation available.
     ''' </summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True),
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True),
      Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property Notas As Global.System.String
         Get
@@ -597,16 +597,16 @@ Partial Public Class Correos
     ''' <summary>
     ''' No Metadata Documentation available.
     ''' </summary>
-    <Global.System.Xml.Serialization.XmlIgnoreAttribute(), Global.System.Xml.Serialization.SoapIgnoreAttribute(), Global.System.Runtime.Serialization.DataMemberAttribute(), Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_adjuntoscorreos_Correos", "adjuntoscorreos")>
-    Public Property adjuntoscorreos As Global.System.Data.Objects.DataClasses.EntityCollection(Of adjuntoscorreos)
+    <Global.System.Xml.Serialization.XmlIgnoreAttribute(), Global.System.Xml.Serialization.SoapIgnoreAttribute(), Global.System.Runtime.Serialization.DataMemberAttribute(), Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_adjuntoscorreos_Correos", "adjuntoscorreos")>
+    Public Property adjuntoscorreos As Global.System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of adjuntoscorreos)
         Get
-            Return (CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships)).RelationshipManager.GetRelatedCollection(Of adjuntoscorreos)("BRISATRAModel.FK_adjuntoscorreos_Correos", "adjuntoscorreos")
+            Return (CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships)).RelationshipManager.GetRelatedCollection(Of adjuntoscorreos)("BRISATRAModel.FK_adjuntoscorreos_Correos", "adjuntoscorreos")
         End Get
-        Set(value As Global.System.Data.Objects.DataClasses.EntityCollection(Of adjuntoscorreos))
+        Set(value As Global.System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of adjuntoscorreos))
             ' Assigning Nothing is ignored rather than clearing the relationship. The setter only
             ' hands over an existing collection, for example when a serialized entity is rebuilt.
             If (value IsNot Nothing) Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of adjuntoscorreos)("BRISATRAModel.FK_adjuntoscorreos_Correos", "adjuntoscorreos", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of adjuntoscorreos)("BRISATRAModel.FK_adjuntoscorreos_Correos", "adjuntoscorreos", value)
             End If
         End Set
     End Property
@@ -614,14 +614,14 @@ Partial Public Class Correos
     ''' <summary>
     ''' No Metadata Documentation available.
     ''' </summary>
-    <Global.System.Xml.Serialization.XmlIgnoreAttribute(), Global.System.Xml.Serialization.SoapIgnoreAttribute(), Global.System.Runtime.Serialization.DataMemberAttribute(), Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_citasprevias_Correos", "citasprevias")>
-    Public Property citasprevias As Global.System.Data.Objects.DataClasses.EntityCollection(Of citasprevias)
+    <Global.System.Xml.Serialization.XmlIgnoreAttribute(), Global.System.Xml.Serialization.SoapIgnoreAttribute(), Global.System.Runtime.Serialization.DataMemberAttribute(), Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_citasprevias_Correos", "citasprevias")>
+    Public Property citasprevias As Global.System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of citasprevias)
         Get
-            Return (CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships)).RelationshipManager.GetRelatedCollection(Of citasprevias)("BRISATRAModel.FK_citasprevias_Correos", "citasprevias")
+            Return (CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships)).RelationshipManager.GetRelatedCollection(Of citasprevias)("BRISATRAModel.FK_citasprevias_Correos", "citasprevias")
         End Get
-        Set(value As Global.System.Data.Objects.DataClasses.EntityCollection(Of citasprevias))
+        Set(value As Global.System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of citasprevias))
             If (value IsNot Nothing) Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of citasprevias)("BRISATRAModel.FK_citasprevias_Correos", "citasprevias", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of citasprevias)("BRISATRAModel.FK_citasprevias_Correos", "citasprevias", value)
             End If
         End Set
     End Property
@@ -629,14 +629,14 @@ Partial Public Class Correos
     ''' <summary>
     ''' No Metadata Documentation available.
     ''' </summary>
-    <Global.System.Xml.Serialization.XmlIgnoreAttribute(), Global.System.Xml.Serialization.SoapIgnoreAttribute(), Global.System.Runtime.Serialization.DataMemberAttribute(), Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_consultasweb_Correos", "consultasweb")>
-    Public Property consultasweb As Global.System.Data.Objects.DataClasses.EntityCollection(Of consultasweb)
+    <Global.System.Xml.Serialization.XmlIgnoreAttribute(), Global.System.Xml.Serialization.SoapIgnoreAttribute(), Global.System.Runtime.Serialization.DataMemberAttribute(), Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_consultasweb_Correos", "consultasweb")>
+    Public Property consultasweb As Global.System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of consultasweb)
         Get
-            Return (CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships)).RelationshipManager.GetRelatedCollection(Of consultasweb)("BRISATRAModel.FK_consultasweb_Correos", "consultasweb")
+            Return (CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships)).RelationshipManager.GetRelatedCollection(Of consultasweb)("BRISATRAModel.FK_consultasweb_Correos", "consultasweb")
         End Get
-        Set(value As Global.System.Data.Objects.DataClasses.EntityCollection(Of consultasweb))
+        Set(value As Global.System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of consultasweb))
             If (value IsNot Nothing) Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of consultasweb)("BRISATRAModel.FK_consultasweb_Correos", "consultasweb", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of consultasweb)("BRISATRAModel.FK_consultasweb_Correos", "consultasweb", value)
             End If
         End Set
     End Property
@@ -644,16 +644,16 @@ Partial Public Class Correos
     ''' <summary>
     ''' No Metadata Documentation available.
     ''' </summary>
-    <Global.System.Xml.Serialization.XmlIgnoreAttribute(), Global.System.Xml.Serialization.SoapIgnoreAttribute(), Global.System.Runtime.Serialization.DataMemberAttribute(), Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "correos_correos_cuentas", "cuentascorreo")>
+    <Global.System.Xml.Serialization.XmlIgnoreAttribute(), Global.System.Xml.Serialization.SoapIgnoreAttribute(), Global.System.Runtime.Serialization.DataMemberAttribute(), Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "correos_correos_cuentas", "cuentascorreo")>
     Public Property cuentascorreo As cuentascorreo
         Get
             ' Yields Nothing when no related account is present in the context.
-            Return (CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships)).RelationshipManager.GetRelatedReference(Of cuentascorreo)("BRISATRAModel.correos_correos_cuentas", "cuentascorreo").Value
+            Return (CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships)).RelationshipManager.GetRelatedReference(Of cuentascorreo)("BRISATRAModel.correos_correos_cuentas", "cuentascorreo").Value
         End Get
         Set(value As cuentascorreo)
             ' Unlike the collection setters, assigning Nothing here removes the link to the
             ' account.
-            CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of cuentascorreo)("BRISATRAModel.correos_correos_cuentas", "cuentascorreo").Value = value
+            CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of cuentascorreo)("BRISATRAModel.correos_correos_cuentas", "cuentascorreo").Value = value
         End Set
     End Property
 
@@ -661,15 +661,15 @@ Partial Public Class Correos
     ''' No Metadata Documentation available.
     ''' </summary>
     <Global.System.ComponentModel.BrowsableAttribute(False), Global.System.Runtime.Serialization.DataMemberAttribute()>
-    Public Property cuentascorreoReference As Global.System.Data.Objects.DataClasses.EntityReference(Of cuentascorreo)
+    Public Property cuentascorreoReference As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of cuentascorreo)
         Get
             ' Exposes the EntityReference itself, for example to check IsLoaded or call Load
             ' before reading cuentascorreo.
-            Return (CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships)).RelationshipManager.GetRelatedReference(Of cuentascorreo)("BRISATRAModel.correos_correos_cuentas", "cuentascorreo")
+            Return (CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships)).RelationshipManager.GetRelatedReference(Of cuentascorreo)("BRISATRAModel.correos_correos_cuentas", "cuentascorreo")
         End Get
-        Set(value As Global.System.Data.Objects.DataClasses.EntityReference(Of cuentascorreo))
+        Set(value As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of cuentascorreo))
             If (value IsNot Nothing) Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of cuentascorreo)("BRISATRAModel.correos_correos_cuentas", "cuentascorreo", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of cuentascorreo)("BRISATRAModel.correos_correos_cuentas", "cuentascorreo", value)
             End If
         End Set
     End Property
@@ -677,13 +677,13 @@ Partial Public Class Correos
     ''' <summary>
     ''' No Metadata Documentation available.
     ''' </summary>
-    <Global.System.Xml.Serialization.XmlIgnoreAttribute(), Global.System.Xml.Serialization.SoapIgnoreAttribute(), Global.System.Runtime.Serialization.DataMemberAttribute(), Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_Correos_Ficheros", "Ficheros")>
+    <Global.System.Xml.Serialization.XmlIgnoreAttribute(), Global.System.Xml.Serialization.SoapIgnoreAttribute(), Global.System.Runtime.Serialization.DataMemberAttribute(), Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_Correos_Ficheros", "Ficheros")>
     Public Property Ficheros As Ficheros
         Get
-            Return (CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships)).RelationshipManager.GetRelatedReference(Of Ficheros)("BRISATRAModel.FK_Correos_Ficheros", "Ficheros").Value
+            Return (CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships)).RelationshipManager.GetRelatedReference(Of Ficheros)("BRISATRAModel.FK_Correos_Ficheros", "Ficheros").Value
         End Get
         Set(value As Ficheros)
-            CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Ficheros)("BRISATRAModel.FK_Correos_Ficheros", "Ficheros").Value = value
+            CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Ficheros)("BRISATRAModel.FK_Correos_Ficheros", "Ficheros").Value = value
         End Set
     End Property
 
@@ -691,13 +691,13 @@ Partial Public Class Correos
     ''' No Metadata Documentation available.
     ''' </summary>
     <Global.System.ComponentModel.BrowsableAttribute(False), Global.System.Runtime.Serialization.DataMemberAttribute()>
-    Public Property FicherosReference As Global.System.Data.Objects.DataClasses.EntityReference(Of Ficheros)
+    Public Property FicherosReference As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of Ficheros)
         Get
-            Return (CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships)).RelationshipManager.GetRelatedReference(Of Ficheros)("BRISATRAModel.FK_Correos_Ficheros", "Ficheros")
+            Return (CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships)).RelationshipManager.GetRelatedReference(Of Ficheros)("BRISATRAModel.FK_Correos_Ficheros", "Ficheros")
         End Get
-        Set(value As Global.System.Data.Objects.DataClasses.EntityReference(Of Ficheros))
+        Set(value As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of Ficheros))
             If (value IsNot Nothing) Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Ficheros)("BRISATRAModel.FK_Correos_Ficheros", "Ficheros", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Ficheros)("BRISATRAModel.FK_Correos_Ficheros", "Ficheros", value)
             End If
         End Set
     End Property
@@ -705,14 +705,14 @@ Partial Public Class Correos
     ''' <summary>
     ''' No Metadata Documentation available.
     ''' </summary>
-    <Global.System.Xml.Serialization.XmlIgnoreAttribute(), Global.System.Xml.Serialization.SoapIgnoreAttribute(), Global.System.Runtime.Serialization.DataMemberAttribute(), Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_DestinatariosRegEnt_Correos", "DestinatariosRegEnt")>
-    Public Property DestinatariosRegEnt As Global.System.Data.Objects.DataClasses.EntityCollection(Of DestinatariosRegEnt)
+    <Global.System.Xml.Serialization.XmlIgnoreAttribute(), Global.System.Xml.Serialization.SoapIgnoreAttribute(), Global.System.Runtime.Serialization.DataMemberAttribute(), Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_DestinatariosRegEnt_Correos", "DestinatariosRegEnt")>
+    Public Property DestinatariosRegEnt As Global.System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of DestinatariosRegEnt)
         Get
-            Return (CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships)).RelationshipManager.GetRelatedCollection(Of DestinatariosRegEnt)("BRISATRAModel.FK_DestinatariosRegEnt_Correos", "DestinatariosRegEnt")
+            Return (CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships)).RelationshipManager.GetRelatedCollection(Of DestinatariosRegEnt)("BRISATRAModel.FK_DestinatariosRegEnt_Correos", "DestinatariosRegEnt")
         End Get
-        Set(value As Global.System.Data.Objects.DataClasses.EntityCollection(Of DestinatariosRegEnt))
+        Set(value As Global.System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of DestinatariosRegEnt))
             If (value IsNot Nothing) Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of DestinatariosRegEnt)("BRISATRAModel.FK_DestinatariosRegEnt_Correos", "DestinatariosRegEnt", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of DestinatariosRegEnt)("BRISATRAModel.FK_DestinatariosRegEnt_Correos", "DestinatariosRegEnt", value)
             End If
         End Set
     End Property
@@ -720,14 +720,14 @@ Partial Public Class Correos
     ''' <summary>
     ''' No Metadata Documentation available.
     ''' </summary>
-    <Global.System.Xml.Serialization.XmlIgnoreAttribute(), Global.System.Xml.Serialization.SoapIgnoreAttribute(), Global.System.Runtime.Serialization.DataMemberAttribute(), Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_Errores_Correos", "Errores")>
-    Public Property Errores As Global.System.Data.Objects.DataClasses.EntityCollection(Of Errores)
+    <Global.System.Xml.Serialization.XmlIgnoreAttribute(), Global.System.Xml.Serialization.SoapIgnoreAttribute(), Global.System.Runtime.Serialization.DataMemberAttribute(), Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_Errores_Correos", "Errores")>
+    Public Property Errores As Global.System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of Errores)
         Get
-            Return (CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships)).RelationshipManager.GetRelatedCollection(Of Errores)("BRISATRAModel.FK_Errores_Correos", "Errores")
+            Return (CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships)).RelationshipManager.GetRelatedCollection(Of Errores)("BRISATRAModel.FK_Errores_Correos", "Errores")
         End Get
-        Set(value As Global.System.Data.Objects.DataClasses.EntityCollection(Of Errores))
+        Set(value As Global.System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of Errores))
             If (value IsNot Nothing) Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of Errores)("BRISATRAModel.FK_Errores_Correos", "Errores", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of Errores)("BRISATRAModel.FK_Errores_Correos", "Errores", value)
             End If
         End Set
     End Property
@@ -735,14 +735,14 @@ Partial Public Class Correos
     ''' <summary>
     ''' No Metadata Documentation available.
     ''' </summary>
-    <Global.System.Xml.Serialization.XmlIgnoreAttribute(), Global.System.Xml.Serialization.SoapIgnoreAttribute(), Global.System.Runtime.Serialization.DataMemberAttribute(), Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_gestionescolegiados_Correos", "gestionescolegiados")>
-    Public Property gestionescolegiados As Global.System.Data.Objects.DataClasses.EntityCollection(Of gestionescolegiados)
+    <Global.System.Xml.Serialization.XmlIgnoreAttribute(), Global.System.Xml.Serialization.SoapIgnoreAttribute(), Global.System.Runtime.Serialization.DataMemberAttribute(), Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_gestionescolegiados_Correos", "gestionescolegiados")>
+    Public Property gestionescolegiados As Global.System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of gestionescolegiados)
         Get
-            Return (CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships)).RelationshipManager.GetRelatedCollection(Of gestionescolegiados)("BRISATRAModel.FK_gestionescolegiados_Correos", "gestionescolegiados")
+            Return (CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships)).RelationshipManager.GetRelatedCollection(Of gestionescolegiados)("BRISATRAModel.FK_gestionescolegiados_Correos", "gestionescolegiados")
         End Get
-        Set(value As Global.System.Data.Objects.DataClasses.EntityCollection(Of gestionescolegiados))
+        Set(value As Global.System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of gestionescolegiados))
             If (value IsNot Nothing) Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of gestionescolegiados)("BRISATRAModel.FK_gestionescolegiados_Correos", "gestionescolegiados", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of gestionescolegiados)("BRISATRAModel.FK_gestionescolegiados_Correos", "gestionescolegiados", value)
             End If
         End Set
     End Property
@@ -750,14 +750,14 @@ Partial Public Class Correos
     ''' <summary>
     ''' No Metadata Documentation available.
     ''' </summary>
-    <Global.System.Xml.Serialization.XmlIgnoreAttribute(), Global.System.Xml.Serialization.SoapIgnoreAttribute(), Global.System.Runtime.Serialization.DataMemberAttribute(), Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_gestionesdocumentos_Correos", "gestionesdocumentos")>
-    Public Property gestionesdocumentos As Global.System.Data.Objects.DataClasses.EntityCollection(Of gestionesdocumentos)
+    <Global.System.Xml.Serialization.XmlIgnoreAttribute(), Global.System.Xml.Serialization.SoapIgnoreAttribute(), Global.System.Runtime.Serialization.DataMemberAttribute(), Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_gestionesdocumentos_Correos", "gestionesdocumentos")>
+    Public Property gestionesdocumentos As Global.System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of gestionesdocumentos)
         Get
-            Return (CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships)).RelationshipManager.GetRelatedCollection(Of gestionesdocumentos)("BRISATRAModel.FK_gestionesdocumentos_Correos", "gestionesdocumentos")
+            Return (CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships)).RelationshipManager.GetRelatedCollection(Of gestionesdocumentos)("BRISATRAModel.FK_gestionesdocumentos_Correos", "gestionesdocumentos")
         End Get
-        Set(value As Global.System.Data.Objects.DataClasses.EntityCollection(Of gestionesdocumentos))
+        Set(value As Global.System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of gestionesdocumentos))
             If (value IsNot Nothing) Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of gestionesdocumentos)("BRISATRAModel.FK_gestionesdocumentos_Correos", "gestionesdocumentos", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of gestionesdocumentos)("BRISATRAModel.FK_gestionesdocumentos_Correos", "gestionesdocumentos", value)
             End If
         End Set
     End Property
@@ -765,14 +765,14 @@ Partial Public Class Correos
     ''' <summary>
     ''' No Metadata Documentation available.
     ''' </summary>
-    <Global.System.Xml.Serialization.XmlIgnoreAttribute(), Global.System.Xml.Serialization.SoapIgnoreAttribute(), Global.System.Runtime.Serialization.DataMemberAttribute(), Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_gestionesexpediente_Correos", "gestionesexpediente")>
-    Public Property gestionesexpediente As Global.System.Data.Objects.DataClasses.EntityCollection(Of gestionesexpediente)
+    <Global.System.Xml.Serialization.XmlIgnoreAttribute(), Global.System.Xml.Serialization.SoapIgnoreAttribute(), Global.System.Runtime.Serialization.DataMemberAttribute(), Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_gestionesexpediente_Correos", "gestionesexpediente")>
+    Public Property gestionesexpediente As Global.System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of gestionesexpediente)
         Get
-            Return (CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships)).RelationshipManager.GetRelatedCollection(Of gestionesexpediente)("BRISATRAModel.FK_gestionesexpediente_Correos", "gestionesexpediente")
+            Return (CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships)).RelationshipManager.GetRelatedCollection(Of gestionesexpediente)("BRISATRAModel.FK_gestionesexpediente_Correos", "gestionesexpediente")
         End Get
-        Set(value As Global.System.Data.Objects.DataClasses.EntityCollection(Of gestionesexpediente))
+        Set(value As Global.System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of gestionesexpediente))
             If (value IsNot Nothing) Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of gestionesexpediente)("BRISATRAModel.FK_gestionesexpediente_Correos", "gestionesexpediente", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of gestionesexpediente)("BRISATRAModel.FK_gestionesexpediente_Correos", "gestionesexpediente", value)
             End If
         End Set
     End Property
@@ -780,14 +780,14 @@ Partial Public Class Correos
     ''' <summary>
     ''' No Metadata Documentation available.
     ''' </summary>
-    <Global.System.Xml.Serialization.XmlIgnoreAttribute(), Global.System.Xml.Serialization.SoapIgnoreAttribute(), Global.System.Runtime.Serialization.DataMemberAttribute(), Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_historicoestadostramites_Correos", "historicoestadostramites")>
-    Public Property historicoestadostramites As Global.System.Data.Objects.DataClasses.EntityCollection(Of historicoestadostramites)
+    <Global.System.Xml.Serialization.XmlIgnoreAttribute(), Global.System.Xml.Serialization.SoapIgnoreAttribute(), Global.System.Runtime.Serialization.DataMemberAttribute(), Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_historicoestadostramites_Correos", "historicoestadostramites")>
+    Public Property historicoestadostramites As Global.System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of historicoestadostramites)
         Get
-            Return (CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships)).RelationshipManager.GetRelatedCollection(Of historicoestadostramites)("BRISATRAModel.FK_historicoestadostramites_Correos", "historicoestadostramites")
+            Return (CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships)).RelationshipManager.GetRelatedCollection(Of historicoestadostramites)("BRISATRAModel.FK_historicoestadostramites_Correos", "historicoestadostramites")
         End Get
-        Set(value As Global.System.Data.Objects.DataClasses.EntityCollection(Of historicoestadostramites))
+        Set(value As Global.System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of historicoestadostramites))
             If (value IsNot Nothing) Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of historicoestadostramites)("BRISATRAModel.FK_historicoestadostramites_Correos", "historicoestadostramites", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of historicoestadostramites)("BRISATRAModel.FK_historicoestadostramites_Correos", "historicoestadostramites", value)
             End If
         End Set
     End Property
@@ -795,17 +795,17 @@ Partial Public Class Correos
     ''' <summary>
     ''' No Metadata Documentation available.
     ''' </summary>
-    <Global.System.Xml.Serialization.XmlIgnoreAttribute(), Global.System.Xml.Serialization.SoapIgnoreAttribute(), Global.System.Runtime.Serialization.DataMemberAttribute(), Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_historicoestadostramites_Correos1", "historicoestadostramites")>
-    Public Property historicoestadostramites1 As Global.System.Data.Objects.DataClasses.EntityCollection(Of historicoestadostramites)
+    <Global.System.Xml.Serialization.XmlIgnoreAttribute(), Global.System.Xml.Serialization.SoapIgnoreAttribute(), Global.System.Runtime.Serialization.DataMemberAttribute(), Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_historicoestadostramites_Correos1", "historicoestadostramites")>
+    Public Property historicoestadostramites1 As Global.System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of historicoestadostramites)
         Get
             ' Three associations link this entity to historicoestadostramites. Each property
             ' follows only its own relationship name, so rows reached through one are not mixed
             ' with the others.
-            Return (CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships)).RelationshipManager.GetRelatedCollection(Of historicoestadostramites)("BRISATRAModel.FK_historicoestadostramites_Correos1", "historicoestadostramites")
+            Return (CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships)).RelationshipManager.GetRelatedCollection(Of historicoestadostramites)("BRISATRAModel.FK_historicoestadostramites_Correos1", "historicoestadostramites")
         End Get
-        Set(value As Global.System.Data.Objects.DataClasses.EntityCollection(Of historicoestadostramites))
+        Set(value As Global.System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of historicoestadostramites))
             If (value IsNot Nothing) Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of historicoestadostramites)("BRISATRAModel.FK_historicoestadostramites_Correos1", "historicoestadostramites", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of historicoestadostramites)("BRISATRAModel.FK_historicoestadostramites_Correos1", "historicoestadostramites", value)
             End If
         End Set
     End Property
@@ -813,14 +813,14 @@ Partial Public Class Correos
     ''' <summary>
     ''' No Metadata Documentation available.
     ''' </summary>
-    <Global.System.Xml.Serialization.XmlIgnoreAttribute(), Global.System.Xml.Serialization.SoapIgnoreAttribute(), Global.System.Runtime.Serialization.DataMemberAttribute(), Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_historicoestadostramites_Correos2", "historicoestadostramites")>
-    Public Property historicoestadostramites2 As Global.System.Data.Objects.DataClasses.EntityCollection(Of historicoestadostramites)
+    <Global.System.Xml.Serialization.XmlIgnoreAttribute(), Global.System.Xml.Serialization.SoapIgnoreAttribute(), Global.System.Runtime.Serialization.DataMemberAttribute(), Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_historicoestadostramites_Correos2", "historicoestadostramites")>
+    Public Property historicoestadostramites2 As Global.System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of historicoestadostramites)
         Get
-            Return (CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships)).RelationshipManager.GetRelatedCollection(Of historicoestadostramites)("BRISATRAModel.FK_historicoestadostramites_Correos2", "historicoestadostramites")
+            Return (CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships)).RelationshipManager.GetRelatedCollection(Of historicoestadostramites)("BRISATRAModel.FK_historicoestadostramites_Correos2", "historicoestadostramites")
         End Get
-        Set(value As Global.System.Data.Objects.DataClasses.EntityCollection(Of historicoestadostramites))
+        Set(value As Global.System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of historicoestadostramites))
             If (value IsNot Nothing) Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of historicoestadostramites)("BRISATRAModel.FK_historicoestadostramites_Correos2", "historicoestadostramites", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of historicoestadostramites)("BRISATRAModel.FK_historicoestadostramites_Correos2", "historicoestadostramites", value)
             End If
         End Set
     End Property
@@ -828,14 +828,14 @@ Partial Public Class Correos
     ''' <summary>
     ''' No Metadata Documentation available.
     ''' </summary>
-    <Global.System.Xml.Serialization.XmlIgnoreAttribute(), Global.System.Xml.Serialization.SoapIgnoreAttribute(), Global.System.Runtime.Serialization.DataMemberAttribute(), Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_notasvisado_Correos", "notasvisado")>
-    Public Property notasvisado As Global.System.Data.Objects.DataClasses.EntityCollection(Of notasvisado)
+    <Global.System.Xml.Serialization.XmlIgnoreAttribute(), Global.System.Xml.Serialization.SoapIgnoreAttribute(), Global.System.Runtime.Serialization.DataMemberAttribute(), Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_notasvisado_Correos", "notasvisado")>
+    Public Property notasvisado As Global.System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of notasvisado)
         Get
-            Return (CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships)).RelationshipManager.GetRelatedCollection(Of notasvisado)("BRISATRAModel.FK_notasvisado_Correos", "notasvisado")
+            Return (CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships)).RelationshipManager.GetRelatedCollection(Of notasvisado)("BRISATRAModel.FK_notasvisado_Correos", "notasvisado")
         End Get
-        Set(value As Global.System.Data.Objects.DataClasses.EntityCollection(Of notasvisado))
+        Set(value As Global.System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of notasvisado))
             If (value IsNot Nothing) Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of notasvisado)("BRISATRAModel.FK_notasvisado_Correos", "notasvisado", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of notasvisado)("BRISATRAModel.FK_notasvisado_Correos", "notasvisado", value)
             End If
         End Set
     End Property
@@ -843,14 +843,14 @@ Partial Public Class Correos
     ''' <summary>
     ''' No Metadata Documentation available.
     ''' </summary>
-    <Global.System.Xml.Serialization.XmlIgnoreAttribute(), Global.System.Xml.Serialization.SoapIgnoreAttribute(), Global.System.Runtime.Serialization.DataMemberAttribute(), Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_pagostelematicos_Correos", "pagostelematicos")>
-    Public Property pagostelematicos As Global.System.Data.Objects.DataClasses.EntityCollection(Of pagostelematicos)
+    <Global.System.Xml.Serialization.XmlIgnoreAttribute(), Global.System.Xml.Serialization.SoapIgnoreAttribute(), Global.System.Runtime.Serialization.DataMemberAttribute(), Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_pagostelematicos_Correos", "pagostelematicos")>
+    Public Property pagostelematicos As Global.System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of pagostelematicos)
         Get
-            Return (CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships)).RelationshipManager.GetRelatedCollection(Of pagostelematicos)("BRISATRAModel.FK_pagostelematicos_Correos", "pagostelematicos")
+            Return (CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships)).RelationshipManager.GetRelatedCollection(Of pagostelematicos)("BRISATRAModel.FK_pagostelematicos_Correos", "pagostelematicos")
         End Get
-        Set(value As Global.System.Data.Objects.DataClasses.EntityCollection(Of pagostelematicos))
+        Set(value As Global.System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of pagostelematicos))
             If (value IsNot Nothing) Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of pagostelematicos)("BRISATRAModel.FK_pagostelematicos_Correos", "pagostelematicos", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of pagostelematicos)("BRISATRAModel.FK_pagostelematicos_Correos", "pagostelematicos", value)
             End If
         End Set
     End Property
@@ -858,14 +858,14 @@ Partial Public Class Correos
     ''' <summary>
     ''' No Metadata Documentation available.
     ''' </summary>
-    <Global.System.Xml.Serialization.XmlIgnoreAttribute(), Global.System.Xml.Serialization.SoapIgnoreAttribute(), Global.System.Runtime.Serialization.DataMemberAttribute(), Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_RegistroEntrada_Correos", "RegistroEntrada")>
-    Public Property RegistroEntrada As Global.System.Data.Objects.DataClasses.EntityCollection(Of RegistroEntrada)
+    <Global.System.Xml.Serialization.XmlIgnoreAttribute(), Global.System.Xml.Serialization.SoapIgnoreAttribute(), Global.System.Runtime.Serialization.DataMemberAttribute(), Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_RegistroEntrada_Correos", "RegistroEntrada")>
+    Public Property RegistroEntrada As Global.System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of RegistroEntrada)
         Get
-            Return (CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships)).RelationshipManager.GetRelatedCollection(Of RegistroEntrada)("BRISATRAModel.FK_RegistroEntrada_Correos", "RegistroEntrada")
+            Return (CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships)).RelationshipManager.GetRelatedCollection(Of RegistroEntrada)("BRISATRAModel.FK_RegistroEntrada_Correos", "RegistroEntrada")
         End Get
-        Set(value As Global.System.Data.Objects.DataClasses.EntityCollection(Of RegistroEntrada))
+        Set(value As Global.System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of RegistroEntrada))
             If (value IsNot Nothing) Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of RegistroEntrada)("BRISATRAModel.FK_RegistroEntrada_Correos", "RegistroEntrada", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of RegistroEntrada)("BRISATRAModel.FK_RegistroEntrada_Correos", "RegistroEntrada", value)
             End If
         End Set
     End Property
@@ -873,14 +873,14 @@ Partial Public Class Correos
     ''' <summary>
     ''' No Metadata Documentation available.
     ''' </summary>
-    <Global.System.Xml.Serialization.XmlIgnoreAttribute(), Global.System.Xml.Serialization.SoapIgnoreAttribute(), Global.System.Runtime.Serialization.DataMemberAttribute(), Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_RegistroSalida_Correos", "RegistroSalida")>
-    Public Property RegistroSalida As Global.System.Data.Objects.DataClasses.EntityCollection(Of RegistroSalida)
+    <Global.System.Xml.Serialization.XmlIgnoreAttribute(), Global.System.Xml.Serialization.SoapIgnoreAttribute(), Global.System.Runtime.Serialization.DataMemberAttribute(), Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_RegistroSalida_Correos", "RegistroSalida")>
+    Public Property RegistroSalida As Global.System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of RegistroSalida)
         Get
-            Return (CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships)).RelationshipManager.GetRelatedCollection(Of RegistroSalida)("BRISATRAModel.FK_RegistroSalida_Correos", "RegistroSalida")
+            Return (CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships)).RelationshipManager.GetRelatedCollection(Of RegistroSalida)("BRISATRAModel.FK_RegistroSalida_Correos", "RegistroSalida")
         End Get
-        Set(value As Global.System.Data.Objects.DataClasses.EntityCollection(Of RegistroSalida))
+        Set(value As Global.System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of RegistroSalida))
             If (value IsNot Nothing) Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of RegistroSalida)("BRISATRAModel.FK_RegistroSalida_Correos", "RegistroSalida", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of RegistroSalida)("BRISATRAModel.FK_RegistroSalida_Correos", "RegistroSalida", value)
             End If
         End Set
     End Property

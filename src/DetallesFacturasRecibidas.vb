@@ -1,4 +1,4 @@
-Imports System.Data.Objects.DataClasses
+Imports System.Data.Entity.Core.Objects.DataClasses
 Imports System.Xml.Serialization
 
 ''' <summary>
@@ -7,10 +7,10 @@ Imports System.Xml.Serialization
 ''' recursion.
 ''' </summary>
 <Serializable()>
-<System.Data.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="DetallesFacturasRecibidas")>
+<System.Data.Entity.Core.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="DetallesFacturasRecibidas")>
 <System.Runtime.Serialization.DataContractAttribute(IsReference:=True)>
 Public Class DetallesFacturasRecibidas
-    Inherits System.Data.Objects.DataClasses.EntityObject
+    Inherits System.Data.Entity.Core.Objects.DataClasses.EntityObject
 
     '''<summary>
     '''Crear un nuevo objeto DetallesFacturasRecibidas.
@@ -41,7 +41,7 @@ Public Class DetallesFacturasRecibidas
         Return nuevoDetalle
     End Function
 
-    <System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false)>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false)>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property idDetalle As Int32
         Get
@@ -60,7 +60,7 @@ Public Class DetallesFacturasRecibidas
     End Property
     Private _idDetalle As Int32
 
-    <System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false)>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false)>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property idFactura As Int32
         Get
@@ -78,7 +78,7 @@ Public Class DetallesFacturasRecibidas
     End Property
     Private _idFactura As Int32
 
-    <System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false)>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false)>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property CuentaGastos As String
         Get
@@ -94,7 +94,7 @@ Public Class DetallesFacturasRecibidas
     End Property
     Private _CuentaGastos As String
 
-    <System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false)>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false)>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property PartidaPresupuestaria As String
         Get
@@ -112,7 +112,7 @@ Public Class DetallesFacturasRecibidas
     ''' Nullable, so a line may have no linked concept, while the free-text Concepto below is still
     ''' required.
     ''' </summary>
-    <System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property idConcepto As Nullable(Of Int32)
         Get
@@ -126,7 +126,7 @@ Public Class DetallesFacturasRecibidas
     End Property
     Private _idConcepto As Nullable(Of Int32)
 
-    <System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false)>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false)>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property Concepto As String
         Get
@@ -140,7 +140,7 @@ Public Class DetallesFacturasRecibidas
     End Property
     Private _Concepto As String
 
-    <System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false)>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false)>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property Importe As Double
         Get
@@ -156,7 +156,7 @@ Public Class DetallesFacturasRecibidas
     End Property
     Private _Importe As Double
 
-    <System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false)>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false)>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property PorcentajeIVA As Double
         Get
@@ -170,7 +170,7 @@ Public Class DetallesFacturasRecibidas
     End Property
     Private _PorcentajeIVA As Double
 
-    <System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false)>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false)>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property Deducible As Boolean
         Get
@@ -184,7 +184,7 @@ Public Class DetallesFacturasRecibidas
     End Property
     Private _Deducible As Boolean
 
-    <System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property Observaciones As String
         Get
@@ -200,7 +200,7 @@ Public Class DetallesFacturasRecibidas
     End Property
     Private _Observaciones As String
 
-    <System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false)>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false)>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property PorcentajeIRPF As Double
         Get

@@ -3,13 +3,13 @@ Imports System.Collections.Generic
 Imports System.ComponentModel
 Imports System.Runtime.Serialization
 Imports System.Xml.Serialization
-Imports System.Data.Objects
-Imports System.Data.Objects.DataClasses
+Imports System.Data.Entity.Core.Objects
+Imports System.Data.Entity.Core.Objects.DataClasses
 Imports tsl5
 Imports tsl5.Extensiones
 
 <System.Serializable(), _
-System.Data.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="informescontables"), _
+System.Data.Entity.Core.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="informescontables"), _
 System.Runtime.Serialization.DataContractAttribute(IsReference:=true)> _
 Partial Public Class informescontables
   Inherits EntityObject
@@ -131,7 +131,7 @@ End Class
 
 
 <System.Serializable(), _
-System.Data.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="inscripcionesperitosyforenses"), _
+System.Data.Entity.Core.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="inscripcionesperitosyforenses"), _
 System.Runtime.Serialization.DataContractAttribute(IsReference:=true)> _
 Partial Public Class inscripcionesperitosyforenses
   Inherits EntityObject
@@ -305,7 +305,7 @@ End Class
 
   
 <System.Serializable(), _
-System.Data.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="InventarioArchivo"), _
+System.Data.Entity.Core.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="InventarioArchivo"), _
 System.Runtime.Serialization.DataContractAttribute(IsReference:=true)> _
 Partial Public Class InventarioArchivo
   Inherits EntityObject

@@ -1,6 +1,6 @@
 Imports tsl5
 Imports System.ComponentModel
-Imports System.Data.Objects.DataClasses
+Imports System.Data.Entity.Core.Objects.DataClasses
 Imports System.Runtime.Serialization
 Imports System.Xml.Serialization
 

@@ -1,6 +1,6 @@
 Imports System.ComponentModel
 Imports System.Data.Entity
-Imports System.Data.Objects.DataClasses
+Imports System.Data.Entity.Core.Objects.DataClasses
 Imports System.Runtime.Serialization
 Imports System.Xml.Serialization
 Imports tsl5.Extensiones
@@ -1783,7 +1783,7 @@ Public Class Enumeraciones
         Get
             If _LConfsi Is Nothing Then
                 Dim Contexto As BRISATRAEntities = Utilidades.NuevaConexion(False, False, Nothing)
-                Dim Qry As System.Data.Objects.ObjectSet(Of Enumeraciones) = Contexto.Enumeraciones
+                Dim Qry As System.Data.Entity.Core.Objects.ObjectSet(Of Enumeraciones) = Contexto.Enumeraciones
 
                 ' StartsWith on the ObjectSet is translated into a database-side prefix match, so
                 ' rows are filtered before they are loaded.

@@ -1,11 +1,11 @@
 '''<summary>
 ''' There are no comments for FicherosColegio in the schema.
 '''</summary>
-<Global.System.Data.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="FicherosColegio"),  _
+<Global.System.Data.Entity.Core.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="FicherosColegio"),  _
  Global.System.Serializable(),  _
  Global.System.Runtime.Serialization.DataContractAttribute(IsReference:=true)>  _
 Public Class FicherosColegio
-    Inherits Global.System.Data.Objects.DataClasses.EntityObject
+    Inherits Global.System.Data.Entity.Core.Objects.DataClasses.EntityObject
     
     '''<summary>
     ''' Create a new FicherosColegio object.
@@ -20,7 +20,7 @@ Public Class FicherosColegio
     '''<summary>
     ''' There are no comments for Property idFicheroColegio in the schema.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property idFicheroColegio() As Integer
         Get
@@ -29,7 +29,7 @@ Public Class FicherosColegio
         Set
             If (Me._idFicheroColegio <> value) Then
                 Me.ReportPropertyChanging("idFicheroColegio")
-                Me._idFicheroColegio = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idFicheroColegio")
+                Me._idFicheroColegio = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idFicheroColegio")
                 Me.ReportPropertyChanged("idFicheroColegio")
             End If
         End Set
@@ -39,7 +39,7 @@ Public Class FicherosColegio
     '''<summary>
     ''' There are no comments for Property idDocumento in the schema.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property idDocumento() As Global.System.Nullable(Of Integer)
         Get
@@ -47,7 +47,7 @@ Public Class FicherosColegio
         End Get
         Set
             Me.ReportPropertyChanging("idDocumento")
-            Me._idDocumento = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idDocumento")
+            Me._idDocumento = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idDocumento")
             Me.ReportPropertyChanged("idDocumento")
         End Set
     End Property
@@ -56,7 +56,7 @@ Public Class FicherosColegio
     '''<summary>
     ''' There are no comments for Property idTipoFichero in the schema.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property idTipoFichero() As Global.System.Nullable(Of Integer)
         Get
@@ -64,7 +64,7 @@ Public Class FicherosColegio
         End Get
         Set
             Me.ReportPropertyChanging("idTipoFichero")
-            Me._idTipoFichero = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idTipoFichero")
+            Me._idTipoFichero = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idTipoFichero")
             Me.ReportPropertyChanged("idTipoFichero")
         End Set
     End Property
@@ -73,7 +73,7 @@ Public Class FicherosColegio
     '''<summary>
     ''' There are no comments for Property FechaGeneracion in the schema.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property FechaGeneracion() As Global.System.Nullable(Of Date)
         Get
@@ -81,7 +81,7 @@ Public Class FicherosColegio
         End Get
         Set
             Me.ReportPropertyChanging("FechaGeneracion")
-            Me._FechaGeneracion = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaGeneracion")
+            Me._FechaGeneracion = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaGeneracion")
             Me.ReportPropertyChanged("FechaGeneracion")
         End Set
     End Property
@@ -90,7 +90,7 @@ Public Class FicherosColegio
     '''<summary>
     ''' There are no comments for Property NombreFichero in the schema.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property NombreFichero() As String
         Get
@@ -98,7 +98,7 @@ Public Class FicherosColegio
         End Get
         Set
             Me.ReportPropertyChanging("NombreFichero")
-            Me._NombreFichero = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "NombreFichero")
+            Me._NombreFichero = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "NombreFichero")
             Me.ReportPropertyChanged("NombreFichero")
         End Set
     End Property
@@ -107,7 +107,7 @@ Public Class FicherosColegio
     '''<summary>
     ''' There are no comments for Property Observaciones in the schema.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property Observaciones() As String
         Get
@@ -115,7 +115,7 @@ Public Class FicherosColegio
         End Get
         Set
             Me.ReportPropertyChanging("Observaciones")
-            Me._Observaciones = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Observaciones")
+            Me._Observaciones = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Observaciones")
             Me.ReportPropertyChanged("Observaciones")
         End Set
     End Property
@@ -124,7 +124,7 @@ Public Class FicherosColegio
     '''<summary>
     ''' There are no comments for Property HASH in the schema.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property HASH() As String
         Get
@@ -132,7 +132,7 @@ Public Class FicherosColegio
         End Get
         Set
             Me.ReportPropertyChanging("HASH")
-            Me._HASH = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "HASH")
+            Me._HASH = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "HASH")
             Me.ReportPropertyChanged("HASH")
         End Set
     End Property
@@ -141,7 +141,7 @@ Public Class FicherosColegio
     '''<summary>
     ''' There are no comments for Property idFicheroAcuseRecibo in the schema.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property idFicheroAcuseRecibo() As Global.System.Nullable(Of Integer)
         Get
@@ -149,7 +149,7 @@ Public Class FicherosColegio
         End Get
         Set
             Me.ReportPropertyChanging("idFicheroAcuseRecibo")
-            Me._idFicheroAcuseRecibo = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idFicheroAcuseRecibo")
+            Me._idFicheroAcuseRecibo = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idFicheroAcuseRecibo")
             Me.ReportPropertyChanged("idFicheroAcuseRecibo")
         End Set
     End Property
@@ -158,7 +158,7 @@ Public Class FicherosColegio
     '''<summary>
     ''' There are no comments for Property FechaAcuseRecibo in the schema.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property FechaAcuseRecibo() As Global.System.Nullable(Of Date)
         Get
@@ -166,7 +166,7 @@ Public Class FicherosColegio
         End Get
         Set
             Me.ReportPropertyChanging("FechaAcuseRecibo")
-            Me._FechaAcuseRecibo = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaAcuseRecibo")
+            Me._FechaAcuseRecibo = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaAcuseRecibo")
             Me.ReportPropertyChanged("FechaAcuseRecibo")
         End Set
     End Property
@@ -178,25 +178,25 @@ Public Class FicherosColegio
     <Global.System.Xml.Serialization.XmlIgnoreAttribute(),  _
      Global.System.Xml.Serialization.SoapIgnoreAttribute(),  _
      Global.System.Runtime.Serialization.DataMemberAttribute(),  _
-     Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_FicherosRecibidos_Documentos", "Documentos")>  _
+     Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_FicherosRecibidos_Documentos", "Documentos")>  _
     Public Property Documentos() As Documentos
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Documentos)("BRISATRAModel.FK_FicherosRecibidos_Documentos", "Documentos").Value
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Documentos)("BRISATRAModel.FK_FicherosRecibidos_Documentos", "Documentos").Value
         End Get
         Set
-            CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Documentos)("BRISATRAModel.FK_FicherosRecibidos_Documentos", "Documentos").Value = value
+            CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Documentos)("BRISATRAModel.FK_FicherosRecibidos_Documentos", "Documentos").Value = value
         End Set
     End Property
     
     <Global.System.ComponentModel.BrowsableAttribute(false),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
-    Public Property DocumentosReference() As Global.System.Data.Objects.DataClasses.EntityReference(Of Documentos)
+    Public Property DocumentosReference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of Documentos)
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Documentos)("BRISATRAModel.FK_FicherosRecibidos_Documentos", "Documentos")
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Documentos)("BRISATRAModel.FK_FicherosRecibidos_Documentos", "Documentos")
         End Get
         Set
             If (Not (value) Is Nothing) Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Documentos)("BRISATRAModel.FK_FicherosRecibidos_Documentos", "Documentos", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Documentos)("BRISATRAModel.FK_FicherosRecibidos_Documentos", "Documentos", value)
             End If
         End Set
     End Property
@@ -207,25 +207,25 @@ Public Class FicherosColegio
     <Global.System.Xml.Serialization.XmlIgnoreAttribute(),  _
      Global.System.Xml.Serialization.SoapIgnoreAttribute(),  _
      Global.System.Runtime.Serialization.DataMemberAttribute(),  _
-     Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_FicherosColegio_Enumeraciones", "Enumeraciones")>  _
+     Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_FicherosColegio_Enumeraciones", "Enumeraciones")>  _
     Public Property Enumeraciones() As Enumeraciones
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_FicherosColegio_Enumeraciones", "Enumeraciones").Value
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_FicherosColegio_Enumeraciones", "Enumeraciones").Value
         End Get
         Set
-            CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_FicherosColegio_Enumeraciones", "Enumeraciones").Value = value
+            CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_FicherosColegio_Enumeraciones", "Enumeraciones").Value = value
         End Set
     End Property
     
     <Global.System.ComponentModel.BrowsableAttribute(false),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
-    Public Property EnumeracionesReference() As Global.System.Data.Objects.DataClasses.EntityReference(Of Enumeraciones)
+    Public Property EnumeracionesReference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of Enumeraciones)
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_FicherosColegio_Enumeraciones", "Enumeraciones")
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_FicherosColegio_Enumeraciones", "Enumeraciones")
         End Get
         Set
             If (Not (value) Is Nothing) Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_FicherosColegio_Enumeraciones", "Enumeraciones", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_FicherosColegio_Enumeraciones", "Enumeraciones", value)
             End If
         End Set
     End Property
@@ -236,25 +236,25 @@ Public Class FicherosColegio
     <Global.System.Xml.Serialization.XmlIgnoreAttribute(),  _
      Global.System.Xml.Serialization.SoapIgnoreAttribute(),  _
      Global.System.Runtime.Serialization.DataMemberAttribute(),  _
-     Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_Ficheros_FicherosColegio", "Ficheros")>  _
+     Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_Ficheros_FicherosColegio", "Ficheros")>  _
     Public Property Ficheros() As Ficheros
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Ficheros)("BRISATRAModel.FK_Ficheros_FicherosColegio", "Ficheros").Value
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Ficheros)("BRISATRAModel.FK_Ficheros_FicherosColegio", "Ficheros").Value
         End Get
         Set
-            CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Ficheros)("BRISATRAModel.FK_Ficheros_FicherosColegio", "Ficheros").Value = value
+            CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Ficheros)("BRISATRAModel.FK_Ficheros_FicherosColegio", "Ficheros").Value = value
         End Set
     End Property
     
     <Global.System.ComponentModel.BrowsableAttribute(false),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
-    Public Property FicherosReference() As Global.System.Data.Objects.DataClasses.EntityReference(Of Ficheros)
+    Public Property FicherosReference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of Ficheros)
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Ficheros)("BRISATRAModel.FK_Ficheros_FicherosColegio", "Ficheros")
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Ficheros)("BRISATRAModel.FK_Ficheros_FicherosColegio", "Ficheros")
         End Get
         Set
             If (Not (value) Is Nothing) Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Ficheros)("BRISATRAModel.FK_Ficheros_FicherosColegio", "Ficheros", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Ficheros)("BRISATRAModel.FK_Ficheros_FicherosColegio", "Ficheros", value)
             End If
         End Set
     End Property
@@ -265,14 +265,14 @@ Public Class FicherosColegio
     <Global.System.Xml.Serialization.XmlIgnoreAttribute(),  _
      Global.System.Xml.Serialization.SoapIgnoreAttribute(),  _
      Global.System.Runtime.Serialization.DataMemberAttribute(),  _
-     Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_FicherosColegio_FicherosColegioSolicitados", "FicherosColegioSolicitados")>  _
-    Public Property FicherosColegioSolicitados() As Global.System.Data.Objects.DataClasses.EntityCollection(Of FicherosColegioSolicitados)
+     Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_FicherosColegio_FicherosColegioSolicitados", "FicherosColegioSolicitados")>  _
+    Public Property FicherosColegioSolicitados() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of FicherosColegioSolicitados)
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of FicherosColegioSolicitados)("BRISATRAModel.FK_FicherosColegio_FicherosColegioSolicitados", "FicherosColegioSolicitados")
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of FicherosColegioSolicitados)("BRISATRAModel.FK_FicherosColegio_FicherosColegioSolicitados", "FicherosColegioSolicitados")
         End Get
         Set
             If (Not (value) Is Nothing) Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of FicherosColegioSolicitados)("BRISATRAModel.FK_FicherosColegio_FicherosColegioSolicitados", "FicherosColegioSolicitados", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of FicherosColegioSolicitados)("BRISATRAModel.FK_FicherosColegio_FicherosColegioSolicitados", "FicherosColegioSolicitados", value)
             End If
         End Set
     End Property

@@ -1,11 +1,11 @@
 '''<summary>
 ''' There are no comments for FicherosColegioSolicitados in the schema.
 '''</summary>
-<Global.System.Data.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="FicherosColegioSolicitados"),  _
+<Global.System.Data.Entity.Core.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="FicherosColegioSolicitados"),  _
  Global.System.Serializable(),  _
  Global.System.Runtime.Serialization.DataContractAttribute(IsReference:=true)>  _
 Public Class FicherosColegioSolicitados
-    Inherits Global.System.Data.Objects.DataClasses.EntityObject
+    Inherits Global.System.Data.Entity.Core.Objects.DataClasses.EntityObject
     
     '''<summary>
     ''' Create a new FicherosColegioSolicitados object.
@@ -22,7 +22,7 @@ Public Class FicherosColegioSolicitados
     '''<summary>
     ''' There are no comments for Property idFicheroSolicitado in the schema.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property idFicheroSolicitado() As Integer
         Get
@@ -31,7 +31,7 @@ Public Class FicherosColegioSolicitados
         Set
             If (Me._idFicheroSolicitado <> value) Then
                 Me.ReportPropertyChanging("idFicheroSolicitado")
-                Me._idFicheroSolicitado = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idFicheroSolicitado")
+                Me._idFicheroSolicitado = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idFicheroSolicitado")
                 Me.ReportPropertyChanged("idFicheroSolicitado")
             End If
         End Set
@@ -41,7 +41,7 @@ Public Class FicherosColegioSolicitados
     '''<summary>
     ''' There are no comments for Property idFicheroColegio in the schema.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property idFicheroColegio() As Global.System.Nullable(Of Integer)
         Get
@@ -49,7 +49,7 @@ Public Class FicherosColegioSolicitados
         End Get
         Set
             Me.ReportPropertyChanging("idFicheroColegio")
-            Me._idFicheroColegio = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idFicheroColegio")
+            Me._idFicheroColegio = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idFicheroColegio")
             Me.ReportPropertyChanged("idFicheroColegio")
         End Set
     End Property
@@ -58,7 +58,7 @@ Public Class FicherosColegioSolicitados
     '''<summary>
     ''' There are no comments for Property FechaSolicitud in the schema.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property FechaSolicitud() As Global.System.Nullable(Of Date)
         Get
@@ -66,7 +66,7 @@ Public Class FicherosColegioSolicitados
         End Get
         Set
             Me.ReportPropertyChanging("FechaSolicitud")
-            Me._FechaSolicitud = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaSolicitud")
+            Me._FechaSolicitud = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaSolicitud")
             Me.ReportPropertyChanged("FechaSolicitud")
         End Set
     End Property
@@ -75,7 +75,7 @@ Public Class FicherosColegioSolicitados
     '''<summary>
     ''' There are no comments for Property FechaPuestoADisposicion in the schema.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property FechaPuestoADisposicion() As Global.System.Nullable(Of Date)
         Get
@@ -83,7 +83,7 @@ Public Class FicherosColegioSolicitados
         End Get
         Set
             Me.ReportPropertyChanging("FechaPuestoADisposicion")
-            Me._FechaPuestoADisposicion = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaPuestoADisposicion")
+            Me._FechaPuestoADisposicion = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaPuestoADisposicion")
             Me.ReportPropertyChanged("FechaPuestoADisposicion")
         End Set
     End Property
@@ -92,7 +92,7 @@ Public Class FicherosColegioSolicitados
     '''<summary>
     ''' There are no comments for Property FechaDescarga in the schema.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property FechaDescarga() As Global.System.Nullable(Of Date)
         Get
@@ -100,7 +100,7 @@ Public Class FicherosColegioSolicitados
         End Get
         Set
             Me.ReportPropertyChanging("FechaDescarga")
-            Me._FechaDescarga = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaDescarga")
+            Me._FechaDescarga = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaDescarga")
             Me.ReportPropertyChanged("FechaDescarga")
         End Set
     End Property
@@ -109,7 +109,7 @@ Public Class FicherosColegioSolicitados
     '''<summary>
     ''' There are no comments for Property FechaCancelacion in the schema.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property FechaCancelacion() As Global.System.Nullable(Of Date)
         Get
@@ -117,7 +117,7 @@ Public Class FicherosColegioSolicitados
         End Get
         Set
             Me.ReportPropertyChanging("FechaCancelacion")
-            Me._FechaCancelacion = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaCancelacion")
+            Me._FechaCancelacion = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaCancelacion")
             Me.ReportPropertyChanged("FechaCancelacion")
         End Set
     End Property
@@ -126,7 +126,7 @@ Public Class FicherosColegioSolicitados
     '''<summary>
     ''' There are no comments for Property idColegiado in the schema.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property idColegiado() As Integer
         Get
@@ -134,7 +134,7 @@ Public Class FicherosColegioSolicitados
         End Get
         Set
             Me.ReportPropertyChanging("idColegiado")
-            Me._idColegiado = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idColegiado")
+            Me._idColegiado = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idColegiado")
             Me.ReportPropertyChanged("idColegiado")
         End Set
     End Property
@@ -146,25 +146,25 @@ Public Class FicherosColegioSolicitados
     <Global.System.Xml.Serialization.XmlIgnoreAttribute(),  _
      Global.System.Xml.Serialization.SoapIgnoreAttribute(),  _
      Global.System.Runtime.Serialization.DataMemberAttribute(),  _
-     Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_Colegiados_FicherosColegioSolicitados", "Colegiados")>  _
+     Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_Colegiados_FicherosColegioSolicitados", "Colegiados")>  _
     Public Property Colegiados() As Colegiados
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Colegiados)("BRISATRAModel.FK_Colegiados_FicherosColegioSolicitados", "Colegiados").Value
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Colegiados)("BRISATRAModel.FK_Colegiados_FicherosColegioSolicitados", "Colegiados").Value
         End Get
         Set
-            CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Colegiados)("BRISATRAModel.FK_Colegiados_FicherosColegioSolicitados", "Colegiados").Value = value
+            CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Colegiados)("BRISATRAModel.FK_Colegiados_FicherosColegioSolicitados", "Colegiados").Value = value
         End Set
     End Property
     
     <Global.System.ComponentModel.BrowsableAttribute(false),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
-    Public Property ColegiadosReference() As Global.System.Data.Objects.DataClasses.EntityReference(Of Colegiados)
+    Public Property ColegiadosReference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of Colegiados)
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Colegiados)("BRISATRAModel.FK_Colegiados_FicherosColegioSolicitados", "Colegiados")
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Colegiados)("BRISATRAModel.FK_Colegiados_FicherosColegioSolicitados", "Colegiados")
         End Get
         Set
             If (Not (value) Is Nothing) Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Colegiados)("BRISATRAModel.FK_Colegiados_FicherosColegioSolicitados", "Colegiados", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Colegiados)("BRISATRAModel.FK_Colegiados_FicherosColegioSolicitados", "Colegiados", value)
             End If
         End Set
     End Property
@@ -175,25 +175,25 @@ Public Class FicherosColegioSolicitados
     <Global.System.Xml.Serialization.XmlIgnoreAttribute(),  _
      Global.System.Xml.Serialization.SoapIgnoreAttribute(),  _
      Global.System.Runtime.Serialization.DataMemberAttribute(),  _
-     Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_FicherosColegio_FicherosColegioSolicitados", "FicherosColegio")>  _
+     Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_FicherosColegio_FicherosColegioSolicitados", "FicherosColegio")>  _
     Public Property FicherosColegio() As FicherosColegio
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of FicherosColegio)("BRISATRAModel.FK_FicherosColegio_FicherosColegioSolicitados", "FicherosColegio").Value
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of FicherosColegio)("BRISATRAModel.FK_FicherosColegio_FicherosColegioSolicitados", "FicherosColegio").Value
         End Get
         Set
-            CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of FicherosColegio)("BRISATRAModel.FK_FicherosColegio_FicherosColegioSolicitados", "FicherosColegio").Value = value
+            CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of FicherosColegio)("BRISATRAModel.FK_FicherosColegio_FicherosColegioSolicitados", "FicherosColegio").Value = value
         End Set
     End Property
     
     <Global.System.ComponentModel.BrowsableAttribute(false),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
-    Public Property FicherosColegioReference() As Global.System.Data.Objects.DataClasses.EntityReference(Of FicherosColegio)
+    Public Property FicherosColegioReference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of FicherosColegio)
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of FicherosColegio)("BRISATRAModel.FK_FicherosColegio_FicherosColegioSolicitados", "FicherosColegio")
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of FicherosColegio)("BRISATRAModel.FK_FicherosColegio_FicherosColegioSolicitados", "FicherosColegio")
         End Get
         Set
             If (Not (value) Is Nothing) Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of FicherosColegio)("BRISATRAModel.FK_FicherosColegio_FicherosColegioSolicitados", "FicherosColegio", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of FicherosColegio)("BRISATRAModel.FK_FicherosColegio_FicherosColegioSolicitados", "FicherosColegio", value)
             End If
         End Set
     End Property

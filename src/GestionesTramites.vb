@@ -1,6 +1,6 @@
 Imports System.ComponentModel
 Imports System.Data.Entity.Validation
-Imports System.Data.Objects.DataClasses
+Imports System.Data.Entity.Core.Objects.DataClasses
 Imports System.Data.SqlClient
 Imports System.Runtime.Serialization
 Imports System.Xml.Serialization

@@ -1,8 +1,8 @@
 <Global.System.Serializable(),
- Global.System.Data.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="v_hp_tiposdocumentoscoas"),
+ Global.System.Data.Entity.Core.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="v_hp_tiposdocumentoscoas"),
  Global.System.Runtime.Serialization.DataContractAttribute(IsReference:=True)>
 Public Class v_hp_tiposdocumentoscoas
-    Inherits Global.System.Data.Objects.DataClasses.EntityObject
+    Inherits Global.System.Data.Entity.Core.Objects.DataClasses.EntityObject
     '''<summary>
     ''' Crear un nuevo objeto v_hp_tiposdocumentoscoas.
     '''</summary>
@@ -69,7 +69,7 @@ Public Class v_hp_tiposdocumentoscoas
         Return v_hp_tiposdocumentoscoas
     End Function
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False),
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False),
      Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property idTipoDocumentosCOAS() As Global.System.Int32
         Get
@@ -78,14 +78,14 @@ Public Class v_hp_tiposdocumentoscoas
         Set
             If (Me._idTipoDocumentosCOAS <> value) Then
                 Me.ReportPropertyChanging("idTipoDocumentosCOAS")
-                Me._idTipoDocumentosCOAS = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idTipoDocumentosCOAS")
+                Me._idTipoDocumentosCOAS = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idTipoDocumentosCOAS")
                 Me.ReportPropertyChanged("idTipoDocumentosCOAS")
             End If
         End Set
     End Property
     Private _idTipoDocumentosCOAS As Global.System.Int32
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False),
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False),
      Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property Descripcion() As Global.System.String
         Get
@@ -94,14 +94,14 @@ Public Class v_hp_tiposdocumentoscoas
         Set
             If (Me._Descripcion <> value) Then
                 Me.ReportPropertyChanging("Descripcion")
-                Me._Descripcion = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, False, "Descripcion")
+                Me._Descripcion = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, False, "Descripcion")
                 Me.ReportPropertyChanged("Descripcion")
             End If
         End Set
     End Property
     Private _Descripcion As Global.System.String
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False),
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False),
      Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property MantenerFirmasAnteriores() As Global.System.Boolean
         Get
@@ -110,14 +110,14 @@ Public Class v_hp_tiposdocumentoscoas
         Set
             If (Me._MantenerFirmasAnteriores <> value) Then
                 Me.ReportPropertyChanging("MantenerFirmasAnteriores")
-                Me._MantenerFirmasAnteriores = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "MantenerFirmasAnteriores")
+                Me._MantenerFirmasAnteriores = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "MantenerFirmasAnteriores")
                 Me.ReportPropertyChanged("MantenerFirmasAnteriores")
             End If
         End Set
     End Property
     Private _MantenerFirmasAnteriores As Global.System.Boolean
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False),
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False),
      Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property EsProyecto() As Global.System.Boolean
         Get
@@ -126,14 +126,14 @@ Public Class v_hp_tiposdocumentoscoas
         Set
             If (Me._EsProyecto <> value) Then
                 Me.ReportPropertyChanging("EsProyecto")
-                Me._EsProyecto = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "EsProyecto")
+                Me._EsProyecto = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "EsProyecto")
                 Me.ReportPropertyChanged("EsProyecto")
             End If
         End Set
     End Property
     Private _EsProyecto As Global.System.Boolean
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False),
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False),
      Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property ExcuirFirmaCOAS() As Global.System.Boolean
         Get
@@ -142,14 +142,14 @@ Public Class v_hp_tiposdocumentoscoas
         Set
             If (Me._ExcuirFirmaCOAS <> value) Then
                 Me.ReportPropertyChanging("ExcuirFirmaCOAS")
-                Me._ExcuirFirmaCOAS = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "ExcuirFirmaCOAS")
+                Me._ExcuirFirmaCOAS = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "ExcuirFirmaCOAS")
                 Me.ReportPropertyChanged("ExcuirFirmaCOAS")
             End If
         End Set
     End Property
     Private _ExcuirFirmaCOAS As Global.System.Boolean
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(IsNullable:=True),
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(IsNullable:=True),
      Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property Grupo() As Global.System.String
         Get
@@ -157,13 +157,13 @@ Public Class v_hp_tiposdocumentoscoas
         End Get
         Set
             Me.ReportPropertyChanging("Grupo")
-            Me._Grupo = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "Grupo")
+            Me._Grupo = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "Grupo")
             Me.ReportPropertyChanged("Grupo")
         End Set
     End Property
     Private _Grupo As Global.System.String
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(IsNullable:=True),
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(IsNullable:=True),
      Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property Subgrupo() As Global.System.String
         Get
@@ -171,13 +171,13 @@ Public Class v_hp_tiposdocumentoscoas
         End Get
         Set
             Me.ReportPropertyChanging("Subgrupo")
-            Me._Subgrupo = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "Subgrupo")
+            Me._Subgrupo = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "Subgrupo")
             Me.ReportPropertyChanged("Subgrupo")
         End Set
     End Property
     Private _Subgrupo As Global.System.String
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(IsNullable:=True),
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(IsNullable:=True),
      Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property ClaseDocumento() As Global.System.Nullable(Of Global.System.Int32)
         Get
@@ -185,13 +185,13 @@ Public Class v_hp_tiposdocumentoscoas
         End Get
         Set
             Me.ReportPropertyChanging("ClaseDocumento")
-            Me._ClaseDocumento = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "ClaseDocumento")
+            Me._ClaseDocumento = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "ClaseDocumento")
             Me.ReportPropertyChanged("ClaseDocumento")
         End Set
     End Property
     Private _ClaseDocumento As Global.System.Nullable(Of Global.System.Int32)
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(IsNullable:=True),
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(IsNullable:=True),
      Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property LibroOrdenes() As Global.System.Nullable(Of Global.System.Boolean)
         Get
@@ -199,13 +199,13 @@ Public Class v_hp_tiposdocumentoscoas
         End Get
         Set
             Me.ReportPropertyChanging("LibroOrdenes")
-            Me._LibroOrdenes = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "LibroOrdenes")
+            Me._LibroOrdenes = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "LibroOrdenes")
             Me.ReportPropertyChanged("LibroOrdenes")
         End Set
     End Property
     Private _LibroOrdenes As Global.System.Nullable(Of Global.System.Boolean)
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(IsNullable:=True),
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(IsNullable:=True),
      Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property TieneCosteVisado() As Global.System.Nullable(Of Global.System.Boolean)
         Get
@@ -213,13 +213,13 @@ Public Class v_hp_tiposdocumentoscoas
         End Get
         Set
             Me.ReportPropertyChanging("TieneCosteVisado")
-            Me._TieneCosteVisado = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "TieneCosteVisado")
+            Me._TieneCosteVisado = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "TieneCosteVisado")
             Me.ReportPropertyChanged("TieneCosteVisado")
         End Set
     End Property
     Private _TieneCosteVisado As Global.System.Nullable(Of Global.System.Boolean)
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(IsNullable:=True),
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(IsNullable:=True),
      Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property ClaseDocumentoSegunFase() As Global.System.Nullable(Of Global.System.Int32)
         Get
@@ -227,13 +227,13 @@ Public Class v_hp_tiposdocumentoscoas
         End Get
         Set
             Me.ReportPropertyChanging("ClaseDocumentoSegunFase")
-            Me._ClaseDocumentoSegunFase = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "ClaseDocumentoSegunFase")
+            Me._ClaseDocumentoSegunFase = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "ClaseDocumentoSegunFase")
             Me.ReportPropertyChanged("ClaseDocumentoSegunFase")
         End Set
     End Property
     Private _ClaseDocumentoSegunFase As Global.System.Nullable(Of Global.System.Int32)
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(IsNullable:=True),
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(IsNullable:=True),
      Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property TipoSellado() As Global.System.Nullable(Of Global.System.Int32)
         Get
@@ -241,13 +241,13 @@ Public Class v_hp_tiposdocumentoscoas
         End Get
         Set
             Me.ReportPropertyChanging("TipoSellado")
-            Me._TipoSellado = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "TipoSellado")
+            Me._TipoSellado = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "TipoSellado")
             Me.ReportPropertyChanged("TipoSellado")
         End Set
     End Property
     Private _TipoSellado As Global.System.Nullable(Of Global.System.Int32)
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(IsNullable:=True),
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(IsNullable:=True),
      Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property MaximoDiasParaVisar() As Global.System.Nullable(Of Global.System.Int32)
         Get
@@ -255,13 +255,13 @@ Public Class v_hp_tiposdocumentoscoas
         End Get
         Set
             Me.ReportPropertyChanging("MaximoDiasParaVisar")
-            Me._MaximoDiasParaVisar = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "MaximoDiasParaVisar")
+            Me._MaximoDiasParaVisar = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "MaximoDiasParaVisar")
             Me.ReportPropertyChanged("MaximoDiasParaVisar")
         End Set
     End Property
     Private _MaximoDiasParaVisar As Global.System.Nullable(Of Global.System.Int32)
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(IsNullable:=True),
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(IsNullable:=True),
      Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property DescripcionExtendida() As Global.System.String
         Get
@@ -269,13 +269,13 @@ Public Class v_hp_tiposdocumentoscoas
         End Get
         Set
             Me.ReportPropertyChanging("DescripcionExtendida")
-            Me._DescripcionExtendida = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "DescripcionExtendida")
+            Me._DescripcionExtendida = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "DescripcionExtendida")
             Me.ReportPropertyChanged("DescripcionExtendida")
         End Set
     End Property
     Private _DescripcionExtendida As Global.System.String
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(IsNullable:=True),
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(IsNullable:=True),
      Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property VisibleEnWeb() As Global.System.Nullable(Of Global.System.Boolean)
         Get
@@ -283,13 +283,13 @@ Public Class v_hp_tiposdocumentoscoas
         End Get
         Set
             Me.ReportPropertyChanging("VisibleEnWeb")
-            Me._VisibleEnWeb = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "VisibleEnWeb")
+            Me._VisibleEnWeb = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "VisibleEnWeb")
             Me.ReportPropertyChanged("VisibleEnWeb")
         End Set
     End Property
     Private _VisibleEnWeb As Global.System.Nullable(Of Global.System.Boolean)
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(IsNullable:=True),
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(IsNullable:=True),
      Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property idTipoDocumentoPadre() As Global.System.Nullable(Of Global.System.Int32)
         Get
@@ -297,13 +297,13 @@ Public Class v_hp_tiposdocumentoscoas
         End Get
         Set
             Me.ReportPropertyChanging("idTipoDocumentoPadre")
-            Me._idTipoDocumentoPadre = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idTipoDocumentoPadre")
+            Me._idTipoDocumentoPadre = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idTipoDocumentoPadre")
             Me.ReportPropertyChanged("idTipoDocumentoPadre")
         End Set
     End Property
     Private _idTipoDocumentoPadre As Global.System.Nullable(Of Global.System.Int32)
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False),
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False),
      Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property AbreExpediente() As Global.System.Boolean
         Get
@@ -312,14 +312,14 @@ Public Class v_hp_tiposdocumentoscoas
         Set
             If (Me._AbreExpediente <> value) Then
                 Me.ReportPropertyChanging("AbreExpediente")
-                Me._AbreExpediente = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "AbreExpediente")
+                Me._AbreExpediente = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "AbreExpediente")
                 Me.ReportPropertyChanged("AbreExpediente")
             End If
         End Set
     End Property
     Private _AbreExpediente As Global.System.Boolean
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False),
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False),
      Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property CierreFormalExpediente() As Global.System.Boolean
         Get
@@ -328,14 +328,14 @@ Public Class v_hp_tiposdocumentoscoas
         Set
             If (Me._CierreFormalExpediente <> value) Then
                 Me.ReportPropertyChanging("CierreFormalExpediente")
-                Me._CierreFormalExpediente = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "CierreFormalExpediente")
+                Me._CierreFormalExpediente = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "CierreFormalExpediente")
                 Me.ReportPropertyChanged("CierreFormalExpediente")
             End If
         End Set
     End Property
     Private _CierreFormalExpediente As Global.System.Boolean
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False),
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False),
      Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property MinutaACuentaDireccion() As Global.System.Boolean
         Get
@@ -344,14 +344,14 @@ Public Class v_hp_tiposdocumentoscoas
         Set
             If (Me._MinutaACuentaDireccion <> value) Then
                 Me.ReportPropertyChanging("MinutaACuentaDireccion")
-                Me._MinutaACuentaDireccion = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "MinutaACuentaDireccion")
+                Me._MinutaACuentaDireccion = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "MinutaACuentaDireccion")
                 Me.ReportPropertyChanged("MinutaACuentaDireccion")
             End If
         End Set
     End Property
     Private _MinutaACuentaDireccion As Global.System.Boolean
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False),
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False),
      Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property TasaDocumentacion() As Global.System.Boolean
         Get
@@ -360,14 +360,14 @@ Public Class v_hp_tiposdocumentoscoas
         Set
             If (Me._TasaDocumentacion <> value) Then
                 Me.ReportPropertyChanging("TasaDocumentacion")
-                Me._TasaDocumentacion = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "TasaDocumentacion")
+                Me._TasaDocumentacion = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "TasaDocumentacion")
                 Me.ReportPropertyChanged("TasaDocumentacion")
             End If
         End Set
     End Property
     Private _TasaDocumentacion As Global.System.Boolean
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False),
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False),
      Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property CierreEconomicoExpediente() As Global.System.Boolean
         Get
@@ -376,14 +376,14 @@ Public Class v_hp_tiposdocumentoscoas
         Set
             If (Me._CierreEconomicoExpediente <> value) Then
                 Me.ReportPropertyChanging("CierreEconomicoExpediente")
-                Me._CierreEconomicoExpediente = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "CierreEconomicoExpediente")
+                Me._CierreEconomicoExpediente = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "CierreEconomicoExpediente")
                 Me.ReportPropertyChanged("CierreEconomicoExpediente")
             End If
         End Set
     End Property
     Private _CierreEconomicoExpediente As Global.System.Boolean
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False),
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False),
      Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property ProponeMinutaProvisionFondos() As Global.System.Boolean
         Get
@@ -392,14 +392,14 @@ Public Class v_hp_tiposdocumentoscoas
         Set
             If (Me._ProponeMinutaProvisionFondos <> value) Then
                 Me.ReportPropertyChanging("ProponeMinutaProvisionFondos")
-                Me._ProponeMinutaProvisionFondos = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "ProponeMinutaProvisionFondos")
+                Me._ProponeMinutaProvisionFondos = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "ProponeMinutaProvisionFondos")
                 Me.ReportPropertyChanged("ProponeMinutaProvisionFondos")
             End If
         End Set
     End Property
     Private _ProponeMinutaProvisionFondos As Global.System.Boolean
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False),
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False),
      Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property AvisoProvisionFondos() As Global.System.Boolean
         Get
@@ -408,14 +408,14 @@ Public Class v_hp_tiposdocumentoscoas
         Set
             If (Me._AvisoProvisionFondos <> value) Then
                 Me.ReportPropertyChanging("AvisoProvisionFondos")
-                Me._AvisoProvisionFondos = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "AvisoProvisionFondos")
+                Me._AvisoProvisionFondos = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "AvisoProvisionFondos")
                 Me.ReportPropertyChanged("AvisoProvisionFondos")
             End If
         End Set
     End Property
     Private _AvisoProvisionFondos As Global.System.Boolean
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False),
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False),
      Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property ImportaHonorariosUltEncargo() As Global.System.Boolean
         Get
@@ -424,14 +424,14 @@ Public Class v_hp_tiposdocumentoscoas
         Set
             If (Me._ImportaHonorariosUltEncargo <> value) Then
                 Me.ReportPropertyChanging("ImportaHonorariosUltEncargo")
-                Me._ImportaHonorariosUltEncargo = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "ImportaHonorariosUltEncargo")
+                Me._ImportaHonorariosUltEncargo = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "ImportaHonorariosUltEncargo")
                 Me.ReportPropertyChanged("ImportaHonorariosUltEncargo")
             End If
         End Set
     End Property
     Private _ImportaHonorariosUltEncargo As Global.System.Boolean
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False),
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False),
      Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property PlazoVisado2Dias() As Global.System.Boolean
         Get
@@ -440,14 +440,14 @@ Public Class v_hp_tiposdocumentoscoas
         Set
             If (Me._PlazoVisado2Dias <> value) Then
                 Me.ReportPropertyChanging("PlazoVisado2Dias")
-                Me._PlazoVisado2Dias = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "PlazoVisado2Dias")
+                Me._PlazoVisado2Dias = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "PlazoVisado2Dias")
                 Me.ReportPropertyChanged("PlazoVisado2Dias")
             End If
         End Set
     End Property
     Private _PlazoVisado2Dias As Global.System.Boolean
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False),
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False),
      Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property FechaVisadoProyEjecExp() As Global.System.Boolean
         Get
@@ -456,14 +456,14 @@ Public Class v_hp_tiposdocumentoscoas
         Set
             If (Me._FechaVisadoProyEjecExp <> value) Then
                 Me.ReportPropertyChanging("FechaVisadoProyEjecExp")
-                Me._FechaVisadoProyEjecExp = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaVisadoProyEjecExp")
+                Me._FechaVisadoProyEjecExp = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaVisadoProyEjecExp")
                 Me.ReportPropertyChanged("FechaVisadoProyEjecExp")
             End If
         End Set
     End Property
     Private _FechaVisadoProyEjecExp As Global.System.Boolean
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False),
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False),
      Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property LiquidacionConActualizacion() As Global.System.Boolean
         Get
@@ -472,14 +472,14 @@ Public Class v_hp_tiposdocumentoscoas
         Set
             If (Me._LiquidacionConActualizacion <> value) Then
                 Me.ReportPropertyChanging("LiquidacionConActualizacion")
-                Me._LiquidacionConActualizacion = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "LiquidacionConActualizacion")
+                Me._LiquidacionConActualizacion = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "LiquidacionConActualizacion")
                 Me.ReportPropertyChanged("LiquidacionConActualizacion")
             End If
         End Set
     End Property
     Private _LiquidacionConActualizacion As Global.System.Boolean
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False),
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False),
      Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property PuedeIncluirMinuta() As Global.System.Boolean
         Get
@@ -488,14 +488,14 @@ Public Class v_hp_tiposdocumentoscoas
         Set
             If (Me._PuedeIncluirMinuta <> value) Then
                 Me.ReportPropertyChanging("PuedeIncluirMinuta")
-                Me._PuedeIncluirMinuta = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "PuedeIncluirMinuta")
+                Me._PuedeIncluirMinuta = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "PuedeIncluirMinuta")
                 Me.ReportPropertyChanged("PuedeIncluirMinuta")
             End If
         End Set
     End Property
     Private _PuedeIncluirMinuta As Global.System.Boolean
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False),
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False),
      Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property PlazoVisado5Dias() As Global.System.Boolean
         Get
@@ -504,14 +504,14 @@ Public Class v_hp_tiposdocumentoscoas
         Set
             If (Me._PlazoVisado5Dias <> value) Then
                 Me.ReportPropertyChanging("PlazoVisado5Dias")
-                Me._PlazoVisado5Dias = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "PlazoVisado5Dias")
+                Me._PlazoVisado5Dias = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "PlazoVisado5Dias")
                 Me.ReportPropertyChanged("PlazoVisado5Dias")
             End If
         End Set
     End Property
     Private _PlazoVisado5Dias As Global.System.Boolean
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False),
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False),
      Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property AnulaMisionParcial() As Global.System.Boolean
         Get
@@ -520,14 +520,14 @@ Public Class v_hp_tiposdocumentoscoas
         Set
             If (Me._AnulaMisionParcial <> value) Then
                 Me.ReportPropertyChanging("AnulaMisionParcial")
-                Me._AnulaMisionParcial = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "AnulaMisionParcial")
+                Me._AnulaMisionParcial = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "AnulaMisionParcial")
                 Me.ReportPropertyChanged("AnulaMisionParcial")
             End If
         End Set
     End Property
     Private _AnulaMisionParcial As Global.System.Boolean
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False),
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False),
      Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property SRC() As Global.System.Boolean
         Get
@@ -536,14 +536,14 @@ Public Class v_hp_tiposdocumentoscoas
         Set
             If (Me._SRC <> value) Then
                 Me.ReportPropertyChanging("SRC")
-                Me._SRC = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "SRC")
+                Me._SRC = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "SRC")
                 Me.ReportPropertyChanged("SRC")
             End If
         End Set
     End Property
     Private _SRC As Global.System.Boolean
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False),
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False),
      Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property CuentaParaEstadisticas() As Global.System.Boolean
         Get
@@ -552,14 +552,14 @@ Public Class v_hp_tiposdocumentoscoas
         Set
             If (Me._CuentaParaEstadisticas <> value) Then
                 Me.ReportPropertyChanging("CuentaParaEstadisticas")
-                Me._CuentaParaEstadisticas = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "CuentaParaEstadisticas")
+                Me._CuentaParaEstadisticas = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "CuentaParaEstadisticas")
                 Me.ReportPropertyChanged("CuentaParaEstadisticas")
             End If
         End Set
     End Property
     Private _CuentaParaEstadisticas As Global.System.Boolean
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False),
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False),
      Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property SePermiteVisadoRapido() As Global.System.Boolean
         Get
@@ -568,14 +568,14 @@ Public Class v_hp_tiposdocumentoscoas
         Set
             If (Me._SePermiteVisadoRapido <> value) Then
                 Me.ReportPropertyChanging("SePermiteVisadoRapido")
-                Me._SePermiteVisadoRapido = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "SePermiteVisadoRapido")
+                Me._SePermiteVisadoRapido = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "SePermiteVisadoRapido")
                 Me.ReportPropertyChanged("SePermiteVisadoRapido")
             End If
         End Set
     End Property
     Private _SePermiteVisadoRapido As Global.System.Boolean
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False),
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False),
      Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property Libre1() As Global.System.Double
         Get
@@ -584,14 +584,14 @@ Public Class v_hp_tiposdocumentoscoas
         Set
             If (Me._Libre1 <> value) Then
                 Me.ReportPropertyChanging("Libre1")
-                Me._Libre1 = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "Libre1")
+                Me._Libre1 = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "Libre1")
                 Me.ReportPropertyChanged("Libre1")
             End If
         End Set
     End Property
     Private _Libre1 As Global.System.Double
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(IsNullable:=True),
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(IsNullable:=True),
      Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property Observaciones() As Global.System.String
         Get
@@ -599,13 +599,13 @@ Public Class v_hp_tiposdocumentoscoas
         End Get
         Set
             Me.ReportPropertyChanging("Observaciones")
-            Me._Observaciones = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "Observaciones")
+            Me._Observaciones = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "Observaciones")
             Me.ReportPropertyChanged("Observaciones")
         End Set
     End Property
     Private _Observaciones As Global.System.String
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False),
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False),
      Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property Anulado() As Global.System.Boolean
         Get
@@ -614,14 +614,14 @@ Public Class v_hp_tiposdocumentoscoas
         Set
             If (Me._Anulado <> value) Then
                 Me.ReportPropertyChanging("Anulado")
-                Me._Anulado = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "Anulado")
+                Me._Anulado = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "Anulado")
                 Me.ReportPropertyChanged("Anulado")
             End If
         End Set
     End Property
     Private _Anulado As Global.System.Boolean
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False),
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False),
      Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property idFase() As Global.System.Int32
         Get
@@ -630,14 +630,14 @@ Public Class v_hp_tiposdocumentoscoas
         Set
             If (Me._idFase <> value) Then
                 Me.ReportPropertyChanging("idFase")
-                Me._idFase = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idFase")
+                Me._idFase = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idFase")
                 Me.ReportPropertyChanged("idFase")
             End If
         End Set
     End Property
     Private _idFase As Global.System.Int32
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False),
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False),
      Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property Coeficiente1() As Global.System.Double
         Get
@@ -646,14 +646,14 @@ Public Class v_hp_tiposdocumentoscoas
         Set
             If (Me._Coeficiente1 <> value) Then
                 Me.ReportPropertyChanging("Coeficiente1")
-                Me._Coeficiente1 = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "Coeficiente1")
+                Me._Coeficiente1 = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "Coeficiente1")
                 Me.ReportPropertyChanged("Coeficiente1")
             End If
         End Set
     End Property
     Private _Coeficiente1 As Global.System.Double
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False),
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False),
      Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property Coeficiente2() As Global.System.Double
         Get
@@ -662,14 +662,14 @@ Public Class v_hp_tiposdocumentoscoas
         Set
             If (Me._Coeficiente2 <> value) Then
                 Me.ReportPropertyChanging("Coeficiente2")
-                Me._Coeficiente2 = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "Coeficiente2")
+                Me._Coeficiente2 = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "Coeficiente2")
                 Me.ReportPropertyChanged("Coeficiente2")
             End If
         End Set
     End Property
     Private _Coeficiente2 As Global.System.Double
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False),
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False),
      Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property GrupoCostesVisado() As Global.System.Int32
         Get
@@ -678,14 +678,14 @@ Public Class v_hp_tiposdocumentoscoas
         Set
             If (Me._GrupoCostesVisado <> value) Then
                 Me.ReportPropertyChanging("GrupoCostesVisado")
-                Me._GrupoCostesVisado = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "GrupoCostesVisado")
+                Me._GrupoCostesVisado = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "GrupoCostesVisado")
                 Me.ReportPropertyChanged("GrupoCostesVisado")
             End If
         End Set
     End Property
     Private _GrupoCostesVisado As Global.System.Int32
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False),
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False),
      Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property SubGrupoCostesVisado() As Global.System.Int32
         Get
@@ -694,14 +694,14 @@ Public Class v_hp_tiposdocumentoscoas
         Set
             If (Me._SubGrupoCostesVisado <> value) Then
                 Me.ReportPropertyChanging("SubGrupoCostesVisado")
-                Me._SubGrupoCostesVisado = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "SubGrupoCostesVisado")
+                Me._SubGrupoCostesVisado = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "SubGrupoCostesVisado")
                 Me.ReportPropertyChanged("SubGrupoCostesVisado")
             End If
         End Set
     End Property
     Private _SubGrupoCostesVisado As Global.System.Int32
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(IsNullable:=True),
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(IsNullable:=True),
      Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property CodigoFase() As Global.System.String
         Get
@@ -709,7 +709,7 @@ Public Class v_hp_tiposdocumentoscoas
         End Get
         Set
             Me.ReportPropertyChanging("CodigoFase")
-            Me._CodigoFase = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "CodigoFase")
+            Me._CodigoFase = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "CodigoFase")
             Me.ReportPropertyChanged("CodigoFase")
         End Set
     End Property

@@ -3,8 +3,8 @@ Option Explicit On
 
 Imports System
 Imports System.Data.SqlClient
-Imports System.Data.Objects
-Imports System.Data.Objects.DataClasses
+Imports System.Data.Entity.Core.Objects
+Imports System.Data.Entity.Core.Objects.DataClasses
 
 Partial Public Class BRISATRAEntities
     Inherits ObjectContext

@@ -10,9 +10,9 @@ Imports System.Xml.Serialization
 ''' </summary>
 <Serializable(),  _
  DataContract(IsReference:=true),  _
- Global.System.Data.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="Pagos")>  _
+ Global.System.Data.Entity.Core.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="Pagos")>  _
 Public Class Pagos
-    Inherits Global.System.Data.Objects.DataClasses.EntityObject
+    Inherits Global.System.Data.Entity.Core.Objects.DataClasses.EntityObject
     
     #Region "Factory Method"
     
@@ -45,7 +45,7 @@ Public Class Pagos
     ''' idPago is the entity key and cannot be null. It identifies the entity to the object
     ''' context.
     ''' </summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false),  _
      DataMember()>  _
     Public Property idPago() As Integer
         Get
@@ -60,14 +60,14 @@ Public Class Pagos
                 ' ReportPropertyChanging must run before the field is overwritten so the
                 ' tracker can record the original value. ReportPropertyChanged must run after
                 ' it. Swapping the order loses the original value.
-                Me._idPago = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idPago")
+                Me._idPago = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idPago")
                 Me.ReportPropertyChanged("idPago")
             End If
         End Set
     End Property
     Private _idPago As Integer
     
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
      DataMember()>  _
     Public Property Fecha() As Date
         Get
@@ -78,13 +78,13 @@ Public Class Pagos
             ' tracked entity then marks Fecha as modified and includes it in the next update.
             ' The same holds for every non-key setter below.
             Me.ReportPropertyChanging("Fecha")
-            Me._Fecha = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "Fecha")
+            Me._Fecha = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "Fecha")
             Me.ReportPropertyChanged("Fecha")
         End Set
     End Property
     Private _Fecha As Date
     
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
      DataMember()>  _
     Public Property Descripcion() As String
         Get
@@ -93,13 +93,13 @@ Public Class Pagos
         Set
             Me.ReportPropertyChanging("Descripcion")
             ' Passing true allows Nothing, which is stored as a database null.
-            Me._Descripcion = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Descripcion")
+            Me._Descripcion = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Descripcion")
             Me.ReportPropertyChanged("Descripcion")
         End Set
     End Property
     Private _Descripcion As String
     
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
      DataMember()>  _
     Public Property idDocumento() As Global.System.Nullable(Of Integer)
         Get
@@ -107,13 +107,13 @@ Public Class Pagos
         End Get
         Set
             Me.ReportPropertyChanging("idDocumento")
-            Me._idDocumento = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idDocumento")
+            Me._idDocumento = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idDocumento")
             Me.ReportPropertyChanged("idDocumento")
         End Set
     End Property
     Private _idDocumento As Global.System.Nullable(Of Integer)
     
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
      DataMember()>  _
     Public Property CifPago() As String
         Get
@@ -123,13 +123,13 @@ Public Class Pagos
             Me.ReportPropertyChanging("CifPago")
             ' Passing false marks CifPago as required, so SetValidValue throws if the value is
             ' Nothing. An empty string passes.
-            Me._CifPago = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, false, "CifPago")
+            Me._CifPago = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, false, "CifPago")
             Me.ReportPropertyChanged("CifPago")
         End Set
     End Property
     Private _CifPago As String
     
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
      DataMember()>  _
     Public Property Importe() As Double
         Get
@@ -137,13 +137,13 @@ Public Class Pagos
         End Get
         Set
             Me.ReportPropertyChanging("Importe")
-            Me._Importe = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "Importe")
+            Me._Importe = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "Importe")
             Me.ReportPropertyChanged("Importe")
         End Set
     End Property
     Private _Importe As Double
     
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
      DataMember()>  _
     Public Property FechaProcesoPago() As Global.System.Nullable(Of Date)
         Get
@@ -151,13 +151,13 @@ Public Class Pagos
         End Get
         Set
             Me.ReportPropertyChanging("FechaProcesoPago")
-            Me._FechaProcesoPago = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaProcesoPago")
+            Me._FechaProcesoPago = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaProcesoPago")
             Me.ReportPropertyChanged("FechaProcesoPago")
         End Set
     End Property
     Private _FechaProcesoPago As Global.System.Nullable(Of Date)
     
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
      DataMember()>  _
     Public Property RazonSocialPago() As String
         Get
@@ -165,13 +165,13 @@ Public Class Pagos
         End Get
         Set
             Me.ReportPropertyChanging("RazonSocialPago")
-            Me._RazonSocialPago = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "RazonSocialPago")
+            Me._RazonSocialPago = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "RazonSocialPago")
             Me.ReportPropertyChanged("RazonSocialPago")
         End Set
     End Property
     Private _RazonSocialPago As String
     
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
      DataMember()>  _
     Public Property MedioPago() As Global.System.Nullable(Of Integer)
         Get
@@ -179,13 +179,13 @@ Public Class Pagos
         End Get
         Set
             Me.ReportPropertyChanging("MedioPago")
-            Me._MedioPago = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "MedioPago")
+            Me._MedioPago = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "MedioPago")
             Me.ReportPropertyChanged("MedioPago")
         End Set
     End Property
     Private _MedioPago As Global.System.Nullable(Of Integer)
     
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
      DataMember()>  _
     Public Property Plataforma() As Global.System.Nullable(Of Integer)
         Get
@@ -193,13 +193,13 @@ Public Class Pagos
         End Get
         Set
             Me.ReportPropertyChanging("Plataforma")
-            Me._Plataforma = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "Plataforma")
+            Me._Plataforma = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "Plataforma")
             Me.ReportPropertyChanged("Plataforma")
         End Set
     End Property
     Private _Plataforma As Global.System.Nullable(Of Integer)
     
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
      DataMember()>  _
     Public Property RespuestaServicioPago() As String
         Get
@@ -207,13 +207,13 @@ Public Class Pagos
         End Get
         Set
             Me.ReportPropertyChanging("RespuestaServicioPago")
-            Me._RespuestaServicioPago = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "RespuestaServicioPago")
+            Me._RespuestaServicioPago = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "RespuestaServicioPago")
             Me.ReportPropertyChanged("RespuestaServicioPago")
         End Set
     End Property
     Private _RespuestaServicioPago As String
     
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
      DataMember()>  _
     Public Property PagoCorrecto() As Global.System.Nullable(Of Boolean)
         Get
@@ -221,13 +221,13 @@ Public Class Pagos
         End Get
         Set
             Me.ReportPropertyChanging("PagoCorrecto")
-            Me._PagoCorrecto = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "PagoCorrecto")
+            Me._PagoCorrecto = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "PagoCorrecto")
             Me.ReportPropertyChanged("PagoCorrecto")
         End Set
     End Property
     Private _PagoCorrecto As Global.System.Nullable(Of Boolean)
     
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
      DataMember()>  _
     Public Property ReferenciaPagoAnticipado() As String
         Get
@@ -235,13 +235,13 @@ Public Class Pagos
         End Get
         Set
             Me.ReportPropertyChanging("ReferenciaPagoAnticipado")
-            Me._ReferenciaPagoAnticipado = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "ReferenciaPagoAnticipado")
+            Me._ReferenciaPagoAnticipado = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "ReferenciaPagoAnticipado")
             Me.ReportPropertyChanged("ReferenciaPagoAnticipado")
         End Set
     End Property
     Private _ReferenciaPagoAnticipado As String
     
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
      DataMember()>  _
     Public Property FechaProcesoPagoAnticipado() As Global.System.Nullable(Of Date)
         Get
@@ -249,13 +249,13 @@ Public Class Pagos
         End Get
         Set
             Me.ReportPropertyChanging("FechaProcesoPagoAnticipado")
-            Me._FechaProcesoPagoAnticipado = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaProcesoPagoAnticipado")
+            Me._FechaProcesoPagoAnticipado = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaProcesoPagoAnticipado")
             Me.ReportPropertyChanged("FechaProcesoPagoAnticipado")
         End Set
     End Property
     Private _FechaProcesoPagoAnticipado As Global.System.Nullable(Of Date)
     
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
      DataMember()>  _
     Public Property TipoConcepto() As Global.System.Nullable(Of Integer)
         Get
@@ -263,13 +263,13 @@ Public Class Pagos
         End Get
         Set
             Me.ReportPropertyChanging("TipoConcepto")
-            Me._TipoConcepto = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "TipoConcepto")
+            Me._TipoConcepto = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "TipoConcepto")
             Me.ReportPropertyChanged("TipoConcepto")
         End Set
     End Property
     Private _TipoConcepto As Global.System.Nullable(Of Integer)
     
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
      DataMember()>  _
     Public Property Concepto() As String
         Get
@@ -277,13 +277,13 @@ Public Class Pagos
         End Get
         Set
             Me.ReportPropertyChanging("Concepto")
-            Me._Concepto = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Concepto")
+            Me._Concepto = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Concepto")
             Me.ReportPropertyChanged("Concepto")
         End Set
     End Property
     Private _Concepto As String
     
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
      DataMember()>  _
     Public Property ReferenciaConcepto() As String
         Get
@@ -291,13 +291,13 @@ Public Class Pagos
         End Get
         Set
             Me.ReportPropertyChanging("ReferenciaConcepto")
-            Me._ReferenciaConcepto = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "ReferenciaConcepto")
+            Me._ReferenciaConcepto = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "ReferenciaConcepto")
             Me.ReportPropertyChanged("ReferenciaConcepto")
         End Set
     End Property
     Private _ReferenciaConcepto As String
     
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
      DataMember()>  _
     Public Property idFactura() As Global.System.Nullable(Of Integer)
         Get
@@ -305,7 +305,7 @@ Public Class Pagos
         End Get
         Set
             Me.ReportPropertyChanging("idFactura")
-            Me._idFactura = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idFactura")
+            Me._idFactura = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idFactura")
             Me.ReportPropertyChanged("idFactura")
         End Set
     End Property
@@ -322,16 +322,16 @@ Public Class Pagos
     <XmlIgnoreAttribute(),  _
      SoapIgnoreAttribute(),  _
      DataMemberAttribute(),  _
-     Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_Pagos_Documentos", "Documentos")>  _
+     Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_Pagos_Documentos", "Documentos")>  _
     Public Property Documentos() As Documentos
         Get
             ' Returns Nothing when the related document has not been loaded or attached, even
             ' if idDocumento has a value. Call DocumentosReference.Load() or include the
             ' relationship in the query first.
-            Return CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Documentos)("BRISATRAModel.FK_Pagos_Documentos", "Documentos").Value
+            Return CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Documentos)("BRISATRAModel.FK_Pagos_Documentos", "Documentos").Value
         End Get
         Set
-            CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Documentos)("BRISATRAModel.FK_Pagos_Documentos", "Documentos").Value = value
+            CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Documentos)("BRISATRAModel.FK_Pagos_Documentos", "Documentos").Value = value
         End Set
     End Property
     ''' <summary>
@@ -340,9 +340,9 @@ Public Class Pagos
     ''' </summary>
     <BrowsableAttribute(false),  _
      DataMemberAttribute()>  _
-    Public Property DocumentosReference() As Global.System.Data.Objects.DataClasses.EntityReference(Of Documentos)
+    Public Property DocumentosReference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of Documentos)
         Get
-            Return CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Documentos)("BRISATRAModel.FK_Pagos_Documentos", "Documentos")
+            Return CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Documentos)("BRISATRAModel.FK_Pagos_Documentos", "Documentos")
         End Get
         Set
             ' Assigning Nothing is ignored rather than detaching the relationship. To clear
@@ -350,7 +350,7 @@ Public Class Pagos
             ' this entity's reference to the document, for example one restored by
             ' deserialization.
             If (Not (value) Is Nothing) Then
-                CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Documentos)("BRISATRAModel.FK_Pagos_Documentos", "Documentos", value)
+                CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Documentos)("BRISATRAModel.FK_Pagos_Documentos", "Documentos", value)
             End If
         End Set
     End Property
@@ -358,28 +358,28 @@ Public Class Pagos
     <XmlIgnoreAttribute(),  _
      SoapIgnoreAttribute(),  _
      DataMemberAttribute(),  _
-     Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_Pagos_facturasemitidas", "facturasemitidas")>  _
+     Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_Pagos_facturasemitidas", "facturasemitidas")>  _
     Public Property facturasemitidas() As facturasemitidas
         Get
             ' Returns Nothing until the related invoice is loaded or attached, independent of
             ' whether idFactura is set.
-            Return CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of facturasemitidas)("BRISATRAModel.FK_Pagos_facturasemitidas", "facturasemitidas").Value
+            Return CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of facturasemitidas)("BRISATRAModel.FK_Pagos_facturasemitidas", "facturasemitidas").Value
         End Get
         Set
-            CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of facturasemitidas)("BRISATRAModel.FK_Pagos_facturasemitidas", "facturasemitidas").Value = value
+            CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of facturasemitidas)("BRISATRAModel.FK_Pagos_facturasemitidas", "facturasemitidas").Value = value
         End Set
     End Property
     <BrowsableAttribute(false),  _
      DataMemberAttribute()>  _
-    Public Property facturasemitidasReference() As Global.System.Data.Objects.DataClasses.EntityReference(Of facturasemitidas)
+    Public Property facturasemitidasReference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of facturasemitidas)
         Get
-            Return CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of facturasemitidas)("BRISATRAModel.FK_Pagos_facturasemitidas", "facturasemitidas")
+            Return CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of facturasemitidas)("BRISATRAModel.FK_Pagos_facturasemitidas", "facturasemitidas")
         End Get
         Set
             ' Same rule as DocumentosReference: Nothing is ignored, so clearing the invoice
             ' link has to go through facturasemitidas.
             If (Not (value) Is Nothing) Then
-                CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of facturasemitidas)("BRISATRAModel.FK_Pagos_facturasemitidas", "facturasemitidas", value)
+                CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of facturasemitidas)("BRISATRAModel.FK_Pagos_facturasemitidas", "facturasemitidas", value)
             End If
         End Set
     End Property

@@ -1,15 +1,15 @@
 Imports System
-Imports System.Data.Objects.DataClasses
+Imports System.Data.Entity.Core.Objects.DataClasses
 
 ''' <summary>
 ''' Unlike proveedores, the key here is a string code, and it is the only property of the class that
 ''' rejects Nothing.
 ''' </summary>
 <Serializable()>
-<System.Data.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="Provincias")>
+<System.Data.Entity.Core.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="Provincias")>
 <System.Runtime.Serialization.DataContractAttribute(IsReference:=True)>
 Public Class Provincias
-    Inherits System.Data.Objects.DataClasses.EntityObject
+    Inherits System.Data.Entity.Core.Objects.DataClasses.EntityObject
 
     Public Sub New()
     End Sub
@@ -28,7 +28,7 @@ Public Class Provincias
     '''<summary>
     ''' No Metadata Documentation available.
     '''</summary>
-    <System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False)>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False)>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property CodigoProvincia() As String
         Get
@@ -51,7 +51,7 @@ Public Class Provincias
     '''<summary>
     ''' No Metadata Documentation available.
     '''</summary>
-    <System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property Nombre() As String
         Get
@@ -68,7 +68,7 @@ Public Class Provincias
     '''<summary>
     ''' No Metadata Documentation available.
     '''</summary>
-    <System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property idColegio() As Global.System.Nullable(Of Integer)
         Get
@@ -89,16 +89,16 @@ Public Class Provincias
     '''</summary>
     <System.Xml.Serialization.XmlIgnoreAttribute()>
     <System.Xml.Serialization.SoapIgnoreAttribute()>
-    <System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_Colegiados_Provincias", "Colegiados")>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_Colegiados_Provincias", "Colegiados")>
     <System.Runtime.Serialization.DataMemberAttribute()>
-    Public Property Colegiados() As System.Data.Objects.DataClasses.EntityCollection(Of Colegiados)
+    Public Property Colegiados() As System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of Colegiados)
         Get
             ' The collection is never Nothing; it is empty until members are loaded or added.
-            Return CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of Colegiados)("BRISATRAModel.FK_Colegiados_Provincias", "Colegiados")
+            Return CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of Colegiados)("BRISATRAModel.FK_Colegiados_Provincias", "Colegiados")
         End Get
-        Set(ByVal value As System.Data.Objects.DataClasses.EntityCollection(Of Colegiados))
+        Set(ByVal value As System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of Colegiados))
             If (Not (value) Is Nothing) Then
-                CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of Colegiados)("BRISATRAModel.FK_Colegiados_Provincias", "Colegiados", value)
+                CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of Colegiados)("BRISATRAModel.FK_Colegiados_Provincias", "Colegiados", value)
             End If
         End Set
     End Property
@@ -108,16 +108,16 @@ Public Class Provincias
     '''</summary>
     <System.Xml.Serialization.XmlIgnoreAttribute()>
     <System.Xml.Serialization.SoapIgnoreAttribute()>
-    <System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_Provincias_Enumeraciones", "Enumeraciones")>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_Provincias_Enumeraciones", "Enumeraciones")>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property Enumeraciones() As Enumeraciones
         Get
             ' A province links to Enumeraciones through FK_Provincias_Enumeraciones, a different
             ' relationship from the one on proveedores, so the two links change independently.
-            Return CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_Provincias_Enumeraciones", "Enumeraciones").Value
+            Return CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_Provincias_Enumeraciones", "Enumeraciones").Value
         End Get
         Set(ByVal value As Enumeraciones)
-            CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_Provincias_Enumeraciones", "Enumeraciones").Value = value
+            CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_Provincias_Enumeraciones", "Enumeraciones").Value = value
         End Set
     End Property
 
@@ -126,15 +126,15 @@ Public Class Provincias
     '''</summary>
     <System.ComponentModel.BrowsableAttribute(False)>
     <System.Runtime.Serialization.DataMemberAttribute()>
-    Public Property EnumeracionesReference() As System.Data.Objects.DataClasses.EntityReference(Of Enumeraciones)
+    Public Property EnumeracionesReference() As System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of Enumeraciones)
         Get
-            Return CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_Provincias_Enumeraciones", "Enumeraciones")
+            Return CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_Provincias_Enumeraciones", "Enumeraciones")
         End Get
-        Set(ByVal value As System.Data.Objects.DataClasses.EntityReference(Of Enumeraciones))
+        Set(ByVal value As System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of Enumeraciones))
             ' Nothing is ignored so that deserialization cannot drop the relationship end; only a
             ' real reference is initialized.
             If (Not (value) Is Nothing) Then
-                CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_Provincias_Enumeraciones", "Enumeraciones", value)
+                CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_Provincias_Enumeraciones", "Enumeraciones", value)
             End If
         End Set
     End Property
@@ -144,15 +144,15 @@ Public Class Provincias
     '''</summary>
     <System.Xml.Serialization.XmlIgnoreAttribute()>
     <System.Xml.Serialization.SoapIgnoreAttribute()>
-    <System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_Municipios_Provincias", "Municipios")>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_Municipios_Provincias", "Municipios")>
     <System.Runtime.Serialization.DataMemberAttribute()>
-    Public Property Municipios() As System.Data.Objects.DataClasses.EntityCollection(Of Municipios)
+    Public Property Municipios() As System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of Municipios)
         Get
-            Return CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of Municipios)("BRISATRAModel.FK_Municipios_Provincias", "Municipios")
+            Return CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of Municipios)("BRISATRAModel.FK_Municipios_Provincias", "Municipios")
         End Get
-        Set(ByVal value As System.Data.Objects.DataClasses.EntityCollection(Of Municipios))
+        Set(ByVal value As System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of Municipios))
             If (Not (value) Is Nothing) Then
-                CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of Municipios)("BRISATRAModel.FK_Municipios_Provincias", "Municipios", value)
+                CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of Municipios)("BRISATRAModel.FK_Municipios_Provincias", "Municipios", value)
             End If
         End Set
     End Property

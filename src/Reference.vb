@@ -2,7 +2,7 @@ Option Strict On
 Option Explicit On
 
 Imports System
-Imports System.Data.Objects.DataClasses
+Imports System.Data.Entity.Core.Objects.DataClasses
 Imports System.Xml.Serialization
 Imports System.Runtime.Serialization
 
@@ -14,7 +14,7 @@ Imports System.Runtime.Serialization
 ''' serializer write an object that is reached twice only once and refer back to it.
 ''' </summary>
 <Serializable(),  _
- Data.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="v_hp_sociedades"),  _
+ Data.Entity.Core.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="v_hp_sociedades"),  _
  DataContract(IsReference:=true)>  _
 Public Class v_hp_sociedades
     Inherits EntityObject
@@ -571,7 +571,7 @@ End Class
 ''' company in a given context.
 ''' </summary>
 <Serializable(),  _
- Data.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="v_hp_sociedades_direccion"),  _
+ Data.Entity.Core.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="v_hp_sociedades_direccion"),  _
  DataContract(IsReference:=true)>  _
 Public Class v_hp_sociedades_direccion
     Inherits EntityObject
@@ -735,7 +735,7 @@ End Class
 ''' not compile against this type even though both are keyed by idSociedad.
 ''' </summary>
 <Serializable(),  _
- Data.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="v_hp_sociedades_direccion1"),  _
+ Data.Entity.Core.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="v_hp_sociedades_direccion1"),  _
  DataContract(IsReference:=true)>  _
 Public Class v_hp_sociedades_direccion1
     Inherits EntityObject

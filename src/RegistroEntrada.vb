@@ -2,7 +2,7 @@ Option Explicit On
 Option Strict On
 
 Imports System.ComponentModel
-Imports System.Data.Objects.DataClasses
+Imports System.Data.Entity.Core.Objects.DataClasses
 Imports System.Runtime.Serialization
 Imports System.Xml.Serialization
 Imports PKICOAS
@@ -1217,7 +1217,7 @@ Public Class RegistroEntrada
     ''' bd. When called before bd saves, the log keeps the state being replaced.
     ''' </summary>
     Public Shared Sub GuardandoCambios(bd As BRISATRAEntities)
-        Dim m As IEnumerable(Of System.Data.Objects.ObjectStateEntry) = Nothing
+        Dim m As IEnumerable(Of System.Data.Entity.Core.Objects.ObjectStateEntry) = Nothing
         ' The set name is compared in lower case, so the match does not depend on its casing.
         ' Where is evaluated lazily: m.Count and the loop below each run the filter again over the
         ' state entries.
@@ -1227,7 +1227,7 @@ Public Class RegistroEntrada
                 ' A separate context is needed because querying bd itself would return the tracked
                 ' instance with its pending edits, not the stored row.
                 Dim bd2 As BRISATRAEntities = Utilidades.NuevaConexion(False, False, Nothing)
-                For Each entrada As System.Data.Objects.ObjectStateEntry In m
+                For Each entrada As System.Data.Entity.Core.Objects.ObjectStateEntry In m
                     Dim r As RegistroEntrada = CType(entrada.Entity, RegistroEntrada)
                     Dim tmp As RegistroEntrada
                     ' First throws when no row has this key, for example if the row was deleted

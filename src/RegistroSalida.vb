@@ -3,8 +3,8 @@ Imports tsl5
 Imports tsl5.Extensiones
 Imports Microsoft.VisualBasic.FileIO
 Imports System.Data.Entity
-Imports System.Data.Objects
-Imports System.Data.Objects.DataClasses
+Imports System.Data.Entity.Core.Objects
+Imports System.Data.Entity.Core.Objects.DataClasses
 Imports System.ComponentModel
 Imports System.Xml.Serialization
 
@@ -1333,7 +1333,7 @@ Public Class RegistroSalida
         ' The entity set name is compared lower-cased, so the match does not depend on how the set
         ' name is cased. The query is lazy: Count and the For Each below each evaluate it again
         ' against the state manager.
-        modifiedEntities = bd.ObjectStateManager.GetObjectStateEntries(System.Data.EntityState.Modified).Where(Function(x) x.EntitySet.Name.ToLower = "registrosalida")
+        modifiedEntities = bd.ObjectStateManager.GetObjectStateEntries(System.Data.Entity.EntityState.Modified).Where(Function(x) x.EntitySet.Name.ToLower = "registrosalida")
         ' The Try wraps the whole loop. An exception on one entry stops the logging of all the
         ' remaining entries. No exception ever leaves this method, so the caller's save goes on
         ' whether or not the log was written.

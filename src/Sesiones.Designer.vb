@@ -1,13 +1,13 @@
-Imports System.Data.Objects.DataClasses
+Imports System.Data.Entity.Core.Objects.DataClasses
 Imports System.Runtime.Serialization
 Imports System.Xml.Serialization
 
 
 <Serializable(),  _
- System.Data.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="Sesiones"),  _
+ System.Data.Entity.Core.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="Sesiones"),  _
  System.Runtime.Serialization.DataContractAttribute(IsReference:=true)>  _
 Public Class Sesiones
-    Inherits System.Data.Objects.DataClasses.EntityObject
+    Inherits System.Data.Entity.Core.Objects.DataClasses.EntityObject
     
     Private _idSesion As Integer
     
@@ -154,13 +154,13 @@ Public Class Sesiones
      SoapIgnoreAttribute(),  _
      DataMemberAttribute(),  _
      EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_Bloqueos_Sesiones", "Bloqueos")>  _
-    Public Property Bloqueos() As System.Data.Objects.DataClasses.EntityCollection(Of Bloqueos)
+    Public Property Bloqueos() As System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of Bloqueos)
         Get
-            Return CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of Bloqueos)("BRISATRAModel.FK_Bloqueos_Sesiones", "Bloqueos")
+            Return CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of Bloqueos)("BRISATRAModel.FK_Bloqueos_Sesiones", "Bloqueos")
         End Get
         Set
             If (Not (value) Is Nothing) Then
-                CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of Bloqueos)("BRISATRAModel.FK_Bloqueos_Sesiones", "Bloqueos", value)
+                CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of Bloqueos)("BRISATRAModel.FK_Bloqueos_Sesiones", "Bloqueos", value)
             End If
         End Set
     End Property

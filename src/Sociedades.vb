@@ -3,7 +3,7 @@ Imports System.Runtime.Serialization
 Imports System.Xml.Serialization
 Imports Extensiones = tsl5.Extensiones
 Imports tsl5
-Imports System.Data.Objects.DataClasses
+Imports System.Data.Entity.Core.Objects.DataClasses
 
 
 ''' <summary>

@@ -1,12 +1,12 @@
 Imports System.Data.SqlClient
-Imports System.Data.Objects
-Imports System.Data.EntityClient
+Imports System.Data.Entity.Core.Objects
+Imports System.Data.Entity.Core.EntityClient
 Imports System.ComponentModel
 
 Imports System
 Imports System.Runtime.Serialization
 Imports System.Xml.Serialization
-Imports System.Data.Objects.DataClasses
+Imports System.Data.Entity.Core.Objects.DataClasses
 
 
 '''<summary>

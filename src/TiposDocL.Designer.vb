@@ -2,9 +2,9 @@ Option Strict Off
 
 
 Imports System
-Imports System.Data.EntityClient
-Imports System.Data.Objects
-Imports System.Data.Objects.DataClasses
+Imports System.Data.Entity.Core.EntityClient
+Imports System.Data.Entity.Core.Objects
+Imports System.Data.Entity.Core.Objects.DataClasses
 Imports System.Runtime.Serialization
 Imports System.Xml.Serialization
 
@@ -53,7 +53,7 @@ Public Class TiposDocL
         Set
             If (Me._idTipoDocL <> value) Then
                 Me.ReportPropertyChanging("idTipoDocL")
-                Me._idTipoDocL = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idTipoDocL")
+                Me._idTipoDocL = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idTipoDocL")
                 Me.ReportPropertyChanged("idTipoDocL")
             End If
         End Set
@@ -71,7 +71,7 @@ Public Class TiposDocL
         End Get
         Set
             Me.ReportPropertyChanging("IdTipoDocC")
-            Me._IdTipoDocC = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, false, "IdTipoDocC")
+            Me._IdTipoDocC = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, false, "IdTipoDocC")
             Me.ReportPropertyChanged("IdTipoDocC")
         End Set
     End Property
@@ -88,7 +88,7 @@ Public Class TiposDocL
         End Get
         Set
             Me.ReportPropertyChanging("Grupo_Trabajo")
-            Me._Grupo_Trabajo = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, false, "Grupo_Trabajo")
+            Me._Grupo_Trabajo = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, false, "Grupo_Trabajo")
             Me.ReportPropertyChanged("Grupo_Trabajo")
         End Set
     End Property
@@ -105,7 +105,7 @@ Public Class TiposDocL
         End Get
         Set
             Me.ReportPropertyChanging("Codigo")
-            Me._Codigo = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, false, "Codigo")
+            Me._Codigo = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, false, "Codigo")
             Me.ReportPropertyChanged("Codigo")
         End Set
     End Property
@@ -122,7 +122,7 @@ Public Class TiposDocL
         End Get
         Set
             Me.ReportPropertyChanging("Apartado")
-            Me._Apartado = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Apartado")
+            Me._Apartado = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Apartado")
             Me.ReportPropertyChanged("Apartado")
         End Set
     End Property
@@ -139,7 +139,7 @@ Public Class TiposDocL
         End Get
         Set
             Me.ReportPropertyChanging("Descripcion")
-            Me._Descripcion = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Descripcion")
+            Me._Descripcion = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Descripcion")
             Me.ReportPropertyChanged("Descripcion")
         End Set
     End Property
@@ -156,7 +156,7 @@ Public Class TiposDocL
         End Get
         Set
             Me.ReportPropertyChanging("Directorio")
-            Me._Directorio = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "Directorio")
+            Me._Directorio = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "Directorio")
             Me.ReportPropertyChanged("Directorio")
         End Set
     End Property
@@ -173,7 +173,7 @@ Public Class TiposDocL
         End Get
         Set
             Me.ReportPropertyChanging("Obligatorio")
-            Me._Obligatorio = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "Obligatorio")
+            Me._Obligatorio = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "Obligatorio")
             Me.ReportPropertyChanged("Obligatorio")
         End Set
     End Property
@@ -190,7 +190,7 @@ Public Class TiposDocL
         End Get
         Set
             Me.ReportPropertyChanging("Texto_Ayuda")
-            Me._Texto_Ayuda = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Texto_Ayuda")
+            Me._Texto_Ayuda = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Texto_Ayuda")
             Me.ReportPropertyChanged("Texto_Ayuda")
         End Set
     End Property

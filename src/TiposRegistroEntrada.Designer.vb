@@ -2,7 +2,7 @@ Option Strict Off
 Option Explicit On
 
 Imports System.ComponentModel
-Imports System.Data.Objects.DataClasses
+Imports System.Data.Entity.Core.Objects.DataClasses
 Imports System.Runtime.Serialization
 Imports System.Xml.Serialization
 
@@ -282,11 +282,11 @@ Public Class TiposRegistroEntrada
     ''' </summary>
     <BrowsableAttribute(False)>
     <DataMemberAttribute()>
-    Public Property ColegiadosReference() As Global.System.Data.Objects.DataClasses.EntityReference(Of Colegiados)
+    Public Property ColegiadosReference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of Colegiados)
         Get
             Return DirectCast(Me, IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Colegiados)("BRISATRAModel.FK_TiposRegistroEntrada_Colegiados", "Colegiados")
         End Get
-        Set(ByVal value As Global.System.Data.Objects.DataClasses.EntityReference(Of Colegiados))
+        Set(ByVal value As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of Colegiados))
             If (Not (value) Is Nothing) Then
                 DirectCast(Me, IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Colegiados)("BRISATRAModel.FK_TiposRegistroEntrada_Colegiados", "Colegiados", value)
             End If
@@ -332,11 +332,11 @@ Public Class TiposRegistroEntrada
     ''' </summary>
     <BrowsableAttribute(False)>
     <DataMemberAttribute()>
-    Public Property EntidadesReference() As Global.System.Data.Objects.DataClasses.EntityReference(Of Entidades)
+    Public Property EntidadesReference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of Entidades)
         Get
             Return DirectCast(Me, IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Entidades)("BRISATRAModel.FK_TiposRegistroEntrada_Entidades", "Entidades")
         End Get
-        Set(ByVal value As Global.System.Data.Objects.DataClasses.EntityReference(Of Entidades))
+        Set(ByVal value As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of Entidades))
             If (Not (value) Is Nothing) Then
                 DirectCast(Me, IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Entidades)("BRISATRAModel.FK_TiposRegistroEntrada_Entidades", "Entidades", value)
             End If

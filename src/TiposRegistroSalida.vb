@@ -10,10 +10,10 @@ Imports System.Data.Entity.Core.Objects
 ''' collections be written without looping.
 ''' </summary>
 <Global.System.Serializable()>
-<Global.System.Data.Objects.DataClasses.EdmEntityType(NamespaceName:="BRISATRAModel", Name:="TiposRegistroSalida")>
+<Global.System.Data.Entity.Core.Objects.DataClasses.EdmEntityType(NamespaceName:="BRISATRAModel", Name:="TiposRegistroSalida")>
 <Global.System.Runtime.Serialization.DataContractAttribute(IsReference:=True)>
 Public Class TiposRegistroSalida
-    Inherits Global.System.Data.Objects.DataClasses.EntityObject
+    Inherits Global.System.Data.Entity.Core.Objects.DataClasses.EntityObject
 
     Private _idTipoRegistroSalida As Integer
     Private _Descripcion As String
@@ -43,7 +43,7 @@ Public Class TiposRegistroSalida
         Return nuevoTipo
     End Function
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=True, IsNullable:=False)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=True, IsNullable:=False)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property idTipoRegistroSalida As Integer
         Get
@@ -56,13 +56,13 @@ Public Class TiposRegistroSalida
             ' value is unchanged.
             If Not (_idTipoRegistroSalida = value) Then
                 ReportPropertyChanging("idTipoRegistroSalida")
-                _idTipoRegistroSalida = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idTipoRegistroSalida")
+                _idTipoRegistroSalida = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idTipoRegistroSalida")
                 ReportPropertyChanged("idTipoRegistroSalida")
             End If
         End Set
     End Property
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=False)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=False)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property Descripcion As String
         Get
@@ -72,12 +72,12 @@ Public Class TiposRegistroSalida
             ReportPropertyChanging("Descripcion")
             ' The False argument marks the column as non-nullable, so assigning Nothing throws a
             ' ConstraintException. The optional string columns pass True and accept Nothing.
-            _Descripcion = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, False, "Descripcion")
+            _Descripcion = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, False, "Descripcion")
             ReportPropertyChanged("Descripcion")
         End Set
     End Property
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=False)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=False)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property FechaAlta As Date
         Get
@@ -87,12 +87,12 @@ Public Class TiposRegistroSalida
             ReportPropertyChanging("FechaAlta")
             ' Date is a value type, so an entity built without the factory holds Date.MinValue
             ' until FechaAlta is assigned.
-            _FechaAlta = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaAlta")
+            _FechaAlta = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaAlta")
             ReportPropertyChanged("FechaAlta")
         End Set
     End Property
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=True)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=True)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property FechaBaja As Date?
         Get
@@ -101,12 +101,12 @@ Public Class TiposRegistroSalida
         Set(value As Date?)
             ReportPropertyChanging("FechaBaja")
             ' FechaBaja is optional, and Nothing is accepted and stored as is.
-            _FechaBaja = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaBaja")
+            _FechaBaja = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaBaja")
             ReportPropertyChanged("FechaBaja")
         End Set
     End Property
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=True)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=True)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property idColegiado As Integer?
         Get
@@ -114,12 +114,12 @@ Public Class TiposRegistroSalida
         End Get
         Set(value As Integer?)
             ReportPropertyChanging("idColegiado")
-            _idColegiado = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idColegiado")
+            _idColegiado = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idColegiado")
             ReportPropertyChanged("idColegiado")
         End Set
     End Property
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=True)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=True)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property idEntidad As Integer?
         Get
@@ -127,12 +127,12 @@ Public Class TiposRegistroSalida
         End Get
         Set(value As Integer?)
             ReportPropertyChanging("idEntidad")
-            _idEntidad = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idEntidad")
+            _idEntidad = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idEntidad")
             ReportPropertyChanged("idEntidad")
         End Set
     End Property
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=True)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=True)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property idPersona As Integer?
         Get
@@ -140,12 +140,12 @@ Public Class TiposRegistroSalida
         End Get
         Set(value As Integer?)
             ReportPropertyChanging("idPersona")
-            _idPersona = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idPersona")
+            _idPersona = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idPersona")
             ReportPropertyChanged("idPersona")
         End Set
     End Property
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=True)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=True)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property Ubicacion As String
         Get
@@ -155,12 +155,12 @@ Public Class TiposRegistroSalida
             ReportPropertyChanging("Ubicacion")
             ' The True argument allows Nothing for this optional text; Contenido, Asunto and
             ' Cuerpo follow the same rule.
-            _Ubicacion = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "Ubicacion")
+            _Ubicacion = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "Ubicacion")
             ReportPropertyChanged("Ubicacion")
         End Set
     End Property
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=True)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=True)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property idFirmante As Integer?
         Get
@@ -168,12 +168,12 @@ Public Class TiposRegistroSalida
         End Get
         Set(value As Integer?)
             ReportPropertyChanging("idFirmante")
-            _idFirmante = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idFirmante")
+            _idFirmante = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idFirmante")
             ReportPropertyChanged("idFirmante")
         End Set
     End Property
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=True)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=True)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property Contenido As String
         Get
@@ -181,12 +181,12 @@ Public Class TiposRegistroSalida
         End Get
         Set(value As String)
             ReportPropertyChanging("Contenido")
-            _Contenido = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "Contenido")
+            _Contenido = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "Contenido")
             ReportPropertyChanged("Contenido")
         End Set
     End Property
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=True)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=True)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property idAgrupacion As Integer?
         Get
@@ -194,12 +194,12 @@ Public Class TiposRegistroSalida
         End Get
         Set(value As Integer?)
             ReportPropertyChanging("idAgrupacion")
-            _idAgrupacion = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idAgrupacion")
+            _idAgrupacion = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idAgrupacion")
             ReportPropertyChanged("idAgrupacion")
         End Set
     End Property
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=True)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=True)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property Asunto As String
         Get
@@ -207,12 +207,12 @@ Public Class TiposRegistroSalida
         End Get
         Set(value As String)
             ReportPropertyChanging("Asunto")
-            _Asunto = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "Asunto")
+            _Asunto = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "Asunto")
             ReportPropertyChanged("Asunto")
         End Set
     End Property
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=True)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=True)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property Cuerpo As String
         Get
@@ -220,12 +220,12 @@ Public Class TiposRegistroSalida
         End Get
         Set(value As String)
             ReportPropertyChanging("Cuerpo")
-            _Cuerpo = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "Cuerpo")
+            _Cuerpo = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "Cuerpo")
             ReportPropertyChanged("Cuerpo")
         End Set
     End Property
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=True)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=True)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property idDepartamento As Integer?
         Get
@@ -233,7 +233,7 @@ Public Class TiposRegistroSalida
         End Get
         Set(value As Integer?)
             ReportPropertyChanging("idDepartamento")
-            _idDepartamento = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idDepartamento")
+            _idDepartamento = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idDepartamento")
             ReportPropertyChanged("idDepartamento")
         End Set
     End Property
@@ -246,15 +246,15 @@ Public Class TiposRegistroSalida
     <Global.System.Xml.Serialization.XmlIgnore()>
     <Global.System.Xml.Serialization.SoapIgnore()>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
-    <Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationProperty("BRISATRAModel", "FK_TiposRegistroSalida_Agrupaciones", "Agrupaciones")>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationProperty("BRISATRAModel", "FK_TiposRegistroSalida_Agrupaciones", "Agrupaciones")>
     Public Property Agrupaciones As Agrupaciones
         Get
             ' Returns the loaded related object, or Nothing when none is related or it has not
             ' been loaded. Setting it changes the relationship tracked by the RelationshipManager.
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Agrupaciones)("BRISATRAModel.FK_TiposRegistroSalida_Agrupaciones", "Agrupaciones").Value
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Agrupaciones)("BRISATRAModel.FK_TiposRegistroSalida_Agrupaciones", "Agrupaciones").Value
         End Get
         Set(value As Agrupaciones)
-            CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Agrupaciones)("BRISATRAModel.FK_TiposRegistroSalida_Agrupaciones", "Agrupaciones").Value = value
+            CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Agrupaciones)("BRISATRAModel.FK_TiposRegistroSalida_Agrupaciones", "Agrupaciones").Value = value
         End Set
     End Property
 
@@ -265,144 +265,144 @@ Public Class TiposRegistroSalida
     ''' </summary>
     <Global.System.ComponentModel.Browsable(False)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
-    Public Property AgrupacionesReference As Global.System.Data.Objects.DataClasses.EntityReference(Of Agrupaciones)
+    Public Property AgrupacionesReference As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of Agrupaciones)
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Agrupaciones)("BRISATRAModel.FK_TiposRegistroSalida_Agrupaciones", "Agrupaciones")
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Agrupaciones)("BRISATRAModel.FK_TiposRegistroSalida_Agrupaciones", "Agrupaciones")
         End Get
-        Set(value As Global.System.Data.Objects.DataClasses.EntityReference(Of Agrupaciones))
+        Set(value As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of Agrupaciones))
             ' A Nothing value is ignored, so an existing relationship is never dropped through
             ' this setter. A non-null reference is attached to this entity's RelationshipManager,
             ' which is how a deserialized reference gets reconnected.
-            If value IsNot Nothing Then CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Agrupaciones)("BRISATRAModel.FK_TiposRegistroSalida_Agrupaciones", "Agrupaciones", value)
+            If value IsNot Nothing Then CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Agrupaciones)("BRISATRAModel.FK_TiposRegistroSalida_Agrupaciones", "Agrupaciones", value)
         End Set
     End Property
 
     <Global.System.Xml.Serialization.XmlIgnore()>
     <Global.System.Xml.Serialization.SoapIgnore()>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
-    <Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationProperty("BRISATRAModel", "FK_TiposRegistroSalida_Colegiados", "Colegiados")>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationProperty("BRISATRAModel", "FK_TiposRegistroSalida_Colegiados", "Colegiados")>
     Public Property Colegiados As Colegiados
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Colegiados)("BRISATRAModel.FK_TiposRegistroSalida_Colegiados", "Colegiados").Value
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Colegiados)("BRISATRAModel.FK_TiposRegistroSalida_Colegiados", "Colegiados").Value
         End Get
         Set(value As Colegiados)
-            CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Colegiados)("BRISATRAModel.FK_TiposRegistroSalida_Colegiados", "Colegiados").Value = value
+            CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Colegiados)("BRISATRAModel.FK_TiposRegistroSalida_Colegiados", "Colegiados").Value = value
         End Set
     End Property
 
     <Global.System.ComponentModel.Browsable(False)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
-    Public Property ColegiadosReference As Global.System.Data.Objects.DataClasses.EntityReference(Of Colegiados)
+    Public Property ColegiadosReference As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of Colegiados)
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Colegiados)("BRISATRAModel.FK_TiposRegistroSalida_Colegiados", "Colegiados")
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Colegiados)("BRISATRAModel.FK_TiposRegistroSalida_Colegiados", "Colegiados")
         End Get
-        Set(value As Global.System.Data.Objects.DataClasses.EntityReference(Of Colegiados))
+        Set(value As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of Colegiados))
             ' Nothing is ignored here, as in AgrupacionesReference; only a non-null reference is
             ' attached.
-            If value IsNot Nothing Then CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Colegiados)("BRISATRAModel.FK_TiposRegistroSalida_Colegiados", "Colegiados", value)
+            If value IsNot Nothing Then CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Colegiados)("BRISATRAModel.FK_TiposRegistroSalida_Colegiados", "Colegiados", value)
         End Set
     End Property
 
     <Global.System.Xml.Serialization.XmlIgnore()>
     <Global.System.Xml.Serialization.SoapIgnore()>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
-    <Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationProperty("BRISATRAModel", "FK_TiposRegistroSalida_Entidades", "Entidades")>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationProperty("BRISATRAModel", "FK_TiposRegistroSalida_Entidades", "Entidades")>
     Public Property Entidades As Entidades
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Entidades)("BRISATRAModel.FK_TiposRegistroSalida_Entidades", "Entidades").Value
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Entidades)("BRISATRAModel.FK_TiposRegistroSalida_Entidades", "Entidades").Value
         End Get
         Set(value As Entidades)
-            CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Entidades)("BRISATRAModel.FK_TiposRegistroSalida_Entidades", "Entidades").Value = value
+            CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Entidades)("BRISATRAModel.FK_TiposRegistroSalida_Entidades", "Entidades").Value = value
         End Set
     End Property
 
     <Global.System.ComponentModel.Browsable(False)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
-    Public Property EntidadesReference As Global.System.Data.Objects.DataClasses.EntityReference(Of Entidades)
+    Public Property EntidadesReference As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of Entidades)
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Entidades)("BRISATRAModel.FK_TiposRegistroSalida_Entidades", "Entidades")
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Entidades)("BRISATRAModel.FK_TiposRegistroSalida_Entidades", "Entidades")
         End Get
-        Set(value As Global.System.Data.Objects.DataClasses.EntityReference(Of Entidades))
-            If value IsNot Nothing Then CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Entidades)("BRISATRAModel.FK_TiposRegistroSalida_Entidades", "Entidades", value)
+        Set(value As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of Entidades))
+            If value IsNot Nothing Then CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Entidades)("BRISATRAModel.FK_TiposRegistroSalida_Entidades", "Entidades", value)
         End Set
     End Property
 
     <Global.System.Xml.Serialization.XmlIgnore()>
     <Global.System.Xml.Serialization.SoapIgnore()>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
-    <Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationProperty("BRISATRAModel", "FK_TiposRegistroSalida_FirmantesRegistro", "FirmantesRegistro")>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationProperty("BRISATRAModel", "FK_TiposRegistroSalida_FirmantesRegistro", "FirmantesRegistro")>
     Public Property FirmantesRegistro As FirmantesRegistro
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of FirmantesRegistro)("BRISATRAModel.FK_TiposRegistroSalida_FirmantesRegistro", "FirmantesRegistro").Value
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of FirmantesRegistro)("BRISATRAModel.FK_TiposRegistroSalida_FirmantesRegistro", "FirmantesRegistro").Value
         End Get
         Set(value As FirmantesRegistro)
-            CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of FirmantesRegistro)("BRISATRAModel.FK_TiposRegistroSalida_FirmantesRegistro", "FirmantesRegistro").Value = value
+            CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of FirmantesRegistro)("BRISATRAModel.FK_TiposRegistroSalida_FirmantesRegistro", "FirmantesRegistro").Value = value
         End Set
     End Property
 
     <Global.System.ComponentModel.Browsable(False)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
-    Public Property FirmantesRegistroReference As Global.System.Data.Objects.DataClasses.EntityReference(Of FirmantesRegistro)
+    Public Property FirmantesRegistroReference As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of FirmantesRegistro)
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of FirmantesRegistro)("BRISATRAModel.FK_TiposRegistroSalida_FirmantesRegistro", "FirmantesRegistro")
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of FirmantesRegistro)("BRISATRAModel.FK_TiposRegistroSalida_FirmantesRegistro", "FirmantesRegistro")
         End Get
-        Set(value As Global.System.Data.Objects.DataClasses.EntityReference(Of FirmantesRegistro))
-            If value IsNot Nothing Then CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of FirmantesRegistro)("BRISATRAModel.FK_TiposRegistroSalida_FirmantesRegistro", "FirmantesRegistro", value)
+        Set(value As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of FirmantesRegistro))
+            If value IsNot Nothing Then CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of FirmantesRegistro)("BRISATRAModel.FK_TiposRegistroSalida_FirmantesRegistro", "FirmantesRegistro", value)
         End Set
     End Property
 
     <Global.System.Xml.Serialization.XmlIgnore()>
     <Global.System.Xml.Serialization.SoapIgnore()>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
-    <Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationProperty("BRISATRAModel", "FK_TiposRegistroSalida_Personas", "Personas")>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationProperty("BRISATRAModel", "FK_TiposRegistroSalida_Personas", "Personas")>
     Public Property Personas As Personas
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Personas)("BRISATRAModel.FK_TiposRegistroSalida_Personas", "Personas").Value
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Personas)("BRISATRAModel.FK_TiposRegistroSalida_Personas", "Personas").Value
         End Get
         Set(value As Personas)
-            CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Personas)("BRISATRAModel.FK_TiposRegistroSalida_Personas", "Personas").Value = value
+            CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Personas)("BRISATRAModel.FK_TiposRegistroSalida_Personas", "Personas").Value = value
         End Set
     End Property
 
     <Global.System.ComponentModel.Browsable(False)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
-    Public Property PersonasReference As Global.System.Data.Objects.DataClasses.EntityReference(Of Personas)
+    Public Property PersonasReference As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of Personas)
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Personas)("BRISATRAModel.FK_TiposRegistroSalida_Personas", "Personas")
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Personas)("BRISATRAModel.FK_TiposRegistroSalida_Personas", "Personas")
         End Get
-        Set(value As Global.System.Data.Objects.DataClasses.EntityReference(Of Personas))
-            If value IsNot Nothing Then CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Personas)("BRISATRAModel.FK_TiposRegistroSalida_Personas", "Personas", value)
+        Set(value As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of Personas))
+            If value IsNot Nothing Then CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Personas)("BRISATRAModel.FK_TiposRegistroSalida_Personas", "Personas", value)
         End Set
     End Property
 
     <Global.System.Xml.Serialization.XmlIgnore()>
     <Global.System.Xml.Serialization.SoapIgnore()>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
-    <Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationProperty("BRISATRAModel", "FK_RegistroSalida_TiposRegistroSalida", "RegistroSalida")>
-    Public Property RegistroSalida As Global.System.Data.Objects.DataClasses.EntityCollection(Of RegistroSalida)
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationProperty("BRISATRAModel", "FK_RegistroSalida_TiposRegistroSalida", "RegistroSalida")>
+    Public Property RegistroSalida As Global.System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of RegistroSalida)
         Get
             ' Child rows of RegistroSalida that use this type. The collection comes from the
             ' RelationshipManager, so it is always a live EntityCollection, never Nothing, though
             ' it may be empty until loaded.
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of RegistroSalida)("BRISATRAModel.FK_RegistroSalida_TiposRegistroSalida", "RegistroSalida")
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of RegistroSalida)("BRISATRAModel.FK_RegistroSalida_TiposRegistroSalida", "RegistroSalida")
         End Get
-        Set(value As Global.System.Data.Objects.DataClasses.EntityCollection(Of RegistroSalida))
+        Set(value As Global.System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of RegistroSalida))
             ' As with the reference setters, a Nothing value is skipped and the current collection
             ' stays attached.
-            If value IsNot Nothing Then CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of RegistroSalida)("BRISATRAModel.FK_RegistroSalida_TiposRegistroSalida", "RegistroSalida", value)
+            If value IsNot Nothing Then CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of RegistroSalida)("BRISATRAModel.FK_RegistroSalida_TiposRegistroSalida", "RegistroSalida", value)
         End Set
     End Property
 
     <Global.System.Xml.Serialization.XmlIgnore()>
     <Global.System.Xml.Serialization.SoapIgnore()>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
-    <Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationProperty("BRISATRAModel", "FK_ValidadoresTiposRegistroSalida_TiposRegistroSalida", "ValidadoresTiposRegistroSalida")>
-    Public Property ValidadoresTiposRegistroSalida As Global.System.Data.Objects.DataClasses.EntityCollection(Of ValidadoresTiposRegistroSalida)
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationProperty("BRISATRAModel", "FK_ValidadoresTiposRegistroSalida_TiposRegistroSalida", "ValidadoresTiposRegistroSalida")>
+    Public Property ValidadoresTiposRegistroSalida As Global.System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of ValidadoresTiposRegistroSalida)
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of ValidadoresTiposRegistroSalida)("BRISATRAModel.FK_ValidadoresTiposRegistroSalida_TiposRegistroSalida", "ValidadoresTiposRegistroSalida")
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of ValidadoresTiposRegistroSalida)("BRISATRAModel.FK_ValidadoresTiposRegistroSalida_TiposRegistroSalida", "ValidadoresTiposRegistroSalida")
         End Get
-        Set(value As Global.System.Data.Objects.DataClasses.EntityCollection(Of ValidadoresTiposRegistroSalida))
-            If value IsNot Nothing Then CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of ValidadoresTiposRegistroSalida)("BRISATRAModel.FK_ValidadoresTiposRegistroSalida_TiposRegistroSalida", "ValidadoresTiposRegistroSalida", value)
+        Set(value As Global.System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of ValidadoresTiposRegistroSalida))
+            If value IsNot Nothing Then CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of ValidadoresTiposRegistroSalida)("BRISATRAModel.FK_ValidadoresTiposRegistroSalida_TiposRegistroSalida", "ValidadoresTiposRegistroSalida", value)
         End Set
     End Property
 

@@ -1,6 +1,6 @@
 Imports tsl5.Extensiones
-Imports System.Data.Objects.DataClasses
-Imports System.Data.Objects
+Imports System.Data.Entity.Core.Objects.DataClasses
+Imports System.Data.Entity.Core.Objects
 Imports System.Xml.Serialization
 Imports System.Linq.Expressions
 Imports System.Linq.Dynamic

@@ -1,4 +1,4 @@
-Imports System.Data.Objects
+Imports System.Data.Entity.Core.Objects
 Imports tsl5.Extensiones
 Imports tsWPF
 Imports System.Linq.Dynamic.Core

@@ -1,5 +1,5 @@
-Imports System.Data.Objects
-Imports System.Data.Objects.SqlClient
+Imports System.Data.Entity.Core.Objects
+Imports System.Data.Entity.SqlServer
 
 
 Public Class TrabajosLOD

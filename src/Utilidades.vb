@@ -1,9 +1,9 @@
 Imports tsl5.Datos
 Imports System.Configuration
 Imports System.IO
-Imports System.Data.Objects
+Imports System.Data.Entity.Core.Objects
 Imports tsFluentFTP
-Imports System.Data.Objects.DataClasses
+Imports System.Data.Entity.Core.Objects.DataClasses
 
 Public Class Utilidades
 
@@ -331,7 +331,7 @@ Public Class Utilidades
     ''' through reflection. If that property is not found, GetProperty returns Nothing and GetValue
     ''' throws. The .Context access is late-bound on Object.
     ''' </summary>
-    Public Shared Function obtieneContexto(ByVal entity As System.Data.Objects.DataClasses.EntityObject) As ObjectContext
+    Public Shared Function obtieneContexto(ByVal entity As System.Data.Entity.Core.Objects.DataClasses.EntityObject) As ObjectContext
         Dim rm As RelationshipManager = CType(entity, IEntityWithRelationships).RelationshipManager
 
         Dim woProperty As Reflection.PropertyInfo = rm.GetType().GetProperty("WrappedOwner", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)

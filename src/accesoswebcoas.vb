@@ -1,5 +1,5 @@
 Imports tsl5.Extensiones
-Imports System.Data.Objects.DataClasses
+Imports System.Data.Entity.Core.Objects.DataClasses
 Imports System.Runtime.Serialization
 
 <Serializable()>

@@ -1,5 +1,5 @@
 Imports System
-Imports System.Data.Objects.DataClasses
+Imports System.Data.Entity.Core.Objects.DataClasses
 Imports System.Runtime.Serialization
 
 ''' <summary>
@@ -10,7 +10,7 @@ Imports System.Runtime.Serialization
 <Serializable()> _
 <DataContractAttribute(IsReference:=True)> _
 Public Class autorizacionesexternas
-    Inherits System.Data.Objects.DataClasses.EntityObject
+    Inherits System.Data.Entity.Core.Objects.DataClasses.EntityObject
 
 #Region "Factory Method"
 

@@ -1,6 +1,6 @@
 Imports System
 Imports System.ComponentModel
-Imports System.Data.Objects.DataClasses
+Imports System.Data.Entity.Core.Objects.DataClasses
 Imports System.Runtime.Serialization
 Imports System.Xml.Serialization
 
@@ -12,7 +12,7 @@ Imports System.Xml.Serialization
 <Serializable()> _
 <DataContractAttribute(IsReference:=True)> _
 Public Class autorizacionesgrupos
-    Inherits System.Data.Objects.DataClasses.EntityObject
+    Inherits System.Data.Entity.Core.Objects.DataClasses.EntityObject
 
 #Region "Factory Method"
 
@@ -200,23 +200,23 @@ Public Class autorizacionesgrupos
     <XmlIgnoreAttribute(), SoapIgnoreAttribute(), DataMemberAttribute(), EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "autorizacionesgrupos_autorizacionesgrupos_gruposusuarios", "gruposusuarios")> _
     Public Property gruposusuarios() As gruposusuarios
         Get
-            Return CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of gruposusuarios)("BRISATRAModel.autorizacionesgrupos_autorizacionesgrupos_gruposusuarios", "gruposusuarios").Value
+            Return CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of gruposusuarios)("BRISATRAModel.autorizacionesgrupos_autorizacionesgrupos_gruposusuarios", "gruposusuarios").Value
         End Get
         Set(ByVal value As gruposusuarios)
-            CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of gruposusuarios)("BRISATRAModel.autorizacionesgrupos_autorizacionesgrupos_gruposusuarios", "gruposusuarios").Value = value
+            CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of gruposusuarios)("BRISATRAModel.autorizacionesgrupos_autorizacionesgrupos_gruposusuarios", "gruposusuarios").Value = value
         End Set
     End Property
 
     <BrowsableAttribute(False), DataMemberAttribute()> _
     Public Property gruposusuariosReference() As EntityReference(Of gruposusuarios)
         Get
-            Return CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of gruposusuarios)("BRISATRAModel.autorizacionesgrupos_autorizacionesgrupos_gruposusuarios", "gruposusuarios")
+            Return CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of gruposusuarios)("BRISATRAModel.autorizacionesgrupos_autorizacionesgrupos_gruposusuarios", "gruposusuarios")
         End Get
         Set(ByVal value As EntityReference(Of gruposusuarios))
             ' A Nothing value is ignored and leaves the current reference in place. Clearing the
             ' group requires assigning Nothing to gruposusuarios itself.
             If Not value Is Nothing Then
-                CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of gruposusuarios)("BRISATRAModel.autorizacionesgrupos_autorizacionesgrupos_gruposusuarios", "gruposusuarios", value)
+                CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of gruposusuarios)("BRISATRAModel.autorizacionesgrupos_autorizacionesgrupos_gruposusuarios", "gruposusuarios", value)
             End If
         End Set
     End Property
@@ -224,23 +224,23 @@ Public Class autorizacionesgrupos
     <XmlIgnoreAttribute(), SoapIgnoreAttribute(), DataMemberAttribute(), EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "autorizacionesgrupos_autorizacionesgrupos_permisos", "permisos")> _
     Public Property permisos() As permisos
         Get
-            Return CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of permisos)("BRISATRAModel.autorizacionesgrupos_autorizacionesgrupos_permisos", "permisos").Value
+            Return CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of permisos)("BRISATRAModel.autorizacionesgrupos_autorizacionesgrupos_permisos", "permisos").Value
         End Get
         Set(ByVal value As permisos)
-            CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of permisos)("BRISATRAModel.autorizacionesgrupos_autorizacionesgrupos_permisos", "permisos").Value = value
+            CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of permisos)("BRISATRAModel.autorizacionesgrupos_autorizacionesgrupos_permisos", "permisos").Value = value
         End Set
     End Property
 
     <BrowsableAttribute(False), DataMemberAttribute()> _
     Public Property permisosReference() As EntityReference(Of permisos)
         Get
-            Return CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of permisos)("BRISATRAModel.autorizacionesgrupos_autorizacionesgrupos_permisos", "permisos")
+            Return CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of permisos)("BRISATRAModel.autorizacionesgrupos_autorizacionesgrupos_permisos", "permisos")
         End Get
         Set(ByVal value As EntityReference(Of permisos))
             ' As with the group reference, Nothing is ignored here. Assign Nothing to permisos to
             ' remove the relation instead.
             If Not value Is Nothing Then
-                CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of permisos)("BRISATRAModel.autorizacionesgrupos_autorizacionesgrupos_permisos", "permisos", value)
+                CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of permisos)("BRISATRAModel.autorizacionesgrupos_autorizacionesgrupos_permisos", "permisos", value)
             End If
         End Set
     End Property

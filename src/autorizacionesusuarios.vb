@@ -7,10 +7,10 @@ Option Explicit On
 ''' serialization keep object identity, so the back-references between related entities do not loop.
 ''' </summary>
 <Serializable(),  _
- System.Data.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="autorizacionesusuarios"),  _
+ System.Data.Entity.Core.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="autorizacionesusuarios"),  _
  System.Runtime.Serialization.DataContractAttribute(IsReference:=true)>  _
 Public Class autorizacionesusuarios
-    Inherits System.Data.Objects.DataClasses.EntityObject
+    Inherits System.Data.Entity.Core.Objects.DataClasses.EntityObject
     
     '''<summary>
     '''Crear un nuevo objeto "autorizacionesusuarios".
@@ -44,7 +44,7 @@ Public Class autorizacionesusuarios
     ''' idAutorizaciones is the entity key. Other code that looks rows up or attaches them relies on
     ''' it being unique per row.
     ''' </summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property idAutorizaciones() As Global.System.Int32
         Get
@@ -56,14 +56,14 @@ Public Class autorizacionesusuarios
             ' key change.
             If (Me._idAutorizaciones <> value) Then
                 Me.ReportPropertyChanging("idAutorizaciones")
-                Me._idAutorizaciones = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idAutorizaciones")
+                Me._idAutorizaciones = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idAutorizaciones")
                 Me.ReportPropertyChanged("idAutorizaciones")
             End If
         End Set
     End Property
     Private _idAutorizaciones As Global.System.Int32
     
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property idUsuario() As Global.System.Nullable(Of Global.System.Int32)
         Get
@@ -74,13 +74,13 @@ Public Class autorizacionesusuarios
             ' assignment while tracked marks the property modified and includes it in the next
             ' save.
             Me.ReportPropertyChanging("idUsuario")
-            Me._idUsuario = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idUsuario")
+            Me._idUsuario = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idUsuario")
             Me.ReportPropertyChanged("idUsuario")
         End Set
     End Property
     Private _idUsuario As Global.System.Nullable(Of Global.System.Int32)
     
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property idPermiso() As Global.System.Int32
         Get
@@ -88,13 +88,13 @@ Public Class autorizacionesusuarios
         End Get
         Set
             Me.ReportPropertyChanging("idPermiso")
-            Me._idPermiso = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idPermiso")
+            Me._idPermiso = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idPermiso")
             Me.ReportPropertyChanged("idPermiso")
         End Set
     End Property
     Private _idPermiso As Global.System.Int32
     
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property PermitirConsultas() As Global.System.Boolean
         Get
@@ -104,13 +104,13 @@ Public Class autorizacionesusuarios
             ' Each flag is a plain non-nullable Boolean, so a new object has every permission
             ' False until it is set.
             Me.ReportPropertyChanging("PermitirConsultas")
-            Me._PermitirConsultas = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "PermitirConsultas")
+            Me._PermitirConsultas = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "PermitirConsultas")
             Me.ReportPropertyChanged("PermitirConsultas")
         End Set
     End Property
     Private _PermitirConsultas As Global.System.Boolean
     
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property PermitirNuevos() As Global.System.Boolean
         Get
@@ -118,13 +118,13 @@ Public Class autorizacionesusuarios
         End Get
         Set
             Me.ReportPropertyChanging("PermitirNuevos")
-            Me._PermitirNuevos = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "PermitirNuevos")
+            Me._PermitirNuevos = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "PermitirNuevos")
             Me.ReportPropertyChanged("PermitirNuevos")
         End Set
     End Property
     Private _PermitirNuevos As Global.System.Boolean
     
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property PermitirModificaciones() As Global.System.Boolean
         Get
@@ -132,13 +132,13 @@ Public Class autorizacionesusuarios
         End Get
         Set
             Me.ReportPropertyChanging("PermitirModificaciones")
-            Me._PermitirModificaciones = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "PermitirModificaciones")
+            Me._PermitirModificaciones = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "PermitirModificaciones")
             Me.ReportPropertyChanged("PermitirModificaciones")
         End Set
     End Property
     Private _PermitirModificaciones As Global.System.Boolean
     
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property PermitirEliminaciones() As Global.System.Boolean
         Get
@@ -146,13 +146,13 @@ Public Class autorizacionesusuarios
         End Get
         Set
             Me.ReportPropertyChanging("PermitirEliminaciones")
-            Me._PermitirEliminaciones = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "PermitirEliminaciones")
+            Me._PermitirEliminaciones = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "PermitirEliminaciones")
             Me.ReportPropertyChanged("PermitirEliminaciones")
         End Set
     End Property
     Private _PermitirEliminaciones As Global.System.Boolean
     
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property PermitirImpresiones() As Global.System.Boolean
         Get
@@ -160,13 +160,13 @@ Public Class autorizacionesusuarios
         End Get
         Set
             Me.ReportPropertyChanging("PermitirImpresiones")
-            Me._PermitirImpresiones = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "PermitirImpresiones")
+            Me._PermitirImpresiones = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "PermitirImpresiones")
             Me.ReportPropertyChanged("PermitirImpresiones")
         End Set
     End Property
     Private _PermitirImpresiones As Global.System.Boolean
     
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property PermitirExportar() As Global.System.Boolean
         Get
@@ -174,13 +174,13 @@ Public Class autorizacionesusuarios
         End Get
         Set
             Me.ReportPropertyChanging("PermitirExportar")
-            Me._PermitirExportar = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "PermitirExportar")
+            Me._PermitirExportar = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "PermitirExportar")
             Me.ReportPropertyChanged("PermitirExportar")
         End Set
     End Property
     Private _PermitirExportar As Global.System.Boolean
     
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property OtrosPermisos() As Global.System.Boolean
         Get
@@ -188,7 +188,7 @@ Public Class autorizacionesusuarios
         End Get
         Set
             Me.ReportPropertyChanging("OtrosPermisos")
-            Me._OtrosPermisos = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "OtrosPermisos")
+            Me._OtrosPermisos = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "OtrosPermisos")
             Me.ReportPropertyChanged("OtrosPermisos")
         End Set
     End Property
@@ -199,32 +199,32 @@ Public Class autorizacionesusuarios
     ''' SoapIgnore keep XML and SOAP serialization from following the related graph, while
     ''' DataMember keeps it for DataContract serialization.
     ''' </summary>
-    <Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "autorizacionesusuarios_autorizacionesusuarios_permisos", "permisos"),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "autorizacionesusuarios_autorizacionesusuarios_permisos", "permisos"),  _
      Global.System.Xml.Serialization.XmlIgnoreAttribute(),  _
      Global.System.Runtime.Serialization.DataMemberAttribute(),  _
      Global.System.Xml.Serialization.SoapIgnoreAttribute()>  _
     Public Property permisos() As permisos
         Get
             ' Returns Nothing when the related permisos row is not loaded or not set.
-            Return CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of permisos)("BRISATRAModel.autorizacionesusuarios_autorizacionesusuarios_permisos", "permisos").Value
+            Return CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of permisos)("BRISATRAModel.autorizacionesusuarios_autorizacionesusuarios_permisos", "permisos").Value
         End Get
         Set
-            CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of permisos)("BRISATRAModel.autorizacionesusuarios_autorizacionesusuarios_permisos", "permisos").Value = value
+            CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of permisos)("BRISATRAModel.autorizacionesusuarios_autorizacionesusuarios_permisos", "permisos").Value = value
         End Set
     End Property
     
     <Global.System.Runtime.Serialization.DataMemberAttribute(),  _
      Global.System.ComponentModel.Browsable(false)>  _
-    Public Property permisosReference() As Global.System.Data.Objects.DataClasses.EntityReference(Of permisos)
+    Public Property permisosReference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of permisos)
         Get
-            Return CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of permisos)("BRISATRAModel.autorizacionesusuarios_autorizacionesusuarios_permisos", "permisos")
+            Return CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of permisos)("BRISATRAModel.autorizacionesusuarios_autorizacionesusuarios_permisos", "permisos")
         End Get
         Set
             ' A Nothing value is ignored, so this setter cannot clear the reference.
             ' InitializeRelatedReference is meant for wiring a reference during deserialization,
             ' not for changing a relationship on a tracked entity.
             If (Not (value) Is Nothing) Then
-                CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of permisos)("BRISATRAModel.autorizacionesusuarios_autorizacionesusuarios_permisos", "permisos", value)
+                CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of permisos)("BRISATRAModel.autorizacionesusuarios_autorizacionesusuarios_permisos", "permisos", value)
             End If
         End Set
     End Property
@@ -232,28 +232,28 @@ Public Class autorizacionesusuarios
     ''' <summary>
     ''' Same pattern as permisos, for the usuarios relationship.
     ''' </summary>
-    <Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "autorizacionesusuarios_autorizacionesusuarios_usuarios", "usuarios"),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "autorizacionesusuarios_autorizacionesusuarios_usuarios", "usuarios"),  _
      Global.System.Xml.Serialization.XmlIgnoreAttribute(),  _
      Global.System.Runtime.Serialization.DataMemberAttribute(),  _
      Global.System.Xml.Serialization.SoapIgnoreAttribute()>  _
     Public Property usuarios() As usuarios
         Get
-            Return CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of usuarios)("BRISATRAModel.autorizacionesusuarios_autorizacionesusuarios_usuarios", "usuarios").Value
+            Return CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of usuarios)("BRISATRAModel.autorizacionesusuarios_autorizacionesusuarios_usuarios", "usuarios").Value
         End Get
         Set
-            CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of usuarios)("BRISATRAModel.autorizacionesusuarios_autorizacionesusuarios_usuarios", "usuarios").Value = value
+            CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of usuarios)("BRISATRAModel.autorizacionesusuarios_autorizacionesusuarios_usuarios", "usuarios").Value = value
         End Set
     End Property
     
     <Global.System.Runtime.Serialization.DataMemberAttribute(),  _
      Global.System.ComponentModel.Browsable(false)>  _
-    Public Property usuariosReference() As Global.System.Data.Objects.DataClasses.EntityReference(Of usuarios)
+    Public Property usuariosReference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of usuarios)
         Get
-            Return CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of usuarios)("BRISATRAModel.autorizacionesusuarios_autorizacionesusuarios_usuarios", "usuarios")
+            Return CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of usuarios)("BRISATRAModel.autorizacionesusuarios_autorizacionesusuarios_usuarios", "usuarios")
         End Get
         Set
             If (Not (value) Is Nothing) Then
-                CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of usuarios)("BRISATRAModel.autorizacionesusuarios_autorizacionesusuarios_usuarios", "usuarios", value)
+                CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of usuarios)("BRISATRAModel.autorizacionesusuarios_autorizacionesusuarios_usuarios", "usuarios", value)
             End If
         End Set
     End Property

@@ -6,10 +6,10 @@ Imports tsl5.Extensiones.EntityExtensions
 ''' serialized together.
 ''' </summary>
 <Serializable(),  _
- System.Data.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="avisos"),  _
+ System.Data.Entity.Core.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="avisos"),  _
  System.Runtime.Serialization.DataContractAttribute(IsReference:=true)>  _
 Public Class avisos
-    Inherits System.Data.Objects.DataClasses.EntityObject
+    Inherits System.Data.Entity.Core.Objects.DataClasses.EntityObject
     
     '''<summary>
     '''Crear un nuevo objeto "avisos".
@@ -25,7 +25,7 @@ Public Class avisos
         Return avisos
     End Function
     
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property idAviso() As Global.System.Int32
         Get
@@ -36,14 +36,14 @@ Public Class avisos
             ' raises no change notification.
             If (Me._idAviso <> value) Then
                 Me.ReportPropertyChanging("idAviso")
-                Me._idAviso = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idAviso")
+                Me._idAviso = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idAviso")
                 Me.ReportPropertyChanged("idAviso")
             End If
         End Set
     End Property
     Private _idAviso As Global.System.Int32
     
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property Fecha() As Global.System.Nullable(Of Global.System.DateTime)
         Get
@@ -51,13 +51,13 @@ Public Class avisos
         End Get
         Set
             Me.ReportPropertyChanging("Fecha")
-            Me._Fecha = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "Fecha")
+            Me._Fecha = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "Fecha")
             Me.ReportPropertyChanged("Fecha")
         End Set
     End Property
     Private _Fecha As Global.System.Nullable(Of Global.System.DateTime)
     
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property CIFPropiedad() As Global.System.String
         Get
@@ -67,13 +67,13 @@ Public Class avisos
             Me.ReportPropertyChanging("CIFPropiedad")
             ' The True argument allows Nothing, matching IsNullable:=true. Aviso passes False
             ' instead.
-            Me._CIFPropiedad = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "CIFPropiedad")
+            Me._CIFPropiedad = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "CIFPropiedad")
             Me.ReportPropertyChanged("CIFPropiedad")
         End Set
     End Property
     Private _CIFPropiedad As Global.System.String
     
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property CodigoMunicipio() As Global.System.String
         Get
@@ -81,13 +81,13 @@ Public Class avisos
         End Get
         Set
             Me.ReportPropertyChanging("CodigoMunicipio")
-            Me._CodigoMunicipio = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "CodigoMunicipio")
+            Me._CodigoMunicipio = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "CodigoMunicipio")
             Me.ReportPropertyChanged("CodigoMunicipio")
         End Set
     End Property
     Private _CodigoMunicipio As Global.System.String
     
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property idColegiado() As Global.System.Nullable(Of Global.System.Int32)
         Get
@@ -95,13 +95,13 @@ Public Class avisos
         End Get
         Set
             Me.ReportPropertyChanging("idColegiado")
-            Me._idColegiado = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idColegiado")
+            Me._idColegiado = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idColegiado")
             Me.ReportPropertyChanged("idColegiado")
         End Set
     End Property
     Private _idColegiado As Global.System.Nullable(Of Global.System.Int32)
     
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property ReferenciaCatastral() As Global.System.String
         Get
@@ -109,13 +109,13 @@ Public Class avisos
         End Get
         Set
             Me.ReportPropertyChanging("ReferenciaCatastral")
-            Me._ReferenciaCatastral = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "ReferenciaCatastral")
+            Me._ReferenciaCatastral = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "ReferenciaCatastral")
             Me.ReportPropertyChanged("ReferenciaCatastral")
         End Set
     End Property
     Private _ReferenciaCatastral As Global.System.String
     
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property FechaInicio() As Global.System.Nullable(Of Global.System.DateTime)
         Get
@@ -123,13 +123,13 @@ Public Class avisos
         End Get
         Set
             Me.ReportPropertyChanging("FechaInicio")
-            Me._FechaInicio = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaInicio")
+            Me._FechaInicio = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaInicio")
             Me.ReportPropertyChanged("FechaInicio")
         End Set
     End Property
     Private _FechaInicio As Global.System.Nullable(Of Global.System.DateTime)
     
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property FechaFin() As Global.System.Nullable(Of Global.System.DateTime)
         Get
@@ -137,13 +137,13 @@ Public Class avisos
         End Get
         Set
             Me.ReportPropertyChanging("FechaFin")
-            Me._FechaFin = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaFin")
+            Me._FechaFin = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaFin")
             Me.ReportPropertyChanged("FechaFin")
         End Set
     End Property
     Private _FechaFin As Global.System.Nullable(Of Global.System.DateTime)
     
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property Aviso() As Global.System.String
         Get
@@ -153,13 +153,13 @@ Public Class avisos
             Me.ReportPropertyChanging("Aviso")
             ' With False, assigning Nothing throws a ConstraintException before the field changes.
             ' A notice must always have text, although an empty string passes.
-            Me._Aviso = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, false, "Aviso")
+            Me._Aviso = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, false, "Aviso")
             Me.ReportPropertyChanged("Aviso")
         End Set
     End Property
     Private _Aviso As Global.System.String
     
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property idUsuario() As Global.System.Nullable(Of Global.System.Int32)
         Get
@@ -167,13 +167,13 @@ Public Class avisos
         End Get
         Set
             Me.ReportPropertyChanging("idUsuario")
-            Me._idUsuario = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idUsuario")
+            Me._idUsuario = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idUsuario")
             Me.ReportPropertyChanged("idUsuario")
         End Set
     End Property
     Private _idUsuario As Global.System.Nullable(Of Global.System.Int32)
     
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property idTrabajo() As Global.System.Nullable(Of Global.System.Int32)
         Get
@@ -181,7 +181,7 @@ Public Class avisos
         End Get
         Set
             Me.ReportPropertyChanging("idTrabajo")
-            Me._idTrabajo = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idTrabajo")
+            Me._idTrabajo = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idTrabajo")
             Me.ReportPropertyChanged("idTrabajo")
         End Set
     End Property
@@ -191,54 +191,54 @@ Public Class avisos
     ''' The Colegiados navigation and idColegiado are separate properties in this class. Setting one
     ''' here does not assign the other within the shown code.
     ''' </summary>
-    <Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_avisos_Colegiados", "Colegiados"),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_avisos_Colegiados", "Colegiados"),  _
      Global.System.Xml.Serialization.XmlIgnoreAttribute(),  _
      Global.System.Runtime.Serialization.DataMemberAttribute(),  _
      Global.System.Xml.Serialization.SoapIgnoreAttribute()>  _
     Public Property Colegiados() As Colegiados
         Get
-            Return CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Colegiados)("BRISATRAModel.FK_avisos_Colegiados", "Colegiados").Value
+            Return CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Colegiados)("BRISATRAModel.FK_avisos_Colegiados", "Colegiados").Value
         End Get
         Set
-            CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Colegiados)("BRISATRAModel.FK_avisos_Colegiados", "Colegiados").Value = value
+            CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Colegiados)("BRISATRAModel.FK_avisos_Colegiados", "Colegiados").Value = value
         End Set
     End Property
     
     <Global.System.Runtime.Serialization.DataMemberAttribute(),  _
      Global.System.ComponentModel.Browsable(false)>  _
-    Public Property ColegiadosReference() As Global.System.Data.Objects.DataClasses.EntityReference(Of Colegiados)
+    Public Property ColegiadosReference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of Colegiados)
         Get
-            Return CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Colegiados)("BRISATRAModel.FK_avisos_Colegiados", "Colegiados")
+            Return CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Colegiados)("BRISATRAModel.FK_avisos_Colegiados", "Colegiados")
         End Get
         Set
             If (Not (value) Is Nothing) Then
-                CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Colegiados)("BRISATRAModel.FK_avisos_Colegiados", "Colegiados", value)
+                CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Colegiados)("BRISATRAModel.FK_avisos_Colegiados", "Colegiados", value)
             End If
         End Set
     End Property
     
-    <Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_avisos_Municipios", "Municipios"),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_avisos_Municipios", "Municipios"),  _
      Global.System.Xml.Serialization.XmlIgnoreAttribute(),  _
      Global.System.Runtime.Serialization.DataMemberAttribute(),  _
      Global.System.Xml.Serialization.SoapIgnoreAttribute()>  _
     Public Property Municipios() As Municipios
         Get
-            Return CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Municipios)("BRISATRAModel.FK_avisos_Municipios", "Municipios").Value
+            Return CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Municipios)("BRISATRAModel.FK_avisos_Municipios", "Municipios").Value
         End Get
         Set
-            CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Municipios)("BRISATRAModel.FK_avisos_Municipios", "Municipios").Value = value
+            CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Municipios)("BRISATRAModel.FK_avisos_Municipios", "Municipios").Value = value
         End Set
     End Property
     
     <Global.System.Runtime.Serialization.DataMemberAttribute(),  _
      Global.System.ComponentModel.Browsable(false)>  _
-    Public Property MunicipiosReference() As Global.System.Data.Objects.DataClasses.EntityReference(Of Municipios)
+    Public Property MunicipiosReference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of Municipios)
         Get
-            Return CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Municipios)("BRISATRAModel.FK_avisos_Municipios", "Municipios")
+            Return CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Municipios)("BRISATRAModel.FK_avisos_Municipios", "Municipios")
         End Get
         Set
             If (Not (value) Is Nothing) Then
-                CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Municipios)("BRISATRAModel.FK_avisos_Municipios", "Municipios", value)
+                CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Municipios)("BRISATRAModel.FK_avisos_Municipios", "Municipios", value)
             End If
         End Set
     End Property
@@ -247,56 +247,56 @@ Public Class avisos
     ''' The relationship name FK_avisos_Trabajo and the role name Trabajos differ. Both strings must
     ''' match the model exactly, or the RelationshipManager call fails at run time.
     ''' </summary>
-    <Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_avisos_Trabajo", "Trabajos"),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_avisos_Trabajo", "Trabajos"),  _
      Global.System.Xml.Serialization.XmlIgnoreAttribute(),  _
      Global.System.Runtime.Serialization.DataMemberAttribute(),  _
      Global.System.Xml.Serialization.SoapIgnoreAttribute()>  _
     Public Property Trabajos() As Trabajos
         Get
-            Return CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Trabajos)("BRISATRAModel.FK_avisos_Trabajo", "Trabajos").Value
+            Return CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Trabajos)("BRISATRAModel.FK_avisos_Trabajo", "Trabajos").Value
         End Get
         Set
-            CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Trabajos)("BRISATRAModel.FK_avisos_Trabajo", "Trabajos").Value = value
+            CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Trabajos)("BRISATRAModel.FK_avisos_Trabajo", "Trabajos").Value = value
         End Set
     End Property
     
     <Global.System.Runtime.Serialization.DataMemberAttribute(),  _
      Global.System.ComponentModel.Browsable(false)>  _
-    Public Property TrabajosReference() As Global.System.Data.Objects.DataClasses.EntityReference(Of Trabajos)
+    Public Property TrabajosReference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of Trabajos)
         Get
-            Return CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Trabajos)("BRISATRAModel.FK_avisos_Trabajo", "Trabajos")
+            Return CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Trabajos)("BRISATRAModel.FK_avisos_Trabajo", "Trabajos")
         End Get
         Set
             If (Not (value) Is Nothing) Then
-                CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Trabajos)("BRISATRAModel.FK_avisos_Trabajo", "Trabajos", value)
+                CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Trabajos)("BRISATRAModel.FK_avisos_Trabajo", "Trabajos", value)
             End If
         End Set
     End Property
     
-    <Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_avisos_usuarios", "usuarios"),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_avisos_usuarios", "usuarios"),  _
      Global.System.Xml.Serialization.XmlIgnoreAttribute(),  _
      Global.System.Runtime.Serialization.DataMemberAttribute(),  _
      Global.System.Xml.Serialization.SoapIgnoreAttribute()>  _
     Public Property usuarios() As usuarios
         Get
-            Return CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of usuarios)("BRISATRAModel.FK_avisos_usuarios", "usuarios").Value
+            Return CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of usuarios)("BRISATRAModel.FK_avisos_usuarios", "usuarios").Value
         End Get
         Set
             ' Assigning Nothing through the navigation removes the relationship, whereas the
             ' matching Reference setter ignores Nothing.
-            CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of usuarios)("BRISATRAModel.FK_avisos_usuarios", "usuarios").Value = value
+            CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of usuarios)("BRISATRAModel.FK_avisos_usuarios", "usuarios").Value = value
         End Set
     End Property
     
     <Global.System.Runtime.Serialization.DataMemberAttribute(),  _
      Global.System.ComponentModel.Browsable(false)>  _
-    Public Property usuariosReference() As Global.System.Data.Objects.DataClasses.EntityReference(Of usuarios)
+    Public Property usuariosReference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of usuarios)
         Get
-            Return CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of usuarios)("BRISATRAModel.FK_avisos_usuarios", "usuarios")
+            Return CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of usuarios)("BRISATRAModel.FK_avisos_usuarios", "usuarios")
         End Get
         Set
             If (Not (value) Is Nothing) Then
-                CType(Me,Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of usuarios)("BRISATRAModel.FK_avisos_usuarios", "usuarios", value)
+                CType(Me,Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of usuarios)("BRISATRAModel.FK_avisos_usuarios", "usuarios", value)
             End If
         End Set
     End Property

@@ -4,15 +4,15 @@ Option Strict Off
 '''No Metadata Documentation available.
 '''</summary>
 <Serializable(),  _
- System.Data.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="coeficientesfases"),  _
+ System.Data.Entity.Core.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="coeficientesfases"),  _
  System.Runtime.Serialization.DataContractAttribute(IsReference:=true)>  _
 Public Class coeficientesfases
-    Inherits System.Data.Objects.DataClasses.EntityObject
+    Inherits System.Data.Entity.Core.Objects.DataClasses.EntityObject
     
     '''<summary>
     '''There are no comments for idCoeficiente in the schema.
     '''</summary>
-    <System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false),  _
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false),  _
      System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property idCoeficiente() As Integer
         Get
@@ -25,7 +25,7 @@ Public Class coeficientesfases
                 ' Changing must come before the assignment and Changed after it, so the change
                 ' tracker can record the old value first.
                 Me.ReportPropertyChanging("idCoeficiente")
-                Me._idCoeficiente = System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idCoeficiente")
+                Me._idCoeficiente = System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idCoeficiente")
                 Me.ReportPropertyChanged("idCoeficiente")
             End If
         End Set
@@ -35,7 +35,7 @@ Public Class coeficientesfases
     '''<summary>
     '''There are no comments for idTipoDocumento in the schema.
     '''</summary>
-    <System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(isnullable:=false),  _
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(isnullable:=false),  _
      System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property idTipoDocumento() As Integer
         Get
@@ -45,7 +45,7 @@ Public Class coeficientesfases
             ' Unlike the key setter, this setter raises both notifications even when the new value
             ' equals the current one.
             Me.ReportPropertyChanging("idTipoDocumento")
-            Me._idTipoDocumento = System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idTipoDocumento")
+            Me._idTipoDocumento = System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idTipoDocumento")
             Me.ReportPropertyChanged("idTipoDocumento")
         End Set
     End Property
@@ -54,7 +54,7 @@ Public Class coeficientesfases
     '''<summary>
     '''There are no comments for idFase in the schema.
     '''</summary>
-    <System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(isnullable:=false),  _
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(isnullable:=false),  _
      System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property idFase() As Integer
         Get
@@ -64,7 +64,7 @@ Public Class coeficientesfases
             ' This setter also notifies on every assignment, including one that repeats the
             ' current value.
             Me.ReportPropertyChanging("idFase")
-            Me._idFase = System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idFase")
+            Me._idFase = System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idFase")
             Me.ReportPropertyChanged("idFase")
         End Set
     End Property
@@ -73,7 +73,7 @@ Public Class coeficientesfases
     '''<summary>
     '''There are no comments for Coeficiente1 in the schema.
     '''</summary>
-    <System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(isnullable:=false),  _
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(isnullable:=false),  _
      System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property Coeficiente1() As Double
         Get
@@ -83,7 +83,7 @@ Public Class coeficientesfases
             ' The coefficient is a non-nullable Double, so it can never be Nothing. An unset
             ' coefficient stays 0.
             Me.ReportPropertyChanging("Coeficiente1")
-            Me._Coeficiente1 = System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "Coeficiente1")
+            Me._Coeficiente1 = System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "Coeficiente1")
             Me.ReportPropertyChanged("Coeficiente1")
         End Set
     End Property
@@ -92,7 +92,7 @@ Public Class coeficientesfases
     '''<summary>
     '''There are no comments for Coeficiente2 in the schema.
     '''</summary>
-    <System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(isnullable:=false),  _
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(isnullable:=false),  _
      System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property Coeficiente2() As Double
         Get
@@ -100,7 +100,7 @@ Public Class coeficientesfases
         End Get
         Set
             Me.ReportPropertyChanging("Coeficiente2")
-            Me._Coeficiente2 = System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "Coeficiente2")
+            Me._Coeficiente2 = System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "Coeficiente2")
             Me.ReportPropertyChanged("Coeficiente2")
         End Set
     End Property
@@ -112,17 +112,17 @@ Public Class coeficientesfases
     <System.Xml.Serialization.XmlIgnoreAttribute(),  _
      System.Xml.Serialization.SoapIgnoreAttribute(),  _
      System.Runtime.Serialization.DataMemberAttribute(),  _
-     System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_coeficientesfases_Fases", "Fases")>  _
+     System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_coeficientesfases_Fases", "Fases")>  _
     Public Property Fases() As Fases
         Get
             ' The relationship and role names must match the model's association exactly. A
             ' mismatch fails only at run time, not at compile time. Value can be Nothing when the
             ' related phase is not loaded.
-            Return CType(Me,System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Fases)("BRISATRAModel.FK_coeficientesfases_Fases", "Fases").Value
+            Return CType(Me,System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Fases)("BRISATRAModel.FK_coeficientesfases_Fases", "Fases").Value
         End Get
         Set
             ' Assigning Nothing here removes the link to the phase.
-            CType(Me,System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Fases)("BRISATRAModel.FK_coeficientesfases_Fases", "Fases").Value = value
+            CType(Me,System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Fases)("BRISATRAModel.FK_coeficientesfases_Fases", "Fases").Value = value
         End Set
     End Property
     
@@ -131,16 +131,16 @@ Public Class coeficientesfases
     '''</summary>
     <System.ComponentModel.Browsable(false),  _
      System.Runtime.Serialization.DataMemberAttribute()>  _
-    Public Property FasesReference() As System.Data.Objects.DataClasses.EntityReference(Of Fases)
+    Public Property FasesReference() As System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of Fases)
         Get
-            Return CType(Me,System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Fases)("BRISATRAModel.FK_coeficientesfases_Fases", "Fases")
+            Return CType(Me,System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Fases)("BRISATRAModel.FK_coeficientesfases_Fases", "Fases")
         End Get
         Set
             ' A Nothing assignment is silently ignored, so this setter cannot clear the link;
             ' assign Nothing to Fases instead. A non-Nothing value is passed to
             ' InitializeRelatedReference.
             If (Not (value) Is Nothing) Then
-                CType(Me,System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Fases)("BRISATRAModel.FK_coeficientesfases_Fases", "Fases", value)
+                CType(Me,System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Fases)("BRISATRAModel.FK_coeficientesfases_Fases", "Fases", value)
             End If
         End Set
     End Property
@@ -151,15 +151,15 @@ Public Class coeficientesfases
     <System.Xml.Serialization.XmlIgnoreAttribute(),  _
      System.Xml.Serialization.SoapIgnoreAttribute(),  _
      System.Runtime.Serialization.DataMemberAttribute(),  _
-     System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_coeficientesfases_tiposdocumentosCOAS", "tiposdocumentosCOAS")>  _
+     System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_coeficientesfases_tiposdocumentosCOAS", "tiposdocumentosCOAS")>  _
     Public Property tiposdocumentosCOAS() As tiposdocumentosCOAS
         Get
             ' This uses the same name-matching rule as Fases. The value can be Nothing when the
             ' related document type is not loaded.
-            Return CType(Me,System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of tiposdocumentosCOAS)("BRISATRAModel.FK_coeficientesfases_tiposdocumentosCOAS", "tiposdocumentosCOAS").Value
+            Return CType(Me,System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of tiposdocumentosCOAS)("BRISATRAModel.FK_coeficientesfases_tiposdocumentosCOAS", "tiposdocumentosCOAS").Value
         End Get
         Set
-            CType(Me,System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of tiposdocumentosCOAS)("BRISATRAModel.FK_coeficientesfases_tiposdocumentosCOAS", "tiposdocumentosCOAS").Value = value
+            CType(Me,System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of tiposdocumentosCOAS)("BRISATRAModel.FK_coeficientesfases_tiposdocumentosCOAS", "tiposdocumentosCOAS").Value = value
         End Set
     End Property
     
@@ -168,15 +168,15 @@ Public Class coeficientesfases
     '''</summary>
     <System.ComponentModel.Browsable(false),  _
      System.Runtime.Serialization.DataMemberAttribute()>  _
-    Public Property tiposdocumentosCOASReference() As System.Data.Objects.DataClasses.EntityReference(Of tiposdocumentosCOAS)
+    Public Property tiposdocumentosCOASReference() As System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of tiposdocumentosCOAS)
         Get
-            Return CType(Me,System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of tiposdocumentosCOAS)("BRISATRAModel.FK_coeficientesfases_tiposdocumentosCOAS", "tiposdocumentosCOAS")
+            Return CType(Me,System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of tiposdocumentosCOAS)("BRISATRAModel.FK_coeficientesfases_tiposdocumentosCOAS", "tiposdocumentosCOAS")
         End Get
         Set
             ' As with FasesReference, Nothing is ignored here, so the link is cleared through
             ' tiposdocumentosCOAS.
             If (Not (value) Is Nothing) Then
-                CType(Me,System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of tiposdocumentosCOAS)("BRISATRAModel.FK_coeficientesfases_tiposdocumentosCOAS", "tiposdocumentosCOAS", value)
+                CType(Me,System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of tiposdocumentosCOAS)("BRISATRAModel.FK_coeficientesfases_tiposdocumentosCOAS", "tiposdocumentosCOAS", value)
             End If
         End Set
     End Property

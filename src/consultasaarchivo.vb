@@ -4,10 +4,10 @@
 ''' the navigation properties can form cycles without being written out twice.
 ''' </summary>
 <System.Serializable()>
-<System.Data.Objects.DataClasses.EdmEntityType(NamespaceName:="BRISATRAModel", Name:="consultasaarchivo")>
+<System.Data.Entity.Core.Objects.DataClasses.EdmEntityType(NamespaceName:="BRISATRAModel", Name:="consultasaarchivo")>
 <System.Runtime.Serialization.DataContractAttribute(IsReference:=True)>
 Public Class consultasaarchivo
-    Inherits System.Data.Objects.DataClasses.EntityObject
+    Inherits System.Data.Entity.Core.Objects.DataClasses.EntityObject
 
     ''' <summary>
     ''' Backing fields for the mapped properties. Assigning them directly bypasses both change
@@ -86,7 +86,7 @@ Public Class consultasaarchivo
     ''' <summary>
     ''' The entity key. It is non-nullable and, once the entity is tracked, fixed.
     ''' </summary>
-    <System.Data.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=True, IsNullable:=False)>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=True, IsNullable:=False)>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property idConsultaAArchivo As Integer
         Get
@@ -97,13 +97,13 @@ Public Class consultasaarchivo
             ' tracked entity change, so reassigning the same key is treated as no change at all.
             If Not (_idConsultaAArchivo = value) Then
                 ReportPropertyChanging("idConsultaAArchivo")
-                _idConsultaAArchivo = System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idConsultaAArchivo")
+                _idConsultaAArchivo = System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idConsultaAArchivo")
                 ReportPropertyChanged("idConsultaAArchivo")
             End If
         End Set
     End Property
 
-    <System.Data.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=False)>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=False)>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property idRegistroEntrada As Integer
         Get
@@ -113,12 +113,12 @@ Public Class consultasaarchivo
             ' Unlike the key, every non-key setter reports a change on each assignment, even when
             ' the new value equals the old one.
             ReportPropertyChanging("idRegistroEntrada")
-            _idRegistroEntrada = System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idRegistroEntrada")
+            _idRegistroEntrada = System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idRegistroEntrada")
             ReportPropertyChanged("idRegistroEntrada")
         End Set
     End Property
 
-    <System.Data.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=False)>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=False)>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property CodigoPostal As String
         Get
@@ -129,7 +129,7 @@ Public Class consultasaarchivo
             ' Passing False to SetValidValue marks the value as non-nullable, so assigning Nothing
             ' throws ConstraintException instead of storing it. CodigoMunicipio, Domicilio,
             ' ReferenciaCatastral and UsoDelEdificio follow the same rule.
-            _CodigoPostal = System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, False, "CodigoPostal")
+            _CodigoPostal = System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, False, "CodigoPostal")
             ReportPropertyChanged("CodigoPostal")
         End Set
     End Property
@@ -138,7 +138,7 @@ Public Class consultasaarchivo
     ''' Looked up by RellenaDatosTmp to fill PoblacionTMP and ProvinciaTMP. Because it is
     ''' non-nullable, that lookup always has a code to search for.
     ''' </summary>
-    <System.Data.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=False)>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=False)>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property CodigoMunicipio As String
         Get
@@ -146,12 +146,12 @@ Public Class consultasaarchivo
         End Get
         Set(ByVal value As String)
             ReportPropertyChanging("CodigoMunicipio")
-            _CodigoMunicipio = System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, False, "CodigoMunicipio")
+            _CodigoMunicipio = System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, False, "CodigoMunicipio")
             ReportPropertyChanged("CodigoMunicipio")
         End Set
     End Property
 
-    <System.Data.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=False)>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=False)>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property idTipoDomicilio As Integer
         Get
@@ -159,12 +159,12 @@ Public Class consultasaarchivo
         End Get
         Set(ByVal value As Integer)
             ReportPropertyChanging("idTipoDomicilio")
-            _idTipoDomicilio = System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idTipoDomicilio")
+            _idTipoDomicilio = System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idTipoDomicilio")
             ReportPropertyChanged("idTipoDomicilio")
         End Set
     End Property
 
-    <System.Data.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=False)>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=False)>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property Domicilio As String
         Get
@@ -172,12 +172,12 @@ Public Class consultasaarchivo
         End Get
         Set(ByVal value As String)
             ReportPropertyChanging("Domicilio")
-            _Domicilio = System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, False, "Domicilio")
+            _Domicilio = System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, False, "Domicilio")
             ReportPropertyChanged("Domicilio")
         End Set
     End Property
 
-    <System.Data.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=False)>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=False)>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property ReferenciaCatastral As String
         Get
@@ -185,12 +185,12 @@ Public Class consultasaarchivo
         End Get
         Set(ByVal value As String)
             ReportPropertyChanging("ReferenciaCatastral")
-            _ReferenciaCatastral = System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, False, "ReferenciaCatastral")
+            _ReferenciaCatastral = System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, False, "ReferenciaCatastral")
             ReportPropertyChanged("ReferenciaCatastral")
         End Set
     End Property
 
-    <System.Data.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=True)>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=True)>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property ArquitectoAutor As String
         Get
@@ -200,12 +200,12 @@ Public Class consultasaarchivo
             ReportPropertyChanging("ArquitectoAutor")
             ' Passing True lets Nothing be stored. This applies to every string whose attribute
             ' says IsNullable:=True.
-            _ArquitectoAutor = System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ArquitectoAutor")
+            _ArquitectoAutor = System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ArquitectoAutor")
             ReportPropertyChanged("ArquitectoAutor")
         End Set
     End Property
 
-    <System.Data.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=True)>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=True)>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property PromotorOriginal As String
         Get
@@ -213,12 +213,12 @@ Public Class consultasaarchivo
         End Get
         Set(ByVal value As String)
             ReportPropertyChanging("PromotorOriginal")
-            _PromotorOriginal = System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "PromotorOriginal")
+            _PromotorOriginal = System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "PromotorOriginal")
             ReportPropertyChanged("PromotorOriginal")
         End Set
     End Property
 
-    <System.Data.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=True)>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=True)>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property NumeroExpedienteVisado As String
         Get
@@ -226,12 +226,12 @@ Public Class consultasaarchivo
         End Get
         Set(ByVal value As String)
             ReportPropertyChanging("NumeroExpedienteVisado")
-            _NumeroExpedienteVisado = System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NumeroExpedienteVisado")
+            _NumeroExpedienteVisado = System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NumeroExpedienteVisado")
             ReportPropertyChanged("NumeroExpedienteVisado")
         End Set
     End Property
 
-    <System.Data.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=False)>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=False)>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property UsoDelEdificio As String
         Get
@@ -239,12 +239,12 @@ Public Class consultasaarchivo
         End Get
         Set(ByVal value As String)
             ReportPropertyChanging("UsoDelEdificio")
-            _UsoDelEdificio = System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, False, "UsoDelEdificio")
+            _UsoDelEdificio = System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, False, "UsoDelEdificio")
             ReportPropertyChanged("UsoDelEdificio")
         End Set
     End Property
 
-    <System.Data.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=False)>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=False)>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property CopiaDocumentoCotejada As Boolean
         Get
@@ -252,12 +252,12 @@ Public Class consultasaarchivo
         End Get
         Set(ByVal value As Boolean)
             ReportPropertyChanging("CopiaDocumentoCotejada")
-            _CopiaDocumentoCotejada = System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "CopiaDocumentoCotejada")
+            _CopiaDocumentoCotejada = System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "CopiaDocumentoCotejada")
             ReportPropertyChanged("CopiaDocumentoCotejada")
         End Set
     End Property
 
-    <System.Data.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=False)>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=False)>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property CopiaDocumentoNoCotejada As Boolean
         Get
@@ -265,7 +265,7 @@ Public Class consultasaarchivo
         End Get
         Set(ByVal value As Boolean)
             ReportPropertyChanging("CopiaDocumentoNoCotejada")
-            _CopiaDocumentoNoCotejada = System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "CopiaDocumentoNoCotejada")
+            _CopiaDocumentoNoCotejada = System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "CopiaDocumentoNoCotejada")
             ReportPropertyChanged("CopiaDocumentoNoCotejada")
         End Set
     End Property
@@ -273,7 +273,7 @@ Public Class consultasaarchivo
     ''' <summary>
     ''' Set when a consultation of the archive is requested, as opposed to the two kinds of copy.
     ''' </summary>
-    <System.Data.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=False)>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=False)>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property Consulta As Boolean
         Get
@@ -281,7 +281,7 @@ Public Class consultasaarchivo
         End Get
         Set(ByVal value As Boolean)
             ReportPropertyChanging("Consulta")
-            _Consulta = System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "Consulta")
+            _Consulta = System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "Consulta")
             ReportPropertyChanged("Consulta")
         End Set
     End Property
@@ -290,7 +290,7 @@ Public Class consultasaarchivo
     ''' Nullable because a request may not be tied to a work item. Nothing clears the link at the
     ''' scalar level.
     ''' </summary>
-    <System.Data.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=True)>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=True)>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property idTrabajo As System.Nullable(Of Integer)
         Get
@@ -298,7 +298,7 @@ Public Class consultasaarchivo
         End Get
         Set(ByVal value As System.Nullable(Of Integer))
             ReportPropertyChanging("idTrabajo")
-            _idTrabajo = System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idTrabajo")
+            _idTrabajo = System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idTrabajo")
             ReportPropertyChanged("idTrabajo")
         End Set
     End Property
@@ -306,7 +306,7 @@ Public Class consultasaarchivo
     ''' <summary>
     ''' Required integer, with no nullable form, so a record always carries a requester type.
     ''' </summary>
-    <System.Data.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=False)>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=False)>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property TipoSolicitante As Integer
         Get
@@ -314,12 +314,12 @@ Public Class consultasaarchivo
         End Get
         Set(ByVal value As Integer)
             ReportPropertyChanging("TipoSolicitante")
-            _TipoSolicitante = System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "TipoSolicitante")
+            _TipoSolicitante = System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "TipoSolicitante")
             ReportPropertyChanged("TipoSolicitante")
         End Set
     End Property
 
-    <System.Data.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=True)>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=True)>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property CIFFactura As String
         Get
@@ -327,12 +327,12 @@ Public Class consultasaarchivo
         End Get
         Set(ByVal value As String)
             ReportPropertyChanging("CIFFactura")
-            _CIFFactura = System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "CIFFactura")
+            _CIFFactura = System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "CIFFactura")
             ReportPropertyChanged("CIFFactura")
         End Set
     End Property
 
-    <System.Data.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=True)>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=True)>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property RazonSocialFactura As String
         Get
@@ -340,12 +340,12 @@ Public Class consultasaarchivo
         End Get
         Set(ByVal value As String)
             ReportPropertyChanging("RazonSocialFactura")
-            _RazonSocialFactura = System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "RazonSocialFactura")
+            _RazonSocialFactura = System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "RazonSocialFactura")
             ReportPropertyChanged("RazonSocialFactura")
         End Set
     End Property
 
-    <System.Data.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=True)>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=True)>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property idTipoDireccionFactura As System.Nullable(Of Integer)
         Get
@@ -353,12 +353,12 @@ Public Class consultasaarchivo
         End Get
         Set(ByVal value As System.Nullable(Of Integer))
             ReportPropertyChanging("idTipoDireccionFactura")
-            _idTipoDireccionFactura = System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idTipoDireccionFactura")
+            _idTipoDireccionFactura = System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idTipoDireccionFactura")
             ReportPropertyChanged("idTipoDireccionFactura")
         End Set
     End Property
 
-    <System.Data.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=True)>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=True)>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property DomicilioFactura As String
         Get
@@ -366,12 +366,12 @@ Public Class consultasaarchivo
         End Get
         Set(ByVal value As String)
             ReportPropertyChanging("DomicilioFactura")
-            _DomicilioFactura = System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "DomicilioFactura")
+            _DomicilioFactura = System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "DomicilioFactura")
             ReportPropertyChanged("DomicilioFactura")
         End Set
     End Property
 
-    <System.Data.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=True)>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=True)>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property CodigoPostalFactura As String
         Get
@@ -379,12 +379,12 @@ Public Class consultasaarchivo
         End Get
         Set(ByVal value As String)
             ReportPropertyChanging("CodigoPostalFactura")
-            _CodigoPostalFactura = System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "CodigoPostalFactura")
+            _CodigoPostalFactura = System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "CodigoPostalFactura")
             ReportPropertyChanged("CodigoPostalFactura")
         End Set
     End Property
 
-    <System.Data.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=True)>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=True)>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property ProvinciaFactura As String
         Get
@@ -392,12 +392,12 @@ Public Class consultasaarchivo
         End Get
         Set(ByVal value As String)
             ReportPropertyChanging("ProvinciaFactura")
-            _ProvinciaFactura = System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ProvinciaFactura")
+            _ProvinciaFactura = System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ProvinciaFactura")
             ReportPropertyChanged("ProvinciaFactura")
         End Set
     End Property
 
-    <System.Data.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=True)>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=True)>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property PoblacionFactura As String
         Get
@@ -405,12 +405,12 @@ Public Class consultasaarchivo
         End Get
         Set(ByVal value As String)
             ReportPropertyChanging("PoblacionFactura")
-            _PoblacionFactura = System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "PoblacionFactura")
+            _PoblacionFactura = System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "PoblacionFactura")
             ReportPropertyChanged("PoblacionFactura")
         End Set
     End Property
 
-    <System.Data.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=True)>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=True)>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property CIFRepresentante As String
         Get
@@ -418,12 +418,12 @@ Public Class consultasaarchivo
         End Get
         Set(ByVal value As String)
             ReportPropertyChanging("CIFRepresentante")
-            _CIFRepresentante = System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "CIFRepresentante")
+            _CIFRepresentante = System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "CIFRepresentante")
             ReportPropertyChanged("CIFRepresentante")
         End Set
     End Property
 
-    <System.Data.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=True)>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=True)>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property RazonSocialRepresentante As String
         Get
@@ -431,7 +431,7 @@ Public Class consultasaarchivo
         End Get
         Set(ByVal value As String)
             ReportPropertyChanging("RazonSocialRepresentante")
-            _RazonSocialRepresentante = System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "RazonSocialRepresentante")
+            _RazonSocialRepresentante = System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "RazonSocialRepresentante")
             ReportPropertyChanged("RazonSocialRepresentante")
         End Set
     End Property
@@ -441,7 +441,7 @@ Public Class consultasaarchivo
     ''' ProvinciaFacturaTMP. It may be Nothing, in which case the billing names keep their previous
     ''' values.
     ''' </summary>
-    <System.Data.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=True)>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=True)>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property CodigoMunicipioFactura As String
         Get
@@ -449,12 +449,12 @@ Public Class consultasaarchivo
         End Get
         Set(ByVal value As String)
             ReportPropertyChanging("CodigoMunicipioFactura")
-            _CodigoMunicipioFactura = System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "CodigoMunicipioFactura")
+            _CodigoMunicipioFactura = System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "CodigoMunicipioFactura")
             ReportPropertyChanged("CodigoMunicipioFactura")
         End Set
     End Property
 
-    <System.Data.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=True)>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=True)>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property idUbicacion As Integer?
         Get
@@ -462,12 +462,12 @@ Public Class consultasaarchivo
         End Get
         Set(ByVal value As Integer?)
             ReportPropertyChanging("idUbicacion")
-            _idUbicacion = System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idUbicacion")
+            _idUbicacion = System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idUbicacion")
             ReportPropertyChanged("idUbicacion")
         End Set
     End Property
 
-    <System.Data.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=True)>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=True)>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property FechaAbono As System.Nullable(Of Date)
         Get
@@ -475,7 +475,7 @@ Public Class consultasaarchivo
         End Get
         Set(ByVal value As System.Nullable(Of Date))
             ReportPropertyChanging("FechaAbono")
-            _FechaAbono = System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaAbono")
+            _FechaAbono = System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaAbono")
             ReportPropertyChanged("FechaAbono")
         End Set
     End Property
@@ -489,13 +489,13 @@ Public Class consultasaarchivo
     ''' </summary>
     <System.Xml.Serialization.XmlIgnoreAttribute(), System.Xml.Serialization.SoapIgnoreAttribute()>
     <System.Runtime.Serialization.DataMemberAttribute()>
-    <System.Data.Objects.DataClasses.EdmRelationshipNavigationProperty("BRISATRAModel", "FK_consultasaarchivo_Enumeraciones_TipoDomicilio", "Enumeraciones")>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationProperty("BRISATRAModel", "FK_consultasaarchivo_Enumeraciones_TipoDomicilio", "Enumeraciones")>
     Public Property Enumeraciones() As norviVan.Enumeraciones
         Get
-            Return DirectCast(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of norviVan.Enumeraciones)("BRISATRAModel.FK_consultasaarchivo_Enumeraciones_TipoDomicilio", "Enumeraciones").Value
+            Return DirectCast(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of norviVan.Enumeraciones)("BRISATRAModel.FK_consultasaarchivo_Enumeraciones_TipoDomicilio", "Enumeraciones").Value
         End Get
         Set(ByVal value As norviVan.Enumeraciones)
-            DirectCast(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of norviVan.Enumeraciones)("BRISATRAModel.FK_consultasaarchivo_Enumeraciones_TipoDomicilio", "Enumeraciones").Value = value
+            DirectCast(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of norviVan.Enumeraciones)("BRISATRAModel.FK_consultasaarchivo_Enumeraciones_TipoDomicilio", "Enumeraciones").Value = value
         End Set
     End Property
     ''' <summary>
@@ -506,13 +506,13 @@ Public Class consultasaarchivo
     ''' </summary>
     <System.ComponentModel.Browsable(False)>
     <System.Runtime.Serialization.DataMemberAttribute()>
-    Public Property EnumeracionesReference() As System.Data.Objects.DataClasses.EntityReference(Of norviVan.Enumeraciones)
+    Public Property EnumeracionesReference() As System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of norviVan.Enumeraciones)
         Get
-            Return DirectCast(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of norviVan.Enumeraciones)("BRISATRAModel.FK_consultasaarchivo_Enumeraciones_TipoDomicilio", "Enumeraciones")
+            Return DirectCast(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of norviVan.Enumeraciones)("BRISATRAModel.FK_consultasaarchivo_Enumeraciones_TipoDomicilio", "Enumeraciones")
         End Get
-        Set(ByVal value As System.Data.Objects.DataClasses.EntityReference(Of norviVan.Enumeraciones))
+        Set(ByVal value As System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of norviVan.Enumeraciones))
             If (Not (value) Is Nothing) Then
-                DirectCast(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of norviVan.Enumeraciones)("BRISATRAModel.FK_consultasaarchivo_Enumeraciones_TipoDomicilio", "Enumeraciones", value)
+                DirectCast(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of norviVan.Enumeraciones)("BRISATRAModel.FK_consultasaarchivo_Enumeraciones_TipoDomicilio", "Enumeraciones", value)
             End If
         End Set
     End Property
@@ -521,24 +521,24 @@ Public Class consultasaarchivo
     ''' </summary>
     <System.Xml.Serialization.XmlIgnoreAttribute(), System.Xml.Serialization.SoapIgnoreAttribute()>
     <System.Runtime.Serialization.DataMemberAttribute()>
-    <System.Data.Objects.DataClasses.EdmRelationshipNavigationProperty("BRISATRAModel", "FK_consultasaarchivo_Enumeraciones_TipoDomicilioFacturacion", "Enumeraciones")>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationProperty("BRISATRAModel", "FK_consultasaarchivo_Enumeraciones_TipoDomicilioFacturacion", "Enumeraciones")>
     Public Property Enumeraciones1() As norviVan.Enumeraciones
         Get
-            Return DirectCast(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of norviVan.Enumeraciones)("BRISATRAModel.FK_consultasaarchivo_Enumeraciones_TipoDomicilioFacturacion", "Enumeraciones").Value
+            Return DirectCast(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of norviVan.Enumeraciones)("BRISATRAModel.FK_consultasaarchivo_Enumeraciones_TipoDomicilioFacturacion", "Enumeraciones").Value
         End Get
         Set(ByVal value As norviVan.Enumeraciones)
-            DirectCast(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of norviVan.Enumeraciones)("BRISATRAModel.FK_consultasaarchivo_Enumeraciones_TipoDomicilioFacturacion", "Enumeraciones").Value = value
+            DirectCast(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of norviVan.Enumeraciones)("BRISATRAModel.FK_consultasaarchivo_Enumeraciones_TipoDomicilioFacturacion", "Enumeraciones").Value = value
         End Set
     End Property
     <System.ComponentModel.Browsable(False)>
     <System.Runtime.Serialization.DataMemberAttribute()>
-    Public Property Enumeraciones1Reference() As System.Data.Objects.DataClasses.EntityReference(Of norviVan.Enumeraciones)
+    Public Property Enumeraciones1Reference() As System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of norviVan.Enumeraciones)
         Get
-            Return DirectCast(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of norviVan.Enumeraciones)("BRISATRAModel.FK_consultasaarchivo_Enumeraciones_TipoDomicilioFacturacion", "Enumeraciones")
+            Return DirectCast(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of norviVan.Enumeraciones)("BRISATRAModel.FK_consultasaarchivo_Enumeraciones_TipoDomicilioFacturacion", "Enumeraciones")
         End Get
-        Set(ByVal value As System.Data.Objects.DataClasses.EntityReference(Of norviVan.Enumeraciones))
+        Set(ByVal value As System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of norviVan.Enumeraciones))
             If (Not (value) Is Nothing) Then
-                DirectCast(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of norviVan.Enumeraciones)("BRISATRAModel.FK_consultasaarchivo_Enumeraciones_TipoDomicilioFacturacion", "Enumeraciones", value)
+                DirectCast(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of norviVan.Enumeraciones)("BRISATRAModel.FK_consultasaarchivo_Enumeraciones_TipoDomicilioFacturacion", "Enumeraciones", value)
             End If
         End Set
     End Property
@@ -547,24 +547,24 @@ Public Class consultasaarchivo
     ''' </summary>
     <System.Xml.Serialization.XmlIgnoreAttribute(), System.Xml.Serialization.SoapIgnoreAttribute()>
     <System.Runtime.Serialization.DataMemberAttribute()>
-    <System.Data.Objects.DataClasses.EdmRelationshipNavigationProperty("BRISATRAModel", "FK_consultasaarchivo_Enumeraciones_Ubicacion", "Enumeraciones")>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationProperty("BRISATRAModel", "FK_consultasaarchivo_Enumeraciones_Ubicacion", "Enumeraciones")>
     Public Property Enumeraciones2() As norviVan.Enumeraciones
         Get
-            Return DirectCast(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of norviVan.Enumeraciones)("BRISATRAModel.FK_consultasaarchivo_Enumeraciones_Ubicacion", "Enumeraciones").Value
+            Return DirectCast(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of norviVan.Enumeraciones)("BRISATRAModel.FK_consultasaarchivo_Enumeraciones_Ubicacion", "Enumeraciones").Value
         End Get
         Set(ByVal value As norviVan.Enumeraciones)
-            DirectCast(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of norviVan.Enumeraciones)("BRISATRAModel.FK_consultasaarchivo_Enumeraciones_Ubicacion", "Enumeraciones").Value = value
+            DirectCast(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of norviVan.Enumeraciones)("BRISATRAModel.FK_consultasaarchivo_Enumeraciones_Ubicacion", "Enumeraciones").Value = value
         End Set
     End Property
     <System.ComponentModel.Browsable(False)>
     <System.Runtime.Serialization.DataMemberAttribute()>
-    Public Property Enumeraciones2Reference() As System.Data.Objects.DataClasses.EntityReference(Of norviVan.Enumeraciones)
+    Public Property Enumeraciones2Reference() As System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of norviVan.Enumeraciones)
         Get
-            Return DirectCast(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of norviVan.Enumeraciones)("BRISATRAModel.FK_consultasaarchivo_Enumeraciones_Ubicacion", "Enumeraciones")
+            Return DirectCast(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of norviVan.Enumeraciones)("BRISATRAModel.FK_consultasaarchivo_Enumeraciones_Ubicacion", "Enumeraciones")
         End Get
-        Set(ByVal value As System.Data.Objects.DataClasses.EntityReference(Of norviVan.Enumeraciones))
+        Set(ByVal value As System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of norviVan.Enumeraciones))
             If (Not (value) Is Nothing) Then
-                DirectCast(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of norviVan.Enumeraciones)("BRISATRAModel.FK_consultasaarchivo_Enumeraciones_Ubicacion", "Enumeraciones", value)
+                DirectCast(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of norviVan.Enumeraciones)("BRISATRAModel.FK_consultasaarchivo_Enumeraciones_Ubicacion", "Enumeraciones", value)
             End If
         End Set
     End Property
@@ -575,47 +575,47 @@ Public Class consultasaarchivo
     ''' </summary>
     <System.Xml.Serialization.XmlIgnoreAttribute(), System.Xml.Serialization.SoapIgnoreAttribute()>
     <System.Runtime.Serialization.DataMemberAttribute()>
-    <System.Data.Objects.DataClasses.EdmRelationshipNavigationProperty("BRISATRAModel", "FK_consultasaarchivo_Municipios", "Municipios")>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationProperty("BRISATRAModel", "FK_consultasaarchivo_Municipios", "Municipios")>
     Public Property Municipios() As norviVan.Municipios
         Get
-            Return DirectCast(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of norviVan.Municipios)("BRISATRAModel.FK_consultasaarchivo_Municipios", "Municipios").Value
+            Return DirectCast(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of norviVan.Municipios)("BRISATRAModel.FK_consultasaarchivo_Municipios", "Municipios").Value
         End Get
         Set(ByVal value As norviVan.Municipios)
-            DirectCast(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of norviVan.Municipios)("BRISATRAModel.FK_consultasaarchivo_Municipios", "Municipios").Value = value
+            DirectCast(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of norviVan.Municipios)("BRISATRAModel.FK_consultasaarchivo_Municipios", "Municipios").Value = value
         End Set
     End Property
     <System.ComponentModel.Browsable(False)>
     <System.Runtime.Serialization.DataMemberAttribute()>
-    Public Property MunicipiosReference() As System.Data.Objects.DataClasses.EntityReference(Of norviVan.Municipios)
+    Public Property MunicipiosReference() As System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of norviVan.Municipios)
         Get
-            Return DirectCast(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of norviVan.Municipios)("BRISATRAModel.FK_consultasaarchivo_Municipios", "Municipios")
+            Return DirectCast(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of norviVan.Municipios)("BRISATRAModel.FK_consultasaarchivo_Municipios", "Municipios")
         End Get
-        Set(ByVal value As System.Data.Objects.DataClasses.EntityReference(Of norviVan.Municipios))
+        Set(ByVal value As System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of norviVan.Municipios))
             If (Not (value) Is Nothing) Then
-                DirectCast(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of norviVan.Municipios)("BRISATRAModel.FK_consultasaarchivo_Municipios", "Municipios", value)
+                DirectCast(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of norviVan.Municipios)("BRISATRAModel.FK_consultasaarchivo_Municipios", "Municipios", value)
             End If
         End Set
     End Property
     <System.Xml.Serialization.XmlIgnoreAttribute(), System.Xml.Serialization.SoapIgnoreAttribute()>
     <System.Runtime.Serialization.DataMemberAttribute()>
-    <System.Data.Objects.DataClasses.EdmRelationshipNavigationProperty("BRISATRAModel", "FK_consultasaarchivo_Municipios_Fra", "Municipios")>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationProperty("BRISATRAModel", "FK_consultasaarchivo_Municipios_Fra", "Municipios")>
     Public Property Municipios1() As norviVan.Municipios
         Get
-            Return DirectCast(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of norviVan.Municipios)("BRISATRAModel.FK_consultasaarchivo_Municipios_Fra", "Municipios").Value
+            Return DirectCast(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of norviVan.Municipios)("BRISATRAModel.FK_consultasaarchivo_Municipios_Fra", "Municipios").Value
         End Get
         Set(ByVal value As norviVan.Municipios)
-            DirectCast(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of norviVan.Municipios)("BRISATRAModel.FK_consultasaarchivo_Municipios_Fra", "Municipios").Value = value
+            DirectCast(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of norviVan.Municipios)("BRISATRAModel.FK_consultasaarchivo_Municipios_Fra", "Municipios").Value = value
         End Set
     End Property
     <System.ComponentModel.Browsable(False)>
     <System.Runtime.Serialization.DataMemberAttribute()>
-    Public Property Municipios1Reference() As System.Data.Objects.DataClasses.EntityReference(Of norviVan.Municipios)
+    Public Property Municipios1Reference() As System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of norviVan.Municipios)
         Get
-            Return DirectCast(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of norviVan.Municipios)("BRISATRAModel.FK_consultasaarchivo_Municipios_Fra", "Municipios")
+            Return DirectCast(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of norviVan.Municipios)("BRISATRAModel.FK_consultasaarchivo_Municipios_Fra", "Municipios")
         End Get
-        Set(ByVal value As System.Data.Objects.DataClasses.EntityReference(Of norviVan.Municipios))
+        Set(ByVal value As System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of norviVan.Municipios))
             If (Not (value) Is Nothing) Then
-                DirectCast(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of norviVan.Municipios)("BRISATRAModel.FK_consultasaarchivo_Municipios_Fra", "Municipios", value)
+                DirectCast(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of norviVan.Municipios)("BRISATRAModel.FK_consultasaarchivo_Municipios_Fra", "Municipios", value)
             End If
         End Set
     End Property
@@ -624,24 +624,24 @@ Public Class consultasaarchivo
     ''' </summary>
     <System.Xml.Serialization.XmlIgnoreAttribute(), System.Xml.Serialization.SoapIgnoreAttribute()>
     <System.Runtime.Serialization.DataMemberAttribute()>
-    <System.Data.Objects.DataClasses.EdmRelationshipNavigationProperty("BRISATRAModel", "FK_consultasaarchivo_RegistroEntrada", "RegistroEntrada")>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationProperty("BRISATRAModel", "FK_consultasaarchivo_RegistroEntrada", "RegistroEntrada")>
     Public Property RegistroEntrada() As norviVan.RegistroEntrada
         Get
-            Return DirectCast(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of norviVan.RegistroEntrada)("BRISATRAModel.FK_consultasaarchivo_RegistroEntrada", "RegistroEntrada").Value
+            Return DirectCast(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of norviVan.RegistroEntrada)("BRISATRAModel.FK_consultasaarchivo_RegistroEntrada", "RegistroEntrada").Value
         End Get
         Set(ByVal value As norviVan.RegistroEntrada)
-            DirectCast(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of norviVan.RegistroEntrada)("BRISATRAModel.FK_consultasaarchivo_RegistroEntrada", "RegistroEntrada").Value = value
+            DirectCast(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of norviVan.RegistroEntrada)("BRISATRAModel.FK_consultasaarchivo_RegistroEntrada", "RegistroEntrada").Value = value
         End Set
     End Property
     <System.ComponentModel.Browsable(False)>
     <System.Runtime.Serialization.DataMemberAttribute()>
-    Public Property RegistroEntradaReference() As System.Data.Objects.DataClasses.EntityReference(Of norviVan.RegistroEntrada)
+    Public Property RegistroEntradaReference() As System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of norviVan.RegistroEntrada)
         Get
-            Return DirectCast(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of norviVan.RegistroEntrada)("BRISATRAModel.FK_consultasaarchivo_RegistroEntrada", "RegistroEntrada")
+            Return DirectCast(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of norviVan.RegistroEntrada)("BRISATRAModel.FK_consultasaarchivo_RegistroEntrada", "RegistroEntrada")
         End Get
-        Set(ByVal value As System.Data.Objects.DataClasses.EntityReference(Of norviVan.RegistroEntrada))
+        Set(ByVal value As System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of norviVan.RegistroEntrada))
             If (Not (value) Is Nothing) Then
-                DirectCast(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of norviVan.RegistroEntrada)("BRISATRAModel.FK_consultasaarchivo_RegistroEntrada", "RegistroEntrada", value)
+                DirectCast(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of norviVan.RegistroEntrada)("BRISATRAModel.FK_consultasaarchivo_RegistroEntrada", "RegistroEntrada", value)
             End If
         End Set
     End Property
@@ -651,24 +651,24 @@ Public Class consultasaarchivo
     ''' </summary>
     <System.Xml.Serialization.XmlIgnoreAttribute(), System.Xml.Serialization.SoapIgnoreAttribute()>
     <System.Runtime.Serialization.DataMemberAttribute()>
-    <System.Data.Objects.DataClasses.EdmRelationshipNavigationProperty("BRISATRAModel", "FK_consultasaarchivo_Trabajos", "Trabajos")>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationProperty("BRISATRAModel", "FK_consultasaarchivo_Trabajos", "Trabajos")>
     Public Property Trabajos() As norviVan.Trabajos
         Get
-            Return DirectCast(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of norviVan.Trabajos)("BRISATRAModel.FK_consultasaarchivo_Trabajos", "Trabajos").Value
+            Return DirectCast(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of norviVan.Trabajos)("BRISATRAModel.FK_consultasaarchivo_Trabajos", "Trabajos").Value
         End Get
         Set(ByVal value As norviVan.Trabajos)
-            DirectCast(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of norviVan.Trabajos)("BRISATRAModel.FK_consultasaarchivo_Trabajos", "Trabajos").Value = value
+            DirectCast(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of norviVan.Trabajos)("BRISATRAModel.FK_consultasaarchivo_Trabajos", "Trabajos").Value = value
         End Set
     End Property
     <System.ComponentModel.Browsable(False)>
     <System.Runtime.Serialization.DataMemberAttribute()>
-    Public Property TrabajosReference() As System.Data.Objects.DataClasses.EntityReference(Of norviVan.Trabajos)
+    Public Property TrabajosReference() As System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of norviVan.Trabajos)
         Get
-            Return DirectCast(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of norviVan.Trabajos)("BRISATRAModel.FK_consultasaarchivo_Trabajos", "Trabajos")
+            Return DirectCast(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of norviVan.Trabajos)("BRISATRAModel.FK_consultasaarchivo_Trabajos", "Trabajos")
         End Get
-        Set(ByVal value As System.Data.Objects.DataClasses.EntityReference(Of norviVan.Trabajos))
+        Set(ByVal value As System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of norviVan.Trabajos))
             If (Not (value) Is Nothing) Then
-                DirectCast(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of norviVan.Trabajos)("BRISATRAModel.FK_consultasaarchivo_Trabajos", "Trabajos", value)
+                DirectCast(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of norviVan.Trabajos)("BRISATRAModel.FK_consultasaarchivo_Trabajos", "Trabajos", value)
             End If
         End Set
     End Property

@@ -1,7 +1,7 @@
 Imports System.ComponentModel
 Imports System.Data.Entity
 Imports System.Data.Entity.Migrations
-Imports System.Data.Objects.DataClasses
+Imports System.Data.Entity.Core.Objects.DataClasses
 Imports System.Runtime.Serialization
 Imports System.Xml.Serialization
 

@@ -4,11 +4,11 @@
 ''' IsReference on the data contract keeps object references during serialization, so related
 ''' entities that point back to this one do not recurse endlessly.
 ''' </summary>
-<Global.System.Data.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="desgloseusos"),  _
+<Global.System.Data.Entity.Core.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="desgloseusos"),  _
  Global.System.Serializable(),  _
  Global.System.Runtime.Serialization.DataContractAttribute(IsReference:=true)>  _
 Public Class desgloseusos
-    Inherits Global.System.Data.Objects.DataClasses.EntityObject
+    Inherits Global.System.Data.Entity.Core.Objects.DataClasses.EntityObject
     '''<summary>
     ''' Crear un objeto desgloseusos.
     '''</summary>
@@ -55,7 +55,7 @@ Public Class desgloseusos
         desgloseusos.CoeficienteGradoReforma = coeficienteGradoReforma
         Return desgloseusos
     End Function
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property idDesglose() As Integer
         Get
@@ -67,13 +67,13 @@ Public Class desgloseusos
             ' by a context, so this setter must stay guarded while the others are not.
             If (Me._idDesglose <> value) Then
                 Me.ReportPropertyChanging("idDesglose")
-                Me._idDesglose = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idDesglose")
+                Me._idDesglose = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idDesglose")
                 Me.ReportPropertyChanged("idDesglose")
             End If
         End Set
     End Property
     Private _idDesglose As Integer
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property Cantidad() As Double
         Get
@@ -84,7 +84,7 @@ Public Class desgloseusos
             ' property already holds still reports a change, so a tracked entity gets this
             ' property marked modified and included in the next save.
             Me.ReportPropertyChanging("Cantidad")
-            Me._Cantidad = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "Cantidad")
+            Me._Cantidad = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "Cantidad")
             Me.ReportPropertyChanged("Cantidad")
         End Set
     End Property
@@ -93,7 +93,7 @@ Public Class desgloseusos
     ''' This is the only nullable scalar on the entity and the only one Createdesgloseusos does not
     ''' set. Code reading it must handle Nothing.
     ''' </summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property idPrecioReferencia() As Global.System.Nullable(Of Integer)
         Get
@@ -101,12 +101,12 @@ Public Class desgloseusos
         End Get
         Set
             Me.ReportPropertyChanging("idPrecioReferencia")
-            Me._idPrecioReferencia = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idPrecioReferencia")
+            Me._idPrecioReferencia = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idPrecioReferencia")
             Me.ReportPropertyChanged("idPrecioReferencia")
         End Set
     End Property
     Private _idPrecioReferencia As Global.System.Nullable(Of Integer)
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property Modulo() As Double
         Get
@@ -114,12 +114,12 @@ Public Class desgloseusos
         End Get
         Set
             Me.ReportPropertyChanging("Modulo")
-            Me._Modulo = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "Modulo")
+            Me._Modulo = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "Modulo")
             Me.ReportPropertyChanged("Modulo")
         End Set
     End Property
     Private _Modulo As Double
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property PrecioModulo() As Double
         Get
@@ -127,12 +127,12 @@ Public Class desgloseusos
         End Get
         Set
             Me.ReportPropertyChanging("PrecioModulo")
-            Me._PrecioModulo = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "PrecioModulo")
+            Me._PrecioModulo = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "PrecioModulo")
             Me.ReportPropertyChanged("PrecioModulo")
         End Set
     End Property
     Private _PrecioModulo As Double
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property ReformaNuevaPlanta() As Boolean
         Get
@@ -140,12 +140,12 @@ Public Class desgloseusos
         End Get
         Set
             Me.ReportPropertyChanging("ReformaNuevaPlanta")
-            Me._ReformaNuevaPlanta = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "ReformaNuevaPlanta")
+            Me._ReformaNuevaPlanta = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "ReformaNuevaPlanta")
             Me.ReportPropertyChanged("ReformaNuevaPlanta")
         End Set
     End Property
     Private _ReformaNuevaPlanta As Boolean
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property ReformaCambioUso() As Boolean
         Get
@@ -153,12 +153,12 @@ Public Class desgloseusos
         End Get
         Set
             Me.ReportPropertyChanging("ReformaCambioUso")
-            Me._ReformaCambioUso = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "ReformaCambioUso")
+            Me._ReformaCambioUso = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "ReformaCambioUso")
             Me.ReportPropertyChanged("ReformaCambioUso")
         End Set
     End Property
     Private _ReformaCambioUso As Boolean
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property ReformaCimentacionoEstructuras() As Boolean
         Get
@@ -166,12 +166,12 @@ Public Class desgloseusos
         End Get
         Set
             Me.ReportPropertyChanging("ReformaCimentacionoEstructuras")
-            Me._ReformaCimentacionoEstructuras = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "ReformaCimentacionoEstructuras")
+            Me._ReformaCimentacionoEstructuras = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "ReformaCimentacionoEstructuras")
             Me.ReportPropertyChanged("ReformaCimentacionoEstructuras")
         End Set
     End Property
     Private _ReformaCimentacionoEstructuras As Boolean
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property ReformaInstalaciones() As Boolean
         Get
@@ -179,12 +179,12 @@ Public Class desgloseusos
         End Get
         Set
             Me.ReportPropertyChanging("ReformaInstalaciones")
-            Me._ReformaInstalaciones = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "ReformaInstalaciones")
+            Me._ReformaInstalaciones = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "ReformaInstalaciones")
             Me.ReportPropertyChanged("ReformaInstalaciones")
         End Set
     End Property
     Private _ReformaInstalaciones As Boolean
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property ReformaEnvolvente() As Boolean
         Get
@@ -192,12 +192,12 @@ Public Class desgloseusos
         End Get
         Set
             Me.ReportPropertyChanging("ReformaEnvolvente")
-            Me._ReformaEnvolvente = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "ReformaEnvolvente")
+            Me._ReformaEnvolvente = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "ReformaEnvolvente")
             Me.ReportPropertyChanged("ReformaEnvolvente")
         End Set
     End Property
     Private _ReformaEnvolvente As Boolean
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property ReformaDistribucionMenor25() As Boolean
         Get
@@ -205,12 +205,12 @@ Public Class desgloseusos
         End Get
         Set
             Me.ReportPropertyChanging("ReformaDistribucionMenor25")
-            Me._ReformaDistribucionMenor25 = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "ReformaDistribucionMenor25")
+            Me._ReformaDistribucionMenor25 = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "ReformaDistribucionMenor25")
             Me.ReportPropertyChanged("ReformaDistribucionMenor25")
         End Set
     End Property
     Private _ReformaDistribucionMenor25 As Boolean
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property CoeficienteMedioGrupo() As Double
         Get
@@ -218,12 +218,12 @@ Public Class desgloseusos
         End Get
         Set
             Me.ReportPropertyChanging("CoeficienteMedioGrupo")
-            Me._CoeficienteMedioGrupo = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "CoeficienteMedioGrupo")
+            Me._CoeficienteMedioGrupo = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "CoeficienteMedioGrupo")
             Me.ReportPropertyChanged("CoeficienteMedioGrupo")
         End Set
     End Property
     Private _CoeficienteMedioGrupo As Double
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property PrecioVisado() As Double
         Get
@@ -231,12 +231,12 @@ Public Class desgloseusos
         End Get
         Set
             Me.ReportPropertyChanging("PrecioVisado")
-            Me._PrecioVisado = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "PrecioVisado")
+            Me._PrecioVisado = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "PrecioVisado")
             Me.ReportPropertyChanged("PrecioVisado")
         End Set
     End Property
     Private _PrecioVisado As Double
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property idCalculo() As Integer
         Get
@@ -244,12 +244,12 @@ Public Class desgloseusos
         End Get
         Set
             Me.ReportPropertyChanging("idCalculo")
-            Me._idCalculo = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idCalculo")
+            Me._idCalculo = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idCalculo")
             Me.ReportPropertyChanged("idCalculo")
         End Set
     End Property
     Private _idCalculo As Integer
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property idTipoDocumento() As Integer
         Get
@@ -257,12 +257,12 @@ Public Class desgloseusos
         End Get
         Set
             Me.ReportPropertyChanging("idTipoDocumento")
-            Me._idTipoDocumento = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idTipoDocumento")
+            Me._idTipoDocumento = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idTipoDocumento")
             Me.ReportPropertyChanged("idTipoDocumento")
         End Set
     End Property
     Private _idTipoDocumento As Integer
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property CoeficienteFase() As Integer
         Get
@@ -270,12 +270,12 @@ Public Class desgloseusos
         End Get
         Set
             Me.ReportPropertyChanging("CoeficienteFase")
-            Me._CoeficienteFase = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "CoeficienteFase")
+            Me._CoeficienteFase = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "CoeficienteFase")
             Me.ReportPropertyChanged("CoeficienteFase")
         End Set
     End Property
     Private _CoeficienteFase As Integer
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property GradoComplejidad() As Integer
         Get
@@ -283,12 +283,12 @@ Public Class desgloseusos
         End Get
         Set
             Me.ReportPropertyChanging("GradoComplejidad")
-            Me._GradoComplejidad = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "GradoComplejidad")
+            Me._GradoComplejidad = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "GradoComplejidad")
             Me.ReportPropertyChanged("GradoComplejidad")
         End Set
     End Property
     Private _GradoComplejidad As Integer
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property GradoReforma() As Integer
         Get
@@ -296,12 +296,12 @@ Public Class desgloseusos
         End Get
         Set
             Me.ReportPropertyChanging("GradoReforma")
-            Me._GradoReforma = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "GradoReforma")
+            Me._GradoReforma = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "GradoReforma")
             Me.ReportPropertyChanged("GradoReforma")
         End Set
     End Property
     Private _GradoReforma As Integer
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property CoeficienteGradoReforma() As Double
         Get
@@ -309,7 +309,7 @@ Public Class desgloseusos
         End Get
         Set
             Me.ReportPropertyChanging("CoeficienteGradoReforma")
-            Me._CoeficienteGradoReforma = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "CoeficienteGradoReforma")
+            Me._CoeficienteGradoReforma = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "CoeficienteGradoReforma")
             Me.ReportPropertyChanged("CoeficienteGradoReforma")
         End Set
     End Property
@@ -320,7 +320,7 @@ Public Class desgloseusos
     ''' XmlIgnore and SoapIgnore drop the navigation properties from XML and SOAP serialization.
     ''' DataMember keeps them in data-contract serialization.
     ''' </summary>
-    <Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_desgloseusos_calculoscostesvisado", "calculoscostesvisado"), _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_desgloseusos_calculoscostesvisado", "calculoscostesvisado"), _
      Global.System.Xml.Serialization.XmlIgnoreAttribute(), _
      Global.System.Xml.Serialization.SoapIgnoreAttribute(), _
      Global.System.Runtime.Serialization.DataMemberAttribute()> _
@@ -329,10 +329,10 @@ Public Class desgloseusos
             ' The value is read through the relationship manager, so the result depends on what
             ' the context has loaded or attached. Nothing means no related entity is currently
             ' attached, not necessarily that idCalculo has no match.
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of calculoscostesvisado)("BRISATRAModel.FK_desgloseusos_calculoscostesvisado", "calculoscostesvisado").Value
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of calculoscostesvisado)("BRISATRAModel.FK_desgloseusos_calculoscostesvisado", "calculoscostesvisado").Value
         End Get
         Set
-            CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of calculoscostesvisado)("BRISATRAModel.FK_desgloseusos_calculoscostesvisado", "calculoscostesvisado").Value = value
+            CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of calculoscostesvisado)("BRISATRAModel.FK_desgloseusos_calculoscostesvisado", "calculoscostesvisado").Value = value
         End Set
     End Property
     ''' <summary>
@@ -341,20 +341,20 @@ Public Class desgloseusos
     ''' </summary>
     <Global.System.Runtime.Serialization.DataMemberAttribute(), _
      Global.System.ComponentModel.Browsable(false)> _
-    Public Property calculoscostesvisadoReference() As Global.System.Data.Objects.DataClasses.EntityReference(Of calculoscostesvisado)
+    Public Property calculoscostesvisadoReference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of calculoscostesvisado)
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of calculoscostesvisado)("BRISATRAModel.FK_desgloseusos_calculoscostesvisado", "calculoscostesvisado")
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of calculoscostesvisado)("BRISATRAModel.FK_desgloseusos_calculoscostesvisado", "calculoscostesvisado")
         End Get
-        Set(ByVal value As Global.System.Data.Objects.DataClasses.EntityReference(Of calculoscostesvisado))
+        Set(ByVal value As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of calculoscostesvisado))
             ' Assigning Nothing is ignored, so this setter cannot remove a link. Set the
             ' navigation property to Nothing to clear it. InitializeRelatedReference accepts only
             ' a reference that is not yet tied to another entity or context.
             If value IsNot Nothing Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of calculoscostesvisado)("BRISATRAModel.FK_desgloseusos_calculoscostesvisado", "calculoscostesvisado", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of calculoscostesvisado)("BRISATRAModel.FK_desgloseusos_calculoscostesvisado", "calculoscostesvisado", value)
             End If
         End Set
     End Property
-    <Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_desgloseusos_preciosreferencia", "preciosreferencia"), _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_desgloseusos_preciosreferencia", "preciosreferencia"), _
      Global.System.Xml.Serialization.XmlIgnoreAttribute(), _
      Global.System.Xml.Serialization.SoapIgnoreAttribute(), _
      Global.System.Runtime.Serialization.DataMemberAttribute()> _
@@ -362,45 +362,45 @@ Public Class desgloseusos
         Get
             ' Nothing here is a valid state, because idPrecioReferencia is nullable and the
             ' factory never sets it.
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of preciosreferencia)("BRISATRAModel.FK_desgloseusos_preciosreferencia", "preciosreferencia").Value
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of preciosreferencia)("BRISATRAModel.FK_desgloseusos_preciosreferencia", "preciosreferencia").Value
         End Get
         Set
-            CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of preciosreferencia)("BRISATRAModel.FK_desgloseusos_preciosreferencia", "preciosreferencia").Value = value
+            CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of preciosreferencia)("BRISATRAModel.FK_desgloseusos_preciosreferencia", "preciosreferencia").Value = value
         End Set
     End Property
     <Global.System.Runtime.Serialization.DataMemberAttribute(), _
      Global.System.ComponentModel.Browsable(false)> _
-    Public Property preciosreferenciaReference() As Global.System.Data.Objects.DataClasses.EntityReference(Of preciosreferencia)
+    Public Property preciosreferenciaReference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of preciosreferencia)
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of preciosreferencia)("BRISATRAModel.FK_desgloseusos_preciosreferencia", "preciosreferencia")
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of preciosreferencia)("BRISATRAModel.FK_desgloseusos_preciosreferencia", "preciosreferencia")
         End Get
-        Set(ByVal value As Global.System.Data.Objects.DataClasses.EntityReference(Of preciosreferencia))
+        Set(ByVal value As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of preciosreferencia))
             If value IsNot Nothing Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of preciosreferencia)("BRISATRAModel.FK_desgloseusos_preciosreferencia", "preciosreferencia", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of preciosreferencia)("BRISATRAModel.FK_desgloseusos_preciosreferencia", "preciosreferencia", value)
             End If
         End Set
     End Property
-    <Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_desgloseusos_TiposDocumentos", "TiposDocumentos"), _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_desgloseusos_TiposDocumentos", "TiposDocumentos"), _
      Global.System.Xml.Serialization.XmlIgnoreAttribute(), _
      Global.System.Xml.Serialization.SoapIgnoreAttribute(), _
      Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property TiposDocumentos() As TiposDocumentos
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of TiposDocumentos)("BRISATRAModel.FK_desgloseusos_TiposDocumentos", "TiposDocumentos").Value
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of TiposDocumentos)("BRISATRAModel.FK_desgloseusos_TiposDocumentos", "TiposDocumentos").Value
         End Get
         Set
-            CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of TiposDocumentos)("BRISATRAModel.FK_desgloseusos_TiposDocumentos", "TiposDocumentos").Value = value
+            CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of TiposDocumentos)("BRISATRAModel.FK_desgloseusos_TiposDocumentos", "TiposDocumentos").Value = value
         End Set
     End Property
     <Global.System.Runtime.Serialization.DataMemberAttribute(), _
      Global.System.ComponentModel.Browsable(false)> _
-    Public Property TiposDocumentosReference() As Global.System.Data.Objects.DataClasses.EntityReference(Of TiposDocumentos)
+    Public Property TiposDocumentosReference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of TiposDocumentos)
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of TiposDocumentos)("BRISATRAModel.FK_desgloseusos_TiposDocumentos", "TiposDocumentos")
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of TiposDocumentos)("BRISATRAModel.FK_desgloseusos_TiposDocumentos", "TiposDocumentos")
         End Get
-        Set(ByVal value As Global.System.Data.Objects.DataClasses.EntityReference(Of TiposDocumentos))
+        Set(ByVal value As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of TiposDocumentos))
             If value IsNot Nothing Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of TiposDocumentos)("BRISATRAModel.FK_desgloseusos_TiposDocumentos", "TiposDocumentos", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of TiposDocumentos)("BRISATRAModel.FK_desgloseusos_TiposDocumentos", "TiposDocumentos", value)
             End If
         End Set
     End Property

@@ -1,4 +1,4 @@
-Imports System.Data.Objects.DataClasses
+Imports System.Data.Entity.Core.Objects.DataClasses
 Imports System.Xml.Serialization
 
 ''' <summary>
@@ -6,10 +6,10 @@ Imports System.Xml.Serialization
 ''' detail and settlement serializes without recursion.
 ''' </summary>
 <Serializable()>
-<System.Data.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="detallesliquidaciones")>
+<System.Data.Entity.Core.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="detallesliquidaciones")>
 <System.Runtime.Serialization.DataContractAttribute(IsReference:=True)>
 Public Class detallesliquidaciones
-    Inherits System.Data.Objects.DataClasses.EntityObject
+    Inherits System.Data.Entity.Core.Objects.DataClasses.EntityObject
 
     '''<summary>
     '''Crear un nuevo objeto detallesliquidaciones.
@@ -29,7 +29,7 @@ Public Class detallesliquidaciones
         Return nuevoDetalle
     End Function
 
-    <System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false)>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false)>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property idDetalleLiquidacion As Int32
         Get
@@ -47,7 +47,7 @@ Public Class detallesliquidaciones
     End Property
     Private _idDetalleLiquidacion As Int32
 
-    <System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false)>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false)>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property idLiquidacion As Int32
         Get
@@ -64,7 +64,7 @@ Public Class detallesliquidaciones
     End Property
     Private _idLiquidacion As Int32
 
-    <System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false)>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false)>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property idConcepto As Int32
         Get
@@ -79,7 +79,7 @@ Public Class detallesliquidaciones
     End Property
     Private _idConcepto As Int32
 
-    <System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false)>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false)>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property Descripcion As String
         Get
@@ -98,7 +98,7 @@ Public Class detallesliquidaciones
     ''' Nothing means no amount, which is not the same as 0, and any total over the details has to
     ''' handle that case.
     ''' </summary>
-    <System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property Importe As Nullable(Of Double)
         Get

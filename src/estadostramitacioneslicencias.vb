@@ -1,5 +1,5 @@
 Imports System.ComponentModel
-Imports System.Data.Objects.DataClasses
+Imports System.Data.Entity.Core.Objects.DataClasses
 Imports System.Runtime.Serialization
 Imports System.Xml.Serialization
 
@@ -7,10 +7,10 @@ Imports System.Xml.Serialization
 ' The estadostramitacioneslicencias object is implemented by the estadostramitacioneslicencias entity type.
 '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
 <Serializable(), _
- System.Data.Objects.DataClasses.EdmEntityType(NamespaceName:="BRISATRAModel", Name:="estadostramitacioneslicencias"), _
+ System.Data.Entity.Core.Objects.DataClasses.EdmEntityType(NamespaceName:="BRISATRAModel", Name:="estadostramitacioneslicencias"), _
  System.Runtime.Serialization.DataContractAttribute(IsReference:=true)> _
 Partial Public Class estadostramitacioneslicencias
-    Inherits System.Data.Objects.DataClasses.EntityObject
+    Inherits System.Data.Entity.Core.Objects.DataClasses.EntityObject
 #Region "Factory Method"
 
     '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''

@@ -1,5 +1,5 @@
 Imports System.ComponentModel
-Imports System.Data.Objects.DataClasses
+Imports System.Data.Entity.Core.Objects.DataClasses
 Imports System.Runtime.Serialization
 Imports System.Xml.Serialization
 
@@ -347,12 +347,12 @@ Public Class excepcioneshorariosdepartamentos
             ' memory and nothing loads it. XmlIgnore and SoapIgnore leave this property out of XML
             ' and SOAP output. The DataContract serializer still writes it, and IsReference:=True
             ' lets it write shared objects once.
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Departamentos)("BRISATRAModel.FK_excepcioneshorariosdepartamentos_Departamentos", "Departamentos").Value
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Departamentos)("BRISATRAModel.FK_excepcioneshorariosdepartamentos_Departamentos", "Departamentos").Value
         End Get
         Set(ByVal value As Departamentos)
             ' Assigning Nothing removes the relationship. Assigning a department relates this row
             ' to that department instead.
-            CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Departamentos)("BRISATRAModel.FK_excepcioneshorariosdepartamentos_Departamentos", "Departamentos").Value = value
+            CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Departamentos)("BRISATRAModel.FK_excepcioneshorariosdepartamentos_Departamentos", "Departamentos").Value = value
         End Set
     End Property
 
@@ -360,16 +360,16 @@ Public Class excepcioneshorariosdepartamentos
     ''' No Metadata Documentation available.
     '''</summary>
     <BrowsableAttribute(False), DataMemberAttribute()> _
-    Public Property DepartamentosReference() As Global.System.Data.Objects.DataClasses.EntityReference(Of Departamentos)
+    Public Property DepartamentosReference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of Departamentos)
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Departamentos)("BRISATRAModel.FK_excepcioneshorariosdepartamentos_Departamentos", "Departamentos")
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Departamentos)("BRISATRAModel.FK_excepcioneshorariosdepartamentos_Departamentos", "Departamentos")
         End Get
-        Set(ByVal value As Global.System.Data.Objects.DataClasses.EntityReference(Of Departamentos))
+        Set(ByVal value As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of Departamentos))
             ' A Nothing value is ignored and the current reference stays.
             ' InitializeRelatedReference is the library's path for restoring a reference after
             ' deserialization, which is why this member is a DataMember but hidden from designers.
             If (value IsNot Nothing) Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Departamentos)("BRISATRAModel.FK_excepcioneshorariosdepartamentos_Departamentos", "Departamentos", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Departamentos)("BRISATRAModel.FK_excepcioneshorariosdepartamentos_Departamentos", "Departamentos", value)
             End If
         End Set
     End Property

@@ -1,5 +1,5 @@
 Imports System.ComponentModel
-Imports System.Data.Objects.DataClasses
+Imports System.Data.Entity.Core.Objects.DataClasses
 Imports System.Runtime.Serialization
 Imports System.Xml.Serialization
 
@@ -208,10 +208,10 @@ Public Class expedientescolegiados
             ' The related Colegiados is found through FK_expedientescolegiados_Colegiados. Value
             ' is Nothing when none is related, or when none is in memory and nothing loads it.
             ' Setting Nothing removes the link.
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Colegiados)("BRISATRAModel.FK_expedientescolegiados_Colegiados", "Colegiados").Value
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Colegiados)("BRISATRAModel.FK_expedientescolegiados_Colegiados", "Colegiados").Value
         End Get
         Set(ByVal value As Colegiados)
-            CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Colegiados)("BRISATRAModel.FK_expedientescolegiados_Colegiados", "Colegiados").Value = value
+            CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Colegiados)("BRISATRAModel.FK_expedientescolegiados_Colegiados", "Colegiados").Value = value
         End Set
     End Property
 
@@ -219,16 +219,16 @@ Public Class expedientescolegiados
     ''' No Metadata Documentation available.
     '''</summary>
     <BrowsableAttribute(False), DataMemberAttribute()> _
-    Public Property ColegiadosReference() As Global.System.Data.Objects.DataClasses.EntityReference(Of Colegiados)
+    Public Property ColegiadosReference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of Colegiados)
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Colegiados)("BRISATRAModel.FK_expedientescolegiados_Colegiados", "Colegiados")
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Colegiados)("BRISATRAModel.FK_expedientescolegiados_Colegiados", "Colegiados")
         End Get
-        Set(ByVal value As Global.System.Data.Objects.DataClasses.EntityReference(Of Colegiados))
+        Set(ByVal value As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of Colegiados))
             ' A Nothing value is ignored and leaves the current reference in place.
             ' InitializeRelatedReference is the library's path for restoring the reference after
             ' deserialization.
             If (value IsNot Nothing) Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Colegiados)("BRISATRAModel.FK_expedientescolegiados_Colegiados", "Colegiados", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Colegiados)("BRISATRAModel.FK_expedientescolegiados_Colegiados", "Colegiados", value)
             End If
         End Set
     End Property
@@ -244,12 +244,12 @@ Public Class expedientescolegiados
             ' FK_expedientescolegiados_E00_TipoColegiado and FK_expedientescolegiados_E01_Subtipo
             ' tell them apart. If one getter or setter is copied into the other without changing
             ' that name, it reads or writes the wrong link.
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_expedientescolegiados_E00_TipoColegiado", "Enumeraciones").Value
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_expedientescolegiados_E00_TipoColegiado", "Enumeraciones").Value
         End Get
         Set(ByVal value As Enumeraciones)
             ' This setter changes only the E00_TipoColegiado link; the E01_Subtipo link stays as
             ' it was.
-            CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_expedientescolegiados_E00_TipoColegiado", "Enumeraciones").Value = value
+            CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_expedientescolegiados_E00_TipoColegiado", "Enumeraciones").Value = value
         End Set
     End Property
 
@@ -257,13 +257,13 @@ Public Class expedientescolegiados
     ''' No Metadata Documentation available.
     '''</summary>
     <BrowsableAttribute(False), DataMemberAttribute()> _
-    Public Property EnumeracionesReference() As Global.System.Data.Objects.DataClasses.EntityReference(Of Enumeraciones)
+    Public Property EnumeracionesReference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of Enumeraciones)
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_expedientescolegiados_E00_TipoColegiado", "Enumeraciones")
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_expedientescolegiados_E00_TipoColegiado", "Enumeraciones")
         End Get
-        Set(ByVal value As Global.System.Data.Objects.DataClasses.EntityReference(Of Enumeraciones))
+        Set(ByVal value As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of Enumeraciones))
             If (value IsNot Nothing) Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_expedientescolegiados_E00_TipoColegiado", "Enumeraciones", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_expedientescolegiados_E00_TipoColegiado", "Enumeraciones", value)
             End If
         End Set
     End Property
@@ -276,12 +276,12 @@ Public Class expedientescolegiados
         Get
             ' Enumeraciones1 differs in name only because two members of one class cannot share a
             ' name. It follows the E01_Subtipo relationship.
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_expedientescolegiados_E01_Subtipo", "Enumeraciones").Value
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_expedientescolegiados_E01_Subtipo", "Enumeraciones").Value
         End Get
         Set(ByVal value As Enumeraciones)
             ' This setter changes only the E01_Subtipo link. Setting Nothing removes that link and
             ' leaves the E00_TipoColegiado link untouched.
-            CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_expedientescolegiados_E01_Subtipo", "Enumeraciones").Value = value
+            CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_expedientescolegiados_E01_Subtipo", "Enumeraciones").Value = value
         End Set
     End Property
 
@@ -289,14 +289,14 @@ Public Class expedientescolegiados
     ''' No Metadata Documentation available.
     '''</summary>
     <BrowsableAttribute(False), DataMemberAttribute()> _
-    Public Property Enumeraciones1Reference() As Global.System.Data.Objects.DataClasses.EntityReference(Of Enumeraciones)
+    Public Property Enumeraciones1Reference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of Enumeraciones)
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_expedientescolegiados_E01_Subtipo", "Enumeraciones")
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_expedientescolegiados_E01_Subtipo", "Enumeraciones")
         End Get
-        Set(ByVal value As Global.System.Data.Objects.DataClasses.EntityReference(Of Enumeraciones))
+        Set(ByVal value As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of Enumeraciones))
             ' A Nothing value is ignored, as in the other Reference setters.
             If (value IsNot Nothing) Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_expedientescolegiados_E01_Subtipo", "Enumeraciones", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_expedientescolegiados_E01_Subtipo", "Enumeraciones", value)
             End If
         End Set
     End Property

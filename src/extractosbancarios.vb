@@ -1,5 +1,5 @@
 Imports System.ComponentModel
-Imports System.Data.Objects.DataClasses
+Imports System.Data.Entity.Core.Objects.DataClasses
 Imports System.Runtime.Serialization
 Imports System.Xml.Serialization
 
@@ -244,10 +244,10 @@ Public Class extractosbancarios
         Get
             ' Found through FK_extractosbancarios_cajas. Value is Nothing when no caja is related,
             ' or when none is in memory and nothing loads it. Setting Nothing removes the link.
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of cajas)("BRISATRAModel.FK_extractosbancarios_cajas", "cajas").Value
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of cajas)("BRISATRAModel.FK_extractosbancarios_cajas", "cajas").Value
         End Get
         Set(ByVal value As cajas)
-            CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of cajas)("BRISATRAModel.FK_extractosbancarios_cajas", "cajas").Value = value
+            CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of cajas)("BRISATRAModel.FK_extractosbancarios_cajas", "cajas").Value = value
         End Set
     End Property
 
@@ -255,16 +255,16 @@ Public Class extractosbancarios
     ''' No Metadata Documentation available.
     '''</summary>
     <BrowsableAttribute(False), DataMemberAttribute()> _
-    Public Property cajasReference() As Global.System.Data.Objects.DataClasses.EntityReference(Of cajas)
+    Public Property cajasReference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of cajas)
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of cajas)("BRISATRAModel.FK_extractosbancarios_cajas", "cajas")
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of cajas)("BRISATRAModel.FK_extractosbancarios_cajas", "cajas")
         End Get
-        Set(ByVal value As Global.System.Data.Objects.DataClasses.EntityReference(Of cajas))
+        Set(ByVal value As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of cajas))
             ' A Nothing value is ignored and the current reference stays.
             ' InitializeRelatedReference is the library's path for restoring the reference after
             ' deserialization.
             If (value IsNot Nothing) Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of cajas)("BRISATRAModel.FK_extractosbancarios_cajas", "cajas", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of cajas)("BRISATRAModel.FK_extractosbancarios_cajas", "cajas", value)
             End If
         End Set
     End Property
@@ -277,10 +277,10 @@ Public Class extractosbancarios
         Get
             ' Found through FK_extractosbancarios_usuarios. This link and the idUsuario scalar are
             ' separate members of this class.
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of usuarios)("BRISATRAModel.FK_extractosbancarios_usuarios", "usuarios").Value
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of usuarios)("BRISATRAModel.FK_extractosbancarios_usuarios", "usuarios").Value
         End Get
         Set(ByVal value As usuarios)
-            CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of usuarios)("BRISATRAModel.FK_extractosbancarios_usuarios", "usuarios").Value = value
+            CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of usuarios)("BRISATRAModel.FK_extractosbancarios_usuarios", "usuarios").Value = value
         End Set
     End Property
 
@@ -288,13 +288,13 @@ Public Class extractosbancarios
     ''' No Metadata Documentation available.
     '''</summary>
     <BrowsableAttribute(False), DataMemberAttribute()> _
-    Public Property usuariosReference() As Global.System.Data.Objects.DataClasses.EntityReference(Of usuarios)
+    Public Property usuariosReference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of usuarios)
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of usuarios)("BRISATRAModel.FK_extractosbancarios_usuarios", "usuarios")
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of usuarios)("BRISATRAModel.FK_extractosbancarios_usuarios", "usuarios")
         End Get
-        Set(ByVal value As Global.System.Data.Objects.DataClasses.EntityReference(Of usuarios))
+        Set(ByVal value As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of usuarios))
             If (value IsNot Nothing) Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of usuarios)("BRISATRAModel.FK_extractosbancarios_usuarios", "usuarios", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of usuarios)("BRISATRAModel.FK_extractosbancarios_usuarios", "usuarios", value)
             End If
         End Set
     End Property
@@ -307,14 +307,14 @@ Public Class extractosbancarios
         Get
             ' GetRelatedCollection always hands back a collection, empty when no movements are
             ' related or loaded, so callers can iterate without a Nothing check.
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of movimientosbancarios)("BRISATRAModel.FK_movimientosbancarios_extractosbancarios", "movimientosbancarios")
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of movimientosbancarios)("BRISATRAModel.FK_movimientosbancarios_extractosbancarios", "movimientosbancarios")
         End Get
         Set(ByVal value As EntityCollection(Of movimientosbancarios))
             ' A Nothing value is ignored and the existing collection stays.
             ' InitializeRelatedCollection is the library's path for restoring the collection after
             ' deserialization.
             If (value IsNot Nothing) Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of movimientosbancarios)("BRISATRAModel.FK_movimientosbancarios_extractosbancarios", "movimientosbancarios", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of movimientosbancarios)("BRISATRAModel.FK_movimientosbancarios_extractosbancarios", "movimientosbancarios", value)
             End If
         End Set
     End Property

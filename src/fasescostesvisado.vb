@@ -1,4 +1,4 @@
 Partial Public Class fasescostesvisado
-    Inherits System.Data.Objects.DataClasses.EntityObject
+    Inherits System.Data.Entity.Core.Objects.DataClasses.EntityObject
 
 End Class

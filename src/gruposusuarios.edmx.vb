@@ -1,7 +1,7 @@
 Option Strict Off
 Option Explicit On
 
-Imports System.Data.Objects.DataClasses
+Imports System.Data.Entity.Core.Objects.DataClasses
 Imports System.Runtime.Serialization
 Imports System.Xml.Serialization
 Imports System.ComponentModel

@@ -1,7 +1,7 @@
 Option Strict Off
 Option Explicit On
 
-Imports System.Data.Objects.DataClasses
+Imports System.Data.Entity.Core.Objects.DataClasses
 Imports System.Runtime.Serialization
 Imports System.Xml.Serialization
 
@@ -9,10 +9,10 @@ Imports System.Xml.Serialization
 ''' No Metadoc Available
 '''</summary>
 <Serializable(),  _
- System.Data.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="historicoestadostramites"),  _
+ System.Data.Entity.Core.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="historicoestadostramites"),  _
  DataContract(IsReference:=true)>  _
 Public Class historicoestadostramites
-    Inherits System.Data.Objects.DataClasses.EntityObject
+    Inherits System.Data.Entity.Core.Objects.DataClasses.EntityObject
     #Region "Factory Method"
     
     '''<summary>
@@ -52,7 +52,7 @@ Public Class historicoestadostramites
                 ' Changing has to be reported before the field is written so the tracker can still
                 ' read the old value. Changed follows the write. Keep this order in every setter.
                 Me.ReportPropertyChanging("idHistoricoEstado")
-                Me._idHistoricoEstado = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idHistoricoEstado")
+                Me._idHistoricoEstado = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idHistoricoEstado")
                 Me.ReportPropertyChanged("idHistoricoEstado")
             End If
         End Set
@@ -72,7 +72,7 @@ Public Class historicoestadostramites
             ' Non-key setters report unconditionally. Assigning the value Estado already holds
             ' still marks it modified and includes it in the next update.
             Me.ReportPropertyChanging("Estado")
-            Me._Estado = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "Estado")
+            Me._Estado = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "Estado")
             Me.ReportPropertyChanged("Estado")
         End Set
     End Property
@@ -89,7 +89,7 @@ Public Class historicoestadostramites
         End Get
         Set
             Me.ReportPropertyChanging("idTramite")
-            Me._idTramite = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idTramite")
+            Me._idTramite = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idTramite")
             Me.ReportPropertyChanged("idTramite")
         End Set
     End Property
@@ -109,7 +109,7 @@ Public Class historicoestadostramites
             ' unconditional here too, so clearing an already empty value still marks the column
             ' modified.
             Me.ReportPropertyChanging("idCorreoAviso1")
-            Me._idCorreoAviso1 = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idCorreoAviso1")
+            Me._idCorreoAviso1 = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idCorreoAviso1")
             Me.ReportPropertyChanged("idCorreoAviso1")
         End Set
     End Property
@@ -126,7 +126,7 @@ Public Class historicoestadostramites
         End Get
         Set
             Me.ReportPropertyChanging("idCorreoAviso2")
-            Me._idCorreoAviso2 = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idCorreoAviso2")
+            Me._idCorreoAviso2 = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idCorreoAviso2")
             Me.ReportPropertyChanged("idCorreoAviso2")
         End Set
     End Property
@@ -143,7 +143,7 @@ Public Class historicoestadostramites
         End Get
         Set
             Me.ReportPropertyChanging("idCorreoAviso3")
-            Me._idCorreoAviso3 = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idCorreoAviso3")
+            Me._idCorreoAviso3 = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idCorreoAviso3")
             Me.ReportPropertyChanged("idCorreoAviso3")
         End Set
     End Property
@@ -160,7 +160,7 @@ Public Class historicoestadostramites
         End Get
         Set
             Me.ReportPropertyChanging("idUsuario")
-            Me._idUsuario = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idUsuario")
+            Me._idUsuario = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idUsuario")
             Me.ReportPropertyChanged("idUsuario")
         End Set
     End Property
@@ -179,7 +179,7 @@ Public Class historicoestadostramites
             ' Nothing in this class ties FechaAviso1 to idCorreoAviso1. Either can be set or
             ' cleared without the other, and the same holds for the second and third pairs.
             Me.ReportPropertyChanging("FechaAviso1")
-            Me._FechaAviso1 = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaAviso1")
+            Me._FechaAviso1 = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaAviso1")
             Me.ReportPropertyChanged("FechaAviso1")
         End Set
     End Property
@@ -196,7 +196,7 @@ Public Class historicoestadostramites
         End Get
         Set
             Me.ReportPropertyChanging("FechaAviso2")
-            Me._FechaAviso2 = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaAviso2")
+            Me._FechaAviso2 = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaAviso2")
             Me.ReportPropertyChanged("FechaAviso2")
         End Set
     End Property
@@ -213,7 +213,7 @@ Public Class historicoestadostramites
         End Get
         Set
             Me.ReportPropertyChanging("FechaAviso3")
-            Me._FechaAviso3 = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaAviso3")
+            Me._FechaAviso3 = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaAviso3")
             Me.ReportPropertyChanged("FechaAviso3")
         End Set
     End Property
@@ -242,11 +242,11 @@ Public Class historicoestadostramites
     '''</summary>
     <Global.System.ComponentModel.BrowsableAttribute(false),  _
      DataMemberAttribute()>  _
-    Public Property CorreosReference() As Global.System.Data.Objects.DataClasses.EntityReference(Of Correos)
+    Public Property CorreosReference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of Correos)
         Get
             ' The relationship name and role string must match the conceptual model exactly. A
             ' mismatch still compiles and fails only when the reference is first requested.
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Correos)("BRISATRAModel.FK_historicoestadostramites_Correos", "Correos")
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Correos)("BRISATRAModel.FK_historicoestadostramites_Correos", "Correos")
         End Get
         Set
             ' An assigned Nothing is ignored rather than clearing the link, so a serializer that
@@ -254,7 +254,7 @@ Public Class historicoestadostramites
             ' attached through InitializeRelatedReference so a deserialized reference becomes this
             ' entity's reference for the association.
             If (Not (value) Is Nothing) Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Correos)("BRISATRAModel.FK_historicoestadostramites_Correos", "Correos", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Correos)("BRISATRAModel.FK_historicoestadostramites_Correos", "Correos", value)
             End If
         End Set
     End Property
@@ -283,15 +283,15 @@ Public Class historicoestadostramites
     '''</summary>
     <Global.System.ComponentModel.BrowsableAttribute(false),  _
      DataMemberAttribute()>  _
-    Public Property Correos1Reference() As Global.System.Data.Objects.DataClasses.EntityReference(Of Correos)
+    Public Property Correos1Reference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of Correos)
         Get
             ' The association name ends in 1 while the role stays "Correos". Only the association
             ' string separates this reference from the other two.
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Correos)("BRISATRAModel.FK_historicoestadostramites_Correos1", "Correos")
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Correos)("BRISATRAModel.FK_historicoestadostramites_Correos1", "Correos")
         End Get
         Set
             If (Not (value) Is Nothing) Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Correos)("BRISATRAModel.FK_historicoestadostramites_Correos1", "Correos", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Correos)("BRISATRAModel.FK_historicoestadostramites_Correos1", "Correos", value)
             End If
         End Set
     End Property
@@ -317,13 +317,13 @@ Public Class historicoestadostramites
     '''</summary>
     <Global.System.ComponentModel.BrowsableAttribute(false),  _
      DataMemberAttribute()>  _
-    Public Property Correos2Reference() As Global.System.Data.Objects.DataClasses.EntityReference(Of Correos)
+    Public Property Correos2Reference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of Correos)
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Correos)("BRISATRAModel.FK_historicoestadostramites_Correos2", "Correos")
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Correos)("BRISATRAModel.FK_historicoestadostramites_Correos2", "Correos")
         End Get
         Set
             If (Not (value) Is Nothing) Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Correos)("BRISATRAModel.FK_historicoestadostramites_Correos2", "Correos", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Correos)("BRISATRAModel.FK_historicoestadostramites_Correos2", "Correos", value)
             End If
         End Set
     End Property
@@ -353,15 +353,15 @@ Public Class historicoestadostramites
     '''</summary>
     <Global.System.ComponentModel.BrowsableAttribute(false),  _
      DataMemberAttribute()>  _
-    Public Property historicoestadostramites1Reference() As Global.System.Data.Objects.DataClasses.EntityReference(Of historicoestadostramites)
+    Public Property historicoestadostramites1Reference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of historicoestadostramites)
         Get
             ' The role here is "historicoestadostramites1", matching the property name. The
             ' opposite end uses a different role string.
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of historicoestadostramites)("BRISATRAModel.FK_historicoestadostramites_historicoestadostramites", "historicoestadostramites1")
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of historicoestadostramites)("BRISATRAModel.FK_historicoestadostramites_historicoestadostramites", "historicoestadostramites1")
         End Get
         Set
             If (Not (value) Is Nothing) Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of historicoestadostramites)("BRISATRAModel.FK_historicoestadostramites_historicoestadostramites", "historicoestadostramites1", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of historicoestadostramites)("BRISATRAModel.FK_historicoestadostramites_historicoestadostramites", "historicoestadostramites1", value)
             End If
         End Set
     End Property
@@ -391,15 +391,15 @@ Public Class historicoestadostramites
     '''</summary>
     <Global.System.ComponentModel.BrowsableAttribute(false),  _
      DataMemberAttribute()>  _
-    Public Property historicoestadostramites2Reference() As Global.System.Data.Objects.DataClasses.EntityReference(Of historicoestadostramites)
+    Public Property historicoestadostramites2Reference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of historicoestadostramites)
         Get
             ' This end's role is "historicoestadostramites", not the property name. The role
             ' string, not the property name, must match the model.
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of historicoestadostramites)("BRISATRAModel.FK_historicoestadostramites_historicoestadostramites", "historicoestadostramites")
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of historicoestadostramites)("BRISATRAModel.FK_historicoestadostramites_historicoestadostramites", "historicoestadostramites")
         End Get
         Set
             If (Not (value) Is Nothing) Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of historicoestadostramites)("BRISATRAModel.FK_historicoestadostramites_historicoestadostramites", "historicoestadostramites", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of historicoestadostramites)("BRISATRAModel.FK_historicoestadostramites_historicoestadostramites", "historicoestadostramites", value)
             End If
         End Set
     End Property
@@ -427,13 +427,13 @@ Public Class historicoestadostramites
     '''</summary>
     <Global.System.ComponentModel.BrowsableAttribute(false),  _
      DataMemberAttribute()>  _
-    Public Property tramitesReference() As Global.System.Data.Objects.DataClasses.EntityReference(Of tramites)
+    Public Property tramitesReference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of tramites)
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of tramites)("BRISATRAModel.FK_historicoestadostramites_tramites", "tramites")
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of tramites)("BRISATRAModel.FK_historicoestadostramites_tramites", "tramites")
         End Get
         Set
             If (Not (value) Is Nothing) Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of tramites)("BRISATRAModel.FK_historicoestadostramites_tramites", "tramites", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of tramites)("BRISATRAModel.FK_historicoestadostramites_tramites", "tramites", value)
             End If
         End Set
     End Property
@@ -459,15 +459,15 @@ Public Class historicoestadostramites
     '''</summary>
     <Global.System.ComponentModel.BrowsableAttribute(false),  _
      DataMemberAttribute()>  _
-    Public Property usuariosReference() As Global.System.Data.Objects.DataClasses.EntityReference(Of usuarios)
+    Public Property usuariosReference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of usuarios)
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of usuarios)("BRISATRAModel.FK_historicoestadostramites_usuarios", "usuarios")
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of usuarios)("BRISATRAModel.FK_historicoestadostramites_usuarios", "usuarios")
         End Get
         Set
             ' As with the other references, only a non-empty reference is attached, and an empty
             ' one is ignored.
             If (Not (value) Is Nothing) Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of usuarios)("BRISATRAModel.FK_historicoestadostramites_usuarios", "usuarios", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of usuarios)("BRISATRAModel.FK_historicoestadostramites_usuarios", "usuarios", value)
             End If
         End Set
     End Property

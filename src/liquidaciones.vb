@@ -1,8 +1,8 @@
 Imports System
 Imports System.ComponentModel
 Imports System.Runtime.Serialization
-Imports System.Data.Objects
-Imports System.Data.Objects.DataClasses
+Imports System.Data.Entity.Core.Objects
+Imports System.Data.Entity.Core.Objects.DataClasses
 Imports System.Xml.Serialization
 ''' <summary>
 ''' Entity for one settlement of a fee note (idMinuta is required) that may also point to a cash

@@ -2,7 +2,7 @@ Imports System.ComponentModel
 Imports System.Data.Entity
 Imports System.Linq.Dynamic.Core
 Imports System.Xml.Serialization
-Imports System.Data.Objects.DataClasses
+Imports System.Data.Entity.Core.Objects.DataClasses
 Imports System.Runtime.Serialization
 
 
@@ -138,11 +138,11 @@ Public Class ValidadoresRegistroSalida
     ''' No Metadata Documentation available.
     '''</summary>
     <BrowsableAttribute(False), DataMemberAttribute()> _
-    Public Property FirmantesRegistroReference() As System.Data.Objects.DataClasses.EntityReference(Of FirmantesRegistro)
+    Public Property FirmantesRegistroReference() As System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of FirmantesRegistro)
         Get
             Return CType(Me, IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of FirmantesRegistro)("BRISATRAModel.FK_ValidadoresRegistroSalida_FirmantesRegistro", "FirmantesRegistro")
         End Get
-        Set(ByVal value As System.Data.Objects.DataClasses.EntityReference(Of FirmantesRegistro))
+        Set(ByVal value As System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of FirmantesRegistro))
             ' Assigning Nothing is ignored and leaves the current reference in place. Only a
             ' non-empty reference is attached through InitializeRelatedReference.
             If (Not (value) Is Nothing) Then
@@ -168,11 +168,11 @@ Public Class ValidadoresRegistroSalida
     ''' No Metadata Documentation available.
     '''</summary>
     <BrowsableAttribute(False), DataMemberAttribute()> _
-    Public Property RegistroSalidaReference() As System.Data.Objects.DataClasses.EntityReference(Of RegistroSalida)
+    Public Property RegistroSalidaReference() As System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of RegistroSalida)
         Get
             Return CType(Me, IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of RegistroSalida)("BRISATRAModel.FK_ValidadoresRegistroSalida_RegistroSalida", "RegistroSalida")
         End Get
-        Set(ByVal value As System.Data.Objects.DataClasses.EntityReference(Of RegistroSalida))
+        Set(ByVal value As System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of RegistroSalida))
             If (Not (value) Is Nothing) Then
                 CType(Me, IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of RegistroSalida)("BRISATRAModel.FK_ValidadoresRegistroSalida_RegistroSalida", "RegistroSalida", value)
             End If
@@ -284,11 +284,11 @@ Public Class ValidadoresTiposRegistroSalida
     ''' No Metadata Documentation available.
     '''</summary>
     <BrowsableAttribute(False), DataMemberAttribute()> _
-    Public Property FirmantesRegistroReference() As System.Data.Objects.DataClasses.EntityReference(Of FirmantesRegistro)
+    Public Property FirmantesRegistroReference() As System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of FirmantesRegistro)
         Get
             Return CType(Me, IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of FirmantesRegistro)("BRISATRAModel.FK_ValidadoresTiposRegistroSalida_FirmantesRegistro", "FirmantesRegistro")
         End Get
-        Set(ByVal value As System.Data.Objects.DataClasses.EntityReference(Of FirmantesRegistro))
+        Set(ByVal value As System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of FirmantesRegistro))
             If (Not (value) Is Nothing) Then
                 CType(Me, IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of FirmantesRegistro)("BRISATRAModel.FK_ValidadoresTiposRegistroSalida_FirmantesRegistro", "FirmantesRegistro", value)
             End If
@@ -314,11 +314,11 @@ Public Class ValidadoresTiposRegistroSalida
     ''' No Metadata Documentation available.
     '''</summary>
     <BrowsableAttribute(False), DataMemberAttribute()> _
-    Public Property TiposRegistroSalidaReference() As System.Data.Objects.DataClasses.EntityReference(Of TiposRegistroSalida)
+    Public Property TiposRegistroSalidaReference() As System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of TiposRegistroSalida)
         Get
             Return CType(Me, IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of TiposRegistroSalida)("BRISATRAModel.FK_ValidadoresTiposRegistroSalida_TiposRegistroSalida", "TiposRegistroSalida")
         End Get
-        Set(ByVal value As System.Data.Objects.DataClasses.EntityReference(Of TiposRegistroSalida))
+        Set(ByVal value As System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of TiposRegistroSalida))
             ' Assigning Nothing is ignored and leaves the current reference in place.
             If (Not (value) Is Nothing) Then
                 CType(Me, IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of TiposRegistroSalida)("BRISATRAModel.FK_ValidadoresTiposRegistroSalida_TiposRegistroSalida", "TiposRegistroSalida", value)
@@ -453,11 +453,11 @@ Public Class valorestablas
     ''' No Metadata Documentation available.
     '''</summary>
     <BrowsableAttribute(False), DataMemberAttribute()> _
-    Public Property tablasReference() As System.Data.Objects.DataClasses.EntityReference(Of tablas)
+    Public Property tablasReference() As System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of tablas)
         Get
             Return CType(Me, IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of tablas)("BRISATRAModel.FK_valorestablas_tablas", "tablas")
         End Get
-        Set(ByVal value As System.Data.Objects.DataClasses.EntityReference(Of tablas))
+        Set(ByVal value As System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of tablas))
             ' Assigning Nothing is ignored and leaves the current reference in place.
             If (Not (value) Is Nothing) Then
                 CType(Me, IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of tablas)("BRISATRAModel.FK_valorestablas_tablas", "tablas", value)

@@ -1,11 +1,11 @@
 '''<summary>
 ''' There are no comments for Model in the schema.
 '''</summary>
-<Global.System.Data.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="v_hp_detallesfacturasemitidas")>
+<Global.System.Data.Entity.Core.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="v_hp_detallesfacturasemitidas")>
 <Global.System.Serializable()>
 <Global.System.Runtime.Serialization.DataContractAttribute(IsReference:=true)>
 Public Class v_hp_detallesfacturasemitidas
-    Inherits Global.System.Data.Objects.DataClasses.EntityObject
+    Inherits Global.System.Data.Entity.Core.Objects.DataClasses.EntityObject
     #Region "Factory Method"
     
     '''<summary>
@@ -40,7 +40,7 @@ Public Class v_hp_detallesfacturasemitidas
     '''<summary>
     ''' There are no comments for idDetalle in the schema.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property idDetalle() As Integer
         Get
@@ -56,7 +56,7 @@ Public Class v_hp_detallesfacturasemitidas
                 ' string must match the property name declared in the model, or the tracker
                 ' rejects the call.
                 Me.ReportPropertyChanging("idDetalle")
-                Me._idDetalle = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(Value, "idDetalle")
+                Me._idDetalle = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(Value, "idDetalle")
                 Me.ReportPropertyChanged("idDetalle")
             End If
         End Set
@@ -71,7 +71,7 @@ Public Class v_hp_detallesfacturasemitidas
     '''<summary>
     ''' There are no comments for idFactura in the schema.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property idFactura() As Integer
         Get
@@ -80,7 +80,7 @@ Public Class v_hp_detallesfacturasemitidas
         Set
             If (Me._idFactura <> Value) Then
                 Me.ReportPropertyChanging("idFactura")
-                Me._idFactura = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(Value, "idFactura")
+                Me._idFactura = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(Value, "idFactura")
                 Me.ReportPropertyChanged("idFactura")
             End If
         End Set
@@ -90,7 +90,7 @@ Public Class v_hp_detallesfacturasemitidas
     '''<summary>
     ''' There are no comments for idConcepto in the schema.
     ''' </summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property idConcepto() As Global.System.Nullable(Of Integer)
         Get
@@ -101,7 +101,7 @@ Public Class v_hp_detallesfacturasemitidas
             ' assignment, even of the current value, reports a change and can mark an attached
             ' entity as modified.
             Me.ReportPropertyChanging("idConcepto")
-            Me._idConcepto = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(Value, "idConcepto")
+            Me._idConcepto = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(Value, "idConcepto")
             Me.ReportPropertyChanged("idConcepto")
         End Set
     End Property
@@ -110,7 +110,7 @@ Public Class v_hp_detallesfacturasemitidas
     '''<summary>
     ''' There are no comments for Descripcion in the schema.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property Descripcion() As String
         Get
@@ -124,7 +124,7 @@ Public Class v_hp_detallesfacturasemitidas
                 ' The false argument marks the column as non-nullable. If a Nothing gets past the
                 ' guard, which happens only when the current value is non-empty, a
                 ' ConstraintException is raised instead of the value being stored.
-                Me._Descripcion = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(Value, false, "Descripcion")
+                Me._Descripcion = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(Value, false, "Descripcion")
                 Me.ReportPropertyChanged("Descripcion")
             End If
         End Set
@@ -134,7 +134,7 @@ Public Class v_hp_detallesfacturasemitidas
     '''<summary>
     ''' There are no comments for Cantidad in the schema.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property Cantidad() As Double
         Get
@@ -147,7 +147,7 @@ Public Class v_hp_detallesfacturasemitidas
             ' assigning NaN always reports a change.
             If (Me._Cantidad <> Value) Then
                 Me.ReportPropertyChanging("Cantidad")
-                Me._Cantidad = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(Value, "Cantidad")
+                Me._Cantidad = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(Value, "Cantidad")
                 Me.ReportPropertyChanged("Cantidad")
             End If
         End Set
@@ -157,7 +157,7 @@ Public Class v_hp_detallesfacturasemitidas
     '''<summary>
     ''' There are no comments for Precio in the schema.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property Precio() As Double
         Get
@@ -168,7 +168,7 @@ Public Class v_hp_detallesfacturasemitidas
             ' only in a rounding digit of the price are separate entities.
             If (Me._Precio <> Value) Then
                 Me.ReportPropertyChanging("Precio")
-                Me._Precio = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(Value, "Precio")
+                Me._Precio = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(Value, "Precio")
                 Me.ReportPropertyChanged("Precio")
             End If
         End Set
@@ -178,7 +178,7 @@ Public Class v_hp_detallesfacturasemitidas
     '''<summary>
     ''' There are no comments for PorcentajeIVA in the schema.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property PorcentajeIVA() As Double
         Get
@@ -189,7 +189,7 @@ Public Class v_hp_detallesfacturasemitidas
             ' or values above 100 are stored as given.
             If (Me._PorcentajeIVA <> Value) Then
                 Me.ReportPropertyChanging("PorcentajeIVA")
-                Me._PorcentajeIVA = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(Value, "PorcentajeIVA")
+                Me._PorcentajeIVA = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(Value, "PorcentajeIVA")
                 Me.ReportPropertyChanged("PorcentajeIVA")
             End If
         End Set
@@ -199,7 +199,7 @@ Public Class v_hp_detallesfacturasemitidas
     '''<summary>
     ''' There are no comments for Expr1 in the schema.
     ''' </summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property Expr1() As Global.System.Nullable(Of Integer)
         Get
@@ -207,7 +207,7 @@ Public Class v_hp_detallesfacturasemitidas
         End Get
         Set
             Me.ReportPropertyChanging("Expr1")
-            Me._Expr1 = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(Value, "Expr1")
+            Me._Expr1 = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(Value, "Expr1")
             Me.ReportPropertyChanged("Expr1")
         End Set
     End Property
@@ -216,7 +216,7 @@ Public Class v_hp_detallesfacturasemitidas
     '''<summary>
     ''' There are no comments for NumeroFactura in the schema.
     ''' </summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property NumeroFactura() As String
         Get
@@ -225,7 +225,7 @@ Public Class v_hp_detallesfacturasemitidas
         Set
             Me.ReportPropertyChanging("NumeroFactura")
             ' The true argument allows Nothing, matching IsNullable:=true on this column.
-            Me._NumeroFactura = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(Value, true, "NumeroFactura")
+            Me._NumeroFactura = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(Value, true, "NumeroFactura")
             Me.ReportPropertyChanged("NumeroFactura")
         End Set
     End Property
@@ -234,7 +234,7 @@ Public Class v_hp_detallesfacturasemitidas
     '''<summary>
     ''' There are no comments for idActualizacion in the schema.
     ''' </summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property idActualizacion() As Global.System.Nullable(Of Integer)
         Get
@@ -242,7 +242,7 @@ Public Class v_hp_detallesfacturasemitidas
         End Get
         Set
             Me.ReportPropertyChanging("idActualizacion")
-            Me._idActualizacion = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(Value, "idActualizacion")
+            Me._idActualizacion = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(Value, "idActualizacion")
             Me.ReportPropertyChanged("idActualizacion")
         End Set
     End Property
@@ -251,7 +251,7 @@ Public Class v_hp_detallesfacturasemitidas
     '''<summary>
     ''' There are no comments for Concepto in the schema.
     ''' </summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property Concepto() As String
         Get
@@ -259,7 +259,7 @@ Public Class v_hp_detallesfacturasemitidas
         End Get
         Set
             Me.ReportPropertyChanging("Concepto")
-            Me._Concepto = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(Value, true, "Concepto")
+            Me._Concepto = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(Value, true, "Concepto")
             Me.ReportPropertyChanged("Concepto")
         End Set
     End Property
@@ -272,11 +272,11 @@ End Class
 '''<summary>
 ''' There are no comments for Model in the schema.
 '''</summary>
-<Global.System.Data.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="v_hp_detallesmovimientoscaja")>
+<Global.System.Data.Entity.Core.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="v_hp_detallesmovimientoscaja")>
 <Global.System.Serializable()>
 <Global.System.Runtime.Serialization.DataContractAttribute(IsReference:=true)>
 Public Class v_hp_detallesmovimientoscaja
-    Inherits Global.System.Data.Objects.DataClasses.EntityObject
+    Inherits Global.System.Data.Entity.Core.Objects.DataClasses.EntityObject
     #Region "Factory Method"
     
     '''<summary>
@@ -307,7 +307,7 @@ Public Class v_hp_detallesmovimientoscaja
     '''<summary>
     ''' There are no comments for idDetalleMovimiento in the schema.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property idDetalleMovimiento() As Integer
         Get
@@ -318,7 +318,7 @@ Public Class v_hp_detallesmovimientoscaja
             ' entity reports nothing and therefore does not raise.
             If (Me._idDetalleMovimiento <> Value) Then
                 Me.ReportPropertyChanging("idDetalleMovimiento")
-                Me._idDetalleMovimiento = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(Value, "idDetalleMovimiento")
+                Me._idDetalleMovimiento = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(Value, "idDetalleMovimiento")
                 Me.ReportPropertyChanged("idDetalleMovimiento")
             End If
         End Set
@@ -328,7 +328,7 @@ Public Class v_hp_detallesmovimientoscaja
     '''<summary>
     ''' There are no comments for idMovimientoCaja in the schema.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property idMovimientoCaja() As Integer
         Get
@@ -337,7 +337,7 @@ Public Class v_hp_detallesmovimientoscaja
         Set
             If (Me._idMovimientoCaja <> Value) Then
                 Me.ReportPropertyChanging("idMovimientoCaja")
-                Me._idMovimientoCaja = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(Value, "idMovimientoCaja")
+                Me._idMovimientoCaja = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(Value, "idMovimientoCaja")
                 Me.ReportPropertyChanged("idMovimientoCaja")
             End If
         End Set
@@ -347,7 +347,7 @@ Public Class v_hp_detallesmovimientoscaja
     '''<summary>
     ''' There are no comments for idClave in the schema.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property idClave() As Integer
         Get
@@ -356,7 +356,7 @@ Public Class v_hp_detallesmovimientoscaja
         Set
             If (Me._idClave <> Value) Then
                 Me.ReportPropertyChanging("idClave")
-                Me._idClave = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(Value, "idClave")
+                Me._idClave = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(Value, "idClave")
                 Me.ReportPropertyChanged("idClave")
             End If
         End Set
@@ -366,7 +366,7 @@ Public Class v_hp_detallesmovimientoscaja
     '''<summary>
     ''' There are no comments for idFacturaEmitida in the schema.
     ''' </summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property idFacturaEmitida() As Global.System.Nullable(Of Integer)
         Get
@@ -377,7 +377,7 @@ Public Class v_hp_detallesmovimientoscaja
             ' columns. Nothing here requires exactly one of them to be set, so a row may carry
             ' none, one, or several.
             Me.ReportPropertyChanging("idFacturaEmitida")
-            Me._idFacturaEmitida = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(Value, "idFacturaEmitida")
+            Me._idFacturaEmitida = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(Value, "idFacturaEmitida")
             Me.ReportPropertyChanged("idFacturaEmitida")
         End Set
     End Property
@@ -386,7 +386,7 @@ Public Class v_hp_detallesmovimientoscaja
     '''<summary>
     ''' There are no comments for idFacturaRecibida in the schema.
     ''' </summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property idFacturaRecibida() As Global.System.Nullable(Of Integer)
         Get
@@ -394,7 +394,7 @@ Public Class v_hp_detallesmovimientoscaja
         End Get
         Set
             Me.ReportPropertyChanging("idFacturaRecibida")
-            Me._idFacturaRecibida = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(Value, "idFacturaRecibida")
+            Me._idFacturaRecibida = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(Value, "idFacturaRecibida")
             Me.ReportPropertyChanged("idFacturaRecibida")
         End Set
     End Property
@@ -403,7 +403,7 @@ Public Class v_hp_detallesmovimientoscaja
     '''<summary>
     ''' There are no comments for idDocumento in the schema.
     ''' </summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property idDocumento() As Global.System.Nullable(Of Integer)
         Get
@@ -411,7 +411,7 @@ Public Class v_hp_detallesmovimientoscaja
         End Get
         Set
             Me.ReportPropertyChanging("idDocumento")
-            Me._idDocumento = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(Value, "idDocumento")
+            Me._idDocumento = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(Value, "idDocumento")
             Me.ReportPropertyChanged("idDocumento")
         End Set
     End Property
@@ -420,7 +420,7 @@ Public Class v_hp_detallesmovimientoscaja
     '''<summary>
     ''' There are no comments for Identificacion in the schema.
     ''' </summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property Identificacion() As String
         Get
@@ -428,7 +428,7 @@ Public Class v_hp_detallesmovimientoscaja
         End Get
         Set
             Me.ReportPropertyChanging("Identificacion")
-            Me._Identificacion = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(Value, true, "Identificacion")
+            Me._Identificacion = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(Value, true, "Identificacion")
             Me.ReportPropertyChanged("Identificacion")
         End Set
     End Property
@@ -437,7 +437,7 @@ Public Class v_hp_detallesmovimientoscaja
     '''<summary>
     ''' There are no comments for Observaciones in the schema.
     ''' </summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property Observaciones() As String
         Get
@@ -445,7 +445,7 @@ Public Class v_hp_detallesmovimientoscaja
         End Get
         Set
             Me.ReportPropertyChanging("Observaciones")
-            Me._Observaciones = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(Value, true, "Observaciones")
+            Me._Observaciones = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(Value, true, "Observaciones")
             Me.ReportPropertyChanged("Observaciones")
         End Set
     End Property
@@ -454,7 +454,7 @@ Public Class v_hp_detallesmovimientoscaja
     '''<summary>
     ''' There are no comments for DatosHP in the schema.
     ''' </summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property DatosHP() As String
         Get
@@ -462,7 +462,7 @@ Public Class v_hp_detallesmovimientoscaja
         End Get
         Set
             Me.ReportPropertyChanging("DatosHP")
-            Me._DatosHP = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(Value, true, "DatosHP")
+            Me._DatosHP = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(Value, true, "DatosHP")
             Me.ReportPropertyChanged("DatosHP")
         End Set
     End Property
@@ -471,7 +471,7 @@ Public Class v_hp_detallesmovimientoscaja
     '''<summary>
     ''' There are no comments for ImporteEntrada in the schema.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property ImporteEntrada() As Double
         Get
@@ -483,7 +483,7 @@ Public Class v_hp_detallesmovimientoscaja
             ' same row.
             If (Me._ImporteEntrada <> Value) Then
                 Me.ReportPropertyChanging("ImporteEntrada")
-                Me._ImporteEntrada = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(Value, "ImporteEntrada")
+                Me._ImporteEntrada = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(Value, "ImporteEntrada")
                 Me.ReportPropertyChanged("ImporteEntrada")
             End If
         End Set
@@ -493,7 +493,7 @@ Public Class v_hp_detallesmovimientoscaja
     '''<summary>
     ''' There are no comments for ImporteSalida in the schema.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property ImporteSalida() As Double
         Get
@@ -504,7 +504,7 @@ Public Class v_hp_detallesmovimientoscaja
             ' of updating. Only a detached object can take a new value here.
             If (Me._ImporteSalida <> Value) Then
                 Me.ReportPropertyChanging("ImporteSalida")
-                Me._ImporteSalida = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(Value, "ImporteSalida")
+                Me._ImporteSalida = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(Value, "ImporteSalida")
                 Me.ReportPropertyChanged("ImporteSalida")
             End If
         End Set
@@ -514,7 +514,7 @@ Public Class v_hp_detallesmovimientoscaja
     '''<summary>
     ''' There are no comments for idMovimiento in the schema.
     ''' </summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property idMovimiento() As Global.System.Nullable(Of Integer)
         Get
@@ -522,7 +522,7 @@ Public Class v_hp_detallesmovimientoscaja
         End Get
         Set
             Me.ReportPropertyChanging("idMovimiento")
-            Me._idMovimiento = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(Value, "idMovimiento")
+            Me._idMovimiento = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(Value, "idMovimiento")
             Me.ReportPropertyChanged("idMovimiento")
         End Set
     End Property
@@ -531,7 +531,7 @@ Public Class v_hp_detallesmovimientoscaja
     '''<summary>
     ''' There are no comments for Codigo in the schema.
     ''' </summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property Codigo() As String
         Get
@@ -539,7 +539,7 @@ Public Class v_hp_detallesmovimientoscaja
         End Get
         Set
             Me.ReportPropertyChanging("Codigo")
-            Me._Codigo = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(Value, true, "Codigo")
+            Me._Codigo = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(Value, true, "Codigo")
             Me.ReportPropertyChanged("Codigo")
         End Set
     End Property
@@ -548,7 +548,7 @@ Public Class v_hp_detallesmovimientoscaja
     '''<summary>
     ''' There are no comments for idActualizacion in the schema.
     ''' </summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property idActualizacion() As Global.System.Nullable(Of Integer)
         Get
@@ -556,7 +556,7 @@ Public Class v_hp_detallesmovimientoscaja
         End Get
         Set
             Me.ReportPropertyChanging("idActualizacion")
-            Me._idActualizacion = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(Value, "idActualizacion")
+            Me._idActualizacion = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(Value, "idActualizacion")
             Me.ReportPropertyChanged("idActualizacion")
         End Set
     End Property
@@ -565,7 +565,7 @@ Public Class v_hp_detallesmovimientoscaja
     '''<summary>
     ''' There are no comments for Clave in the schema.
     ''' </summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property Clave() As String
         Get
@@ -573,7 +573,7 @@ Public Class v_hp_detallesmovimientoscaja
         End Get
         Set
             Me.ReportPropertyChanging("Clave")
-            Me._Clave = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(Value, true, "Clave")
+            Me._Clave = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(Value, true, "Clave")
             Me.ReportPropertyChanged("Clave")
         End Set
     End Property
@@ -586,11 +586,11 @@ End Class
 '''<summary>
 ''' There are no comments for Model in the schema.
 '''</summary>
-<Global.System.Data.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="v_hp_expedientescolegiados")>
+<Global.System.Data.Entity.Core.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="v_hp_expedientescolegiados")>
 <Global.System.Serializable()>
 <Global.System.Runtime.Serialization.DataContractAttribute(IsReference:=true)>
 Public Class v_hp_expedientescolegiados
-    Inherits Global.System.Data.Objects.DataClasses.EntityObject
+    Inherits Global.System.Data.Entity.Core.Objects.DataClasses.EntityObject
     #Region "Factory Method"
     
     '''<summary>
@@ -610,7 +610,7 @@ Public Class v_hp_expedientescolegiados
     '''<summary>
     ''' There are no comments for id in the schema.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property id() As Integer
         Get
@@ -621,7 +621,7 @@ Public Class v_hp_expedientescolegiados
             ' context, even if their other columns differ.
             If (Me._id <> Value) Then
                 Me.ReportPropertyChanging("id")
-                Me._id = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(Value, "id")
+                Me._id = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(Value, "id")
                 Me.ReportPropertyChanged("id")
             End If
         End Set
@@ -631,7 +631,7 @@ Public Class v_hp_expedientescolegiados
     '''<summary>
     ''' There are no comments for NumeroColegiado in the schema.
     ''' </summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property NumeroColegiado() As String
         Get
@@ -641,7 +641,7 @@ Public Class v_hp_expedientescolegiados
             Me.ReportPropertyChanging("NumeroColegiado")
             ' Passing true here allows NumeroColegiado to be Nothing. No format or length is
             ' checked at this point.
-            Me._NumeroColegiado = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(Value, true, "NumeroColegiado")
+            Me._NumeroColegiado = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(Value, true, "NumeroColegiado")
             Me.ReportPropertyChanged("NumeroColegiado")
         End Set
     End Property
@@ -650,7 +650,7 @@ Public Class v_hp_expedientescolegiados
     '''<summary>
     ''' There are no comments for Tipo in the schema.
     ''' </summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property Tipo() As String
         Get
@@ -658,7 +658,7 @@ Public Class v_hp_expedientescolegiados
         End Get
         Set
             Me.ReportPropertyChanging("Tipo")
-            Me._Tipo = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(Value, true, "Tipo")
+            Me._Tipo = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(Value, true, "Tipo")
             Me.ReportPropertyChanged("Tipo")
         End Set
     End Property
@@ -667,7 +667,7 @@ Public Class v_hp_expedientescolegiados
     '''<summary>
     ''' There are no comments for Subtipo in the schema.
     ''' </summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property Subtipo() As String
         Get
@@ -675,7 +675,7 @@ Public Class v_hp_expedientescolegiados
         End Get
         Set
             Me.ReportPropertyChanging("Subtipo")
-            Me._Subtipo = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(Value, true, "Subtipo")
+            Me._Subtipo = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(Value, true, "Subtipo")
             Me.ReportPropertyChanged("Subtipo")
         End Set
     End Property
@@ -684,7 +684,7 @@ Public Class v_hp_expedientescolegiados
     '''<summary>
     ''' There are no comments for Descripcion in the schema.
     ''' </summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property Descripcion() As String
         Get
@@ -692,7 +692,7 @@ Public Class v_hp_expedientescolegiados
         End Get
         Set
             Me.ReportPropertyChanging("Descripcion")
-            Me._Descripcion = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(Value, true, "Descripcion")
+            Me._Descripcion = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(Value, true, "Descripcion")
             Me.ReportPropertyChanged("Descripcion")
         End Set
     End Property
@@ -701,7 +701,7 @@ Public Class v_hp_expedientescolegiados
     '''<summary>
     ''' There are no comments for Fecha in the schema.
     ''' </summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property Fecha() As Global.System.Nullable(Of Date)
         Get
@@ -711,7 +711,7 @@ Public Class v_hp_expedientescolegiados
             Me.ReportPropertyChanging("Fecha")
             ' Nothing stands for a null column. No check ties Fecha to FechaFin, so FechaFin may
             ' precede Fecha or be set without it.
-            Me._Fecha = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(Value, "Fecha")
+            Me._Fecha = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(Value, "Fecha")
             Me.ReportPropertyChanged("Fecha")
         End Set
     End Property
@@ -720,7 +720,7 @@ Public Class v_hp_expedientescolegiados
     '''<summary>
     ''' There are no comments for FechaFin in the schema.
     ''' </summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property FechaFin() As Global.System.Nullable(Of Date)
         Get
@@ -728,7 +728,7 @@ Public Class v_hp_expedientescolegiados
         End Get
         Set
             Me.ReportPropertyChanging("FechaFin")
-            Me._FechaFin = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(Value, "FechaFin")
+            Me._FechaFin = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(Value, "FechaFin")
             Me.ReportPropertyChanged("FechaFin")
         End Set
     End Property

@@ -1,6 +1,6 @@
 Imports bd = norviVan
 Imports System.Xml
-Imports System.Data.Objects.DataClasses
+Imports System.Data.Entity.Core.Objects.DataClasses
 Imports System.Runtime.Serialization
 Imports tsl5
 Imports tsl5.Extensiones

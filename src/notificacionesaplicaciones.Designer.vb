@@ -2,8 +2,8 @@ Option Strict Off
 Option Explicit On
 
 Imports System
-Imports System.Data.Objects
-Imports System.Data.Objects.DataClasses
+Imports System.Data.Entity.Core.Objects
+Imports System.Data.Entity.Core.Objects.DataClasses
 Imports System.Runtime.Serialization
 
 <EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="notificacionesaplicaciones"), DataContractAttribute(IsReference:=True), Serializable()>

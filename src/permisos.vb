@@ -1,8 +1,8 @@
 <Serializable()> _
-<System.Data.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="permisos")> _
+<System.Data.Entity.Core.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="permisos")> _
 <System.Runtime.Serialization.DataContractAttribute(IsReference:=True)> _
 Public Class permisos
-    Inherits System.Data.Objects.DataClasses.EntityObject
+    Inherits System.Data.Entity.Core.Objects.DataClasses.EntityObject
 
     Private _idPermiso As Integer
     Private _CodigoPermiso As String
@@ -19,7 +19,7 @@ Public Class permisos
         Return nuevoPermiso
     End Function
 
-    <System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False)> _
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False)> _
     <System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property idPermiso() As Integer
         Get
@@ -28,13 +28,13 @@ Public Class permisos
         Set(value As Integer)
             If (_idPermiso <> value) Then
                 ReportPropertyChanging("idPermiso")
-                _idPermiso = System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idPermiso")
+                _idPermiso = System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idPermiso")
                 ReportPropertyChanged("idPermiso")
             End If
         End Set
     End Property
 
-    <System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)> _
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)> _
     <System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property CodigoPermiso() As String
         Get
@@ -42,12 +42,12 @@ Public Class permisos
         End Get
         Set(value As String)
             ReportPropertyChanging("CodigoPermiso")
-            _CodigoPermiso = System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "CodigoPermiso")
+            _CodigoPermiso = System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "CodigoPermiso")
             ReportPropertyChanged("CodigoPermiso")
         End Set
     End Property
 
-    <System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)> _
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)> _
     <System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property Descripcion() As String
         Get
@@ -55,12 +55,12 @@ Public Class permisos
         End Get
         Set(value As String)
             ReportPropertyChanging("Descripcion")
-            _Descripcion = System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "Descripcion")
+            _Descripcion = System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "Descripcion")
             ReportPropertyChanged("Descripcion")
         End Set
     End Property
 
-    <System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)> _
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)> _
     <System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property idTipo() As Nullable(Of Integer)
         Get
@@ -68,7 +68,7 @@ Public Class permisos
         End Get
         Set(value As Nullable(Of Integer))
             ReportPropertyChanging("idTipo")
-            _idTipo = System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idTipo")
+            _idTipo = System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idTipo")
             ReportPropertyChanged("idTipo")
         End Set
     End Property
@@ -76,14 +76,14 @@ Public Class permisos
     <System.Xml.Serialization.XmlIgnoreAttribute()> _
     <System.Xml.Serialization.SoapIgnoreAttribute()> _
     <System.Runtime.Serialization.DataMemberAttribute()> _
-    <System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "autorizacionesgrupos_autorizacionesgrupos_permisos", "autorizacionesgrupos")> _
-    Public Property autorizacionesgrupos() As System.Data.Objects.DataClasses.EntityCollection(Of autorizacionesgrupos)
+    <System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "autorizacionesgrupos_autorizacionesgrupos_permisos", "autorizacionesgrupos")> _
+    Public Property autorizacionesgrupos() As System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of autorizacionesgrupos)
         Get
-            Return CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of autorizacionesgrupos)("BRISATRAModel.autorizacionesgrupos_autorizacionesgrupos_permisos", "autorizacionesgrupos")
+            Return CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of autorizacionesgrupos)("BRISATRAModel.autorizacionesgrupos_autorizacionesgrupos_permisos", "autorizacionesgrupos")
         End Get
-        Set(value As System.Data.Objects.DataClasses.EntityCollection(Of autorizacionesgrupos))
+        Set(value As System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of autorizacionesgrupos))
             If (value IsNot Nothing) Then
-                CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of autorizacionesgrupos)("BRISATRAModel.autorizacionesgrupos_autorizacionesgrupos_permisos", "autorizacionesgrupos", value)
+                CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of autorizacionesgrupos)("BRISATRAModel.autorizacionesgrupos_autorizacionesgrupos_permisos", "autorizacionesgrupos", value)
             End If
         End Set
     End Property
@@ -91,14 +91,14 @@ Public Class permisos
     <System.Xml.Serialization.XmlIgnoreAttribute()> _
     <System.Xml.Serialization.SoapIgnoreAttribute()> _
     <System.Runtime.Serialization.DataMemberAttribute()> _
-    <System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "autorizacionesusuarios_autorizacionesusuarios_permisos", "autorizacionesusuarios")> _
-    Public Property autorizacionesusuarios() As System.Data.Objects.DataClasses.EntityCollection(Of autorizacionesusuarios)
+    <System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "autorizacionesusuarios_autorizacionesusuarios_permisos", "autorizacionesusuarios")> _
+    Public Property autorizacionesusuarios() As System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of autorizacionesusuarios)
         Get
-            Return CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of autorizacionesusuarios)("BRISATRAModel.autorizacionesusuarios_autorizacionesusuarios_permisos", "autorizacionesusuarios")
+            Return CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of autorizacionesusuarios)("BRISATRAModel.autorizacionesusuarios_autorizacionesusuarios_permisos", "autorizacionesusuarios")
         End Get
-        Set(value As System.Data.Objects.DataClasses.EntityCollection(Of autorizacionesusuarios))
+        Set(value As System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of autorizacionesusuarios))
             If (value IsNot Nothing) Then
-                CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of autorizacionesusuarios)("BRISATRAModel.autorizacionesusuarios_autorizacionesusuarios_permisos", "autorizacionesusuarios", value)
+                CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of autorizacionesusuarios)("BRISATRAModel.autorizacionesusuarios_autorizacionesusuarios_permisos", "autorizacionesusuarios", value)
             End If
         End Set
     End Property
@@ -106,25 +106,25 @@ Public Class permisos
     <System.Xml.Serialization.XmlIgnoreAttribute()> _
     <System.Xml.Serialization.SoapIgnoreAttribute()> _
     <System.Runtime.Serialization.DataMemberAttribute()> _
-    <System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_permisos_Enumeraciones", "Enumeraciones")> _
+    <System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_permisos_Enumeraciones", "Enumeraciones")> _
     Public Property Enumeraciones() As Enumeraciones
         Get
-            Return CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_permisos_Enumeraciones", "Enumeraciones").Value
+            Return CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_permisos_Enumeraciones", "Enumeraciones").Value
         End Get
         Set(value As Enumeraciones)
-            CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_permisos_Enumeraciones", "Enumeraciones").Value = value
+            CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_permisos_Enumeraciones", "Enumeraciones").Value = value
         End Set
     End Property
 
     <System.ComponentModel.BrowsableAttribute(False)> _
     <System.Runtime.Serialization.DataMemberAttribute()> _
-    Public Property EnumeracionesReference() As System.Data.Objects.DataClasses.EntityReference(Of Enumeraciones)
+    Public Property EnumeracionesReference() As System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of Enumeraciones)
         Get
-            Return CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_permisos_Enumeraciones", "Enumeraciones")
+            Return CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_permisos_Enumeraciones", "Enumeraciones")
         End Get
-        Set(value As System.Data.Objects.DataClasses.EntityReference(Of Enumeraciones))
+        Set(value As System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of Enumeraciones))
             If (value IsNot Nothing) Then
-                CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_permisos_Enumeraciones", "Enumeraciones", value)
+                CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_permisos_Enumeraciones", "Enumeraciones", value)
             End If
         End Set
     End Property
@@ -132,14 +132,14 @@ Public Class permisos
     <System.Xml.Serialization.XmlIgnoreAttribute()> _
     <System.Xml.Serialization.SoapIgnoreAttribute()> _
     <System.Runtime.Serialization.DataMemberAttribute()> _
-    <System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_estadoscolegio_Permisos", "estadoscolegio")> _
-    Public Property estadoscolegio() As System.Data.Objects.DataClasses.EntityCollection(Of estadoscolegio)
+    <System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_estadoscolegio_Permisos", "estadoscolegio")> _
+    Public Property estadoscolegio() As System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of estadoscolegio)
         Get
-            Return CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of estadoscolegio)("BRISATRAModel.FK_estadoscolegio_Permisos", "estadoscolegio")
+            Return CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of estadoscolegio)("BRISATRAModel.FK_estadoscolegio_Permisos", "estadoscolegio")
         End Get
-        Set(value As System.Data.Objects.DataClasses.EntityCollection(Of estadoscolegio))
+        Set(value As System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of estadoscolegio))
             If (value IsNot Nothing) Then
-                CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of estadoscolegio)("BRISATRAModel.FK_estadoscolegio_Permisos", "estadoscolegio", value)
+                CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of estadoscolegio)("BRISATRAModel.FK_estadoscolegio_Permisos", "estadoscolegio", value)
             End If
         End Set
     End Property
@@ -147,14 +147,14 @@ Public Class permisos
     <System.Xml.Serialization.XmlIgnoreAttribute()> _
     <System.Xml.Serialization.SoapIgnoreAttribute()> _
     <System.Runtime.Serialization.DataMemberAttribute()> _
-    <System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_GruposEnumeraciones_permisos", "GruposEnumeraciones")> _
-    Public Property GruposEnumeraciones() As System.Data.Objects.DataClasses.EntityCollection(Of GruposEnumeraciones)
+    <System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_GruposEnumeraciones_permisos", "GruposEnumeraciones")> _
+    Public Property GruposEnumeraciones() As System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of GruposEnumeraciones)
         Get
-            Return CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of GruposEnumeraciones)("BRISATRAModel.FK_GruposEnumeraciones_permisos", "GruposEnumeraciones")
+            Return CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of GruposEnumeraciones)("BRISATRAModel.FK_GruposEnumeraciones_permisos", "GruposEnumeraciones")
         End Get
-        Set(value As System.Data.Objects.DataClasses.EntityCollection(Of GruposEnumeraciones))
+        Set(value As System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of GruposEnumeraciones))
             If (value IsNot Nothing) Then
-                CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of GruposEnumeraciones)("BRISATRAModel.FK_GruposEnumeraciones_permisos", "GruposEnumeraciones", value)
+                CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of GruposEnumeraciones)("BRISATRAModel.FK_GruposEnumeraciones_permisos", "GruposEnumeraciones", value)
             End If
         End Set
     End Property
@@ -162,14 +162,14 @@ Public Class permisos
     <System.Xml.Serialization.XmlIgnoreAttribute()> _
     <System.Xml.Serialization.SoapIgnoreAttribute()> _
     <System.Runtime.Serialization.DataMemberAttribute()> _
-    <System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "menus_menus_permisos", "menus")> _
-    Public Property menus() As System.Data.Objects.DataClasses.EntityCollection(Of menus)
+    <System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "menus_menus_permisos", "menus")> _
+    Public Property menus() As System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of menus)
         Get
-            Return CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of menus)("BRISATRAModel.menus_menus_permisos", "menus")
+            Return CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of menus)("BRISATRAModel.menus_menus_permisos", "menus")
         End Get
-        Set(value As System.Data.Objects.DataClasses.EntityCollection(Of menus))
+        Set(value As System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of menus))
             If (value IsNot Nothing) Then
-                CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of menus)("BRISATRAModel.menus_menus_permisos", "menus", value)
+                CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of menus)("BRISATRAModel.menus_menus_permisos", "menus", value)
             End If
         End Set
     End Property
@@ -177,14 +177,14 @@ Public Class permisos
     <System.Xml.Serialization.XmlIgnoreAttribute()> _
     <System.Xml.Serialization.SoapIgnoreAttribute()> _
     <System.Runtime.Serialization.DataMemberAttribute()> _
-    <System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "plantillas_plantillas_permisos", "plantillas")> _
-    Public Property plantillas() As System.Data.Objects.DataClasses.EntityCollection(Of plantillas)
+    <System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "plantillas_plantillas_permisos", "plantillas")> _
+    Public Property plantillas() As System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of plantillas)
         Get
-            Return CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of plantillas)("BRISATRAModel.plantillas_plantillas_permisos", "plantillas")
+            Return CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of plantillas)("BRISATRAModel.plantillas_plantillas_permisos", "plantillas")
         End Get
-        Set(value As System.Data.Objects.DataClasses.EntityCollection(Of plantillas))
+        Set(value As System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of plantillas))
             If (value IsNot Nothing) Then
-                CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of plantillas)("BRISATRAModel.plantillas_plantillas_permisos", "plantillas", value)
+                CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of plantillas)("BRISATRAModel.plantillas_plantillas_permisos", "plantillas", value)
             End If
         End Set
     End Property

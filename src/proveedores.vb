@@ -1,5 +1,5 @@
 Imports System
-Imports System.Data.Objects.DataClasses
+Imports System.Data.Entity.Core.Objects.DataClasses
 
 ''' <summary>
 ''' Maps the proveedores type of BRISATRAModel. Every scalar setter reports through
@@ -8,10 +8,10 @@ Imports System.Data.Objects.DataClasses
 ''' to it afterwards, so the cycles through FacturasRecibidas and talones do not recurse endlessly.
 ''' </summary>
 <Serializable()>
-<System.Data.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="proveedores")>
+<System.Data.Entity.Core.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="proveedores")>
 <System.Runtime.Serialization.DataContractAttribute(IsReference:=True)>
 Public Class proveedores
-    Inherits System.Data.Objects.DataClasses.EntityObject
+    Inherits System.Data.Entity.Core.Objects.DataClasses.EntityObject
 
     ''' <summary>
     ''' Entity Framework and the serializers need this parameterless constructor. It leaves
@@ -34,7 +34,7 @@ Public Class proveedores
     '''<summary>
     ''' No Metadata Documentation available.
     '''</summary>
-    <System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False)>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False)>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property idProveedor() As Integer
         Get
@@ -61,7 +61,7 @@ Public Class proveedores
     '''<summary>
     ''' No Metadata Documentation available.
     '''</summary>
-    <System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property CIF() As String
         Get
@@ -82,7 +82,7 @@ Public Class proveedores
     '''<summary>
     ''' No Metadata Documentation available.
     '''</summary>
-    <System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property RazonSocial() As String
         Get
@@ -99,7 +99,7 @@ Public Class proveedores
     '''<summary>
     ''' No Metadata Documentation available.
     '''</summary>
-    <System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property idTipoDomicilio() As Global.System.Nullable(Of Integer)
         Get
@@ -116,7 +116,7 @@ Public Class proveedores
     '''<summary>
     ''' No Metadata Documentation available.
     '''</summary>
-    <System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property Domicilio() As String
         Get
@@ -133,7 +133,7 @@ Public Class proveedores
     '''<summary>
     ''' No Metadata Documentation available.
     '''</summary>
-    <System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property CodigoPostal() As String
         Get
@@ -150,7 +150,7 @@ Public Class proveedores
     '''<summary>
     ''' No Metadata Documentation available.
     '''</summary>
-    <System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property Provincia() As String
         Get
@@ -167,7 +167,7 @@ Public Class proveedores
     '''<summary>
     ''' No Metadata Documentation available.
     '''</summary>
-    <System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property Poblacion() As String
         Get
@@ -184,7 +184,7 @@ Public Class proveedores
     '''<summary>
     ''' No Metadata Documentation available.
     '''</summary>
-    <System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property Nacion() As String
         Get
@@ -201,7 +201,7 @@ Public Class proveedores
     '''<summary>
     ''' No Metadata Documentation available.
     '''</summary>
-    <System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property TelefonoRepresentante() As String
         Get
@@ -218,7 +218,7 @@ Public Class proveedores
     '''<summary>
     ''' No Metadata Documentation available.
     '''</summary>
-    <System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property Telefono1() As String
         Get
@@ -235,7 +235,7 @@ Public Class proveedores
     '''<summary>
     ''' No Metadata Documentation available.
     '''</summary>
-    <System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property Telefono2() As String
         Get
@@ -252,7 +252,7 @@ Public Class proveedores
     '''<summary>
     ''' No Metadata Documentation available.
     '''</summary>
-    <System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property FAX() As String
         Get
@@ -269,7 +269,7 @@ Public Class proveedores
     '''<summary>
     ''' No Metadata Documentation available.
     '''</summary>
-    <System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property Email() As String
         Get
@@ -286,7 +286,7 @@ Public Class proveedores
     '''<summary>
     ''' No Metadata Documentation available.
     '''</summary>
-    <System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property Representante() As String
         Get
@@ -303,7 +303,7 @@ Public Class proveedores
     '''<summary>
     ''' No Metadata Documentation available.
     '''</summary>
-    <System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property CIFRepresentante() As String
         Get
@@ -320,7 +320,7 @@ Public Class proveedores
     '''<summary>
     ''' No Metadata Documentation available.
     '''</summary>
-    <System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property RepresentanteComo() As String
         Get
@@ -337,7 +337,7 @@ Public Class proveedores
     '''<summary>
     ''' No Metadata Documentation available.
     '''</summary>
-    <System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property CuentaContable() As String
         Get
@@ -354,7 +354,7 @@ Public Class proveedores
     '''<summary>
     ''' No Metadata Documentation available.
     '''</summary>
-    <System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property IBAN() As String
         Get
@@ -371,7 +371,7 @@ Public Class proveedores
     '''<summary>
     ''' No Metadata Documentation available.
     '''</summary>
-    <System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property CodigoMunicipio() As String
         Get
@@ -390,19 +390,19 @@ Public Class proveedores
     '''</summary>
     <System.Xml.Serialization.XmlIgnoreAttribute()>
     <System.Xml.Serialization.SoapIgnoreAttribute()>
-    <System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_proveedores_TipoDomicilio", "Enumeraciones")>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_proveedores_TipoDomicilio", "Enumeraciones")>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property Enumeraciones() As Enumeraciones
         Get
             ' Navigation properties carry XmlIgnore and SoapIgnore, so only DataContract
             ' serialization includes them. The getter returns the Value of the reference, which is
             ' Nothing when the reference holds no entity.
-            Return CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_proveedores_TipoDomicilio", "Enumeraciones").Value
+            Return CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_proveedores_TipoDomicilio", "Enumeraciones").Value
         End Get
         Set(ByVal value As Enumeraciones)
             ' Assigning Nothing removes the existing relationship rather than leaving it as it
             ' was.
-            CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_proveedores_TipoDomicilio", "Enumeraciones").Value = value
+            CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_proveedores_TipoDomicilio", "Enumeraciones").Value = value
         End Set
     End Property
 
@@ -411,19 +411,19 @@ Public Class proveedores
     '''</summary>
     <System.ComponentModel.BrowsableAttribute(False)>
     <System.Runtime.Serialization.DataMemberAttribute()>
-    Public Property EnumeracionesReference() As System.Data.Objects.DataClasses.EntityReference(Of Enumeraciones)
+    Public Property EnumeracionesReference() As System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of Enumeraciones)
         Get
             ' Browsable(False) keeps this out of designers and property grids. The EntityReference
             ' exposes Load and the link itself, while Enumeraciones gives only the entity.
-            Return CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_proveedores_TipoDomicilio", "Enumeraciones")
+            Return CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_proveedores_TipoDomicilio", "Enumeraciones")
         End Get
-        Set(ByVal value As System.Data.Objects.DataClasses.EntityReference(Of Enumeraciones))
+        Set(ByVal value As System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of Enumeraciones))
             ' Nothing is ignored so that a serializer writing an empty member cannot drop the
             ' relationship end. A non-null reference is bound to this entity through
             ' InitializeRelatedReference, which lets DataContract deserialization restore the
             ' DataMember.
             If (Not (value) Is Nothing) Then
-                CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_proveedores_TipoDomicilio", "Enumeraciones", value)
+                CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Enumeraciones)("BRISATRAModel.FK_proveedores_TipoDomicilio", "Enumeraciones", value)
             End If
         End Set
     End Property
@@ -433,19 +433,19 @@ Public Class proveedores
     '''</summary>
     <System.Xml.Serialization.XmlIgnoreAttribute()>
     <System.Xml.Serialization.SoapIgnoreAttribute()>
-    <System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_FacturasRecibidas_proveedores", "FacturasRecibidas")>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_FacturasRecibidas_proveedores", "FacturasRecibidas")>
     <System.Runtime.Serialization.DataMemberAttribute()>
-    Public Property FacturasRecibidas() As System.Data.Objects.DataClasses.EntityCollection(Of FacturasRecibidas)
+    Public Property FacturasRecibidas() As System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of FacturasRecibidas)
         Get
             ' GetRelatedCollection never returns Nothing. When no related rows are loaded, the
             ' collection is simply empty.
-            Return CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of FacturasRecibidas)("BRISATRAModel.FK_FacturasRecibidas_proveedores", "FacturasRecibidas")
+            Return CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of FacturasRecibidas)("BRISATRAModel.FK_FacturasRecibidas_proveedores", "FacturasRecibidas")
         End Get
-        Set(ByVal value As System.Data.Objects.DataClasses.EntityCollection(Of FacturasRecibidas))
+        Set(ByVal value As System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of FacturasRecibidas))
             ' As with the references, Nothing is ignored, so a deserializer can only supply a
             ' collection and never clear it.
             If (Not (value) Is Nothing) Then
-                CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of FacturasRecibidas)("BRISATRAModel.FK_FacturasRecibidas_proveedores", "FacturasRecibidas", value)
+                CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of FacturasRecibidas)("BRISATRAModel.FK_FacturasRecibidas_proveedores", "FacturasRecibidas", value)
             End If
         End Set
     End Property
@@ -455,17 +455,17 @@ Public Class proveedores
     '''</summary>
     <System.Xml.Serialization.XmlIgnoreAttribute()>
     <System.Xml.Serialization.SoapIgnoreAttribute()>
-    <System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_proveedores_Municipios", "Municipios")>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_proveedores_Municipios", "Municipios")>
     <System.Runtime.Serialization.DataMemberAttribute()>
     Public Property Municipios() As Municipios
         Get
             ' CodigoMunicipio and this navigation are set separately in this class. Nothing here
             ' copies one into the other, so a caller changing the municipality has to decide which
             ' of the two it updates.
-            Return CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Municipios)("BRISATRAModel.FK_proveedores_Municipios", "Municipios").Value
+            Return CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Municipios)("BRISATRAModel.FK_proveedores_Municipios", "Municipios").Value
         End Get
         Set(ByVal value As Municipios)
-            CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Municipios)("BRISATRAModel.FK_proveedores_Municipios", "Municipios").Value = value
+            CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Municipios)("BRISATRAModel.FK_proveedores_Municipios", "Municipios").Value = value
         End Set
     End Property
 
@@ -474,13 +474,13 @@ Public Class proveedores
     '''</summary>
     <System.ComponentModel.BrowsableAttribute(False)>
     <System.Runtime.Serialization.DataMemberAttribute()>
-    Public Property MunicipiosReference() As System.Data.Objects.DataClasses.EntityReference(Of Municipios)
+    Public Property MunicipiosReference() As System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of Municipios)
         Get
-            Return CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Municipios)("BRISATRAModel.FK_proveedores_Municipios", "Municipios")
+            Return CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Municipios)("BRISATRAModel.FK_proveedores_Municipios", "Municipios")
         End Get
-        Set(ByVal value As System.Data.Objects.DataClasses.EntityReference(Of Municipios))
+        Set(ByVal value As System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of Municipios))
             If (Not (value) Is Nothing) Then
-                CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Municipios)("BRISATRAModel.FK_proveedores_Municipios", "Municipios", value)
+                CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Municipios)("BRISATRAModel.FK_proveedores_Municipios", "Municipios", value)
             End If
         End Set
     End Property
@@ -490,17 +490,17 @@ Public Class proveedores
     '''</summary>
     <System.Xml.Serialization.XmlIgnoreAttribute()>
     <System.Xml.Serialization.SoapIgnoreAttribute()>
-    <System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_talones_proveedores", "talones")>
+    <System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_talones_proveedores", "talones")>
     <System.Runtime.Serialization.DataMemberAttribute()>
-    Public Property talones() As System.Data.Objects.DataClasses.EntityCollection(Of talones)
+    Public Property talones() As System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of talones)
         Get
             ' Same rules as FacturasRecibidas: never Nothing, and empty until related rows are
             ' loaded or added.
-            Return CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of talones)("BRISATRAModel.FK_talones_proveedores", "talones")
+            Return CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of talones)("BRISATRAModel.FK_talones_proveedores", "talones")
         End Get
-        Set(ByVal value As System.Data.Objects.DataClasses.EntityCollection(Of talones))
+        Set(ByVal value As System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of talones))
             If (Not (value) Is Nothing) Then
-                CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of talones)("BRISATRAModel.FK_talones_proveedores", "talones", value)
+                CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of talones)("BRISATRAModel.FK_talones_proveedores", "talones", value)
             End If
         End Set
     End Property

@@ -1,7 +1,7 @@
 Option Strict Off
 Option Explicit On
 
-Imports System.Data.Objects.DataClasses
+Imports System.Data.Entity.Core.Objects.DataClasses
 Imports System.Runtime.Serialization
 Imports System.Xml.Serialization
 
@@ -9,10 +9,10 @@ Imports System.Xml.Serialization
 '''Entidad situacionestramites del modelo BRISATRAModel.
 '''</summary>
 <Serializable(), _
- System.Data.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="situacionestramites"),
+ System.Data.Entity.Core.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="situacionestramites"),
  System.Runtime.Serialization.DataContractAttribute(IsReference:=True)> _
 Public Class situacionestramites
-    Inherits System.Data.Objects.DataClasses.EntityObject
+    Inherits System.Data.Entity.Core.Objects.DataClasses.EntityObject
 
 #Region "Generador de método de creación de entidades"
     '''<summary>
@@ -97,11 +97,11 @@ Public Class situacionestramites
     EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_tiposactuacionestramites_estadostramites", "tiposactuacionestramites")> _
     Public Property tiposactuacionestramites() As EntityCollection(Of tiposactuacionestramites)
         Get
-            Return CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of tiposactuacionestramites)("BRISATRAModel.FK_tiposactuacionestramites_estadostramites", "tiposactuacionestramites")
+            Return CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of tiposactuacionestramites)("BRISATRAModel.FK_tiposactuacionestramites_estadostramites", "tiposactuacionestramites")
         End Get
         Set(ByVal value As EntityCollection(Of tiposactuacionestramites))
             If (Not value Is Nothing) Then
-                CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of tiposactuacionestramites)("BRISATRAModel.FK_tiposactuacionestramites_estadostramites", "tiposactuacionestramites", value)
+                CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of tiposactuacionestramites)("BRISATRAModel.FK_tiposactuacionestramites_estadostramites", "tiposactuacionestramites", value)
             End If
         End Set
     End Property
@@ -112,11 +112,11 @@ Public Class situacionestramites
     EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_tiposactuacionestramites_situacionestramites", "tiposactuacionestramites")> _
     Public Property tiposactuacionestramites1() As EntityCollection(Of tiposactuacionestramites)
         Get
-            Return CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of tiposactuacionestramites)("BRISATRAModel.FK_tiposactuacionestramites_situacionestramites", "tiposactuacionestramites")
+            Return CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of tiposactuacionestramites)("BRISATRAModel.FK_tiposactuacionestramites_situacionestramites", "tiposactuacionestramites")
         End Get
         Set(ByVal value As EntityCollection(Of tiposactuacionestramites))
             If (Not value Is Nothing) Then
-                CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of tiposactuacionestramites)("BRISATRAModel.FK_tiposactuacionestramites_situacionestramites", "tiposactuacionestramites", value)
+                CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of tiposactuacionestramites)("BRISATRAModel.FK_tiposactuacionestramites_situacionestramites", "tiposactuacionestramites", value)
             End If
         End Set
     End Property

@@ -2,10 +2,10 @@
 ''' One stored diagram record, tracked for change reporting through EntityObject.
 ''' </summary>
 <System.Serializable(),
- System.Data.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="sysdiagrams"),
+ System.Data.Entity.Core.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="sysdiagrams"),
  System.Runtime.Serialization.DataContractAttribute(IsReference:=True)>
 Public Class sysdiagrams
-    Inherits System.Data.Objects.DataClasses.EntityObject
+    Inherits System.Data.Entity.Core.Objects.DataClasses.EntityObject
 
 #Region "Factory Method"
 
@@ -29,7 +29,7 @@ Public Class sysdiagrams
 
 #Region "Primitive Properties"
 
-    <System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=False), System.Runtime.Serialization.DataMemberAttribute()> _
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=False), System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property name() As String
         Get
             Return _name
@@ -40,26 +40,26 @@ Public Class sysdiagrams
             ReportPropertyChanging("name")
             ' Passing False marks the value as non-nullable, so the data layer rejects Nothing for
             ' name.
-            _name = System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, False, "name")
+            _name = System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, False, "name")
             ReportPropertyChanged("name")
         End Set
     End Property
     Private _name As String
 
-    <System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=False), System.Runtime.Serialization.DataMemberAttribute()> _
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=False), System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property principal_id() As Integer
         Get
             Return _principal_id
         End Get
         Set(ByVal value As Integer)
             ReportPropertyChanging("principal_id")
-            _principal_id = System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "principal_id")
+            _principal_id = System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "principal_id")
             ReportPropertyChanged("principal_id")
         End Set
     End Property
     Private _principal_id As Integer
 
-    <System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False), System.Runtime.Serialization.DataMemberAttribute()> _
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False), System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property diagram_id() As Integer
         Get
             Return _diagram_id
@@ -69,36 +69,36 @@ Public Class sysdiagrams
             ' raises no change notice; diagram_id is the entity key.
             If _diagram_id <> value Then
                 ReportPropertyChanging("diagram_id")
-                _diagram_id = System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "diagram_id")
+                _diagram_id = System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "diagram_id")
                 ReportPropertyChanged("diagram_id")
             End If
         End Set
     End Property
     Private _diagram_id As Integer
 
-    <System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), System.Runtime.Serialization.DataMemberAttribute()> _
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property version() As System.Nullable(Of Integer)
         Get
             Return _version
         End Get
         Set(ByVal value As System.Nullable(Of Integer))
             ReportPropertyChanging("version")
-            _version = System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "version")
+            _version = System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "version")
             ReportPropertyChanged("version")
         End Set
     End Property
     Private _version As System.Nullable(Of Integer)
 
-    <System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), System.Runtime.Serialization.DataMemberAttribute()> _
+    <System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property definition() As Byte()
         Get
-            Return System.Data.Objects.DataClasses.StructuralObject.GetValidValue(_definition)
+            Return System.Data.Entity.Core.Objects.DataClasses.StructuralObject.GetValidValue(_definition)
         End Get
         Set(ByVal value As Byte())
             ReportPropertyChanging("definition")
             ' Passing True allows Nothing here, matching IsNullable:=True; the other setters keep
             ' the same Changing/assign/Changed order.
-            _definition = System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "definition")
+            _definition = System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "definition")
             ReportPropertyChanged("definition")
         End Set
     End Property

@@ -2,7 +2,7 @@ Option Strict Off
 Option Explicit On
 
 Imports System.ComponentModel
-Imports System.Data.Objects.DataClasses
+Imports System.Data.Entity.Core.Objects.DataClasses
 Imports System.Runtime.Serialization
 Imports System.Xml.Serialization
 
@@ -150,11 +150,11 @@ Public Class tiposnotasvisado
     ''' </summary>
     <BrowsableAttribute(False)>
     <DataMemberAttribute()>
-    Public Property FicherosReference() As Global.System.Data.Objects.DataClasses.EntityReference(Of Ficheros)
+    Public Property FicherosReference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of Ficheros)
         Get
             Return DirectCast(Me, IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of Ficheros)("BRISATRAModel.FK_tiposnotasvisado_Ficheros", "Ficheros")
         End Get
-        Set(ByVal value As Global.System.Data.Objects.DataClasses.EntityReference(Of Ficheros))
+        Set(ByVal value As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of Ficheros))
             If (Not (value) Is Nothing) Then
                 DirectCast(Me, IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of Ficheros)("BRISATRAModel.FK_tiposnotasvisado_Ficheros", "Ficheros", value)
             End If
@@ -182,11 +182,11 @@ Public Class tiposnotasvisado
     ''' </summary>
     <BrowsableAttribute(False)>
     <DataMemberAttribute()>
-    Public Property gruposnotasvisadoReference() As Global.System.Data.Objects.DataClasses.EntityReference(Of gruposnotasvisado)
+    Public Property gruposnotasvisadoReference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of gruposnotasvisado)
         Get
             Return DirectCast(Me, IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of gruposnotasvisado)("BRISATRAModel.FK_tiposnotasvisado_gruposnotasvisado", "gruposnotasvisado")
         End Get
-        Set(ByVal value As Global.System.Data.Objects.DataClasses.EntityReference(Of gruposnotasvisado))
+        Set(ByVal value As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of gruposnotasvisado))
             If (Not (value) Is Nothing) Then
                 DirectCast(Me, IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of gruposnotasvisado)("BRISATRAModel.FK_tiposnotasvisado_gruposnotasvisado", "gruposnotasvisado", value)
             End If

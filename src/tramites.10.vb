@@ -2,7 +2,7 @@ Imports System.ComponentModel.DataAnnotations
 Imports System.Web
 Imports System.Web.Configuration
 Imports Newtonsoft.Json
-Imports System.Data.Objects.DataClasses
+Imports System.Data.Entity.Core.Objects.DataClasses
 
 Partial Public Class tramites
     Inherits EntityObject

@@ -8,7 +8,7 @@ Imports System.Collections.Generic
 Imports Newtonsoft.Json
 
 Partial Public Class tramites
-    Inherits System.Data.Objects.DataClasses.EntityObject
+    Inherits System.Data.Entity.Core.Objects.DataClasses.EntityObject
 
     Private _RegistrosESC As List(Of tramites.RegistroES)
     ''' <summary>

@@ -16,7 +16,7 @@ Imports norviVan.Utilidades
 Imports CoasCrypt
 
 Partial Public Class tramites
-    Inherits System.Data.Objects.DataClasses.EntityObject
+    Inherits System.Data.Entity.Core.Objects.DataClasses.EntityObject
 
     ''' <summary>
     ''' Rebuilds both lists from scratch. Incoming entries are read first and outgoing second,

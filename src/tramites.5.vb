@@ -1,4 +1,4 @@
-Imports System.Data.Objects
+Imports System.Data.Entity.Core.Objects
 Imports System.Data.Entity
 Imports System.Web
 Imports System.Data.SqlClient
@@ -9,7 +9,7 @@ Imports tsExceptions
 Imports System.Linq.Dynamic
 
 Partial Public Class tramites
-    Inherits System.Data.Objects.DataClasses.EntityObject
+    Inherits System.Data.Entity.Core.Objects.DataClasses.EntityObject
 
 
     ''' <summary>

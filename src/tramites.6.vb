@@ -2,7 +2,7 @@ Imports System.Security.Cryptography.X509Certificates
 Imports System.Xml.Serialization
 
 Partial Public Class tramites
-    Inherits System.Data.Objects.DataClasses.EntityObject
+    Inherits System.Data.Entity.Core.Objects.DataClasses.EntityObject
 
     Public Property ListaDestinatarios As List(Of String)
     Public ReadOnly Property DestinatariosCOASTMP As String

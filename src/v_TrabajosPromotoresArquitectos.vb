@@ -1,6 +1,6 @@
 Imports System.Data.Entity
-Imports System.Data.EntityClient
-Imports System.Data.Objects.DataClasses
+Imports System.Data.Entity.Core.EntityClient
+Imports System.Data.Entity.Core.Objects.DataClasses
 Imports System.Runtime.Serialization
 ''' <summary>
 ''' The EdmEntityType NamespaceName and Name must match the conceptual model, or this type is not

@@ -1,4 +1,4 @@
-Imports System.Data.Objects.DataClasses
+Imports System.Data.Entity.Core.Objects.DataClasses
 Imports System.Runtime.Serialization
 
 <EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="v_hp_avisoscolegiados")>

@@ -1,4 +1,4 @@
-Imports System.Data.Objects.DataClasses
+Imports System.Data.Entity.Core.Objects.DataClasses
 Imports System.Runtime.Serialization
 ''' <summary>
 ''' The entity key is made of eight members: NIF, NumeroColegiado, Sexo, EsFuncionario,

@@ -1,7 +1,7 @@
 Option Strict Off
 
 Imports System
-Imports System.Data.Objects.DataClasses
+Imports System.Data.Entity.Core.Objects.DataClasses
 Imports System.Runtime.Serialization
 
 

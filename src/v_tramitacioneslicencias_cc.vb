@@ -1,4 +1,4 @@
-Imports System.Data.Objects.DataClasses
+Imports System.Data.Entity.Core.Objects.DataClasses
 
 ''' <summary>
 ''' Entity for the EDM type v_tramitacioneslicencias_cc in BRISATRAModel. Its key is composite.
@@ -9,10 +9,10 @@ Imports System.Data.Objects.DataClasses
 ''' graph is serialized once.
 ''' </summary>
 <Serializable>
-<Global.System.Data.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="v_tramitacioneslicencias_cc")>
+<Global.System.Data.Entity.Core.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="BRISATRAModel", Name:="v_tramitacioneslicencias_cc")>
 <Global.System.Runtime.Serialization.DataContractAttribute(IsReference:=True)>
 Public Class v_tramitacioneslicencias_cc
-    Inherits Global.System.Data.Objects.DataClasses.EntityObject
+    Inherits Global.System.Data.Entity.Core.Objects.DataClasses.EntityObject
     ''' <summary>
     ''' Builds a detached instance with exactly the 23 key properties. The 11 nullable properties
     ''' stay Nothing. Because the instance is not attached yet, the key setters may change values
@@ -53,7 +53,7 @@ Public Class v_tramitacioneslicencias_cc
     ''' <summary>
     ''' Non-nullable key property. All key properties below follow the same pattern.
     ''' </summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property ObjetoSolicitud() As String
         Get
@@ -82,7 +82,7 @@ Public Class v_tramitacioneslicencias_cc
     ''' </summary>
     Private _ObjetoSolicitud As String
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property CodigoPostal() As String
         Get
@@ -98,7 +98,7 @@ Public Class v_tramitacioneslicencias_cc
     End Property
     Private _CodigoPostal As String
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property CodigoMunicipio() As String
         Get
@@ -114,7 +114,7 @@ Public Class v_tramitacioneslicencias_cc
     End Property
     Private _CodigoMunicipio As String
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property ReferenciaCatastral() As String
         Get
@@ -134,7 +134,7 @@ Public Class v_tramitacioneslicencias_cc
     ''' Nullable property, not part of the key. All nullable properties below follow the same
     ''' pattern.
     ''' </summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property NumeroExpedienteVisado() As String
         Get
@@ -151,7 +151,7 @@ Public Class v_tramitacioneslicencias_cc
     End Property
     Private _NumeroExpedienteVisado As String
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property FechaVisado() As Nullable(Of Date)
         Get
@@ -171,7 +171,7 @@ Public Class v_tramitacioneslicencias_cc
     ''' Stored as given. No range or set of allowed codes is checked in this class. The default of 0
     ''' stays until a different value is assigned.
     ''' </summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property TipoSolicitante() As Integer
         Get
@@ -187,7 +187,7 @@ Public Class v_tramitacioneslicencias_cc
     End Property
     Private _TipoSolicitante As Integer
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property DocumentoIdentidadSolicitante() As String
         Get
@@ -203,7 +203,7 @@ Public Class v_tramitacioneslicencias_cc
     End Property
     Private _DocumentoIdentidadSolicitante As String
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property RazonSocialSolicitante() As String
         Get
@@ -219,7 +219,7 @@ Public Class v_tramitacioneslicencias_cc
     End Property
     Private _RazonSocialSolicitante As String
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property RazonSocialNotificaciones() As String
         Get
@@ -235,7 +235,7 @@ Public Class v_tramitacioneslicencias_cc
     End Property
     Private _RazonSocialNotificaciones As String
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property CodigoPostalNotificaciones() As String
         Get
@@ -251,7 +251,7 @@ Public Class v_tramitacioneslicencias_cc
     End Property
     Private _CodigoPostalNotificaciones As String
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property ProvinciaNotificaciones() As String
         Get
@@ -267,7 +267,7 @@ Public Class v_tramitacioneslicencias_cc
     End Property
     Private _ProvinciaNotificaciones As String
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property PoblacionNotificaciones() As String
         Get
@@ -283,7 +283,7 @@ Public Class v_tramitacioneslicencias_cc
     End Property
     Private _PoblacionNotificaciones As String
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property TelefonoNotificaciones() As String
         Get
@@ -297,7 +297,7 @@ Public Class v_tramitacioneslicencias_cc
     End Property
     Private _TelefonoNotificaciones As String
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property EmailNotificaciones() As String
         Get
@@ -313,7 +313,7 @@ Public Class v_tramitacioneslicencias_cc
     End Property
     Private _EmailNotificaciones As String
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property CIFRepresentante() As String
         Get
@@ -327,7 +327,7 @@ Public Class v_tramitacioneslicencias_cc
     End Property
     Private _CIFRepresentante As String
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property RazonSocialRepresentante() As String
         Get
@@ -341,7 +341,7 @@ Public Class v_tramitacioneslicencias_cc
     End Property
     Private _RazonSocialRepresentante As String
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property CIFTecnico() As String
         Get
@@ -355,7 +355,7 @@ Public Class v_tramitacioneslicencias_cc
     End Property
     Private _CIFTecnico As String
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property ApellidosNombreTecnico() As String
         Get
@@ -369,7 +369,7 @@ Public Class v_tramitacioneslicencias_cc
     End Property
     Private _ApellidosNombreTecnico As String
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property TelefonoTecnico() As String
         Get
@@ -383,7 +383,7 @@ Public Class v_tramitacioneslicencias_cc
     End Property
     Private _TelefonoTecnico As String
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property EmailTecnico() As String
         Get
@@ -397,7 +397,7 @@ Public Class v_tramitacioneslicencias_cc
     End Property
     Private _EmailTecnico As String
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property NumeroColegiadoTecnico() As String
         Get
@@ -413,7 +413,7 @@ Public Class v_tramitacioneslicencias_cc
     End Property
     Private _NumeroColegiadoTecnico As String
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property ColegioProfesionalTecnico() As String
         Get
@@ -429,7 +429,7 @@ Public Class v_tramitacioneslicencias_cc
     End Property
     Private _ColegioProfesionalTecnico As String
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property TitulacionTecnico() As String
         Get
@@ -445,7 +445,7 @@ Public Class v_tramitacioneslicencias_cc
     End Property
     Private _TitulacionTecnico As String
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property ImporteTasas() As Double
         Get
@@ -465,7 +465,7 @@ Public Class v_tramitacioneslicencias_cc
     End Property
     Private _ImporteTasas As Double
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property FechaMaxResolucion() As Nullable(Of Date)
         Get
@@ -479,7 +479,7 @@ Public Class v_tramitacioneslicencias_cc
     End Property
     Private _FechaMaxResolucion As Nullable(Of Date)
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property PresentarDocumentacionEnAdmon() As Boolean
         Get
@@ -497,7 +497,7 @@ Public Class v_tramitacioneslicencias_cc
     End Property
     Private _PresentarDocumentacionEnAdmon As Boolean
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property NumeroTramiteLicencia() As String
         Get
@@ -517,7 +517,7 @@ Public Class v_tramitacioneslicencias_cc
     ''' As with TipoSolicitante, any Integer is accepted. The meaning of each value is not defined
     ''' in this class.
     ''' </summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property Estado() As Integer
         Get
@@ -533,7 +533,7 @@ Public Class v_tramitacioneslicencias_cc
     End Property
     Private _Estado As Integer
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property UsoDelEdificio() As String
         Get
@@ -549,7 +549,7 @@ Public Class v_tramitacioneslicencias_cc
     End Property
     Private _UsoDelEdificio As String
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property Descripcion() As String
         Get
@@ -565,7 +565,7 @@ Public Class v_tramitacioneslicencias_cc
     End Property
     Private _Descripcion As String
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property FechaApertura() As Date
         Get
@@ -584,7 +584,7 @@ Public Class v_tramitacioneslicencias_cc
     End Property
     Private _FechaApertura As Date
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property FechaCierre() As Nullable(Of Date)
         Get
@@ -600,7 +600,7 @@ Public Class v_tramitacioneslicencias_cc
     End Property
     Private _FechaCierre As Nullable(Of Date)
 
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False)>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property DireccionNotificaciones() As String
         Get
