@@ -353,12 +353,12 @@ Namespace tsl5
 
         End Module
 
-        ''' <summary>String predicates for IQueryable, handed on to System.Linq.Dynamic.Core.</summary>
+        ''' <summary>String predicates for queries, handed on to System.Linq.Dynamic.Core.</summary>
         Public Module DynamicQueryable
 
             <Extension>
-            Public Function Where(Of T)(Origen As IQueryable(Of T), Predicado As String, ParamArray Valores As Object()) As IQueryable(Of T)
-                Return System.Linq.Dynamic.Core.DynamicQueryableExtensions.Where(Origen, Predicado, Valores)
+            Public Function Where(Of T)(Origen As IEnumerable(Of T), Predicado As String, ParamArray Valores As Object()) As IQueryable(Of T)
+                Return System.Linq.Dynamic.Core.DynamicQueryableExtensions.Where(Origen.AsQueryable, Predicado, Valores)
             End Function
 
         End Module
