@@ -367,7 +367,7 @@ Public Class historicosestados
     ''' Records a new status for doc, cancels its pending follow-up actions and updates the
     ''' document's status fields. Nothing is saved here, so the caller must call SaveChanges on bd.
     ''' CodigoNuevoEstado, and CodigoAccionSiguiente when not empty, must exist in
-    ''' ListadoEstadosSOLDEREL, or First throws.
+    ''' ListadoEstadosCOAS, or First throws.
     ''' </summary>
     Public Shared Sub CreaNuevoEstado(ByVal bd As BRISATRAEntities, ByVal doc As Documentos, ByVal CodigoNuevoEstado As String, ByVal CodigoAccionSiguiente As String, ByVal FechaAccionSiguiente As Date?, ByVal idUsuario As Integer?, Optional idHistoricoEstado As Integer? = Nothing)
   ' A follow-up counts as pending when it has an action but no cancellation or execution date.
@@ -385,12 +385,12 @@ Public Class historicosestados
 
   ' If this throws, the cancellations above are already applied in memory and would still be saved
   ' if the caller saves bd later.
-  Dim codEstado As Integer = norviVan.estadoscolegio.ListadoEstadosSOLDEREL.First(Function(x) x.Codigo = CodigoNuevoEstado).idEstadoColegio
+  Dim codEstado As Integer = norviVan.estadoscolegio.ListadoEstadosCOAS.First(Function(x) x.Codigo = CodigoNuevoEstado).idEstadoColegio
   Dim idAccionSig As Integer? = Nothing
   ' In VB, Nothing compares equal to "", so both a null and an empty code mean no follow-up
   ' action.
   If CodigoAccionSiguiente <> "" Then
-   idAccionSig = norviVan.estadoscolegio.ListadoEstadosSOLDEREL.First(Function(x) x.Codigo = CodigoAccionSiguiente).idEstadoColegio
+   idAccionSig = norviVan.estadoscolegio.ListadoEstadosCOAS.First(Function(x) x.Codigo = CodigoAccionSiguiente).idEstadoColegio
   End If
   ' One timestamp is shared so the entry's FechaHora and doc.FechaEstado match exactly. The
   ' cancellations above use their own Now calls.

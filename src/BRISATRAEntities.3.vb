@@ -18,11 +18,8 @@ Partial Public Class BRISATRAEntities
         End Set
     End Property
 
-    Public Property Aplicacion As tsUserControl
 
-    Public Property AW As accesoswebcoas
 
-    Public Property OtrosDatos As String
 
     Public Shared Function ListaTiposDocumentos() As List(Of TiposDocumentos)
         ' Only Nothing triggers a load. An empty table caches an empty list, which is never
@@ -39,16 +36,15 @@ Partial Public Class BRISATRAEntities
         Return _ListaTiposDocumentos
     End Function
 
-    Private Shared _ListaTiposDocumentosCOAS As List(Of tiposdocumentosCOAS)
-    Public Shared Function ListaTiposDocumentosCOAS() As List(Of tiposdocumentosCOAS)
+    Public Shared Function ListaTiposDocumentosSOLDEREL() As List(Of tiposdocumentosSOLDEREL)
         ' Same once-per-process rule as ListaTiposDocumentos. An empty result is cached and not
         ' reloaded.
-        If _ListaTiposDocumentosCOAS Is Nothing Then
+        If _ListaTiposDocumentosSOLDEREL Is Nothing Then
             Dim dc As BRISATRAEntities
             dc = Utilidades.NuevaConexion(False, False, Nothing)
-            _ListaTiposDocumentosCOAS = dc.tiposdocumentosCOAS.ToList
+            _ListaTiposDocumentosSOLDEREL = dc.tiposdocumentosSOLDEREL.ToList
         End If
-        Return _ListaTiposDocumentosCOAS
+        Return _ListaTiposDocumentosSOLDEREL
     End Function
 
 #End Region

@@ -41,12 +41,6 @@ Partial Public Class BRISATRAEntities
         End Try
     End Sub
 
-    Class Poblaciones
-        Public Property CodigoMunicipio As String
-        Public Property Nombre As String
-        Public Property Provincia As String
-    End Class
-
     ''' <summary>
     ''' Writes one logsaplicaciones row for each added, modified or deleted entry of tramites,
     ''' registrosalida or registroentrada. The rows go through a separate connection, not through

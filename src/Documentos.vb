@@ -49,14 +49,14 @@ Public Class Documentos
     Private _DescripcionFaseUnica As String
     Private _FechaEntrada As Date?
     Private _idEstadoActual As Integer?
-    Private _idTipoDocumentoCOAS As Integer?
+    Private _idTipoDocumentoSOLDEREL As Integer?
     Private _VisarSinProteccionPDF As Boolean
     Private _FechaFalloPago As Date?
     Private _NumeroSellado As String
     Private _TipoSello As Integer?
     Private _CodigoVerificacionSeguro As String
     Private _idDocumentoOriginal As Integer?
-    Private _PendienteRevisionCOAS As Boolean
+    Private _PendienteRevisionSOLDEREL As Boolean
     Private _FechaError As Date?
     Private _TipoError As Integer?
     Private _Observaciones As String
@@ -68,7 +68,7 @@ Public Class Documentos
     ''' <summary>
     ''' Create a new Documentos object.
     ''' </summary>
-    ''' <param name="idDocumento">Initial value of the idDocumento property.</param><param name="idTrabajo">Initial value of the idTrabajo property.</param><param name="costeArquitecto">Initial value of the CosteArquitecto property.</param><param name="costePromotor">Initial value of the CostePromotor property.</param><param name="referenciaPagoAnticipado">Initial value of the ReferenciaPagoAnticipado property.</param><param name="importePagoAnticipado">Initial value of the ImportePagoAnticipado property.</param><param name="visadoUrgente">Initial value of the VisadoUrgente property.</param><param name="importeGastos">Initial value of the ImporteGastos property.</param><param name="documentoGeneradoExternamente">Initial value of the DocumentoGeneradoExternamente property.</param><param name="referenciaPagoAnticipadoAsignada">Initial value of the ReferenciaPagoAnticipadoAsignada property.</param><param name="intercolegial">Initial value of the Intercolegial property.</param><param name="autorizacionDescargaOrganismos">Initial value of the AutorizacionDescargaOrganismos property.</param><param name="visarSinProteccionPDF">Initial value of the VisarSinProteccionPDF property.</param><param name="pendienteRevisionCOAS">Initial value of the PendienteRevisionCOAS property.</param>
+    ''' <param name="idDocumento">Initial value of the idDocumento property.</param><param name="idTrabajo">Initial value of the idTrabajo property.</param><param name="costeArquitecto">Initial value of the CosteArquitecto property.</param><param name="costePromotor">Initial value of the CostePromotor property.</param><param name="referenciaPagoAnticipado">Initial value of the ReferenciaPagoAnticipado property.</param><param name="importePagoAnticipado">Initial value of the ImportePagoAnticipado property.</param><param name="visadoUrgente">Initial value of the VisadoUrgente property.</param><param name="importeGastos">Initial value of the ImporteGastos property.</param><param name="documentoGeneradoExternamente">Initial value of the DocumentoGeneradoExternamente property.</param><param name="referenciaPagoAnticipadoAsignada">Initial value of the ReferenciaPagoAnticipadoAsignada property.</param><param name="intercolegial">Initial value of the Intercolegial property.</param><param name="autorizacionDescargaOrganismos">Initial value of the AutorizacionDescargaOrganismos property.</param><param name="visarSinProteccionPDF">Initial value of the VisarSinProteccionPDF property.</param><param name="pendienteRevisionCOAS">Initial value of the PendienteRevisionSOLDEREL property.</param>
     Public Shared Function CreateDocumentos(ByVal idDocumento As Global.System.Int32, ByVal idTrabajo As Global.System.Int32, ByVal costeArquitecto As Global.System.Decimal, ByVal costePromotor As Global.System.Decimal, ByVal referenciaPagoAnticipado As Global.System.String, ByVal importePagoAnticipado As Global.System.Double, ByVal visadoUrgente As Global.System.Boolean, ByVal importeGastos As Global.System.Double, ByVal documentoGeneradoExternamente As Global.System.Boolean, ByVal referenciaPagoAnticipadoAsignada As Global.System.String, ByVal intercolegial As Global.System.Boolean, ByVal autorizacionDescargaOrganismos As Global.System.Boolean, ByVal visarSinProteccionPDF As Global.System.Boolean, ByVal pendienteRevisionCOAS As Global.System.Boolean) As Documentos
         Dim documentos As New Documentos()
         documentos.idDocumento = idDocumento
@@ -84,7 +84,7 @@ Public Class Documentos
         documentos.Intercolegial = intercolegial
         documentos.AutorizacionDescargaOrganismos = autorizacionDescargaOrganismos
         documentos.VisarSinProteccionPDF = visarSinProteccionPDF
-        documentos.PendienteRevisionCOAS = pendienteRevisionCOAS
+        documentos.PendienteRevisionSOLDEREL = pendienteRevisionCOAS
         Return documentos
     End Function
 
@@ -538,14 +538,14 @@ Public Class Documentos
     End Property
 
     <EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=True), DataMember()>
-    Public Property idTipoDocumentoCOAS As Integer?
+    Public Property idTipoDocumentoSOLDEREL As Integer?
         Get
-            Return _idTipoDocumentoCOAS
+            Return _idTipoDocumentoSOLDEREL
         End Get
         Set(value As Integer?)
-            ReportPropertyChanging("idTipoDocumentoCOAS")
-            _idTipoDocumentoCOAS = StructuralObject.SetValidValue(value, "idTipoDocumentoCOAS")
-            ReportPropertyChanged("idTipoDocumentoCOAS")
+            ReportPropertyChanging("idTipoDocumentoSOLDEREL")
+            _idTipoDocumentoSOLDEREL = StructuralObject.SetValidValue(value, "idTipoDocumentoSOLDEREL")
+            ReportPropertyChanged("idTipoDocumentoSOLDEREL")
         End Set
     End Property
 
@@ -622,14 +622,14 @@ Public Class Documentos
     End Property
 
     <EdmScalarProperty(EntityKeyProperty:=False, IsNullable:=False), DataMember()>
-    Public Property PendienteRevisionCOAS As Boolean
+    Public Property PendienteRevisionSOLDEREL As Boolean
         Get
-            Return _PendienteRevisionCOAS
+            Return _PendienteRevisionSOLDEREL
         End Get
         Set(value As Boolean)
-            ReportPropertyChanging("PendienteRevisionCOAS")
-            _PendienteRevisionCOAS = StructuralObject.SetValidValue(value, "PendienteRevisionCOAS")
-            ReportPropertyChanged("PendienteRevisionCOAS")
+            ReportPropertyChanging("PendienteRevisionSOLDEREL")
+            _PendienteRevisionSOLDEREL = StructuralObject.SetValidValue(value, "PendienteRevisionSOLDEREL")
+            ReportPropertyChanged("PendienteRevisionSOLDEREL")
         End Set
     End Property
 
@@ -914,24 +914,24 @@ Public Class Documentos
         End Set
     End Property
 
-    <XmlIgnore(), SoapIgnore(), DataMember(), EdmRelationshipNavigationProperty("BRISATRAModel", "FK_Documentos_tiposdocumentosCOAS", "tiposdocumentosCOAS")>
-    Public Property tiposdocumentosCOAS As tiposdocumentosCOAS
+    <XmlIgnore(), SoapIgnore(), DataMember(), EdmRelationshipNavigationProperty("BRISATRAModel", "FK_Documentos_tiposdocumentosSOLDEREL", "tiposdocumentosSOLDEREL")>
+    Public Property tiposdocumentosSOLDEREL As tiposdocumentosSOLDEREL
         Get
-            Return CType(Me, IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of tiposdocumentosCOAS)("BRISATRAModel.FK_Documentos_tiposdocumentosCOAS", "tiposdocumentosCOAS").Value
+            Return CType(Me, IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of tiposdocumentosSOLDEREL)("BRISATRAModel.FK_Documentos_tiposdocumentosSOLDEREL", "tiposdocumentosSOLDEREL").Value
         End Get
-        Set(value As tiposdocumentosCOAS)
-            CType(Me, IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of tiposdocumentosCOAS)("BRISATRAModel.FK_Documentos_tiposdocumentosCOAS", "tiposdocumentosCOAS").Value = value
+        Set(value As tiposdocumentosSOLDEREL)
+            CType(Me, IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of tiposdocumentosSOLDEREL)("BRISATRAModel.FK_Documentos_tiposdocumentosSOLDEREL", "tiposdocumentosSOLDEREL").Value = value
         End Set
     End Property
 
     <Browsable(False), DataMember()>
-    Public Property tiposdocumentosCOASReference As EntityReference(Of tiposdocumentosCOAS)
+    Public Property tiposdocumentosSOLDERELReference As EntityReference(Of tiposdocumentosSOLDEREL)
         Get
-            Return CType(Me, IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of tiposdocumentosCOAS)("BRISATRAModel.FK_Documentos_tiposdocumentosCOAS", "tiposdocumentosCOAS")
+            Return CType(Me, IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of tiposdocumentosSOLDEREL)("BRISATRAModel.FK_Documentos_tiposdocumentosSOLDEREL", "tiposdocumentosSOLDEREL")
         End Get
-        Set(value As EntityReference(Of tiposdocumentosCOAS))
+        Set(value As EntityReference(Of tiposdocumentosSOLDEREL))
             If value IsNot Nothing Then
-                CType(Me, IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of tiposdocumentosCOAS)("BRISATRAModel.FK_Documentos_tiposdocumentosCOAS", "tiposdocumentosCOAS", value)
+                CType(Me, IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of tiposdocumentosSOLDEREL)("BRISATRAModel.FK_Documentos_tiposdocumentosSOLDEREL", "tiposdocumentosSOLDEREL", value)
             End If
         End Set
     End Property
@@ -1227,8 +1227,8 @@ Public Class Documentos
     ''' </summary>
     ReadOnly Property DescripcionTipoDocumentoExtendida As String
         Get
-            If idTipoDocumentoCOAS.HasValue Then
-                Dim TipoCOAS = BRISATRAEntities.ListaTiposDocumentosCOAS.First(Function(x) x.idTipoDocumentosCOAS = idTipoDocumentoCOAS)
+            If idTipoDocumentoSOLDEREL.HasValue Then
+                Dim TipoCOAS = BRISATRAEntities.ListaTiposDocumentosSOLDEREL.First(Function(x) x.idTipoDocumentosSOLDEREL = idTipoDocumentoSOLDEREL)
                 Return TipoCOAS.Descripcion
             ElseIf idTipoDocumento.HasValue Then
                 Dim Tipo = BRISATRAEntities.ListaTiposDocumentos.First(Function(x) x.idTipoDocumento = idTipoDocumento)
@@ -1654,7 +1654,7 @@ Public Class Documentos
     ''' <summary>
     ''' Expediente number, document, cost and COAS type in one line. The cost is ControlDocumental
     ''' of the official calculation, or 0 when there is none. It is formatted with "c2", so the
-    ''' currency symbol and separators follow the current culture. tiposdocumentosCOAS must be
+    ''' currency symbol and separators follow the current culture. tiposdocumentosSOLDEREL must be
     ''' loaded.
     ''' </summary>
     ReadOnly Property NumeroExpediente_CD_Doc_Tipo As String
@@ -1663,7 +1663,7 @@ Public Class Documentos
             Dim CalculoOficial = calculoscostesvisado.Where(Function(x) x.CalculoOficial).FirstOrDefault
             If CalculoOficial IsNot Nothing Then Coste = CalculoOficial.ControlDocumental
 
-            Return (Trabajos.NumeroExpediente + " " + NothingAVacio(Documento)).Trim + " (" + Coste.ToString("c2") + ") " + tiposdocumentosCOAS.Descripcion
+            Return (Trabajos.NumeroExpediente + " " + NothingAVacio(Documento)).Trim + " (" + Coste.ToString("c2") + ") " + tiposdocumentosSOLDEREL.Descripcion
 
         End Get
     End Property
@@ -1785,8 +1785,8 @@ Public Class Documentos
     ''' </summary>
     ReadOnly Property PagoBloqueado As Boolean
         Get
-            Return tiposdocumentosCOAS IsNot Nothing AndAlso tiposdocumentosCOAS.SiOtrosPendientesBloquearPago AndAlso Trabajos.Documentos.Any(Function(x) x.idDocumento <> idDocumento AndAlso
-                                                                           x.idTipoDocumentoCOAS.HasValue AndAlso
+            Return tiposdocumentosSOLDEREL IsNot Nothing AndAlso tiposdocumentosSOLDEREL.SiOtrosPendientesBloquearPago AndAlso Trabajos.Documentos.Any(Function(x) x.idDocumento <> idDocumento AndAlso
+                                                                           x.idTipoDocumentoSOLDEREL.HasValue AndAlso
                                                                             x.estadoscolegio IsNot Nothing AndAlso
                                                                             x.estadoscolegio.Codigo = "CAJA")
         End Get

@@ -78,7 +78,7 @@ Partial Public Class DocumentosExtendidos
             ' A COAS document type takes precedence over idTipoDocumento. First throws if the id
             ' is missing from its list.
             If idTipoDocumentoCOAS IsNot Nothing Then
-                Dim saux As tiposdocumentosCOAS = BRISATRAEntities.ListaTiposDocumentosCOAS.First(Function(x) x.idTipoDocumentosCOAS = idTipoDocumentoCOAS)
+                Dim saux As tiposdocumentosSOLDEREL = BRISATRAEntities.ListaTiposDocumentosSOLDEREL.First(Function(x) x.idTipoDocumentosSOLDEREL = idTipoDocumentoCOAS)
                 Return saux.Descripcion
             ElseIf idTipoDocumento IsNot Nothing Then
                 Dim otd As TiposDocumentos = BRISATRAEntities.ListaTiposDocumentos.First(Function(x) x.idTipoDocumento = idTipoDocumento)

@@ -197,12 +197,12 @@ Partial Public Class tablas
     <EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_valorestablas_tablas", "valorestablas")> _
     Public Property valorestablas() As EntityCollection(Of valorestablas)
         Get
-            Return Me.RelationshipManager.GetRelatedCollection(Of valorestablas)("BRISATRAModel.FK_valorestablas_tablas", "valorestablas")
+            Return CType(Me, IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of valorestablas)("BRISATRAModel.FK_valorestablas_tablas", "valorestablas")
         End Get
         Set(ByVal value As EntityCollection(Of valorestablas))
             ' A Nothing value is ignored, so the existing related collection stays in place.
             If Not (value Is Nothing) Then
-                Me.RelationshipManager.InitializeRelatedCollection(Of valorestablas)("BRISATRAModel.FK_valorestablas_tablas", "valorestablas", value)
+                CType(Me, IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of valorestablas)("BRISATRAModel.FK_valorestablas_tablas", "valorestablas", value)
             End If
         End Set
     End Property

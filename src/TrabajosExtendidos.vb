@@ -157,7 +157,7 @@ Public Class TrabajosExtendidos
                     If TextoBusqueda <> "" AndAlso tipoBusqueda = 0 Then
                         'Búsqueda personalizada
                         Dim CamposBuscados() As String = {"Domicilio", "ClaseTrabajo", "DescripcionTrabajo", "Colegiados", "Promotores"}
-                        Dim strBusqueda As String = Utilidades.Varias.GeneraExpresionBusqueda(TextoBusqueda, Nothing, CamposBuscados, Nothing, Nothing, "and")
+                        Dim strBusqueda As String = tsWPF.Utilidades.Varias.GeneraExpresionBusqueda(TextoBusqueda, Nothing, CamposBuscados, Nothing, Nothing, "and")
                         res = res.AsQueryable.Where(strBusqueda, paramsFiltro).ToList
 
                     End If

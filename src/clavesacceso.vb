@@ -104,6 +104,11 @@ Public Class clavesacceso
         EXTERNOS_1 = 2
     End Enum
 
+    Public Enum TipoAccesoWeb
+        USUARIOS_COLEGIADO = 1
+        USUARIOS_PM = 2
+    End Enum
+
     Public Shared Function LoginSolderel(bd As BRISATRAEntities, Usuario As String, PassEnc As String, ByRef Maestra As Boolean, ip As String, TipoLogin As TipoLoginEnum,
                                      ByRef Excepcion As Exception,
                           Optional ByRef AccesoWebSolderel As accesoswebcoas = Nothing) As Colegiados

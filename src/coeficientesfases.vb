@@ -146,37 +146,37 @@ Public Class coeficientesfases
     End Property
     
     '''<summary>
-    '''There are no comments for tiposdocumentosCOAS in the schema.
+    '''There are no comments for tiposdocumentosSOLDEREL in the schema.
     '''</summary>
     <System.Xml.Serialization.XmlIgnoreAttribute(),  _
      System.Xml.Serialization.SoapIgnoreAttribute(),  _
      System.Runtime.Serialization.DataMemberAttribute(),  _
-     System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_coeficientesfases_tiposdocumentosCOAS", "tiposdocumentosCOAS")>  _
-    Public Property tiposdocumentosCOAS() As tiposdocumentosCOAS
+     System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("BRISATRAModel", "FK_coeficientesfases_tiposdocumentosSOLDEREL", "tiposdocumentosSOLDEREL")>  _
+    Public Property tiposdocumentosSOLDEREL() As tiposdocumentosSOLDEREL
         Get
             ' This uses the same name-matching rule as Fases. The value can be Nothing when the
             ' related document type is not loaded.
-            Return CType(Me,System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of tiposdocumentosCOAS)("BRISATRAModel.FK_coeficientesfases_tiposdocumentosCOAS", "tiposdocumentosCOAS").Value
+            Return CType(Me,System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of tiposdocumentosSOLDEREL)("BRISATRAModel.FK_coeficientesfases_tiposdocumentosSOLDEREL", "tiposdocumentosSOLDEREL").Value
         End Get
         Set
-            CType(Me,System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of tiposdocumentosCOAS)("BRISATRAModel.FK_coeficientesfases_tiposdocumentosCOAS", "tiposdocumentosCOAS").Value = value
+            CType(Me,System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of tiposdocumentosSOLDEREL)("BRISATRAModel.FK_coeficientesfases_tiposdocumentosSOLDEREL", "tiposdocumentosSOLDEREL").Value = value
         End Set
     End Property
     
     '''<summary>
-    '''There are no comments for tiposdocumentosCOASReference in the schema.
+    '''There are no comments for tiposdocumentosSOLDERELReference in the schema.
     '''</summary>
     <System.ComponentModel.Browsable(false),  _
      System.Runtime.Serialization.DataMemberAttribute()>  _
-    Public Property tiposdocumentosCOASReference() As System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of tiposdocumentosCOAS)
+    Public Property tiposdocumentosSOLDERELReference() As System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of tiposdocumentosSOLDEREL)
         Get
-            Return CType(Me,System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of tiposdocumentosCOAS)("BRISATRAModel.FK_coeficientesfases_tiposdocumentosCOAS", "tiposdocumentosCOAS")
+            Return CType(Me,System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of tiposdocumentosSOLDEREL)("BRISATRAModel.FK_coeficientesfases_tiposdocumentosSOLDEREL", "tiposdocumentosSOLDEREL")
         End Get
         Set
             ' As with FasesReference, Nothing is ignored here, so the link is cleared through
-            ' tiposdocumentosCOAS.
+            ' tiposdocumentosSOLDEREL.
             If (Not (value) Is Nothing) Then
-                CType(Me,System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of tiposdocumentosCOAS)("BRISATRAModel.FK_coeficientesfases_tiposdocumentosCOAS", "tiposdocumentosCOAS", value)
+                CType(Me,System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of tiposdocumentosSOLDEREL)("BRISATRAModel.FK_coeficientesfases_tiposdocumentosSOLDEREL", "tiposdocumentosSOLDEREL", value)
             End If
         End Set
     End Property
@@ -191,7 +191,7 @@ Public Class coeficientesfases
     '''<param name="coeficiente2">Initial value of the Coeficiente2 property.</param>
     Public Shared Function Createcoeficientesfases(ByVal idCoeficiente As Integer, ByVal idTipoDocumento As Integer, ByVal idFase As Integer, ByVal coeficiente1 As Double, ByVal coeficiente2 As Double) As coeficientesfases
         ' The factory sets only the five non-nullable scalars. It links neither Fases nor
-        ' tiposdocumentosCOAS; callers attach those separately.
+        ' tiposdocumentosSOLDEREL; callers attach those separately.
         Dim coeficientesfases As coeficientesfases = New coeficientesfases()
         coeficientesfases.idCoeficiente = idCoeficiente
         coeficientesfases.idTipoDocumento = idTipoDocumento

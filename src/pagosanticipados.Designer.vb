@@ -410,7 +410,7 @@ Public Class pagosanticipados
                     .FechaProcesado2 = Now
                 End If
             End With
-            If Not (Documento.ImportePagoAnticipado.HasValue AndAlso Documento.ImportePagoAnticipado.Value = PagoTelematico.Importe) Then Documento.ImportePagoAnticipado = PagoTelematico.Importe
+            If Not (Documento.ImportePagoAnticipado = PagoTelematico.Importe) Then Documento.ImportePagoAnticipado = PagoTelematico.Importe
             bd.SaveChanges()
         Catch ex As Exception
             Throw New Exception(ex.Message, ex)

@@ -23,6 +23,7 @@ Partial Public Class tramites
     End Enum
     '= = NO MAPEADO EN BASE DE DATOS 
     Public Enum EstadoTramiteEnum 'Sustituye campo de la tabla ESTADO
+        [BORRADOR] = 0                              'Borrador, aún no presentado
         ''' <summary>
         ''' Numbers are spaced by group as in the note below; 8 and 9 have no member.
         ''' </summary>

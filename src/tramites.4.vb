@@ -34,7 +34,7 @@ Partial Public Class tramites
             Dim datosTramites = Me.RegistroEntrada.Select(Function(x) New With {
                                                                 .idTramite = x.idTramite,
                                                                 .idColegiado = x.idColegiado,
-                                                                .idComunicante = x.idEntidad
+                                                                .idComunicante = x.idComunicante
                                                                 }).ToList
             ' A row with no organisation is taken as a member row. If the member ID is also
             ' empty, .Value throws, and the Catch below reports it.
@@ -101,8 +101,8 @@ Partial Public Class tramites
             ' Outgoing entries are matched on their recipient fields, not on the sender.
             Dim datosTramites = Me.RegistroSalida.Select(Function(x) New With {
                                         .idTramite = x.idTramite,
-                                        .idColegiado = x.idColegiadoR,
-                                        .idEntidad = x.idEntidadR
+                                        .idColegiado = x.idColegiado,
+                                        .idEntidad = x.idEntidad
                                         }).ToList
             Dim cifsTramite = datosTramites.Where(Function(x) x.idTramite > 0 AndAlso x.idEntidad Is Nothing AndAlso x.idTramite > 0).Select(Function(x) x.idColegiado.Value).ToList
             Dim datosComunicantes = bd.Colegiados.Where(Function(x) cifsTramite.Contains(x.idColegiado)).ToList

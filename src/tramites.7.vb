@@ -59,7 +59,7 @@ Partial Public Class tramites
             Dim lidp = (From x In RegistroSalida
                    Select New With {
                        .idTramite = x.idTramite,
-                       .idDepartamento = x.idDepartamentoDestino
+                       .idDepartamento = x.idDepartamento
                    }).ToList
             Dim lidDep = (From x In lidp Select x.idDepartamento).ToList
             Dim deptos = From x In bd.Departamentos

@@ -334,7 +334,7 @@ Partial Public Class tramites
                 _RegistrosES = New List(Of tramites.RegistroES)
 
                 'CARGAMOS LA COLA DE ENTRADA
-                For Each registroentrada In RegistroEntrada
+                For Each registroentrada As RegistroEntrada In Me.RegistroEntrada
                     Dim elem As New RegistroES
                     With elem
                         ' Entries without a registry number show a pending label with their
@@ -436,7 +436,7 @@ Partial Public Class tramites
                     End If
                     _RegistrosES.Add(elem)
                 Next
-                For Each registrosalida In RegistroSalida
+                For Each registrosalida As RegistroSalida In Me.RegistroSalida
                     Dim elem As New RegistroES
                     With elem
                         .NumeroRegistro = If(registrosalida.NumeroRegistro.NothingAVacio = "", "( Pend.Reg. id: " & registrosalida.idRegistroSalida.ToString & ")", registrosalida.NumeroRegistro)

@@ -30,6 +30,8 @@ Public Class logsaccesos
         WEBCOAS_OTROS_CM = 13
         WEBCOAS_COLEGIADOS_CERT = 15
         WEBCOAS_OTROS_CERT = 16
+        WEBCOAS_USUARIOS_COLEGIADO = 17
+        WEBCOAS_USUARIOS_PM = 18
         URBANCOAS_COLEGIADOS = 20
         URBANCOAS_OTROS = 21
         URBANCOAS_COLEGIADOS_CM = 22
@@ -40,6 +42,8 @@ Public Class logsaccesos
         URBANISMOABIERTO_CM = 31
         CLIENTECOAS = 40
         CLIENTECOAS_CM = 41
+        SOLDEREL_COLEGIADO = 42
+        SOLDEREL_USUARIOS_PM = 43
         EXTERNOS_1 = 50
         EXTERNOS_1_CM = 51
     End Enum
