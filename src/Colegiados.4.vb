@@ -62,12 +62,12 @@ Partial Public Class Colegiados
                         ' Throws if the member no longer exists; the catch below handles it.
                         Dim nColeg = (From x In nbd.Colegiados Where x.idColegiado = nColegMod.idColegiado).First
                         ' The returned id is the parent for the files and notices logs below.
-                        Dim nIdLog = tsl5.Logs.GeneraLog(nbd, "COLEGIADOS", nColeg.idColegiado, Nothing, "REGISTRO_COMPLETO", nColeg.Serializar, bd.Aplicacion.ModoSuperUsuario)
+                        Dim nIdLog = Logs.GeneraLog(nbd, "COLEGIADOS", nColeg.idColegiado, Nothing, "REGISTRO_COMPLETO", nColeg.Serializar, bd.Aplicacion.ModoSuperUsuario)
 
                         Dim nComboEtar = nColeg.expedientescolegiados.ToList
-                        tsl5.Logs.GeneraLog(nbd, "EXPEDIENTESCOLEGIADOS", nColeg.idColegiado, nIdLog, "REGISTRO_COMPLETO", nComboEtar.Serializar, bd.Aplicacion.ModoSuperUsuario)
+                        Logs.GeneraLog(nbd, "EXPEDIENTESCOLEGIADOS", nColeg.idColegiado, nIdLog, "REGISTRO_COMPLETO", nComboEtar.Serializar, bd.Aplicacion.ModoSuperUsuario)
                         Dim nComboAviso = nColeg.avisoscolegiados.ToList
-                        tsl5.Logs.GeneraLog(nbd, "AVISOSCOLEGIADOS", nColeg.idColegiado, nIdLog, "REGISTRO_COMPLETO", nComboAviso.Serializar, bd.Aplicacion.ModoSuperUsuario)
+                        Logs.GeneraLog(nbd, "AVISOSCOLEGIADOS", nColeg.idColegiado, nIdLog, "REGISTRO_COMPLETO", nComboAviso.Serializar, bd.Aplicacion.ModoSuperUsuario)
                     Next
                 End Using
 
