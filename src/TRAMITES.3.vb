@@ -118,7 +118,7 @@ Partial Public Class tramites
 
     Public Sub ReiniciaArchivosAdjuntosES()
         _ArchivosAdjuntosESC = Nothing
-        OnPropertyChanged("ArchivosAdjuntosES")
+        OnPropertyChanged("ArchivosAdjuntosESC")
     End Sub
 
 

@@ -48,10 +48,11 @@ Partial Public Class notificaciones
             Dim ElTramite = NuevaConexion.tramites.FirstOrDefault(Function(x) x.idTramite = idTramite)
             Dim contadorsinnotificar As Integer = 0
             If ElTramite IsNot Nothing Then
-                ' A notification is reused while any of its recipients has not yet viewed it; once
-                ' all have, a new one is created.
+                ' A procedure notification is reused while any of its recipients has not yet viewed
+                ' it; once all have, a new one is created.
                 Dim LaNotificacion = NuevaConexion.notificaciones.
                                     FirstOrDefault(Function(x) x.idAplicacion = ElTramite.idTramite _
+                                                               AndAlso x.Tipo = notificaciones.TipoNotificacionEnum.CAMBIO_ESTADO_TRAMITE _
                                                                AndAlso
                                                                x.destinatariosnotificaciones.Any(Function(y) Not y.FechaVisualizacion.HasValue))
                 If LaNotificacion Is Nothing Then 'si no existe la notificación de este estado la creamos

@@ -130,6 +130,7 @@ Partial Public Class pagostelematicos
 			Case OrigenPagoEnum.PAGO_DOCUMENTO_VISADO
 				With CType(Me.ObtieneContexto(), BRISATRAEntities)
 					Dim doc As Documentos = .Documentos.FirstOrDefault(Function(x) x.idDocumento = Me.idAplicacion)
+					_Documento = doc
 					If doc IsNot Nothing Then
 						' Grouping lists each cash movement once, even if it has several lines for
 						' this document.
