@@ -4,6 +4,9 @@ Partial Public Class DocumentosExtendidos
     Public Shared Function ObtieneDocumentosExtendidosEnviadosEnListadoPendienteAbono(bd As BRISATRAEntities, FechaInicio As Date, FechaFin As Date) As List(Of DocumentosExtendidos)
         Dim ListadoResultado As New List(Of DocumentosExtendidos)
         Dim FallosConsecutivos As Integer = 0
+        ' With the strict "<" below, moving the end one day ahead includes every time on
+        ' the last day of the range. It is done once, before any retry.
+        FechaFin = FechaFin.AddDays(1)
         ' Repeats the whole query until it succeeds; a failure only counts toward the limit below
         ' and the loop tries again.
         Do
@@ -19,9 +22,6 @@ Partial Public Class DocumentosExtendidos
 
                 Dim tasks(0) As Object
 
-                ' With the strict "<" below, moving the end one day ahead includes every time on
-                ' the last day of the range.
-                FechaFin = FechaFin.AddDays(1)
                 ' Yields one row per document, however many matching steps it has.
                 Dim ListadoPendientes = (From l In bd.gestionesdocumentos
                                          Where l.FechaCreacion >= FechaInicio AndAlso l.FechaCreacion < FechaFin AndAlso l.TipoGestion = 6

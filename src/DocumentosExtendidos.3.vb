@@ -10,6 +10,9 @@ Partial Public Class DocumentosExtendidos
     Public Shared Function ObtieneDocumentosExtendidos(bd As BRISATRAEntities, TipoActuacion As Integer?, SoloPendientesRevisionSOLDEREL As Boolean, FechaInicio As Date?, FechaFin As Date?, Incluirtodos As Boolean, idColegiado As Integer?, EstadosSOLDEREL As List(Of Object), EstadosColegiado As List(Of Object), TextoBusqueda As String, Optional SoloConUsos As Boolean = False) As List(Of DocumentosExtendidos)
         Dim resultado As New List(Of DocumentosExtendidos)
         Dim i As Integer = 0
+        ' The end date moves forward one day and is compared with <, so entries made at any
+        ' time on the end day still match. It is shifted once, before any retry.
+        If FechaFin IsNot Nothing Then FechaFin = FechaFin.Value.AddDays(1)
 Inicio:
         Try
             ' Whole lookup tables are loaded once per attempt so that municipality and staff names
@@ -66,10 +69,6 @@ Repetir:
                     FicherosColegiados = FicherosColegiados.Where(Function(x) x.Documentos.Trabajos.idTipoActuacion = TipoActuacion)
                 End If
                 If FechaInicio IsNot Nothing OrElse FechaFin IsNot Nothing Then
-                    ' The end date moves forward one day and is compared with <, so entries made
-                    ' at any time on the end day still match. FechaFin is a parameter, so the
-                    ' shifted value is kept for the rest of the call.
-                    If FechaFin IsNot Nothing Then FechaFin = FechaFin.Value.AddDays(1)
                     ' Both date branches keep only documents that have a
                     ' NumeroExpedienteDocumento.
                     Documentos = Documentos.Where(Function(x) x.NumeroExpedienteDocumento IsNot Nothing AndAlso (FechaInicio Is Nothing OrElse x.FechaEntrada >= FechaInicio.Value) AndAlso (FechaFin Is Nothing OrElse x.FechaEntrada < FechaFin.Value))

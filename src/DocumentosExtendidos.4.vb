@@ -11,6 +11,13 @@ Partial Public Class DocumentosExtendidos
     Public Shared Function ObtieneDocumentosPlaneamientoExtendidos(ByVal bd As BRISATRAEntities, ByVal TipoActuacion As Int32?, ByVal FechaInicio As Date?, ByVal FechaFin As Date?) As List(Of DocumentosExtendidos)
         Dim res As New List(Of DocumentosExtendidos)
         Dim intentos As Integer = 0
+        If FechaFin IsNot Nothing Then
+            ' The end date is made exclusive of the following day, so the whole last
+            ' day is included. Given an end date of day 10, entries are kept while
+            ' FechaEntrada is earlier than day 11, including those late on day 10.
+            ' It is shifted once, before any retry.
+            FechaFin = FechaFin.Value.AddDays(1)
+        End If
 
 reintento:
         Try
@@ -81,12 +88,6 @@ reintento:
 
 
             If (FechaInicio IsNot Nothing OrElse FechaFin IsNot Nothing) Then
-                If FechaFin IsNot Nothing Then
-                    ' The end date is made exclusive of the following day, so the whole last
-                    ' day is included. Given an end date of day 10, entries are kept while
-                    ' FechaEntrada is earlier than day 11, including those late on day 10.
-                    FechaFin = FechaFin.Value.AddDays(1)
-                End If
                 'Remover los documentos que no tengan expediente.
                 ListaDocsConDatos = ListaDocsConDatos.Where(Function(x) x.NumeroExpedienteDocumento IsNot Nothing AndAlso
                                                                     (FechaInicio.HasValue = False OrElse x.FechaEntrada >= FechaInicio.Value) AndAlso
@@ -195,10 +196,10 @@ reintento:
                    Where Arquitectos.Any()
                    Select New DocumentosExtendidos With
                          {
-                            .NumeroExpediente = d.NumeroExpedienteDocumento,
+                            .NumeroExpedienteDocumento = d.NumeroExpedienteDocumento,
                             .IdEstado = d.idEstado,
-                            .IdEstatoActual = d.idEstadoActual,
-                            .ColorEstado = d.Color,
+                            .idEstadoActual = d.idEstadoActual,
+                            .Color = d.Color,
                             .IdTipoDocumento = d.idTipoDocumento,
                             .IdTipoDocumentoSOLDEREL = d.idTipoDocumentoSOLDEREL,
                             .FechaVisado = d.FechaVisado,
@@ -206,16 +207,20 @@ reintento:
                             .IdDocumento = d.idDocumento,
                             .TipoTrabajo = d.ClaseTrabajo,
                             .Domicilio = d.Domicilio,
+                            .Municipio = m.Nombre,
                             .CodigoMunicipio = d.CodigoMunicipio,
                             .NumeroExpedienteTrabajo = d.NumeroExpediente,
                             .NTL = d.NTL,
                             .FechaAltaTrabajo = d.FechaCreacion,
                             .idTipoActuacion = d.idTipoActuacion,
                             .idPersonaAsignada = d.idPersonaAsignada,
+                            .AsignadoA = listaPersonas.Where(Function(p) d.idPersonaAsignada.HasValue AndAlso p.idPersona = d.idPersonaAsignada.Value).Select(Function(p) p.NombreCompleto).FirstOrDefault,
                             .DescripcionFase = d.DescripcionFases,
                             .idTrabajo = d.idTrabajo,
                             .DescripcionTrabajo = d.DescripcionTrabajo,
-                            .ContieneNotasVisado = d.ContieneNotasVisado
+                            .ContieneNotasVisado = d.ContieneNotasVisado,
+                            .ArqInter = Arquitectos.ToList,
+                            .Propiedades = Propiedades.ToList
                          }).ToList()
 
 

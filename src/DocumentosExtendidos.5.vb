@@ -77,8 +77,8 @@ Partial Public Class DocumentosExtendidos
         Get
             ' A COAS document type takes precedence over idTipoDocumento. First throws if the id
             ' is missing from its list.
-            If idTipoDocumentoCOAS IsNot Nothing Then
-                Dim saux As tiposdocumentosCOAS = BRISATRAEntities.ListaTiposDocumentosCOAS.First(Function(x) x.idTipoDocumentosCOAS = idTipoDocumentoCOAS)
+            If idTipoDocumentoSOLDEREL IsNot Nothing Then
+                Dim saux As tiposdocumentosCOAS = BRISATRAEntities.ListaTiposDocumentosCOAS.First(Function(x) x.idTipoDocumentosCOAS = idTipoDocumentoSOLDEREL)
                 Return saux.Descripcion
             ElseIf idTipoDocumento IsNot Nothing Then
                 Dim otd As TiposDocumentos = BRISATRAEntities.ListaTiposDocumentos.First(Function(x) x.idTipoDocumento = idTipoDocumento)

@@ -551,6 +551,9 @@ Public Class v_documentos_completos
         FechaFinBusqueda = FechaFin
         idColegiadoBusqueda = idColegiado
         TextoBusquedaBusqueda = TextoBusqueda
+        ' One day is added once, before any retry, so that the end date is inclusive. An end
+        ' of day D becomes "< D+1", which keeps entries at any time on day D.
+        If FechaFinBusqueda IsNot Nothing Then FechaFinBusqueda = FechaFinBusqueda.Value.AddDays(1)
 
         Dim ListaBusqueda As IQueryable(Of v_documentos_completos) = Nothing
         Dim ListaDevolver As New List(Of v_documentos_completos)
@@ -584,15 +587,16 @@ Public Class v_documentos_completos
                         End If
 
                         ' Cases 5 to 7 are tested only when no exact pattern matched, and the
-                        ' first of them to match wins.
+                        ' first of them to match wins. Text with a "-" is a document number
+                        ' (case 6), text without one a work number (case 5).
                         If TipoBusqueda = 0 AndAlso
                            ((TextoBusquedaBusqueda Like "##/*" AndAlso (TextoBusquedaBusqueda.Length < 10)) OrElse (TextoBusquedaBusqueda Like "R##/*" AndAlso
-                                TextoBusquedaBusqueda.Length < 11 AndAlso Not TextoBusquedaBusqueda.Contains("-"))) Then
+                                TextoBusquedaBusqueda.Length < 11)) AndAlso Not TextoBusquedaBusqueda.Contains("-") Then
                             TipoBusqueda = 5 'Búsqueda por Expediente en formato 1 a 3
                         End If
 
                         If TipoBusqueda = 0 AndAlso ((TextoBusquedaBusqueda Like "##/*" AndAlso (TextoBusquedaBusqueda.Length < 10)) OrElse (TextoBusquedaBusqueda Like "R##/*" AndAlso
-                               TextoBusquedaBusqueda.Length < 11 AndAlso TextoBusquedaBusqueda.Contains("-"))) Then
+                               TextoBusquedaBusqueda.Length < 11)) AndAlso TextoBusquedaBusqueda.Contains("-") Then
                             TipoBusqueda = 6 'Búsqueda por Expediente de Documento en formato 1 a 3
                         End If
 
@@ -622,9 +626,6 @@ Public Class v_documentos_completos
                                 ListaBusqueda = (From x In ListaBusqueda Where x.idTipoActuacion = ActuacionBusqueda).AsQueryable
                             End If
                             If FechaInicioBusqueda IsNot Nothing OrElse FechaFinBusqueda IsNot Nothing Then
-                                ' One day is added so that the end date is inclusive. An end of
-                                ' day D becomes "< D+1", which keeps entries at any time on day D.
-                                If FechaFinBusqueda IsNot Nothing Then FechaFinBusqueda = FechaFinBusqueda.Value.AddDays(1)
                                 ' Both branches keep only rows with a NumeroExpedienteDocumento.
                                 ' When a date bound is given, rows with no FechaEntrada are also
                                 ' dropped.
