@@ -161,7 +161,7 @@ Public Class TramitesTests
         Dim n = LeeNotificaciones(Utilidades.NuevoContextoBRISATRA(), notificaciones.TipoNotificacionEnum.CAMBIO_ESTADO_TRAMITE).Single()
         Assert.Equal(id, n.idAplicacion)
         Assert.Equal(notificaciones.EstadoNotificacionEnum.TRÁMITE_PENDIENTE_ABONO, CType(n.EstadoNuevo, notificaciones.EstadoNotificacionEnum))
-        Assert.Equal({"11111111H", "B2"}, n.destinatariosnotificaciones.Select(Function(x) x.DocumentoIdentidad).OrderByDescending(Function(x) x))
+        Assert.Equal({"11111111H", "B2"}, n.destinatariosnotificaciones.Select(Function(x) x.DocumentoIdentidad).OrderBy(Function(x) x))
 
         ' While unseen it is reused, its recipients replaced.
         notificaciones.GeneraNotificacionTramite(id, tramites.EstadoTramiteEnum.FINALIZADO)
