@@ -57,6 +57,9 @@ Module Program
             Dim et = t.GetCustomAttribute(Of EdmEntityTypeAttribute)(False)
             Dim ct = t.GetCustomAttribute(Of EdmComplexTypeAttribute)(False)
             If et IsNot Nothing Then Entidades.Add(t) : Comprueba(t, et.NamespaceName, et.Name)
+            For Each p In t.GetProperties().Where(Function(x) x.GetCustomAttribute(Of EdmScalarPropertyAttribute)() IsNot Nothing AndAlso Base(x.PropertyType) Is GetType(TimeSpan))
+                Console.WriteLine("warning: {0}.{1} is a TimeSpan: the SQLite provider has no time type, left out of the model (EF refuses {0} until it is not an EdmScalarProperty)", t.Name, p.Name)
+            Next
             If ct IsNot Nothing Then Complejos.Add(t) : Comprueba(t, ct.NamespaceName, ct.Name)
         Next
         If Not LeeRelaciones() Then Return 2
@@ -90,7 +93,7 @@ Module Program
 
     Function Escalares(t As Type) As List(Of PropertyInfo)
         Return t.GetProperties(BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.DeclaredOnly).
-            Where(Function(p) p.GetCustomAttribute(Of EdmScalarPropertyAttribute)() IsNot Nothing).OrderBy(Function(p) p.MetadataToken).ToList()
+            Where(Function(p) p.GetCustomAttribute(Of EdmScalarPropertyAttribute)() IsNot Nothing AndAlso Base(p.PropertyType) IsNot GetType(TimeSpan)).OrderBy(Function(p) p.MetadataToken).ToList()
     End Function
 
     Function Claves(t As Type) As List(Of PropertyInfo)
@@ -121,7 +124,7 @@ Module Program
         Return If(Nullable.GetUnderlyingType(t), t)
     End Function
 
-    ' conceptual type, store type (SQLite EF6 provider manifest)
+    ' conceptual type, store type (SQLite EF6 provider manifest; it has no type for TimeSpan, see Escalares)
     Function Tipos(t As Type) As String()
         Select Case Base(t)
             Case GetType(Integer) : Return {"Int32", "int"}
@@ -209,9 +212,9 @@ Module Program
         Next
         For Each par In candidato
             Dim r = par.Key
-            Dim otros = candidato.Where(Function(o) o.Key IsNot r AndAlso o.Value Is par.Value).Select(Function(o) o.Key.Nombre).ToList()
-            If otros.Count > 0 Then
-                Console.WriteLine("note: {0}.{1} is claimed by {2} and {3}: independent associations", r.B.Tipo.Name, par.Value.Name, r.Nombre, String.Join(", ", otros))
+            Dim todos = candidato.Where(Function(o) o.Value Is par.Value).Select(Function(o) o.Key.Nombre).ToList()
+            If todos.Count > 1 Then
+                If todos(0) = r.Nombre Then Console.WriteLine("note: {0}.{1} is claimed by {2}: independent associations", r.B.Tipo.Name, par.Value.Name, String.Join(", ", todos))
                 Continue For
             End If
             r.Fk = par.Value
