@@ -244,7 +244,7 @@ Public Class Departamentos
     ''' Both appointment hours are nullable and are set independently. No setter relates one to
     ''' the other, so an end before the start, or only one of the two, is accepted here.
     ''' </summary>
-    <EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)>
+    ' Not mapped: the SQLite stand-in of the database has no time type (README).
     <DataMemberAttribute()>
     Public Property HoraInicioCitas() As Nullable(Of TimeSpan)
         Get
@@ -260,7 +260,7 @@ Public Class Departamentos
 
     Private _HoraInicioCitas As Nullable(Of TimeSpan)
 
-    <EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)>
+    ' Not mapped: the SQLite stand-in of the database has no time type (README).
     <DataMemberAttribute()>
     Public Property HoraFinCitas() As Nullable(Of TimeSpan)
         Get

@@ -153,7 +153,8 @@ Public Class excepcioneshorariosdepartamentos
     '''<summary>
     ''' No Metadata Documentation available.
     '''</summary>
-    <EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), DataMemberAttribute()> _
+    ' Not mapped: the SQLite stand-in of the database has no time type (README).
+    <DataMemberAttribute()> _
     Public Property HoraInicio() As Global.System.Nullable(Of Global.System.TimeSpan)
         Get
             ' Nothing means no hour was given. The setter passes Nothing through, and no setter
@@ -177,7 +178,8 @@ Public Class excepcioneshorariosdepartamentos
     '''<summary>
     ''' No Metadata Documentation available.
     '''</summary>
-    <EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), DataMemberAttribute()> _
+    ' Not mapped: the SQLite stand-in of the database has no time type (README).
+    <DataMemberAttribute()> _
     Public Property HoraFin() As Global.System.Nullable(Of Global.System.TimeSpan)
         Get
             Return _HoraFin

@@ -11,6 +11,8 @@ Public Module BaseDatos
 
     Private ReadOnly Script As String = File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "BRISATRA.sql"))
 
+    Private Ajustes As tsl5.Datos.BBDD
+
     ''' <summary>The library's callers run under a Spanish culture (es-ES); so do the tests.</summary>
     Public Sub CulturaEspañola()
         Dim es = New Globalization.CultureInfo("es-ES")
@@ -21,7 +23,13 @@ Public Module BaseDatos
 
     Public Function NuevaBD() As tsl5.Datos.BBDD
         CulturaEspañola()
-        Utilidades.bdSOLDEREL = Nothing
+        ' A caller reads its settings once, at start. Under Mono the test host's configuration is
+        ' lost once the first context has loaded Entity Framework's, so they are kept here.
+        If Ajustes Is Nothing Then
+            Utilidades.bdSOLDEREL = Nothing
+            Ajustes = Utilidades.ObtieneCBD()
+        End If
+        Utilidades.bdSOLDEREL = Ajustes
         Utilidades.ip = ""
         Dim cbd = Utilidades.ObtieneCBD()
         Directory.CreateDirectory(cbd.Servidor)
