@@ -106,7 +106,7 @@ Public Class CalculoCostesVisado
 
             ' REFORMADOS
             '***********
-            If CInt(Datos.GradoReformado) > CInt(GradoReformadoEnum.PRECIO_MÍNIMO_24) Then
+            If CInt(Datos.GradoReformado) >= CInt(GradoReformadoEnum.PRECIO_MÍNIMO_50) Then
 
                 ' Trabajo Reformado, no grado de reforma
 
@@ -320,7 +320,6 @@ Public Class CalculoCostesVisado
                                         End If
                                         .Superficie = whatuso.Metros
                                         .CcMedio = CorrectorMedio
-                                        .Modulo = Modulo
 
                                         ' Se is the running total for the use group up to this
                                         ' item, not this item's own equivalent surface. Only the
@@ -365,6 +364,9 @@ Public Class CalculoCostesVisado
                                     Modulo = 1331.24 + (0.42 * Se)
                                 End If
                                 Modulo = Math.Round(Modulo, 2, MidpointRounding.AwayFromZero)
+                                For Each whatuso In uso
+                                    whatuso.Modulo = Modulo
+                                Next
 
                                 ' Dentro del Uso, agrupamos por fase
 
@@ -651,7 +653,7 @@ Public Class CalculoCostesVisado
                 ' Urgency adds 10% with a floor of 20. A control of 150 adds 20, and a control of
                 ' 500 adds 50.
                 Resultado.CosteUrgente = If(Datos.Urgente, Math.Max(20, Math.Round(Resultado.ControlDocumental * 0.1, 2, MidpointRounding.AwayFromZero)), 0)
-                Resultado.PrecioVisado = Math.Max(Resultado.ControlDocumental, Resultado.ControlDocumental + Resultado.CosteObraOficial) + Resultado.CosteUrgente
+                Resultado.PrecioVisado = Math.Max(PrecioMinimoImporte, Resultado.ControlDocumental + Resultado.CosteObraOficial) + Resultado.CosteUrgente
                 Resultado.DesgloseUsos = Datos.Desglose
 
                 ' Precio de visado mínimo: precio mínimo más urgencia y descuento de obra oficial
