@@ -67,4 +67,55 @@ Public Class CostesVisadoTests
         Assert.Equal(170, r.PrecioVisadoMinimo)
     End Sub
 
+    <Fact>
+    Public Sub ObtienePrecioMinimo_SegunUsosTipoYGrupo()
+        BaseDatos.CulturaEspañola()
+        Dim sg As New subgrupocostesvisado With {.PrecioMinimo = 150, .PrecioMinimoReforma = 90, .PrecioMinimoReformado = 60, .PrecioMinimoDemolicion = 200}
+        Dim td As New tiposdocumentosSOLDEREL With {.subgrupocostesvisado1 = sg, .GrupoTrabajo = G.TipoTrabajoEnum.EDIFICACION}
+        Dim Usos = Function(Grado As Integer, Codigo As String) New List(Of usosdesglosedocumentos) From {New usosdesglosedocumentos With {.GradoVariacion = Grado, .preciosreferencia = Precio(Codigo, 1, 1)}}
+
+        Assert.Equal(150, G.ObtienePrecioMinimo(td, New List(Of usosdesglosedocumentos)))
+        Assert.Equal(150, G.ObtienePrecioMinimo(td, Usos(0, "24/1.1")))
+        Assert.Equal(90, G.ObtienePrecioMinimo(td, Usos(2, "24/1.1")))
+        Assert.Equal(90, G.ObtienePrecioMinimo(td, Usos(0, "24/CO03")))
+        td.GrupoTrabajo = G.TipoTrabajoEnum.DEMOLICION
+        Assert.Equal(200, G.ObtienePrecioMinimo(td, Usos(0, "24/1.1")))
+        td.EsReformado = True
+        Assert.Equal(60, G.ObtienePrecioMinimo(td, Usos(0, "24/1.1")))
+        Assert.Equal(0, G.ObtienePrecioMinimo(New tiposdocumentosSOLDEREL, Usos(0, "24/1.1")))
+    End Sub
+
+    Private Shared Function NuevoDocumento(bd As BRISATRAEntities, Trabajo As Trabajos, Tipo As tiposdocumentosSOLDEREL, Oficial As Boolean, ControlDocumental As Double) As Documentos
+        Dim Doc As New Documentos With {.Trabajos = Trabajo, .tiposdocumentosSOLDEREL = Tipo, .ReferenciaPagoAnticipado = "", .ReferenciaPagoAnticipadoAsignada = ""}
+        Doc.calculoscostesvisado.Add(New calculoscostesvisado With {.CalculoOficial = Oficial, .ControlDocumental = ControlDocumental, .CaracteristicasG = "", .CaracteristicasEc = ""})
+        bd.AddToDocumentos(Doc)
+        Return Doc
+    End Function
+
+    <Fact>
+    Public Sub RecalculaCostes_DescuentaElDocumentoAnterior()
+        Dim bd = BaseDatos.NuevoContexto()
+        For Each e In {"CAJA.IVAFEM|IVA¡FEM¡21", "VIS.AÑOACTP|24", "VIS.MODCOL24|1,5"}
+            bd.AddToEnumeraciones(New Enumeraciones With {.Codigo = e.Split("|"c)(0), .Descripcion = e.Split("|"c)(1)})
+        Next
+        Dim Trabajo As New Trabajos
+        Dim Tipo As New tiposdocumentosSOLDEREL With {.Descripcion = "Tasa fija", .PrecioFijo = 300}
+        Dim Anterior = NuevoDocumento(bd, Trabajo, Tipo, True, 100)
+        bd.SaveChanges()
+        Dim Doc = NuevoDocumento(bd, Trabajo, Tipo, False, 0)
+        Doc.idDocumentoRef1 = Anterior.idDocumento
+        Dim cc = Doc.calculoscostesvisado.First
+        cc.desglosedocumentos.Add(New desglosedocumentos With {.tiposdocumentosSOLDEREL = Tipo, .TipoHonorario = "", .Fases = "", .Mision = "", .Parametros = "", .TarifaHonorarios = "", .Conjunto = "", .CoefcienteMinMay = "", .Observaciones = ""})
+        bd.SaveChanges()
+        preciosreferencia.EstableceAñoPrecioActual()
+
+        G.RecalculaCostes(bd, Doc)
+
+        Assert.Equal(300, cc.desglosedocumentos.First.CosteVisado)
+        Assert.Equal(200, cc.ControlDocumental)
+        Assert.Equal(200, cc.PrecioVisado)
+        Assert.Equal(242, cc.ImporteTasas)
+        Assert.Equal(1.5, cc.Modulo)
+    End Sub
+
 End Class
