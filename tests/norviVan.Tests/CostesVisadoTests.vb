@@ -85,6 +85,13 @@ Public Class CostesVisadoTests
         Assert.Equal(0, G.ObtienePrecioMinimo(New tiposdocumentosSOLDEREL, Usos(0, "24/1.1")))
     End Sub
 
+    <Fact>
+    Public Sub PideDesgloseUsos_SegunGrupoYSubgrupo()
+        BaseDatos.CulturaEspañola()
+        Assert.True(New tiposdocumentosSOLDEREL With {.GrupoCostesVisado = 3, .SubGrupoCostesVisado = 11}.PideDesgloseUsos)
+        Assert.False(New tiposdocumentosSOLDEREL With {.GrupoCostesVisado = 3, .SubGrupoCostesVisado = 2}.PideDesgloseUsos)
+    End Sub
+
     Private Shared Function NuevoDocumento(bd As BRISATRAEntities, Trabajo As Trabajos, Tipo As tiposdocumentosSOLDEREL, Oficial As Boolean, ControlDocumental As Double) As Documentos
         Dim Doc As New Documentos With {.Trabajos = Trabajo, .tiposdocumentosSOLDEREL = Tipo, .ReferenciaPagoAnticipado = "", .ReferenciaPagoAnticipadoAsignada = ""}
         Doc.calculoscostesvisado.Add(New calculoscostesvisado With {.CalculoOficial = Oficial, .ControlDocumental = ControlDocumental, .CaracteristicasG = "", .CaracteristicasEc = ""})
