@@ -111,8 +111,9 @@ Public Class CostesVisadoTests
         bd.SaveChanges()
         Dim Doc = NuevoDocumento(bd, Trabajo, Tipo, False, 0)
         Doc.idDocumentoRef1 = Anterior.idDocumento
+        Doc.idTipoDocumentoSOLDEREL = Tipo.idTipoDocumentosSOLDEREL
         Dim cc = Doc.calculoscostesvisado.First
-        cc.desglosedocumentos.Add(New desglosedocumentos With {.tiposdocumentosSOLDEREL = Tipo, .TipoHonorario = "", .Fases = "", .Mision = "", .Parametros = "", .TarifaHonorarios = "", .Conjunto = "", .CoefcienteMinMay = "", .Observaciones = ""})
+        cc.desglosedocumentos.Add(New desglosedocumentos With {.tiposdocumentosSOLDEREL = Tipo, .idTipoDocumentoSOLDEREL = Tipo.idTipoDocumentosSOLDEREL, .TipoHonorario = "", .Fases = "", .Mision = "", .Parametros = "", .TarifaHonorarios = "", .Conjunto = "", .CoefcienteMinMay = "", .Observaciones = ""})
         bd.SaveChanges()
         preciosreferencia.EstableceAñoPrecioActual()
 
