@@ -492,14 +492,12 @@ CREATE TABLE "Documentos" (
   "Observaciones" nvarchar NULL,
   "FK_Documentos_Documentos" int NULL,
   "FK_Documentos_Enumeraciones" int NULL,
-  "FK_Documentos_estadoscolegio" int NULL,
-  "FK_Documentos_tiposdocumentosSOLDEREL" int NULL,
   FOREIGN KEY ("FK_Documentos_Documentos") REFERENCES "Documentos" ("idDocumento"),
   FOREIGN KEY ("FK_Documentos_Enumeraciones") REFERENCES "Enumeraciones" ("idEnumeracion"),
   FOREIGN KEY ("idTipoDocumento") REFERENCES "TiposDocumentos" ("idTipoDocumento"),
   FOREIGN KEY ("idTrabajo") REFERENCES "Trabajos" ("idTrabajo"),
-  FOREIGN KEY ("FK_Documentos_estadoscolegio") REFERENCES "estadoscolegio" ("idEstadoColegio"),
-  FOREIGN KEY ("FK_Documentos_tiposdocumentosSOLDEREL") REFERENCES "tiposdocumentosSOLDEREL" ("idTipoDocumentosSOLDEREL")
+  FOREIGN KEY ("idEstadoActual") REFERENCES "estadoscolegio" ("idEstadoColegio"),
+  FOREIGN KEY ("idTipoDocumentoSOLDEREL") REFERENCES "tiposdocumentosSOLDEREL" ("idTipoDocumentosSOLDEREL")
 );
 CREATE TABLE "Emplazamientos" (
   "NLI" INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -2306,10 +2304,8 @@ CREATE TABLE "desglosedocumentos" (
   "NLI" int NOT NULL,
   "GradoComplejidad" int NOT NULL,
   "GradoReformaDSU" int NOT NULL,
-  "FK_desglosedocumentos_calculoscostesvisado" int NULL,
-  "FK_desglosedocumentos_tiposdocumentosSOLDEREL" int NULL,
-  FOREIGN KEY ("FK_desglosedocumentos_calculoscostesvisado") REFERENCES "calculoscostesvisado" ("idCalculo"),
-  FOREIGN KEY ("FK_desglosedocumentos_tiposdocumentosSOLDEREL") REFERENCES "tiposdocumentosSOLDEREL" ("idTipoDocumentosSOLDEREL")
+  FOREIGN KEY ("idCalculoCostesVisado") REFERENCES "calculoscostesvisado" ("idCalculo"),
+  FOREIGN KEY ("idTipoDocumentoSOLDEREL") REFERENCES "tiposdocumentosSOLDEREL" ("idTipoDocumentosSOLDEREL")
 );
 CREATE TABLE "desgloseficherocolegiado" (
   "idDesgloseFichero" INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -2818,11 +2814,9 @@ CREATE TABLE "historicosestados" (
   "MasObservaciones" nvarchar NULL,
   "NLI" int NULL,
   "FechaAnulacionSigAccion" datetime NULL,
-  "FK_historicosestados_accionsiguiente" int NULL,
-  "FK_historicosestados_estados" int NULL,
   FOREIGN KEY ("idDocumento") REFERENCES "Documentos" ("idDocumento"),
-  FOREIGN KEY ("FK_historicosestados_accionsiguiente") REFERENCES "estadoscolegio" ("idEstadoColegio"),
-  FOREIGN KEY ("FK_historicosestados_estados") REFERENCES "estadoscolegio" ("idEstadoColegio"),
+  FOREIGN KEY ("idAccionSiguiente") REFERENCES "estadoscolegio" ("idEstadoColegio"),
+  FOREIGN KEY ("idEstado") REFERENCES "estadoscolegio" ("idEstadoColegio"),
   FOREIGN KEY ("idUsuario") REFERENCES "usuarios" ("idUsuario")
 );
 CREATE TABLE "informescontables" (
@@ -3750,9 +3744,8 @@ CREATE TABLE "usosdesglosedocumentos" (
   "CoefSE" float NULL,
   "DtoRefPEM" float NOT NULL,
   "ImporteDtoRefPEM" float NOT NULL,
-  "FK_usosdesglosedocumentos_desglosedocumentos" int NULL,
   "FK_usosdesglosedocumentos_preciosreferencia" int NULL,
-  FOREIGN KEY ("FK_usosdesglosedocumentos_desglosedocumentos") REFERENCES "desglosedocumentos" ("idDesgloseDocumento"),
+  FOREIGN KEY ("idDesglose") REFERENCES "desglosedocumentos" ("idDesgloseDocumento"),
   FOREIGN KEY ("FK_usosdesglosedocumentos_preciosreferencia") REFERENCES "preciosreferencia" ("idPrecio")
 );
 CREATE TABLE "usuarios" (

@@ -33,6 +33,16 @@ Module Program
         Public ColsB As New List(Of String)           ' many-to-many: columns holding B's key in the link table
     End Class
 
+    ' Foreign-key pairings that the name rule misses and a job needs: relationship -> dependent property.
+    ReadOnly Emparejamientos As New Dictionary(Of String, String) From {
+        {"FK_Documentos_tiposdocumentosSOLDEREL", "idTipoDocumentoSOLDEREL"},
+        {"FK_desglosedocumentos_tiposdocumentosSOLDEREL", "idTipoDocumentoSOLDEREL"},
+        {"FK_desglosedocumentos_calculoscostesvisado", "idCalculoCostesVisado"},
+        {"FK_usosdesglosedocumentos_desglosedocumentos", "idDesglose"},
+        {"FK_Documentos_estadoscolegio", "idEstadoActual"},
+        {"FK_historicosestados_estados", "idEstado"},
+        {"FK_historicosestados_accionsiguiente", "idAccionSiguiente"}}
+
     Dim Entidades As New List(Of Type)
     Dim Complejos As New List(Of Type)
     Dim Relaciones As New List(Of Relacion)
@@ -203,6 +213,10 @@ Module Program
         ' foreign-key associations: the dependent has exactly one non-key property named like the principal's single key
         Dim candidato As New Dictionary(Of Relacion, PropertyInfo)
         For Each r In Relaciones.Where(Function(x) Not x.MuchosAMuchos AndAlso x.B.Mult = RelationshipMultiplicity.Many)
+            If Emparejamientos.ContainsKey(r.Nombre) Then
+                candidato(r) = Escalares(r.B.Tipo).Single(Function(p) p.Name = Emparejamientos(r.Nombre))
+                Continue For
+            End If
             Dim k = Claves(r.A.Tipo)
             If k.Count <> 1 Then Continue For
             Dim c = Escalares(r.B.Tipo).Where(Function(p) Not p.GetCustomAttribute(Of EdmScalarPropertyAttribute)().EntityKeyProperty AndAlso
@@ -213,7 +227,7 @@ Module Program
         For Each par In candidato
             Dim r = par.Key
             Dim todos = candidato.Where(Function(o) o.Value Is par.Value).Select(Function(o) o.Key.Nombre).ToList()
-            If todos.Count > 1 Then
+            If todos.Count > 1 AndAlso Not Emparejamientos.ContainsKey(r.Nombre) Then
                 If todos(0) = r.Nombre Then Console.WriteLine("note: {0}.{1} is claimed by {2}: independent associations", r.B.Tipo.Name, par.Value.Name, String.Join(", ", todos))
                 Continue For
             End If
