@@ -209,7 +209,7 @@ Repetir:
 
             ' Only file records with a FechaTraspasoAHP count as a transfer. Each document keeps
             ' its latest one, and Traspasado is true when at least one exists.
-            Dim FicherosColegiadosConsulta = FicherosColegiados.Where(Function(x) x.FechaTraspasoAHP.HasValue).GroupBy(Function(x) x.idDocumento).Select(Function(x) x.OrderByDescending(Function(y) y.FechaTraspasoAHP).FirstOrDefault).Select(Function(x) New With {x.idDocumento, x.FechaTraspasoAHP}).ToList
+            Dim FicherosColegiadosConsulta = FicherosColegiados.Where(Function(x) x.FechaTraspasoAHP.HasValue).GroupBy(Function(x) x.idDocumento).Select(Function(x) New With {.idDocumento = x.Key, .FechaTraspasoAHP = x.Max(Function(y) y.FechaTraspasoAHP)}).ToList
 
             ' The side queries only have to cover every listed document. Rows for documents that
             ' are not in Consulta find no partner in the join and are dropped.

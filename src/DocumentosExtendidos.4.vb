@@ -154,8 +154,7 @@ reintento:
             ' below does not repeat documents.
             Dim ListaUEs = ListaFC.Where(Function(x) x.FechaTraspasoAHP IsNot Nothing).
                                    GroupBy(Function(x) x.idDocumento).
-                                   Select(Function(x) x.OrderByDescending(Function(y) y.FechaTraspasoAHP).FirstOrDefault()).
-                                   Select(Function(x) New With {x.idDocumento, x.FechaTraspasoAHP}).ToList()
+                                   Select(Function(x) New With {.idDocumento = x.Key, .FechaTraspasoAHP = x.Max(Function(y) y.FechaTraspasoAHP)}).ToList()
 
             Dim ListaArquitectosGrupo = (From x In ListaArquitectos
                                          Select New ArqInterExtendido With

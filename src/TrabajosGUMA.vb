@@ -60,7 +60,7 @@ Public Class TrabajosGUMA
         ' dates, sees only documents whose type 1 step is still pending.
         If Not IncluirYaTramitados Then bdQ = bdQ.Where(Function(x) x.FechaRealizacion Is Nothing)
         ' A job with several matching documents or steps appears once, keyed by idTrabajo.
-        Dim bdTrabajos = bdQ.Select(Function(x) x.Documentos.Trabajos).GroupBy(Function(x) x.idTrabajo).Select(Function(x) x.FirstOrDefault).Select(Function(x) New TrabajosGUMA With {
+        Dim bdTrabajos = bd.Trabajos.Where(Function(t) bdQ.Any(Function(x) x.Documentos.idTrabajo = t.idTrabajo)).Select(Function(x) New TrabajosGUMA With {
                         .idTrabajo = x.idTrabajo,
                         .NumeroExpediente = x.NumeroExpediente,
                         .NTL = x.NTL,

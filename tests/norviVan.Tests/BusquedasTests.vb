@@ -132,7 +132,9 @@ Public Class BusquedasTests
     <Fact>
     Public Sub ObtieneDocumentosExtendidosEnviadosEnListadoPendienteAbono_PorFechaDeGestion()
         Siembra()
+        Dim enviado As New estadoscolegio With {.Codigo = "ENV", .Descripcion = "Enviado", .Color = 3}
         For Each d In {d1, d2, d3}
+            d.estadoscolegio = enviado
             d.gestionesdocumentos.Add(New gestionesdocumentos With {.TipoGestion = 6, .FechaCreacion = d.FechaEntrada.Value})
             d.FicherosColegiados.Add(New FicherosColegiados With {.NumeroFichero = 1, .HashFichBase1 = "", .HashFichBase2 = "", .FechaTraspasoAHP = New Date(2024, 3, 1)})
             d.FicherosColegiados.Add(New FicherosColegiados With {.NumeroFichero = 2, .HashFichBase1 = "", .HashFichBase2 = "", .FechaTraspasoAHP = New Date(2024, 5, 1)})
@@ -143,6 +145,7 @@ Public Class BusquedasTests
         ' d2 has a visado note; d3's step is on the (included) end day.
         Assert.Equal(Docs(d1, d3), Ids(r, Function(x) x.idDocumento))
         Assert.Equal(Of Date?)(New Date(2024, 5, 1), r(0).FechaVisado)
+        Assert.Equal(3, r(0).Color)
         Assert.Equal("Promociones Sur SL (B30000001)", r(0).Promotores)
         ' Built from a loaded row, the file with the highest number gives FechaEntrada.
         Dim de As New DocumentosExtendidos(bd.Documentos.First(Function(x) x.idDocumento = d1.idDocumento))
@@ -166,8 +169,8 @@ Public Class BusquedasTests
         d3.NumeroExpedienteDocumento = "24/00012-003" : t2.NumeroExpediente = "24/00012"
         bd.SaveChanges()
         Vista(d1, "García López, Ana", "Promociones Sur SL")
-        Vista(d2, "García López, Ana", "")
-        Vista(d3, "Pérez, Luis", "")
+        Vista(d2, "García López, Ana", "Sin datos")
+        Vista(d3, "Pérez, Luis", "Sin datos")
         bd.SaveChanges()
         Dim Busca = Function(Texto As String, Inicio As Date?, Fin As Date?, idCol As Integer?, Estados As List(Of Object)) _
             Ids(v_documentos_completos.ObtieneDocumentos(bd, Nothing, False, Inicio, Fin, True, idCol, Nothing, Estados, Texto), Function(x) x.idDocumento)
@@ -200,7 +203,7 @@ Public Class BusquedasTests
         Assert.True(g1.ContieneDocumentosParalizados)
         Assert.False(g.Single(Function(x) x.idTrabajo = t2.idTrabajo).ContieneDocumentosParalizados)
 
-        Dim vs = {Vista(d2, "García", ""), Vista(d1, "García", "Promociones Sur SL"), Vista(d3, "Pérez", "")}
+        Dim vs = {Vista(d2, "García", "-"), Vista(d1, "García", "Promociones Sur SL"), Vista(d3, "Pérez", "-")}
         vs(0).idEstadoActual = partec.idEstadoColegio
         Dim gc = v_documentos_completos.AgrupacionDocumentosCompletos.GeneraListaTrabajos(vs.ToList)
         Assert.Equal({t1.idTrabajo, t2.idTrabajo}, gc.Select(Function(x) x.idTrabajo).ToArray)
