@@ -155,6 +155,24 @@ Public Class EstadosYCorreosTests
     End Sub
 
     <Fact>
+    Public Sub UnAvisoQuedaEnColaConLaCuentaJALBEREN()
+        PreparaCola()
+        Using bd = Utilidades.NuevoContextoBRISATRA()
+            bd.cuentascorreo.AddObject(New cuentascorreo With {.Codigo = "JALBEREN", .Remitente = "jalberen@colegio.example"})
+            bd.SaveChanges()
+            Utilidades.GeneraRegistroCorreo(bd, "Aviso", "Texto del aviso")
+        End Using
+        Using bd = Utilidades.NuevoContextoBRISATRA()
+            Dim c = bd.Correos.Single()
+            Assert.Equal("jalberen@colegio.example", c.Remitente)
+            Assert.Equal("jalberen@colegio.example", c.DireccionRespuesta)
+            Assert.Equal(bd.cuentascorreo.First(Function(x) x.Codigo = "JALBEREN").idCuenta, c.idcuenta)
+            Assert.Equal("Texto del aviso", c.Cuerpo)
+            Assert.NotNull(c.FechaCreacion)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub UnCorreoConListaDeFicherosYCapturaGuardaSusAdjuntos()
         PreparaCola()
         Using bd = Utilidades.NuevoContextoBRISATRA()
