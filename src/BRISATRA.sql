@@ -368,8 +368,7 @@ CREATE TABLE "Correos" (
   "Estado" int NOT NULL,
   "FechaEstado" datetime NULL,
   "Notas" nvarchar NULL,
-  "FK_Correos_Ficheros" int NULL,
-  FOREIGN KEY ("FK_Correos_Ficheros") REFERENCES "Ficheros" ("idFichero"),
+  FOREIGN KEY ("idFicheroAdjunto") REFERENCES "Ficheros" ("idFichero"),
   FOREIGN KEY ("idcuenta") REFERENCES "cuentascorreo" ("idCuenta")
 );
 CREATE TABLE "Departamentos" (

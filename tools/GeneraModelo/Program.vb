@@ -41,7 +41,8 @@ Module Program
         {"FK_usosdesglosedocumentos_desglosedocumentos", "idDesglose"},
         {"FK_Documentos_estadoscolegio", "idEstadoActual"},
         {"FK_historicosestados_estados", "idEstado"},
-        {"FK_historicosestados_accionsiguiente", "idAccionSiguiente"}}
+        {"FK_historicosestados_accionsiguiente", "idAccionSiguiente"},
+        {"FK_Correos_Ficheros", "idFicheroAdjunto"}}
 
     Dim Entidades As New List(Of Type)
     Dim Complejos As New List(Of Type)
