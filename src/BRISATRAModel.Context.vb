@@ -55,7 +55,6 @@ Partial Public Class BRISATRAEntities
             Dim entradas = From x In bd.ObjectStateManager.GetObjectStateEntries(EntityState.Added Or EntityState.Deleted Or EntityState.Modified)
             Where (x.EntitySet.Name.ToLower = "tramites" OrElse x.EntitySet.Name.ToLower = "registrosalida") OrElse x.EntitySet.Name.ToLower = "registroentrada"
             For Each entrada As ObjectStateEntry In entradas
-                Dim tr As tramites = entrada.Entity
                 Dim enlrecord As New logsaplicaciones
                 renlace.logsaplicaciones.AddObject(enlrecord)
                 With enlrecord
@@ -64,12 +63,14 @@ Partial Public Class BRISATRAEntities
                             ' Aplicacion codes: tramites is 1, registroentrada is 2 and
                             ' registrosalida is 3.
                             .Aplicacion = 1
+                            .idAplicacion = CType(entrada.Entity, tramites).idTramite
                         Case "registrosalida"
                             .Aplicacion = 3
+                            .idAplicacion = CType(entrada.Entity, RegistroSalida).idRegistroSalida
                         Case "registroentrada"
                             .Aplicacion = 2
+                            .idAplicacion = CType(entrada.Entity, RegistroEntrada).idRegistroEntrada
                     End Select
-                    .idAplicacion = tr.idTramite
                     .idAcceso = bd.AW.idAcceso
                     ' Stores the EntityState value of the entry: Added, Deleted or Modified.
                     .Estado = entrada.State

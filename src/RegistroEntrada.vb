@@ -1248,7 +1248,7 @@ Public Class RegistroEntrada
             ' No exception leaves this method. Exceptions matching "ERROR_GENERICO.*" are dropped
             ' without a report; any other is passed to ErrorNoControlado. Either way, the caller
             ' cannot tell that logging stopped part way.
-            If Not TSException.Es(ex, "ERROR_GENERICO.*", Nothing) Then Utilidades.ErrorNoControlado("Colegiados.GuardandoCambios", ex, Nothing)
+            If Not TSException.Es(ex, "ERROR_GENERICO.*", Nothing) Then Utilidades.ErrorNoControlado("RegistroEntrada.GuardandoCambios", ex, Nothing)
         End Try
 
     End Sub

@@ -1382,7 +1382,7 @@ Public Class RegistroSalida
             ' end here without further action. Every other one is passed to
             ' Utilidades.ErrorNoControlado. This includes the exception First raises when bd2
             ' holds no row with the edited entry's key.
-            If Not PKICOAS.TSException.Es(ex, "ERROR_GENERICO.*", PKICOAS.TSException.ModoBusquedaEnum.Comodines) Then : Utilidades.ErrorNoControlado("Colegiados.GuardandoCambios", ex, Nothing) : End If
+            If Not PKICOAS.TSException.Es(ex, "ERROR_GENERICO.*", PKICOAS.TSException.ModoBusquedaEnum.Comodines) Then : Utilidades.ErrorNoControlado("RegistroSalida.GuardandoCambios", ex, Nothing) : End If
         End Try
     End Sub
 

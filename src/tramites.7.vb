@@ -119,7 +119,7 @@ Partial Public Class tramites
             ' Nothing is rethrown: ERROR_GENERICO errors are dropped silently and any other error
             ' is reported, so a logging failure here never reaches the caller.
             If Not TSException.Es(ex, "ERROR_GENERICO.*", TSException.ModoBusquedaEnum.Normal) Then
-                Utilidades.ErrorNoControlado("Colegiados.GuardandoCambios", ex, Nothing)
+                Utilidades.ErrorNoControlado("tramites.GuardandoCambios", ex, Nothing)
             End If
         End Try
     End Sub
