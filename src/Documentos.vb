@@ -1154,6 +1154,9 @@ Public Class Documentos
     ''' Black when there is no current state. Otherwise the estadoscolegio navigation must be
     ''' loaded, since it is read without a null check.
     ''' </summary>
+    ' Read-only, so never in an XML snapshot; ignored so that serializing a document does not
+    ' load the WPF type, which cannot be loaded where WPF does not run.
+    <Xml.Serialization.XmlIgnore>
     ReadOnly Property ColorEstado As System.Windows.Media.Brush
         Get
             If Not idEstadoActual.HasValue Then

@@ -1531,6 +1531,9 @@ Public Class Enumeraciones
     ''' <value></value>
     ''' <returns></returns>
     ''' <remarks></remarks>
+    ' Kept out of XML snapshots: the colour is already there as ValorNumerico2, and the WPF
+    ' type cannot be loaded where WPF does not run.
+    <Xml.Serialization.XmlIgnore>
     Public Property ColorFondo As System.Windows.Media.Color
         Get
             ' Reading the colour when ValorNumerico2 is null writes 0 back through the property
