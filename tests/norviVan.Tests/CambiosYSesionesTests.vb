@@ -76,7 +76,7 @@ Public Class CambiosYSesionesTests
         Dim bd = NuevaBDConDatos()
         bd.usuarios.AddObject(New usuarios With {.Usuario = "ana", .Nombre = "Ana", .SHA1Passwd = ""})
         bd.cuentascorreo.AddObject(New cuentascorreo With {.Codigo = "DEFECTO"})
-        bd.Enumeraciones.AddObject(New Enumeraciones With {.Codigo = "TIPFIC.ADJCOR"})
+        bd.Enumeraciones.AddObject(New Enumeraciones With {.Codigo = "TIPFIC.ADJCOR", .Descripcion = "Adjunto"})
         bd.SaveChanges()
         Utilidades.idUsuario = bd.usuarios.First.idUsuario
 
