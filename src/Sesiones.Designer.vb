@@ -168,7 +168,7 @@ Public Class Sesiones
     Shared Sub TerminaSesion()
         Try
             If Utilidades.idSesion > 0 Then
-                Dim bdl As BRISATRAEntities = New BRISATRAEntities
+                Dim bdl As BRISATRAEntities
                 bdl = NuevaConexion(bdSOLDEREL, False)
                 Dim ses As Sesiones = bdl.Sesiones.FirstOrDefault(Function(x) x.idSesion = Utilidades.idSesion)
                 If ses IsNot Nothing Then
@@ -215,7 +215,7 @@ Public Class Sesiones
             If bloqs.Count > 0 AndAlso bloqs.Any(Function(x) x.idSesion <> Utilidades.idSesion) Then
                 'Hay que borrar todos los bloqueos de sesiones que No son de este PC y están obsoletos
                 Dim ahoraSRV As Date = bdc.ExecuteStoreQuery(Of Date)("SELECT GETDATE() AS CurrentDateTime").First.AddSeconds(-60)
-                Dim bloqsNoMios = bdc.Bloqueos.Where(Function(x) x.idRegistroBloqueado = idRegistroBloqueado AndAlso x.Aplicacion = apl AndAlso x.idSesion <> Utilidades.idSesion AndAlso x.Sesiones.FechaAutenticacion < ahoraSRV).GroupBy(Function(x) x.idSesion).Select(Function(x) x.FirstOrDefault).ToList
+                Dim bloqsNoMios = bdc.Bloqueos.Where(Function(x) x.idRegistroBloqueado = idRegistroBloqueado AndAlso x.Aplicacion = apl AndAlso x.idSesion <> Utilidades.idSesion AndAlso x.Sesiones.FechaAutenticacion < ahoraSRV).AsEnumerable.GroupBy(Function(x) x.idSesion).Select(Function(x) x.FirstOrDefault).ToList
                 If bloqsNoMios.Count > 0 Then
                     For i = bloqsNoMios.Count - 1 To 0 Step -1
                         bdc.DeleteObject(bloqsNoMios(i))
