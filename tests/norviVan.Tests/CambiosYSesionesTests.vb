@@ -10,10 +10,12 @@ Public Class CambiosYSesionesTests
     ''' <summary>A fresh database holding a tramite with one entry register, and a member.</summary>
     Private Function NuevaBDConDatos() As BRISATRAEntities
         Dim bd = BaseDatos.NuevoContexto()
+        ' The departments of the user a caller logs in; a register's snapshot reads them.
+        Utilidades.idDepartamentos = New List(Of Integer)
         tr = New tramites With {.Descripcion = "Antes", .FechaApertura = Today}
         re = New RegistroEntrada With {.FechaEntrada = Today, .Contenido = "Antes"}
         tr.RegistroEntrada.Add(re)
-        col = New Colegiados With {.NIF = "00000000T", .NumeroColegiado = "1", .Nombre = "Antes"}
+        col = New Colegiados With {.NIF = "00000000T", .NumeroColegiado = "1", .Nombre = "Antes", .RazonSocial = "Antes"}
         bd.tramites.AddObject(tr)
         bd.Colegiados.AddObject(col)
         bd.SaveChanges()
