@@ -135,6 +135,7 @@ Public Class CambiosYSesionesTests
         Sesiones.DesbloBloqueaRegistro(uc)
         Sesiones.TerminaSesion()
         Assert.Empty(Utilidades.NuevaConexion().Sesiones)
+        Utilidades.Usuario = Nothing
     End Sub
 
 End Class
