@@ -4,7 +4,7 @@ Imports System.Collections.Specialized
 Public Class PagosTests
 
     Private Shared Function Paga(Origen As pagostelematicos.OrigenPagoEnum, idAplicacion As Integer, Optional CIF As String = " 11111111h ", Optional Importe As Double = 120.5) As pagostelematicos
-        Return pagostelematicos.GeneraPagoTelematico(Origen, " ref-1 ", CIF, "Ruiz, Ana", "15001", 1, "Real 1", "A Coruña", "A Coruña", " Ana@Correo.ES ", "600000000",
+        Return pagostelematicos.GeneraPagoTelematico(Origen, "REF-1", CIF, "Ruiz, Ana", "15001", 1, "Real 1", "A Coruña", "A Coruña", " Ana@Correo.ES ", "600000000",
                                                      Importe, idAplicacion, pagostelematicos.TipoAplicacionEnum.DOCUMENTOS, pagostelematicos.TipoPagoEnum.TARJETA)
     End Function
 
@@ -46,11 +46,15 @@ Public Class PagosTests
         Dim doc = NuevoDocumento(bd)
         Dim f As New facturasemitidas With {.NumeroFactura = "F-1", .FechaEmision = Now, .NIF = "", .RazonSocial = "", .Domicilio = "", .CodigoPostal = "",
                                             .Provincia = "", .Poblacion = "", .Nacion = "", .Observaciones = "", .CodigoMinuta = ""}
+        Dim m As New movimientoscaja With {.Codigo = "C-1", .Fecha = Now, .cajas = New cajas With {.Descripcion = "", .Codigo = "C"}}
+        Dim clave As New clavescaja
+        bd.facturasemitidas.AddObject(f) : bd.movimientoscaja.AddObject(m) : bd.clavescaja.AddObject(clave)
+        bd.SaveChanges()
         ' One movement with two lines for the document, one of them invoiced.
-        Dim m As New movimientoscaja With {.Codigo = "C-1", .Fecha = Now}
-        m.detallesmovimientoscaja.Add(New detallesmovimientoscaja With {.idDocumento = doc.idDocumento, .facturasemitidas = f})
-        m.detallesmovimientoscaja.Add(New detallesmovimientoscaja With {.idDocumento = doc.idDocumento})
-        bd.movimientoscaja.AddObject(m)
+        For Each idFactura In New Integer?() {f.idFactura, Nothing}
+            bd.detallesmovimientoscaja.AddObject(New detallesmovimientoscaja With {.idMovimientoCaja = m.idMovimiento, .idClave = clave.idClave,
+                                                                                    .idDocumento = doc.idDocumento, .idFacturaEmitida = idFactura})
+        Next
         bd.SaveChanges()
 
         Dim p = Paga(pagostelematicos.OrigenPagoEnum.PAGO_DOCUMENTO_VISADO, doc.idDocumento)
