@@ -229,7 +229,7 @@ Public Class clavesacceso
                             .TipoUsuario = TipoUsuario
                             .TipoAcceso = If(PassMaestra.Contains(PassEnc), TipoAccesoWeb.USUARIOS_PM, TipoAccesoWeb.USUARIOS_COLEGIADO)
                             .FechaHora = Now
-                            .AccesoConcedido = True
+                            .AccesoConcedido = Excepcion Is Nothing
                             .ClaveAcceso = ""
                             .RazonSocial = Colegiado.ApellidosNombre
                             If usr IsNot Nothing Then
@@ -248,7 +248,7 @@ Public Class clavesacceso
                                 .TipoUsuario = TipoUsuario
                                 .TipoAcceso = If(PassMaestra.Contains(PassEnc), TipoAccesoWeb.USUARIOS_PM, TipoAccesoWeb.USUARIOS_COLEGIADO)
                                 .FechaHora = Now
-                                .AccesoConcedido = True
+                                .AccesoConcedido = Excepcion Is Nothing
                                 .ClaveAcceso = ""
                                 .RazonSocial = usr.Nombre
                                 If usr IsNot Nothing Then

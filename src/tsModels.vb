@@ -193,7 +193,7 @@ Public Class logsaccesos
     Private Shared ListaUsuarios As List(Of DescripcionValor)
     ''' <summary>
     ''' The name is resolved from in-process caches: a member list when the access type name
-    ''' contains COLEGIADOS or CLIENTECOAS, a user list otherwise. Renaming an enum member therefore
+    ''' contains COLEGIADOS, CLIENTECOAS or SOLDEREL, a user list otherwise. Renaming an enum member therefore
     ''' changes which list is searched. Any exception, including a failed database load, yields an
     ''' empty string.
     ''' </summary>
@@ -203,10 +203,10 @@ Public Class logsaccesos
 
                 If Me.idUsuario.HasValue Then
 
-                    ' This test works on DescripcionTipo, not on the numeric value. CLIENTECOAS
-                    ' and CLIENTECOAS_CM both take this branch even though their names lack
-                    ' COLEGIADOS.
-                    If Me.DescripcionTipo.Contains("COLEGIADOS") OrElse Me.DescripcionTipo.Contains("CLIENTECOAS") Then
+                    ' This test works on DescripcionTipo, not on the numeric value. CLIENTECOAS,
+                    ' CLIENTECOAS_CM and the SOLDEREL_ client log-ins (which store the member's id)
+                    ' take this branch even though their names lack COLEGIADOS.
+                    If Me.DescripcionTipo.Contains("COLEGIADOS") OrElse Me.DescripcionTipo.Contains("CLIENTECOAS") OrElse Me.DescripcionTipo.Contains("SOLDEREL") Then
                         ' Each cache is Shared and filled on first use only, so one load serves
                         ' every instance for the life of the process. Rows added to the database
                         ' afterwards are not found, and the property returns "" for them.
