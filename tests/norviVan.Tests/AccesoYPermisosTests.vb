@@ -164,6 +164,7 @@ Public Class AccesoYPermisosTests
             bd.SaveChanges()
             Utilidades.dsc.idUsuario = u.idUsuario
             Dim l As List(Of procesos) = procesos.ObtieneProcesos(bd, 1)
+            Utilidades.dsc.idUsuario = 0
             Assert.Equal({"Permitido", "Libre"}, l.Select(Function(x) x.Descripcion).ToArray())
         End Using
     End Sub
