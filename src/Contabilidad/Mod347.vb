@@ -33,15 +33,16 @@ Public Class Mod347
         Dim idHonorarios = bd.Enumeraciones.FirstOrDefault(Function(x) x.Codigo = "CLQ.HONBRU").idEnumeracion
         Dim idIVA = bd.Enumeraciones.FirstOrDefault(Function(x) x.Codigo = "CLQ.IVAHON").idEnumeracion
 
-        ' Quarter bounds are compared inclusively at both ends.
+        ' Quarter bounds are compared inclusively at both ends; each quarter ends at the last instant
+        ' of its last day, so an invoice with a time on that day still falls in it.
         Dim M_T1Ini As Date = New Date(Año, 1, 1)
-        Dim M_T1Fin As Date = New Date(Año, 3, 31)
+        Dim M_T1Fin As Date = New Date(Año, 4, 1).AddTicks(-1)
         Dim M_T2Ini As Date = New Date(Año, 4, 1)
-        Dim M_T2Fin As Date = New Date(Año, 6, 30)
+        Dim M_T2Fin As Date = New Date(Año, 7, 1).AddTicks(-1)
         Dim M_T3Ini As Date = New Date(Año, 7, 1)
-        Dim M_T3Fin As Date = New Date(Año, 9, 30)
+        Dim M_T3Fin As Date = New Date(Año, 10, 1).AddTicks(-1)
         Dim M_T4Ini As Date = New Date(Año, 10, 1)
-        Dim M_T4Fin As Date = New Date(Año, 12, 31)
+        Dim M_T4Fin As Date = New Date(Año + 1, 1, 1).AddTicks(-1)
 
         ' Every property starts as Nothing, so a group at or below its threshold stays Nothing
         ' rather than zero.
