@@ -2,11 +2,10 @@ Public Class InformeConciliacionBancaria
     Sub New(bd As BRISATRAEntities, NumeroCuenta As String, Fecha As Date)
         Dim bc As extractosbancarios
 
-        ' First throws when the account has no fiscal year covering Fecha; FechaInicio is
-        ' inclusive and FechaFin exclusive, so a date equal to FechaFin matches the next year's
-        ' account.
+        ' First throws when the account has no fiscal year covering Fecha; both FechaInicio and
+        ' FechaFin (the year's last day) are inclusive.
         Me.Cuenta = bd.cuentas.First(Function(x) x.NumeroCuenta = NumeroCuenta _
-                                     And x.ejercicioscontables.FechaInicio <= Fecha And x.ejercicioscontables.FechaFin > Fecha)
+                                     And x.ejercicioscontables.FechaInicio <= Fecha And x.ejercicioscontables.FechaFin >= Fecha)
 
         ' Throws if no cash box is linked to this account number.
         Me.caja = bd.cajas.First(Function(x) x.CuentaContable = NumeroCuenta)

@@ -12,9 +12,10 @@ Public Class Modelo347
     Try
       Dim sw = IO.File.CreateText(NombreFichero)
 
-      ' The range runs from 1 January to 31 December of Ejercicio, and both ends are included.
+      ' The range runs from 1 January to 31 December of Ejercicio, and both ends are included, up
+      ' to the last instant of 31 December.
       Dim FechaInv As New Date(Ejercicio, 1, 1)
-      Dim FechaFin As Date = New Date(Ejercicio, 12, 31)
+      Dim FechaFin As Date = New Date(Ejercicio + 1, 1, 1).AddTicks(-1)
 
       Dim SeriesCalculo = {"SEA", "SEN", "SES", "SRD", "SEP", "CL", "CLN", "CLI", "CLSI", "CLSO", "CLE", "CLNE", "CLG"}
 

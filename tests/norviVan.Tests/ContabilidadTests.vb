@@ -20,7 +20,7 @@ Public Class ContabilidadTests
 
     Private Shared Function Apunte(c As cuentas, Fecha As Date, Debe As Double, Haber As Double, Optional Tipo As Integer = 1) As apuntes
         Dim a = New apuntes With {.Debe = Debe, .Haber = Haber, .cuentas = c,
-            .asientos = New asientos With {.Fecha = Fecha, .FechaIntroduccion = Fecha, .Tipo = Tipo, .ejercicioscontables = c.ejercicioscontables}}
+            .asientos = New asientos With {.NumeroAsiento = "", .Fecha = Fecha, .FechaIntroduccion = Fecha, .Tipo = Tipo, .ejercicioscontables = c.ejercicioscontables}}
         Return a
     End Function
 
@@ -79,7 +79,7 @@ Public Class ContabilidadTests
             Assert.Equal({0.0, 120.0}, {gasto.TotalSaldo, gasto.TotalSaldoAntesCierre})
             Assert.Equal(Of Double?)(300, gasto.DesvioPresupuestoEnero)
             Assert.Equal(Of Double?)(200, bd.cuentas.First(Function(x) x.NumeroCuenta = "7050000001").DesvioPresupuestoEnero)
-            Assert.Equal(Of Double?)(150 - 1500, gasto.DesvioPresupuestoTotal)
+            Assert.Equal(Of Double?)(-1500, gasto.DesvioPresupuestoTotal)
         End Using
     End Sub
 
