@@ -289,7 +289,7 @@ Public Class FicherosWeb
     Public ReadOnly Property nombreUsado As String
         Get
             Dim sTexto As String = ""
-            If Me.Descripcion Is "" Then
+            If Me.Descripcion = "" Then
                 sTexto = Me.Nombrefichero
             Else
                 sTexto = Me.Descripcion

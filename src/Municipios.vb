@@ -460,13 +460,14 @@ Public Class Municipios
     ''' yields Nothing for provincia rather than throwing. Each row holds only the code, the name
     ''' and the province name, not whole entities.
     ''' </summary>
-    Public Shared Sub ObtieneMunicipios(ByVal bd As BRISATRAEntities)
+    Public Shared Function ObtieneMunicipios(ByVal bd As BRISATRAEntities) As List(Of BRISATRAEntities.Poblaciones)
 
         Dim lista = (From m In bd.Municipios
                      Let provincia = m.Provincias.Nombre
-                     Select m.CodigoMunicipio, m.Nombre, provincia).ToList()
+                     Select New BRISATRAEntities.Poblaciones With {.CodigoMunicipio = m.CodigoMunicipio, .Nombre = m.Nombre, .Provincia = provincia}).ToList()
+        Return lista
 
-    End Sub
+    End Function
 
 #End Region
 

@@ -1227,7 +1227,7 @@ Public Class RegistroSalida
                 ' brackets. For example, group name A and person name B give "A (B)". Both
                 ' Agrupaciones and Personas must be reachable here.
                 Return Me.Agrupaciones.Nombre & " (" & Me.Personas.ApellidosNombre & ")"
-            ElseIf Not idAgrupacion.HasValue And Not idAgrupacion.HasValue Then : Return ""
+            ElseIf Not idAgrupacion.HasValue And Not idPersona.HasValue Then : Return ""
             Else
                 If idAgrupacion.HasValue Then : Return Me.Agrupaciones.Nombre
                 Else : Return Me.Personas.ApellidosNombre

@@ -221,7 +221,7 @@ Partial Public Class tablas
         ' Adding 1 only when Factor is 0 makes the divisor 1, so a zero factor leaves the amount
         ' unscaled and avoids dividing by zero. With Factor 1000, an amount of 250000 becomes 250
         ' before the range lookup.
-        Dim ValorRedondeado As Double = Math.Round(Valor / (TablaSeleccionada.Factor + If(TablaSeleccionada.Factor = 0, 1, 0)), TablaSeleccionada.TipoRedondeo * -1)
+        Dim ValorRedondeado As Double = Redondea(Valor / (TablaSeleccionada.Factor + If(TablaSeleccionada.Factor = 0, 1, 0)), TablaSeleccionada.TipoRedondeo * -1)
         FNTabla = 0
         Dim ListaValores As List(Of valorestablas) = (From x In bd.valorestablas
                                                       Where x.idTabla = TablaSeleccionada.idTabla
@@ -247,7 +247,15 @@ Partial Public Class tablas
             FNTabla += Math.Floor((ValorRedondeado - ListaValores.Last.Hasta + (TablaSeleccionada.Exceso1 - 1)) / (TablaSeleccionada.Exceso1 + If(TablaSeleccionada.Exceso1 = 0, 1, 0))) * TablaSeleccionada.Exceso2
         End If
 
-        FNTabla = Math.Round(FNTabla, -6)
+        FNTabla = Redondea(FNTabla, -6)
+    End Function
+
+    ''' <summary>
+    ''' Math.Round that also takes negative digits: -1 rounds to tens, -2 to hundreds, -6 to millions.
+    ''' </summary>
+    Private Shared Function Redondea(Valor As Double, Digitos As Integer) As Double
+        If Digitos >= 0 Then Return Math.Round(Valor, Digitos)
+        Return Math.Round(Valor / 10 ^ -Digitos) * 10 ^ -Digitos
     End Function
 
 End Class

@@ -373,9 +373,9 @@ Public Class preciosreferencia
             ' Codigo must contain "/", or Split(...)(1) throws IndexOutOfRangeException.
             ' Anything after a second "/" is dropped.
             If idPadre.HasValue Then
-                Return "" & Codigo.Split("/")(1) & " - " & DescripcionPadre & ". " & Descripcion & " (Año " & Codigo.Split("/")(1) & ")"
+                Return "" & Codigo.Split("/")(1) & " - " & DescripcionPadre & ". " & Descripcion & " (Año " & Codigo.Split("/")(0) & ")"
             Else
-                Return Codigo.Split("/")(1) & " - " & Descripcion & " (Año " & Codigo.Split("/")(1) & ")"
+                Return Codigo.Split("/")(1) & " - " & Descripcion & " (Año " & Codigo.Split("/")(0) & ")"
             End If
         End Get
     End Property
@@ -412,7 +412,7 @@ Public Class preciosreferencia
                 End If
                 AnnoCalculado = numero.ToString
                 If posicionesAñadidas <> 0 Then
-                    AnnoCalculado += Codigo.Split("/")(0).Substring(posicionesAñadidas)
+                    AnnoCalculado += Codigo.Split("/")(0).Substring(0, posicionesAñadidas)
                 End If
             Catch ex As Exception
                 Debug.WriteLine("aqui")
