@@ -1782,9 +1782,9 @@ Public Class Sociedades
         Dim RS As DatosDomicilio = Nothing
 
         ' The requested type is matched by code: a Tipo of "EST1" looks up "TDCO.EST1" in
-        ' ListadoTiposDomicilio. An unknown code leaves RS as Nothing, which skips the loop and
+        ' ListadoTiposDireccion. An unknown code leaves RS as Nothing, which skips the loop and
         ' goes straight to the base address below.
-        Dim tiporelacion As Enumeraciones = Enumeraciones.ListadoTiposDomicilio.FirstOrDefault(Function(x) x.Codigo = "TDCO." & Tipo)
+        Dim tiporelacion As Enumeraciones = Enumeraciones.ListadoTiposDireccion.FirstOrDefault(Function(x) x.Codigo = "TDCO." & Tipo)
         If tiporelacion IsNot Nothing Then
             ' Slots 1 to 4 are scanned in order and the first match wins. If two slots carry the
             ' same type, the lower-numbered one hides the higher one.

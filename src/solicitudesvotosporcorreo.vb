@@ -36,7 +36,8 @@ Partial Public Class solicitudesvotosporcorreo
                 Dim contexto As BRISATRAEntities = Me.ObtieneContexto()
                 ' Matches the NIF as stored or with leading zeros removed, so a signer NIF
                 ' "0012345" also finds a member stored as "12345".
-                _Colegiado = contexto.Colegiados.FirstOrDefault(Function(x) x.NIF = CIFFirmantePDF Or x.NIF = CIFFirmantePDF.TrimStart("0"))
+                Dim NIFSinCeros As String = CIFFirmantePDF.TrimStart("0")
+                _Colegiado = contexto.Colegiados.FirstOrDefault(Function(x) x.NIF = CIFFirmantePDF Or x.NIF = NIFSinCeros)
                 _ColegiadoEstablecido = True
             End If
 
