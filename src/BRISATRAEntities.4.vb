@@ -171,7 +171,8 @@ Partial Public Class BRISATRAEntities
     Public Shared Function EjemacHP(Macro As String, Optional Parametros As String = "") As String
 
         Try
-            Dim URL = "http://203.0.113.2:81/cgi-bin/ejemac"
+            ' The appSettings key URLEjemacHP, where set, names another server's macro URL.
+            Dim URL = If(System.Configuration.ConfigurationManager.AppSettings("URLEjemacHP"), "http://203.0.113.2:81/cgi-bin/ejemac")
             ' VB treats Nothing as equal to "", so a Nothing argument sends only the macro name,
             ' with no "=".
             If Parametros <> "" Then
