@@ -256,14 +256,14 @@ Repetir:
                             .FechaCreacion = x.FechaCreacion,
                             .idTipoActuacion = x.idTipoActuacion,
                             .idPersonaAsignada = x.idPersonaAsignada,
-                            .AsignadoA = If(x.idPersonaAsignada = 0, "", If(PersonasC.Any(Function(p) p.idPersona = x.idPersonaAsignada), PersonasC.FirstOrDefault(Function(p) p.idPersona = x.idPersonaAsignada).NombreCompleto, "")),
+                            .PersonaAsignada = If(x.idPersonaAsignada = 0, "", If(PersonasC.Any(Function(p) p.idPersona = x.idPersonaAsignada), PersonasC.FirstOrDefault(Function(p) p.idPersona = x.idPersonaAsignada).NombreCompleto, "")),
                             .DescripcionFases = x.DescripcionFases,
                             .idTrabajo = x.idTrabajo,
                             .TextoAAmpliar = "",
                             .DescripcionTrabajo = x.DescripcionTrabajo,
                             .ContieneNotasVisado = x.ContieneNotasVisado,
-                            .ListaColegiados = ListaColegiados.ToList,
-                            .ListaPropietarios = ListaPropietarios.ToList,
+                            .ArqInter = ListaColegiados.ToList,
+                            .Propiedades = ListaPropietarios.ToList,
                             .Traspasado = ListaFechas.Any}).ToList
 
             ' The free text filter runs in memory over the enriched records, after every document
