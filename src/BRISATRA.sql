@@ -1175,7 +1175,6 @@ CREATE TABLE "RegistroEntrada" (
   "idServicio" int NULL,
   "FK_RegistroEntrada_Anulado" int NULL,
   "FK_RegistroEntrada_Correos" int NULL,
-  "FK_RegistroEntrada_Entidades" int NULL,
   "FK_RegistroEntrada_RegistroAnterior" int NULL,
   "FK_RegistroEntrada_RegistroCorregido" int NULL,
   "FK_RegistroEntrada_usuarios" int NULL,
@@ -1183,7 +1182,7 @@ CREATE TABLE "RegistroEntrada" (
   FOREIGN KEY ("FK_RegistroEntrada_Anulado") REFERENCES "RegistroEntrada" ("idRegistroEntrada"),
   FOREIGN KEY ("idColegiado") REFERENCES "Colegiados" ("idColegiado"),
   FOREIGN KEY ("FK_RegistroEntrada_Correos") REFERENCES "Correos" ("idCorreo"),
-  FOREIGN KEY ("FK_RegistroEntrada_Entidades") REFERENCES "Entidades" ("idEntidad"),
+  FOREIGN KEY ("idComunicante") REFERENCES "Entidades" ("idEntidad"),
   FOREIGN KEY ("FK_RegistroEntrada_RegistroAnterior") REFERENCES "RegistroEntrada" ("idRegistroEntrada"),
   FOREIGN KEY ("FK_RegistroEntrada_RegistroCorregido") REFERENCES "RegistroEntrada" ("idRegistroEntrada"),
   FOREIGN KEY ("idTipoRegistroEntrada") REFERENCES "TiposRegistroEntrada" ("idTipoRegistroEntrada"),
@@ -2412,13 +2411,11 @@ CREATE TABLE "detallesmovimientoscaja" (
   "ImporteEntrada" float NOT NULL,
   "ImporteSalida" float NOT NULL,
   "FK_detallesmovimientoscaja_FacturasRecibidas" int NULL,
-  "FK_detallesmovimientoscaja_facturasemitidas" int NULL,
-  "FK_detallesmovimientoscaja_movimientoscaja" int NULL,
   FOREIGN KEY ("idDocumento") REFERENCES "Documentos" ("idDocumento"),
   FOREIGN KEY ("FK_detallesmovimientoscaja_FacturasRecibidas") REFERENCES "FacturasRecibidas" ("idFactura"),
   FOREIGN KEY ("idClave") REFERENCES "clavescaja" ("idClave"),
-  FOREIGN KEY ("FK_detallesmovimientoscaja_facturasemitidas") REFERENCES "facturasemitidas" ("idFactura"),
-  FOREIGN KEY ("FK_detallesmovimientoscaja_movimientoscaja") REFERENCES "movimientoscaja" ("idMovimiento")
+  FOREIGN KEY ("idFacturaEmitida") REFERENCES "facturasemitidas" ("idFactura"),
+  FOREIGN KEY ("idMovimientoCaja") REFERENCES "movimientoscaja" ("idMovimiento")
 );
 CREATE TABLE "direcciones" (
   "idDireccion" INTEGER PRIMARY KEY AUTOINCREMENT,

@@ -42,7 +42,10 @@ Module Program
         {"FK_Documentos_estadoscolegio", "idEstadoActual"},
         {"FK_historicosestados_estados", "idEstado"},
         {"FK_historicosestados_accionsiguiente", "idAccionSiguiente"},
-        {"FK_Correos_Ficheros", "idFicheroAdjunto"}}
+        {"FK_Correos_Ficheros", "idFicheroAdjunto"},
+        {"FK_RegistroEntrada_Entidades", "idComunicante"},
+        {"FK_detallesmovimientoscaja_movimientoscaja", "idMovimientoCaja"},
+        {"FK_detallesmovimientoscaja_facturasemitidas", "idFacturaEmitida"}}
 
     Dim Entidades As New List(Of Type)
     Dim Complejos As New List(Of Type)
