@@ -1,6 +1,3 @@
-Imports System.Data.SQLite
-Imports System.IO
-
 ''' <summary>
 ''' A caller's part, and no more: its settings (App.config), a database made from BRISATRA.sql,
 ''' a context, and three of the library's jobs, printing what each returns.

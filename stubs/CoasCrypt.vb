@@ -1,7 +1,5 @@
 ' Stand-in for CoasCrypt, the maker's cryptography library, which no registry serves. Written from
 ' the one call that norviVan's files make to it: the download code of a document.
-Imports System.Security.Cryptography
-Imports System.Text
 
 Namespace CoasCrypt
 

@@ -1,6 +1,5 @@
 ' Stand-in for PKICOAS, the maker's library, which no registry serves. Written from the calls that
 ' norviVan's files make to it: TSException, an exception carrying a code, and its code matching.
-Imports System.Text.RegularExpressions
 
 Namespace PKICOAS
 

@@ -1,10 +1,6 @@
 ' Stand-in for tsWPF, the maker's desktop (WPF) library, which no registry serves. Written from
 ' the calls that norviVan's files make to it: only those members. tsUserControl stands in for the
 ' desktop host's control as a plain class with the properties the library reads, nothing of WPF.
-Imports System.Collections.Generic
-Imports System.Data.Entity.Core.Objects
-Imports System.Data.Entity.Core.Objects.DataClasses
-Imports System.Linq
 
 Namespace tsWPF
 

@@ -3,19 +3,6 @@
 ' The database side stands in for SQL Server: the entity connection string reaches a SQLite file
 ' through System.Data.SQLite.EF6, and the SQL Server built-ins that the given store SQL calls are
 ' registered as SQLite functions.
-Imports System.Collections.Generic
-Imports System.ComponentModel
-Imports System.Data.Entity.Core.EntityClient
-Imports System.Data.Entity.Core.Objects
-Imports System.Data.Entity.Core.Objects.DataClasses
-Imports System.Data.SQLite
-Imports System.IO
-Imports System.Linq
-Imports System.Net
-Imports System.Runtime.CompilerServices
-Imports System.Security.Cryptography
-Imports System.Text
-Imports System.Xml.Serialization
 
 Namespace tsl5
 

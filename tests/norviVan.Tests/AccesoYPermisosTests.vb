@@ -1,5 +1,3 @@
-Imports PKICOAS
-
 ''' <summary>J5 (clavesacceso.LoginSolderel and the access records) and J6 (permisos, procesos).</summary>
 Public Class AccesoYPermisosTests
 

@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>J10 (document searches) and J11 (lists and searches of works), on rows each test adds.</summary>
 Public Class BusquedasTests
 

@@ -1,5 +1,3 @@
-Imports System.IO
-
 ''' <summary>
 ''' Jobs J13 (accounts, balances, budget, entries, bank reconciliation) and J14 (form 347 figures
 ''' and file), through the library's own calls on rows added with the context.

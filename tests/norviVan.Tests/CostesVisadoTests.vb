@@ -1,5 +1,3 @@
-Imports G = norviVan.CalculoCostesVisado
-
 ''' <summary>Job J7: visado costs (CalculoCostesVisado and its helpers).</summary>
 Public Class CostesVisadoTests
 

@@ -1,6 +1,3 @@
-Imports System.IO
-Imports System.Reflection
-
 ''' <summary>
 ''' Jobs J17 (municipalities), J18 (invoices, Verifactu, QR link), J19 (entity data shown to users),
 ''' J22 (visado-note path), J23 (votes), J25 (tabulated values), and the faults of issue 16.

@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' Jobs J8 (historicosestados.CreaNuevoEstado) and J9 (the Correos queue and the error reports).
 ''' </summary>

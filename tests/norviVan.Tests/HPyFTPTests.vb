@@ -1,7 +1,3 @@
-Imports System.Configuration
-Imports System.Net
-Imports tsFluentFTP
-
 ''' <summary>J20 (HP synchronisation requests, HP macros over HTTP) and J21 (FTP server settings).</summary>
 Public Class HPyFTPTests
 

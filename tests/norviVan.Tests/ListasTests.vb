@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>J28 (cached lookup lists) and J27 (the notices data set).</summary>
 Public Class ListasTests
 

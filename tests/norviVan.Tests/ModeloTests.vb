@@ -1,5 +1,3 @@
-Imports System.Configuration
-
 ''' <summary>J1 (settings and a context) and J2 (typed sets, navigation properties, SaveChanges).</summary>
 Public Class ModeloTests
 

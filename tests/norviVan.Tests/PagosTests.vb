@@ -1,5 +1,3 @@
-Imports System.Collections.Specialized
-
 ''' <summary>Job J16: payments.</summary>
 Public Class PagosTests
 

@@ -1,5 +1,3 @@
-Imports System.ComponentModel
-
 ''' <summary>Job J15: procedures (tramites), their communicants, recipients, register timeline, lists and notifications.</summary>
 Public Class TramitesTests
 

@@ -1,9 +1,3 @@
-Imports System.IO
-Imports System.Reflection
-Imports System.Text
-Imports System.Data.Entity.Core.Objects.DataClasses
-Imports System.Data.Entity.Core.Metadata.Edm
-
 ''' <summary>
 ''' Writes the model metadata of norviVan from its compiled entity classes (see DESIGN.md, "Entity Framework"):
 ''' BRISATRA.Relaciones.vb (EdmSchema and EdmRelationship attributes), BRISATRA.csdl/.ssdl/.msl and BRISATRA.sql.
