@@ -256,7 +256,7 @@ Repetir:
                             .FechaCreacion = x.FechaCreacion,
                             .idTipoActuacion = x.idTipoActuacion,
                             .idPersonaAsignada = x.idPersonaAsignada,
-                            .PersonaAsignada = If(x.idPersonaAsignada = 0, "", If(PersonasC.Any(Function(p) p.idPersona = x.idPersonaAsignada), PersonasC.FirstOrDefault(Function(p) p.idPersona = x.idPersonaAsignada).NombreCompleto, "")),
+                            .PersonaAsignada = If(x.idPersonaAsignada.GetValueOrDefault = 0, "", If(PersonasC.Any(Function(p) p.idPersona = x.idPersonaAsignada), PersonasC.FirstOrDefault(Function(p) p.idPersona = x.idPersonaAsignada).NombreCompleto, "")),
                             .DescripcionFases = x.DescripcionFases,
                             .idTrabajo = x.idTrabajo,
                             .TextoAAmpliar = "",

@@ -209,7 +209,7 @@ Partial Public Class tablas
 
     ''' <summary>
     ''' Returns the value from table Tabla for amount Valor. Throws if no table has that code or if
-    ''' no range holds the scaled amount.
+    ''' no range holds the scaled amount and the table charges no excess above its last range.
     ''' </summary>
     Public Shared Function FNTabla(bd As BRISATRAEntities, Tabla As String, Valor As Double) As Double
         ' If several tables share a code, the query gives no order, so which one is used is not
@@ -230,6 +230,10 @@ Partial Public Class tablas
         ' Both bounds are inclusive, so where one range's Hasta equals the next range's MasDe, the
         ' lower range wins.
         Dim valorestablaseleccionado As valorestablas = ListaValores.FirstOrDefault(Function(x) x.MasDe <= ValorRedondeado AndAlso x.Hasta >= ValorRedondeado)
+        ' Above the last range, a table with an excess charge (Exceso2 not 0) takes the last
+        ' range's value and adds the excess below; without one, the amount is not found.
+        Dim ConExceso As Boolean = TablaSeleccionada.Exceso2 <> 0 AndAlso ListaValores.Count > 0 AndAlso ValorRedondeado > ListaValores.Last.Hasta
+        If ConExceso Then valorestablaseleccionado = ListaValores.Last
         If valorestablaseleccionado Is Nothing Then Throw New Exception($"Valor {Valor.ToString} no encontrado en la tabla {Tabla}")
 
         If Not valorestablaseleccionado Is Nothing Then
@@ -238,16 +242,14 @@ Partial Public Class tablas
             FNTabla = Double.Parse(valorestablaseleccionado.ValorOFormula, CultureInfo.InvariantCulture)
         End If
 
-        ' A Double used as a condition is true when it is nonzero, so the excess charge is added
-        ' only when Exceso2 is not 0.
-        If TablaSeleccionada.Exceso2 Then
+        If ConExceso Then
             ' This counts started steps of Exceso1 above the last Hasta and charges Exceso2 for
             ' each. For example, with last Hasta 1000, scaled amount 1250, Exceso1 100 and Exceso2
             ' 5: Floor((250 + 99) / 100) = 3, which adds 15.
             FNTabla += Math.Floor((ValorRedondeado - ListaValores.Last.Hasta + (TablaSeleccionada.Exceso1 - 1)) / (TablaSeleccionada.Exceso1 + If(TablaSeleccionada.Exceso1 = 0, 1, 0))) * TablaSeleccionada.Exceso2
         End If
 
-        FNTabla = Redondea(FNTabla, -6)
+        FNTabla = Redondea(FNTabla, 6)
     End Function
 
     ''' <summary>

@@ -76,6 +76,11 @@ Public Class BusquedasTests
     <Fact>
     Public Sub ObtieneDocumentosExtendidos_HallaCadaReferencia()
         Siembra()
+        Dim p As New Personas With {.DocumentoIdentidad = "P1", .Apellidos = "Gil", .Nombre = "Eva"}
+        bd.AddToPersonas(p)
+        bd.SaveChanges()
+        t1.idPersonaAsignada = p.idPersona
+        bd.SaveChanges()
         Assert.Equal(Docs(d1, d2), Ids(Buscar("2024-000123"), Function(x) x.idDocumento))       ' NTL
         Assert.Equal(Docs(d1), Ids(Buscar("2024-000123.001"), Function(x) x.idDocumento))       ' NRL
         Assert.Equal(Docs(d3), Ids(Buscar("24/000200"), Function(x) x.idDocumento))             ' work number
@@ -89,6 +94,9 @@ Public Class BusquedasTests
         Assert.Equal("24/000123", r.NumeroExpediente)
         Assert.Equal("García López, Ana (Nº Colegiado 1234)", r.Colegiados)
         Assert.Equal("Promociones Sur SL (B30000001)", r.Promotores)
+        Assert.Equal("Gil, Eva", r.PersonaAsignada)
+        ' t2 has no assigned person.
+        Assert.Equal("", Buscar("24/000200-001").Single.PersonaAsignada)
     End Sub
 
     <Fact>

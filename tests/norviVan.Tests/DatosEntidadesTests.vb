@@ -166,18 +166,24 @@ Public Class DatosEntidadesTests
     End Sub
 
     <Fact>
-    Public Sub J25_FNTablaPorTramosRedondeandoADecenasYMillones()
+    Public Sub J25_FNTablaPorTramosYExcesoSobreElUltimo()
         Using bd = BaseDatos.NuevoContexto()
             Dim t As New tablas With {.Codigo = "HON", .Descripcion = "", .Tipo = "", .CoefCasoLimite = "", .Factor = 1000, .TipoRedondeo = 1}
-            t.valorestablas.Add(New valorestablas With {.MasDe = 0, .Hasta = 100, .ValorOFormula = "1000000"})
-            t.valorestablas.Add(New valorestablas With {.MasDe = 101, .Hasta = 500, .ValorOFormula = "2400000.5"})
+            t.valorestablas.Add(New valorestablas With {.MasDe = 0, .Hasta = 100, .ValorOFormula = "150.25"})
+            t.valorestablas.Add(New valorestablas With {.MasDe = 101, .Hasta = 1000, .ValorOFormula = "420000"})
             bd.tablas.AddObject(t)
             bd.SaveChanges()
 
             ' 104000 / 1000 = 104, which rounds to 100 (tens); 106000 gives 110.
-            Assert.Equal(1000000, tablas.FNTabla(bd, "HON", 104000))
-            Assert.Equal(2000000, tablas.FNTabla(bd, "HON", 106000))
+            Assert.Equal(150.25, tablas.FNTabla(bd, "HON", 104000))
+            Assert.Equal(420000, tablas.FNTabla(bd, "HON", 106000))
+            Assert.Equal("Valor 1250000 no encontrado en la tabla HON", Assert.Throws(Of Exception)(Function() tablas.FNTabla(bd, "HON", 1250000)).Message)
             Assert.Equal("Tabla XX no encontrada.", Assert.Throws(Of Exception)(Function() tablas.FNTabla(bd, "XX", 1)).Message)
+            ' With an excess, 1250 is 3 started steps of 100 above the last Hasta: 5 each; none inside a range.
+            t.Exceso1 = 100 : t.Exceso2 = 5
+            bd.SaveChanges()
+            Assert.Equal(420015, tablas.FNTabla(bd, "HON", 1250000))
+            Assert.Equal(420000, tablas.FNTabla(bd, "HON", 106000))
         End Using
     End Sub
 
