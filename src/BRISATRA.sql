@@ -82,7 +82,7 @@ CREATE TABLE "Bloqueos" (
   "Aplicacion" nvarchar NULL,
   "idRegistroBloqueado" int NULL,
   "VersionBloqueada" int NOT NULL,
-  FOREIGN KEY ("idSesion") REFERENCES "Sesiones" ("idSesion")
+  FOREIGN KEY ("idSesion") REFERENCES "Sesiones" ("idSesion") ON DELETE CASCADE
 );
 CREATE TABLE "CRL" (
   "id" INTEGER PRIMARY KEY AUTOINCREMENT,

@@ -121,20 +121,28 @@ Public Class CambiosYSesionesTests
         Dim bd = Utilidades.NuevaConexion()
         Assert.Equal(s1, bd.Bloqueos.Single.idSesion)
 
-        ' Once the first session stops renewing, its lock is stale: the next lock removes it, and
-        ' the dead session goes.
+        ' Once the first session stops renewing, its lock is stale: the next lock removes it.
         bd.Sesiones.First(Function(x) x.idSesion = s1).FechaAutenticacion = Now.AddDays(-2)
         bd.SaveChanges()
         uc.BloqueoActivo = Sesiones.BloqueaRegistro(uc)
         Assert.False(uc.BloqueoActivo.ExistenOtrosBloqueos)
+        Assert.Equal(s2, Utilidades.NuevaConexion().Bloqueos.Single.idSesion)
+
+        ' Dead sessions go, with the locks they still hold.
+        bd.Sesiones.First(Function(x) x.idSesion = s2).FechaAutenticacion = Now.AddDays(-2)
+        bd.SaveChanges()
         Sesiones.EliminaSesionesMuertas()
         bd = Utilidades.NuevaConexion()
-        Assert.Equal(s2, bd.Bloqueos.Single.idSesion)
-        Assert.Equal(s2, bd.Sesiones.Single.idSesion)
+        Assert.Empty(bd.Sesiones)
+        Assert.Empty(bd.Bloqueos)
 
-        Sesiones.DesbloBloqueaRegistro(uc)
+        ' A session that ends while it holds a lock takes its lock with it.
+        Sesiones.CreaOActualizaSesion()
+        uc.BloqueoActivo = Sesiones.BloqueaRegistro(uc)
         Sesiones.TerminaSesion()
-        Assert.Empty(Utilidades.NuevaConexion().Sesiones)
+        bd = Utilidades.NuevaConexion()
+        Assert.Empty(bd.Sesiones)
+        Assert.Empty(bd.Bloqueos)
         Utilidades.Usuario = Nothing
     End Sub
 

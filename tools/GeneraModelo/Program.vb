@@ -41,6 +41,9 @@ Module Program
         {"FK_detallesmovimientoscaja_movimientoscaja", "idMovimientoCaja"},
         {"FK_detallesmovimientoscaja_facturasemitidas", "idFacturaEmitida"}}
 
+    ' Relationships whose dependents the database deletes with their principal.
+    ReadOnly EnCascada As New HashSet(Of String) From {"FK_Bloqueos_Sesiones"}
+
     Dim Entidades As New List(Of Type)
     Dim Complejos As New List(Of Type)
     Dim Relaciones As New List(Of Relacion)
@@ -320,7 +323,7 @@ Module Program
         Next
         For Each r In Relaciones
             s.AppendFormat("  <Association Name=""{0}"">", r.Nombre).AppendLine()
-            s.AppendFormat("    <End Role=""{0}"" Type=""{1}.{2}"" Multiplicity=""{3}"" />", r.A.Rol, Ns, r.A.Tipo.Name, Mult(r.A.Mult)).AppendLine()
+            s.AppendFormat("    <End Role=""{0}"" Type=""{1}.{2}"" Multiplicity=""{3}""{4}", r.A.Rol, Ns, r.A.Tipo.Name, Mult(r.A.Mult), Cascada(r.Nombre)).AppendLine()
             s.AppendFormat("    <End Role=""{0}"" Type=""{1}.{2}"" Multiplicity=""{3}"" />", r.B.Rol, Ns, r.B.Tipo.Name, Mult(r.B.Mult)).AppendLine()
             If r.Fk IsNot Nothing Then
                 s.AppendLine("    <ReferentialConstraint>")
@@ -407,7 +410,7 @@ Module Program
         Next
         For Each c In rs
             s.AppendFormat("  <Association Name=""{0}"">", c(0)).AppendLine()
-            s.AppendFormat("    <End Role=""{0}"" Type=""{1}.{0}"" Multiplicity=""{2}"" />", c(1), NsAlmacen, If(c(5), "0..1", "1")).AppendLine()
+            s.AppendFormat("    <End Role=""{0}"" Type=""{1}.{0}"" Multiplicity=""{2}""{3}", c(1), NsAlmacen, If(c(5), "0..1", "1"), Cascada(c(0))).AppendLine()
             s.AppendFormat("    <End Role=""{0}"" Type=""{1}.{2}"" Multiplicity=""*"" />", RolDep(c), NsAlmacen, c(3)).AppendLine()
             s.AppendLine("    <ReferentialConstraint>")
             s.AppendFormat("      <Principal Role=""{0}"">{1}</Principal>", c(1), String.Concat(CType(c(2), List(Of String)).Select(Function(x) "<PropertyRef Name=""" & x & """ />"))).AppendLine()
@@ -417,6 +420,10 @@ Module Program
         Next
         s.AppendLine("</Schema>")
         Return s.ToString()
+    End Function
+
+    Function Cascada(relacion As String) As String  ' the rest of a principal End element
+        Return If(EnCascada.Contains(relacion), "><OnDelete Action=""Cascade"" /></End>", " />")
     End Function
 
     Function RolDep(c As Object()) As String
@@ -482,8 +489,8 @@ Module Program
                        Next
                        If Not cols.Any(Function(c) c(3)) Then lineas.Add("  PRIMARY KEY (" & String.Join(", ", claves.Select(Function(k) """" & k & """")) & ")")
                        For Each c In rs.Where(Function(x) x(3) = nombre)
-                           lineas.Add(String.Format("  FOREIGN KEY ({0}) REFERENCES ""{1}"" ({2})", String.Join(", ", CType(c(4), List(Of String)).Select(Function(k) """" & k & """")),
-                                                    c(1), String.Join(", ", CType(c(2), List(Of String)).Select(Function(k) """" & k & """"))))
+                           lineas.Add(String.Format("  FOREIGN KEY ({0}) REFERENCES ""{1}"" ({2}){3}", String.Join(", ", CType(c(4), List(Of String)).Select(Function(k) """" & k & """")),
+                                                    c(1), String.Join(", ", CType(c(2), List(Of String)).Select(Function(k) """" & k & """")), If(EnCascada.Contains(c(0)), " ON DELETE CASCADE", "")))
                        Next
                        s.AppendLine(String.Join("," & vbLf, lineas))
                        s.AppendLine(");")
