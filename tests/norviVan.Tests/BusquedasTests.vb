@@ -152,33 +152,51 @@ Public Class BusquedasTests
         Assert.Equal("24/000123", de.NumeroExpediente)
     End Sub
 
-    Private Function Vista(d As Documentos, Arquitectos As String, Promotores As String) As v_documentos_completos
-        Dim v As New v_documentos_completos With {.idDocumento = d.idDocumento, .idTrabajo = d.idTrabajo, .NumeroExpedienteDocumento = d.NumeroExpedienteDocumento,
-            .NumeroExpediente = d.Trabajos.NumeroExpediente, .NTL = d.Trabajos.NTL, .NRL = d.NRL, .FechaEntrada = d.FechaEntrada, .FechaVisado = d.FechaVisado,
-            .idEstado = d.idEstado, .Direccion = d.Trabajos.Domicilio, .ClaseTrabajo = d.Trabajos.ClaseTrabajo, .DescripcionTrabajo = d.Trabajos.DescripcionTrabajo,
-            .Arquitectos = Arquitectos, .Promotores = Promotores, .Poblacion = "Murcia", .idTipoActuacion = 1}
-        bd.AddTov_documentos_completos(v)
-        Return v
+    Private Function BuscaVista(Texto As String, Optional Inicio As Date? = Nothing, Optional Fin As Date? = Nothing, Optional idColegiado As Integer? = Nothing,
+                                Optional EstadosSOLDEREL As List(Of Object) = Nothing, Optional Estados As List(Of Object) = Nothing, Optional Pendientes As Boolean = False) As List(Of v_documentos_completos)
+        Return v_documentos_completos.ObtieneDocumentos(bd, Nothing, Pendientes, Inicio, Fin, True, idColegiado, EstadosSOLDEREL, Estados, Texto)
     End Function
 
     <Fact>
-    Public Sub v_documentos_completos_ObtieneDocumentos_ReferenciasTextoYFiltros()
+    Public Sub v_documentos_completos_ObtieneDocumentosYGeneraListaTrabajos()
         Siembra()
-        d3.NumeroExpedienteDocumento = "24/00012-003" : t2.NumeroExpediente = "24/00012"
+        VaciaCachesEstados()
+        Dim partec As New estadoscolegio With {.Codigo = "PARTEC", .Descripcion = "Paralizado"}
+        Dim p As New Personas With {.DocumentoIdentidad = "1", .Apellidos = "Ruiz", .Nombre = "Eva"}
+        bd.AddToPersonas(p)
+        d2.estadoscolegio = partec
+        d3.NumeroExpedienteDocumento = "24/00012-003" : t2.NumeroExpediente = "24/00012" : d3.PendienteRevisionSOLDEREL = True
         bd.SaveChanges()
-        Vista(d1, "García López, Ana", "Promociones Sur SL")
-        Vista(d2, "García López, Ana", "Sin datos")
-        Vista(d3, "Pérez, Luis", "Sin datos")
+        t1.idPersonaAsignada = p.idPersona
         bd.SaveChanges()
-        Dim Busca = Function(Texto As String, Inicio As Date?, Fin As Date?, idCol As Integer?, Estados As List(Of Object)) _
-            Ids(v_documentos_completos.ObtieneDocumentos(bd, Nothing, False, Inicio, Fin, True, idCol, Nothing, Estados, Texto), Function(x) x.idDocumento)
-        Assert.Equal(Docs(d3), Busca("24/12-3", Nothing, Nothing, Nothing, Nothing))
-        Assert.Equal(Docs(d3), Busca("24/12", Nothing, Nothing, Nothing, Nothing))
-        Assert.Equal(Docs(d1, d2), Busca("2024-000123", Nothing, Nothing, Nothing, Nothing))
-        Assert.Equal(Docs(d1), Busca("mayor promociones", Nothing, Nothing, Nothing, Nothing))
-        Assert.Equal(Docs(d1, d2), Busca("", New Date(2024, 3, 10), New Date(2024, 3, 20), Nothing, Nothing))
-        Assert.Equal(Docs(d3), Busca("", Nothing, Nothing, c2.idColegiado, Nothing))
-        Assert.Equal(Docs(d2), Busca("", Nothing, Nothing, Nothing, New List(Of Object) From {9}))
+        ' The view is read over the documents written above: by their numbers in each form...
+        Assert.Equal(Docs(d1, d2), Ids(BuscaVista("2024-000123"), Function(x) x.idDocumento))        ' NTL
+        Assert.Equal(Docs(d1), Ids(BuscaVista("2024-000123.001"), Function(x) x.idDocumento))        ' NRL
+        Assert.Equal(Docs(d1, d2), Ids(BuscaVista("24/000123"), Function(x) x.idDocumento))          ' work number
+        Assert.Equal(Docs(d3), Ids(BuscaVista("24/12"), Function(x) x.idDocumento))                  ' short work number
+        Assert.Equal(Docs(d3), Ids(BuscaVista("24/12-3"), Function(x) x.idDocumento))                ' short document number
+        ' ...by member, state, dates, pending review and free text (architects and promoters included).
+        Assert.Equal(Docs(d3), Ids(BuscaVista("", idColegiado:=c2.idColegiado), Function(x) x.idDocumento))
+        Assert.Equal(Docs(d2), Ids(BuscaVista("", EstadosSOLDEREL:=New List(Of Object) From {partec.idEstadoColegio}), Function(x) x.idDocumento))
+        Assert.Equal(Docs(d1, d3), Ids(BuscaVista("", Estados:=New List(Of Object) From {7}), Function(x) x.idDocumento))
+        Assert.Equal(Docs(d1, d2), Ids(BuscaVista("", New Date(2024, 3, 10), New Date(2024, 3, 20)), Function(x) x.idDocumento))
+        Assert.Equal(Docs(d3), Ids(BuscaVista("", Pendientes:=True), Function(x) x.idDocumento))
+        Assert.Equal(Docs(d1), Ids(BuscaVista("mayor promociones"), Function(x) x.idDocumento))
+        Assert.Equal(Docs(d3), Ids(BuscaVista("pérez"), Function(x) x.idDocumento))
+        Dim v = BuscaVista("24/000123-002").Single
+        Assert.Equal({"24/000123", "2024-000123", "Murcia", "MURCIA", "Calle Mayor 5", "Ruiz, Eva", "García López, Ana (Nº Colegiado 1234)", "-", "Paralizado", "30030"},
+                     {v.NumeroExpediente, v.NTL, v.Poblacion, v.Provincia, v.Direccion, v.PersonaAsignada, v.Arquitectos, v.Promotores, v.EstadoSOLDEREL, v.CodigoMunicipio})
+        Assert.Equal(Of Date?)(New Date(2024, 3, 20, 17, 30, 0), v.FechaEntrada)
+        Assert.Equal(Of Date?)(New Date(2024, 3, 21), v.FechaVisado)
+        Assert.Equal(partec.idEstadoColegio, v.idEstadoActual)
+
+        ' Newest entry first, so t2 comes first; each work takes its fields from its earliest document.
+        Dim g = v_documentos_completos.AgrupacionDocumentosCompletos.GeneraListaTrabajos(BuscaVista(""))
+        Assert.Equal({t2.idTrabajo, t1.idTrabajo}, g.Select(Function(x) x.idTrabajo).ToArray)
+        Assert.Equal("Promociones Sur SL (B30000001)", g(1).Promotores)
+        Assert.True(g(1).ContieneDocumentosParalizados)
+        Assert.False(g(0).ContieneDocumentosParalizados)
+        VaciaCachesEstados()
     End Sub
 
     <Fact>
@@ -200,14 +218,6 @@ Public Class BusquedasTests
         Assert.Equal("Promociones Sur SL (B30000001)", g1.Promotores)
         Assert.True(g1.ContieneDocumentosParalizados)
         Assert.False(g.Single(Function(x) x.idTrabajo = t2.idTrabajo).ContieneDocumentosParalizados)
-
-        Dim vs = {Vista(d2, "García", "-"), Vista(d1, "García", "Promociones Sur SL"), Vista(d3, "Pérez", "-")}
-        vs(0).idEstadoActual = partec.idEstadoColegio
-        Dim gc = v_documentos_completos.AgrupacionDocumentosCompletos.GeneraListaTrabajos(vs.ToList)
-        Assert.Equal({t1.idTrabajo, t2.idTrabajo}, gc.Select(Function(x) x.idTrabajo).ToArray)
-        Assert.Equal("Promociones Sur SL", gc(0).Promotores)
-        Assert.True(gc(0).ContieneDocumentosParalizados)
-        Assert.False(gc(1).ContieneDocumentosParalizados)
         VaciaCachesEstados()
     End Sub
 

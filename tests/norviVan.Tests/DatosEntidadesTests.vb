@@ -96,12 +96,13 @@ Public Class DatosEntidadesTests
             Dim calle = Enu(bd, "TD.CL", "Calle")
             bd.SaveChanges()
 
-            Dim col As New Colegiados With {.NIF = "1234567L", .NumeroColegiado = "7", .RazonSocial = "Ana", .CamposPublicos = {CByte(37)},
+            Dim col As New Colegiados With {.NIF = "1234567L", .NumeroColegiado = "7", .RazonSocial = "Ana", .CamposPublicos = {CByte(37)}, .FechaBaja = #2/3/2024#,
                 .Domicilio1 = "", .idTipoDireccion2 = est1.idEnumeracion, .Enumeraciones4 = calle, .Domicilio2 = "Mayor 5", .Poblacion2 = "Alcalá", .Provincia2 = "Madrid"}
             Dim soc As New Sociedades With {.NIF = "B1", .Domicilio = "Sede", .idTipoDireccion2 = est1.idEnumeracion, .Enumeraciones7 = est1,
                 .Domicilio2 = "Real 2", .CodigoPostal2 = "28330", .Poblacion2 = "Madrid", .Provincia2 = "Madrid"}
             bd.Colegiados.AddObject(col)
             bd.Sociedades.AddObject(soc)
+            Dim ai As New ArqInter With {.Colegiados = col, .Documentos = New Documentos With {.ReferenciaPagoAnticipado = "", .ReferenciaPagoAnticipadoAsignada = "", .Trabajos = New Trabajos}}
             Dim Cuotas As New seriesfacturas With {.Codigo = "C", .Descripcion = "", .NumeroCuentaContable = "", .Tipo = 1}
             Dim Otras As New seriesfacturas With {.Codigo = "O", .Descripcion = "", .NumeroCuentaContable = "", .Tipo = 2}
             Dim Pagada = Factura(Cuotas, "C/2", "1234567L", Today)
@@ -118,6 +119,10 @@ Public Class DatosEntidadesTests
             Assert.Equal(1, soc.NumeroCuotasPendientes)
             Assert.Equal("28330", soc.ObtieneDomicilio("EST1").CodigoPostal)
             Assert.Equal("Sede", soc.ObtieneDomicilio("EST2").Domicilio)
+            ' The member's row of the view V_Colegiados_DP, over Colegiados.
+            Dim dp = ai.V_Colegiado_DP
+            Assert.Equal({"1234567L", "7", "Ana (Nº Colegiado 7)"}, {dp.NIF, dp.NumeroColegiado, dp.ApellidosNombreNumeroColegiado})
+            Assert.Equal(Of Date?)(#2/3/2024#, dp.FechaBaja)
         End Using
     End Sub
 

@@ -41,6 +41,31 @@ Module Program
         {"FK_detallesmovimientoscaja_movimientoscaja", "idMovimientoCaja"},
         {"FK_detallesmovimientoscaja_facturasemitidas", "idFacturaEmitida"}}
 
+    ' The server's views that the library reads, as SQLite views over the tables (the others stay plain tables):
+    ' entity set -> SELECT. Plain column references keep the tables' declared types, which the provider reads by;
+    ' composed text is COLLATE NOCASE, as the server compares it. Promotores is part of the key and the class's setter
+    ' keeps Nothing for "", which Entity Framework refuses: a document without promoters shows "-".
+    ReadOnly Vistas As New Dictionary(Of String, String) From {
+        {"v_documentos_completos", "SELECT d.""idDocumento"", d.""idTrabajo"", d.""NumeroExpedienteDocumento"", t.""NumeroExpediente"", d.""NRL"", t.""NTL"",
+  d.""FechaEntrada"", d.""FechaEstado"", d.""FechaVisado"", t.""DescripcionTrabajo"", t.""DescripcionFases"",
+  m.""Nombre"" AS ""Poblacion"", p.""Nombre"" AS ""Provincia"", t.""Domicilio"" AS ""Direccion"",
+  (pa.""Apellidos"" || ', ' || pa.""Nombre"") COLLATE NOCASE AS ""PersonaAsignada"",
+  (SELECT group_concat(c.""RazonSocial"" || ' (Nº Colegiado ' || c.""NumeroColegiado"" || ')', ', ') FROM ""ArqInter"" a
+     JOIN ""Colegiados"" c ON c.""idColegiado"" = a.""idColegiado"" WHERE a.""idDocumento"" = d.""idDocumento"") COLLATE NOCASE AS ""Arquitectos"",
+  IFNULL((SELECT group_concat(IFNULL(e.""RazonSocial"", '') || ' (' || IFNULL(e.""CIF"", '') || ')', ', ') FROM ""Propiedades"" pr
+     JOIN ""Entidades"" e ON e.""idEntidad"" = pr.""idEntidad"" WHERE pr.""idDocumento"" = d.""idDocumento""), '-') COLLATE NOCASE AS ""Promotores"",
+  ec.""Descripcion"" AS ""EstadoSOLDEREL"", d.""PendienteRevisionSOLDEREL"", d.""idEstado"", d.""idEstadoActual"", t.""idTipoActuacion"",
+  t.""ClaseTrabajo"", d.""idTipoDocumento"", t.""CodigoMunicipio"", td.""Descripcion"" AS ""TipoDocumento"", d.""DescripcionTipoDocumento"",
+  d.""idTipoDocumentoSOLDEREL""
+FROM ""Documentos"" d JOIN ""Trabajos"" t ON t.""idTrabajo"" = d.""idTrabajo""
+  LEFT JOIN ""Municipios"" m ON m.""CodigoMunicipio"" = t.""CodigoMunicipio"" LEFT JOIN ""Provincias"" p ON p.""CodigoProvincia"" = m.""CodigoProvincia""
+  LEFT JOIN ""Personas"" pa ON pa.""idPersona"" = t.""idPersonaAsignada"" LEFT JOIN ""estadoscolegio"" ec ON ec.""idEstadoColegio"" = d.""idEstadoActual""
+  LEFT JOIN ""TiposDocumentos"" td ON td.""idTipoDocumento"" = d.""idTipoDocumento"""},
+        {"V_Colegiados_DP", "SELECT ""idColegiado"", ""NIF"", ""NumeroColegiado"", ""Apellidos"", ""Nombre"", ""idColegioResidencia"", ""Alias"",
+  ""NumeroInstalacion"", ""ClaveServidorFTP"", ""ContadorTrabajos"", ""FechaBaja"", ""DirectorioFTP"", ""idTema"",
+  (""RazonSocial"" || ' (Nº Colegiado ' || ""NumeroColegiado"" || ')') COLLATE NOCASE AS ""ApellidosNombreNumeroColegiado"", ""idCausaBaja""
+FROM ""Colegiados"""}}
+
     Dim Entidades As New List(Of Type)
     Dim Complejos As New List(Of Type)
     Dim Relaciones As New List(Of Relacion)
@@ -468,7 +493,7 @@ Module Program
     Function Sql() As String
         Dim s As New StringBuilder
         s.AppendLine("-- " & Aviso)
-        s.AppendLine("-- SQLite stand-in for the BRISATRA database (views of the server are plain tables here).")
+        s.AppendLine("-- SQLite stand-in for the BRISATRA database (views of the server are plain tables here, but for the views at the end).")
         Dim rs = Restricciones()
         Dim crea = Sub(nombre As String, cols As List(Of Object()), claves As List(Of String))
                        s.AppendFormat("CREATE TABLE ""{0}"" (", nombre).AppendLine()
@@ -488,11 +513,14 @@ Module Program
                        s.AppendLine(String.Join("," & vbLf, lineas))
                        s.AppendLine(");")
                    End Sub
-        For Each t In Entidades
+        For Each t In Entidades.Where(Function(x) Not Vistas.ContainsKey(x.Name))
             crea(t.Name, Tabla(t), Claves(t).Select(Function(k) k.Name).ToList())
         Next
         For Each r In Relaciones.Where(Function(x) x.MuchosAMuchos)
             crea(r.Nombre, Enlace(r), r.ColsA.Concat(r.ColsB).ToList())
+        Next
+        For Each v In Vistas
+            s.AppendFormat("CREATE VIEW ""{0}"" AS{1}{2};", v.Key, vbLf, v.Value).AppendLine()
         Next
         Return s.ToString().Replace(vbCrLf, vbLf)
     End Function
