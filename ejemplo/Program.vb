@@ -37,7 +37,7 @@ Module Program
             For Each e In {"CAJA.IVAFEM|IVA¡FEM¡21", "VIS.AÑOACTP|24", "VIS.MODCOL24|1,5"}
                 bd.AddToEnumeraciones(New Enumeraciones With {.Codigo = e.Split("|"c)(0), .Descripcion = e.Split("|"c)(1)})
             Next
-            Dim Tipo As New tiposdocumentosSOLDEREL With {.Descripcion = "Proyecto básico", .PrecioFijo = 300}
+            Dim Tipo As New tiposdocumentosSOLDEREL With {.Descripcion = "Proyecto básico", .PrecioFijo = 300, .Fases = New Fases With {.CodigoFase = "PB"}}
             Dim Doc As New Documentos With {.Trabajos = New Trabajos With {.DescripcionTrabajo = "Vivienda unifamiliar", .Colegiados = col}, .tiposdocumentosSOLDEREL = Tipo, .NumeroExpedienteDocumento = "24/00001-001", .ReferenciaPagoAnticipado = "", .ReferenciaPagoAnticipadoAsignada = ""}
             Dim cc As New calculoscostesvisado With {.CaracteristicasG = "", .CaracteristicasEc = ""}
             cc.desglosedocumentos.Add(New desglosedocumentos With {.tiposdocumentosSOLDEREL = Tipo, .TipoHonorario = "", .Fases = "", .Mision = "", .Parametros = "", .TarifaHonorarios = "", .Conjunto = "", .CoefcienteMinMay = "", .Observaciones = ""})

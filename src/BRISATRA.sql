@@ -23,12 +23,10 @@ CREATE TABLE "ArqInter" (
   "PorcentajeFUNICA" float NOT NULL,
   "TipoIntervencionHP" nvarchar NULL,
   "idSdad" int NULL,
-  "ArqInter_Entidades" int NULL,
-  "ArqInter_TipoIntervencion" int NULL,
   FOREIGN KEY ("idColegiado") REFERENCES "Colegiados" ("idColegiado"),
   FOREIGN KEY ("idDocumento") REFERENCES "Documentos" ("idDocumento"),
-  FOREIGN KEY ("ArqInter_Entidades") REFERENCES "Entidades" ("idEntidad"),
-  FOREIGN KEY ("ArqInter_TipoIntervencion") REFERENCES "Enumeraciones" ("idEnumeracion"),
+  FOREIGN KEY ("idSdad") REFERENCES "Entidades" ("idEntidad"),
+  FOREIGN KEY ("idTipoIntervencion") REFERENCES "Enumeraciones" ("idEnumeracion"),
   FOREIGN KEY ("idSociedad") REFERENCES "Sociedades" ("idSociedad")
 );
 CREATE TABLE "Asistencias" (
@@ -53,8 +51,7 @@ CREATE TABLE "Asistencias" (
   "HoraFinTardeExtra" float NULL,
   "HorasTrabajadasTarde" float NULL,
   "HorasTrabajadasTardeExtra" float NULL,
-  "FK_Asistencias_IncidenciasControlHorario" int NULL,
-  FOREIGN KEY ("FK_Asistencias_IncidenciasControlHorario") REFERENCES "IncidenciasControlHorario" ("idIncidencia"),
+  FOREIGN KEY ("idIncidenciaControlHorario") REFERENCES "IncidenciasControlHorario" ("idIncidencia"),
   FOREIGN KEY ("idPersona") REFERENCES "Personas" ("idPersona")
 );
 CREATE TABLE "Asociados" (
@@ -66,15 +63,12 @@ CREATE TABLE "Asociados" (
   "idColegiado" int NULL,
   "idSociedad" int NOT NULL,
   "PorcentajeParticipacion" float NOT NULL,
-  "FK_Asociados_Cargo" int NULL,
-  "FK_Asociados_Profesion" int NULL,
-  "FK_Asociados_TipoAsociado" int NULL,
-  FOREIGN KEY ("FK_Asociados_Cargo") REFERENCES "Enumeraciones" ("idEnumeracion"),
+  FOREIGN KEY ("idCargo") REFERENCES "Enumeraciones" ("idEnumeracion"),
   FOREIGN KEY ("idColegiado") REFERENCES "Colegiados" ("idColegiado"),
   FOREIGN KEY ("idEntidad") REFERENCES "Entidades" ("idEntidad"),
-  FOREIGN KEY ("FK_Asociados_Profesion") REFERENCES "Enumeraciones" ("idEnumeracion"),
+  FOREIGN KEY ("idProfesion") REFERENCES "Enumeraciones" ("idEnumeracion"),
   FOREIGN KEY ("idSociedad") REFERENCES "Sociedades" ("idSociedad"),
-  FOREIGN KEY ("FK_Asociados_TipoAsociado") REFERENCES "Enumeraciones" ("idEnumeracion")
+  FOREIGN KEY ("idTipo") REFERENCES "Enumeraciones" ("idEnumeracion")
 );
 CREATE TABLE "Bloqueos" (
   "idBloqueo" INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -99,9 +93,8 @@ CREATE TABLE "CategoriaPublicacionesWeb" (
   "idcategoriapublicacion" INTEGER PRIMARY KEY AUTOINCREMENT,
   "idcategoria" int NOT NULL,
   "idpublicacionweb" int NOT NULL,
-  "FK_categoriapublicaciones_tipoCategoria" int NULL,
   FOREIGN KEY ("idpublicacionweb") REFERENCES "PublicacionesWeb" ("idPublicacionWeb"),
-  FOREIGN KEY ("FK_categoriapublicaciones_tipoCategoria") REFERENCES "TiposCategoriasPublicacionesWeb" ("idTipoCategoria")
+  FOREIGN KEY ("idcategoria") REFERENCES "TiposCategoriasPublicacionesWeb" ("idTipoCategoria")
 );
 CREATE TABLE "CertificadosPublicos" (
   "idCertificado" INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -262,46 +255,26 @@ CREATE TABLE "Colegiados" (
   "Provincia3" nvarchar NULL,
   "Poblacion3" nvarchar NULL,
   "Nacion3" nvarchar NULL,
-  "FK_Colegiados_E00_ColegioResidencia" int NULL,
-  "FK_Colegiados_E01_TipoColegiado" int NULL,
-  "FK_Colegiados_E02_TipoDomicilio" int NULL,
-  "FK_Colegiados_E03_TipoDomicilio1" int NULL,
-  "FK_Colegiados_E04_TipoDomicilio2" int NULL,
-  "FK_Colegiados_E05_TipoDomicilio3" int NULL,
-  "FK_Colegiados_E06_TipoDomicilio4" int NULL,
-  "FK_Colegiados_E07_CausaBaja" int NULL,
-  "FK_Colegiados_E08_Tema" int NULL,
-  "FK_Colegiados_E09_NacionalidadActual" int NULL,
-  "FK_Colegiados_E10_NacionalidadNacimiento" int NULL,
-  "FK_Colegiados_E11_PaisNacimiento" int NULL,
-  "FK_Colegiados_E12_TipoDireccion1" int NULL,
-  "FK_Colegiados_E13_TipoDireccion2" int NULL,
-  "FK_Colegiados_E14_TipoDireccion3" int NULL,
-  "FK_Colegiados_E15_TipoDireccion4" int NULL,
-  "FK_Colegiados_F01_Foto" int NULL,
-  "FK_Colegiados_F02_FirmaAbreviada" int NULL,
-  "FK_Colegiados_F03_FirmaCompleta" int NULL,
-  "FK_Colegiados_Provincias" nvarchar NULL,
-  FOREIGN KEY ("FK_Colegiados_E00_ColegioResidencia") REFERENCES "Enumeraciones" ("idEnumeracion"),
-  FOREIGN KEY ("FK_Colegiados_E01_TipoColegiado") REFERENCES "Enumeraciones" ("idEnumeracion"),
-  FOREIGN KEY ("FK_Colegiados_E02_TipoDomicilio") REFERENCES "Enumeraciones" ("idEnumeracion"),
-  FOREIGN KEY ("FK_Colegiados_E03_TipoDomicilio1") REFERENCES "Enumeraciones" ("idEnumeracion"),
-  FOREIGN KEY ("FK_Colegiados_E04_TipoDomicilio2") REFERENCES "Enumeraciones" ("idEnumeracion"),
-  FOREIGN KEY ("FK_Colegiados_E05_TipoDomicilio3") REFERENCES "Enumeraciones" ("idEnumeracion"),
-  FOREIGN KEY ("FK_Colegiados_E06_TipoDomicilio4") REFERENCES "Enumeraciones" ("idEnumeracion"),
-  FOREIGN KEY ("FK_Colegiados_E07_CausaBaja") REFERENCES "Enumeraciones" ("idEnumeracion"),
-  FOREIGN KEY ("FK_Colegiados_E08_Tema") REFERENCES "Enumeraciones" ("idEnumeracion"),
-  FOREIGN KEY ("FK_Colegiados_E09_NacionalidadActual") REFERENCES "Enumeraciones" ("idEnumeracion"),
-  FOREIGN KEY ("FK_Colegiados_E10_NacionalidadNacimiento") REFERENCES "Enumeraciones" ("idEnumeracion"),
-  FOREIGN KEY ("FK_Colegiados_E11_PaisNacimiento") REFERENCES "Enumeraciones" ("idEnumeracion"),
-  FOREIGN KEY ("FK_Colegiados_E12_TipoDireccion1") REFERENCES "Enumeraciones" ("idEnumeracion"),
-  FOREIGN KEY ("FK_Colegiados_E13_TipoDireccion2") REFERENCES "Enumeraciones" ("idEnumeracion"),
-  FOREIGN KEY ("FK_Colegiados_E14_TipoDireccion3") REFERENCES "Enumeraciones" ("idEnumeracion"),
-  FOREIGN KEY ("FK_Colegiados_E15_TipoDireccion4") REFERENCES "Enumeraciones" ("idEnumeracion"),
-  FOREIGN KEY ("FK_Colegiados_F01_Foto") REFERENCES "Ficheros" ("idFichero"),
-  FOREIGN KEY ("FK_Colegiados_F02_FirmaAbreviada") REFERENCES "Ficheros" ("idFichero"),
-  FOREIGN KEY ("FK_Colegiados_F03_FirmaCompleta") REFERENCES "Ficheros" ("idFichero"),
-  FOREIGN KEY ("FK_Colegiados_Provincias") REFERENCES "Provincias" ("CodigoProvincia")
+  FOREIGN KEY ("idColegioResidencia") REFERENCES "Enumeraciones" ("idEnumeracion"),
+  FOREIGN KEY ("idTipoColegiado") REFERENCES "Enumeraciones" ("idEnumeracion"),
+  FOREIGN KEY ("idTipoDomicilio") REFERENCES "Enumeraciones" ("idEnumeracion"),
+  FOREIGN KEY ("idTipoDomicilio1") REFERENCES "Enumeraciones" ("idEnumeracion"),
+  FOREIGN KEY ("idTipoDomicilio2") REFERENCES "Enumeraciones" ("idEnumeracion"),
+  FOREIGN KEY ("idTipoDomicilio3") REFERENCES "Enumeraciones" ("idEnumeracion"),
+  FOREIGN KEY ("idTipoDomicilio4") REFERENCES "Enumeraciones" ("idEnumeracion"),
+  FOREIGN KEY ("idCausaBaja") REFERENCES "Enumeraciones" ("idEnumeracion"),
+  FOREIGN KEY ("idTema") REFERENCES "Enumeraciones" ("idEnumeracion"),
+  FOREIGN KEY ("idNacionalidadActual") REFERENCES "Enumeraciones" ("idEnumeracion"),
+  FOREIGN KEY ("idNacionalidadNacimiento") REFERENCES "Enumeraciones" ("idEnumeracion"),
+  FOREIGN KEY ("idPaisNacimiento") REFERENCES "Enumeraciones" ("idEnumeracion"),
+  FOREIGN KEY ("idTipoDireccion1") REFERENCES "Enumeraciones" ("idEnumeracion"),
+  FOREIGN KEY ("idTipoDireccion2") REFERENCES "Enumeraciones" ("idEnumeracion"),
+  FOREIGN KEY ("idTipoDireccion3") REFERENCES "Enumeraciones" ("idEnumeracion"),
+  FOREIGN KEY ("idTipoDireccion4") REFERENCES "Enumeraciones" ("idEnumeracion"),
+  FOREIGN KEY ("idFicheroFoto") REFERENCES "Ficheros" ("idFichero"),
+  FOREIGN KEY ("idFicheroFirma") REFERENCES "Ficheros" ("idFichero"),
+  FOREIGN KEY ("idFicheroFirmaC") REFERENCES "Ficheros" ("idFichero"),
+  FOREIGN KEY ("CodigoProvinciaResidencia") REFERENCES "Provincias" ("CodigoProvincia")
 );
 CREATE TABLE "ColegiadosSERVU" (
   "NIF" nvarchar NOT NULL,
@@ -336,12 +309,10 @@ CREATE TABLE "Consultas" (
   "idUsuarioAlta" int NOT NULL,
   "Urgente" bit NOT NULL,
   "Solucionado" bit NOT NULL,
-  "FK_Consultas_Personas" int NULL,
-  "FK_Consultas_Usuarios" int NULL,
   FOREIGN KEY ("idColegiado") REFERENCES "Colegiados" ("idColegiado"),
   FOREIGN KEY ("idDepartamento") REFERENCES "Departamentos" ("idDepartamento"),
-  FOREIGN KEY ("FK_Consultas_Personas") REFERENCES "Personas" ("idPersona"),
-  FOREIGN KEY ("FK_Consultas_Usuarios") REFERENCES "usuarios" ("idUsuario")
+  FOREIGN KEY ("idPersonaAsignada") REFERENCES "Personas" ("idPersona"),
+  FOREIGN KEY ("idUsuarioAlta") REFERENCES "usuarios" ("idUsuario")
 );
 CREATE TABLE "Correos" (
   "idCorreo" INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -390,17 +361,15 @@ CREATE TABLE "Departamentos" (
   "CitasEnViernes" bit NOT NULL,
   "MinutosEntreCitas" int NOT NULL,
   "VisibleEnContactos" bit NOT NULL,
-  "FK_Departamentos_Departamentos" int NULL,
-  FOREIGN KEY ("FK_Departamentos_Departamentos") REFERENCES "Departamentos" ("idDepartamento")
+  FOREIGN KEY ("idDepartamentoPadre") REFERENCES "Departamentos" ("idDepartamento")
 );
 CREATE TABLE "DescargasOrganismos" (
   "idDescargaOrganismo" INTEGER PRIMARY KEY AUTOINCREMENT,
   "idUsuarioSaetas" int NOT NULL,
   "idDocumento" int NOT NULL,
   "FechaDescarga" datetime NOT NULL,
-  "FK_DescargasOrganismos_usuariossaetas" int NULL,
   FOREIGN KEY ("idDocumento") REFERENCES "Documentos" ("idDocumento"),
-  FOREIGN KEY ("FK_DescargasOrganismos_usuariossaetas") REFERENCES "usuariossaetas" ("idUsuario")
+  FOREIGN KEY ("idUsuarioSaetas") REFERENCES "usuariossaetas" ("idUsuario")
 );
 CREATE TABLE "DestinatariosRegEnt" (
   "idDestinatario" INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -489,10 +458,8 @@ CREATE TABLE "Documentos" (
   "FechaError" datetime NULL,
   "TipoError" int NULL,
   "Observaciones" nvarchar NULL,
-  "FK_Documentos_Documentos" int NULL,
-  "FK_Documentos_Enumeraciones" int NULL,
-  FOREIGN KEY ("FK_Documentos_Documentos") REFERENCES "Documentos" ("idDocumento"),
-  FOREIGN KEY ("FK_Documentos_Enumeraciones") REFERENCES "Enumeraciones" ("idEnumeracion"),
+  FOREIGN KEY ("idDocumentoOriginal") REFERENCES "Documentos" ("idDocumento"),
+  FOREIGN KEY ("idOtrasFases") REFERENCES "Enumeraciones" ("idEnumeracion"),
   FOREIGN KEY ("idTipoDocumento") REFERENCES "TiposDocumentos" ("idTipoDocumento"),
   FOREIGN KEY ("idTrabajo") REFERENCES "Trabajos" ("idTrabajo"),
   FOREIGN KEY ("idEstadoActual") REFERENCES "estadoscolegio" ("idEstadoColegio"),
@@ -537,14 +504,10 @@ CREATE TABLE "Entidades" (
   "EsAsociado" bit NULL,
   "idPais" int NULL,
   "TipoDocumentoExtranjero" int NULL,
-  "FK_Entidades_Colegiados" int NULL,
-  "FK_Entidades_ColegioResidencia" int NULL,
-  "FK_Entidades_TipoDomicilio" int NULL,
-  "FK_Entidades_XX_Pais" int NULL,
-  FOREIGN KEY ("FK_Entidades_Colegiados") REFERENCES "Colegiados" ("idColegiado"),
-  FOREIGN KEY ("FK_Entidades_ColegioResidencia") REFERENCES "Enumeraciones" ("idEnumeracion"),
-  FOREIGN KEY ("FK_Entidades_TipoDomicilio") REFERENCES "Enumeraciones" ("idEnumeracion"),
-  FOREIGN KEY ("FK_Entidades_XX_Pais") REFERENCES "Enumeraciones" ("idEnumeracion")
+  FOREIGN KEY ("idColegiadoAlta") REFERENCES "Colegiados" ("idColegiado"),
+  FOREIGN KEY ("idColegioResidenciaSdad") REFERENCES "Enumeraciones" ("idEnumeracion"),
+  FOREIGN KEY ("idTipoDomicilio") REFERENCES "Enumeraciones" ("idEnumeracion"),
+  FOREIGN KEY ("idPais") REFERENCES "Enumeraciones" ("idEnumeracion")
 );
 CREATE TABLE "Enumeraciones" (
   "idEnumeracion" INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -590,8 +553,7 @@ CREATE TABLE "EstructuraDocumentoBase" (
   "RequiereFirmaPropiedades" bit NOT NULL,
   "DesgloseConFirmaCOAS" bit NOT NULL,
   "DesgloseConFirmaCOAS_VU" bit NOT NULL,
-  "FK_EstructuraDocumentoBase_EstructuraDocumentoBase" int NULL,
-  FOREIGN KEY ("FK_EstructuraDocumentoBase_EstructuraDocumentoBase") REFERENCES "EstructuraDocumentoBase" ("idEstructura"),
+  FOREIGN KEY ("idPadre") REFERENCES "EstructuraDocumentoBase" ("idEstructura"),
   FOREIGN KEY ("idTipoDocumento") REFERENCES "TiposDocumentos" ("idTipoDocumento")
 );
 CREATE TABLE "ExcepcionesHorarios" (
@@ -700,23 +662,17 @@ CREATE TABLE "FacturasRecibidas" (
   "FechaListoParaFirma" datetime NULL,
   "idUsuarioListoParaFirma" int NULL,
   "FK_FacturasRecibidas_FacturasRecibidas" int NULL,
-  "FK_FacturasRecibidas_Tipo" int NULL,
-  "FK_FacturasRecibidas_TipoDomicilio" int NULL,
-  "FK_FacturasRecibidas_seriesfacturas" int NULL,
-  "FK_FacturasRecibidas_usuarioTesorero" int NULL,
-  "FK_FacturasRecibidas_usuarios" int NULL,
-  "FK_FacturasRecibidas_usuariosAdtvo" int NULL,
   FOREIGN KEY ("FK_FacturasRecibidas_FacturasRecibidas") REFERENCES "FacturasRecibidas" ("idFactura"),
   FOREIGN KEY ("CodigoMunicipio") REFERENCES "Municipios" ("CodigoMunicipio"),
-  FOREIGN KEY ("FK_FacturasRecibidas_Tipo") REFERENCES "Enumeraciones" ("idEnumeracion"),
-  FOREIGN KEY ("FK_FacturasRecibidas_TipoDomicilio") REFERENCES "Enumeraciones" ("idEnumeracion"),
+  FOREIGN KEY ("idTipo") REFERENCES "Enumeraciones" ("idEnumeracion"),
+  FOREIGN KEY ("idTipoDomicilio") REFERENCES "Enumeraciones" ("idEnumeracion"),
   FOREIGN KEY ("idAsiento") REFERENCES "asientos" ("idAsiento"),
   FOREIGN KEY ("idCaja") REFERENCES "cajas" ("idCaja"),
   FOREIGN KEY ("idProveedor") REFERENCES "proveedores" ("idProveedor"),
-  FOREIGN KEY ("FK_FacturasRecibidas_seriesfacturas") REFERENCES "seriesfacturas" ("idSerie"),
-  FOREIGN KEY ("FK_FacturasRecibidas_usuarioTesorero") REFERENCES "usuarios" ("idUsuario"),
-  FOREIGN KEY ("FK_FacturasRecibidas_usuarios") REFERENCES "usuarios" ("idUsuario"),
-  FOREIGN KEY ("FK_FacturasRecibidas_usuariosAdtvo") REFERENCES "usuarios" ("idUsuario")
+  FOREIGN KEY ("idSerieFactura") REFERENCES "seriesfacturas" ("idSerie"),
+  FOREIGN KEY ("idUsuarioVBTesorero") REFERENCES "usuarios" ("idUsuario"),
+  FOREIGN KEY ("idUsuarioListoParaFirma") REFERENCES "usuarios" ("idUsuario"),
+  FOREIGN KEY ("idUsuarioVBAdministrativo") REFERENCES "usuarios" ("idUsuario")
 );
 CREATE TABLE "Fases" (
   "idFase" INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -763,15 +719,11 @@ CREATE TABLE "FicherosColegiados" (
   "idFicheroAcuseRecibo" int NULL,
   "idColegiadoEnviador" int NULL,
   "FechaTraspasoAHP" datetime NULL,
-  "FK_FicherosColegiados_Colegiados" int NULL,
-  "FK_FicherosColegiados_Enumeraciones" int NULL,
-  "FK_FicherosColegiados_Enumeraciones1" int NULL,
-  "FK_FicherosColegiados_Ficheros" int NULL,
-  FOREIGN KEY ("FK_FicherosColegiados_Colegiados") REFERENCES "Colegiados" ("idColegiado"),
+  FOREIGN KEY ("idColegiadoEnviador") REFERENCES "Colegiados" ("idColegiado"),
   FOREIGN KEY ("idDocumento") REFERENCES "Documentos" ("idDocumento"),
-  FOREIGN KEY ("FK_FicherosColegiados_Enumeraciones") REFERENCES "Enumeraciones" ("idEnumeracion"),
-  FOREIGN KEY ("FK_FicherosColegiados_Enumeraciones1") REFERENCES "Enumeraciones" ("idEnumeracion"),
-  FOREIGN KEY ("FK_FicherosColegiados_Ficheros") REFERENCES "Ficheros" ("idFichero")
+  FOREIGN KEY ("idTipoFichero") REFERENCES "Enumeraciones" ("idEnumeracion"),
+  FOREIGN KEY ("idEstado") REFERENCES "Enumeraciones" ("idEnumeracion"),
+  FOREIGN KEY ("idFicheroAcuseRecibo") REFERENCES "Ficheros" ("idFichero")
 );
 CREATE TABLE "FicherosColegiadosSolicitados" (
   "idFicheroColegiadoSolicitado" INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -794,11 +746,9 @@ CREATE TABLE "FicherosColegio" (
   "HASH" nvarchar NULL,
   "idFicheroAcuseRecibo" int NULL,
   "FechaAcuseRecibo" datetime NULL,
-  "FK_FicherosColegio_Enumeraciones" int NULL,
-  "FK_Ficheros_FicherosColegio" int NULL,
-  FOREIGN KEY ("FK_FicherosColegio_Enumeraciones") REFERENCES "Enumeraciones" ("idEnumeracion"),
+  FOREIGN KEY ("idTipoFichero") REFERENCES "Enumeraciones" ("idEnumeracion"),
   FOREIGN KEY ("idDocumento") REFERENCES "Documentos" ("idDocumento"),
-  FOREIGN KEY ("FK_Ficheros_FicherosColegio") REFERENCES "Ficheros" ("idFichero")
+  FOREIGN KEY ("idFicheroAcuseRecibo") REFERENCES "Ficheros" ("idFichero")
 );
 CREATE TABLE "FicherosColegioSolicitados" (
   "idFicheroSolicitado" INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -832,9 +782,8 @@ CREATE TABLE "Firmantes" (
   "idFicheroGenerado" int NOT NULL,
   "HaFirmado" bit NOT NULL,
   "idColegiado" int NOT NULL,
-  "FK_Firmantes_FicherosGenerados" int NULL,
   FOREIGN KEY ("idColegiado") REFERENCES "Colegiados" ("idColegiado"),
-  FOREIGN KEY ("FK_Firmantes_FicherosGenerados") REFERENCES "FicherosColegiados" ("idFicheroColegiado")
+  FOREIGN KEY ("idFicheroGenerado") REFERENCES "FicherosColegiados" ("idFicheroColegiado")
 );
 CREATE TABLE "FirmantesRegistro" (
   "idFirmante" INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -845,9 +794,8 @@ CREATE TABLE "FirmantesRegistro" (
   "FechaBaja" datetime NULL,
   "idPersona" int NOT NULL,
   "Orden" int NOT NULL,
-  "FK_FirmantesRegistro_cuentascorreo" int NULL,
   FOREIGN KEY ("idPersona") REFERENCES "Personas" ("idPersona"),
-  FOREIGN KEY ("FK_FirmantesRegistro_cuentascorreo") REFERENCES "cuentascorreo" ("idCuenta")
+  FOREIGN KEY ("idCuentaCorreo") REFERENCES "cuentascorreo" ("idCuenta")
 );
 CREATE TABLE "GruposEnumeraciones" (
   "idGrupoEnumeracion" INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -862,8 +810,7 @@ CREATE TABLE "GruposTrabajo" (
   "Codigo" nvarchar NOT NULL,
   "Descripcion" nvarchar NULL,
   "idTipoActuacion" int NULL,
-  "FK_GruposTrabajo_Enumeraciones" int NULL,
-  FOREIGN KEY ("FK_GruposTrabajo_Enumeraciones") REFERENCES "Enumeraciones" ("idEnumeracion")
+  FOREIGN KEY ("idTipoActuacion") REFERENCES "Enumeraciones" ("idEnumeracion")
 );
 CREATE TABLE "HistoricoWeb" (
   "idHistoricoWeb" INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -871,9 +818,8 @@ CREATE TABLE "HistoricoWeb" (
   "idLoginWeb" int NOT NULL,
   "Fecha" datetime NOT NULL,
   "CambiosHtml" blob NULL,
-  "FK_HistoricoWeb_Usuarios" int NULL,
   FOREIGN KEY ("idPublicacionWeb") REFERENCES "PublicacionesWeb" ("idPublicacionWeb"),
-  FOREIGN KEY ("FK_HistoricoWeb_Usuarios") REFERENCES "usuarios" ("idUsuario")
+  FOREIGN KEY ("idLoginWeb") REFERENCES "usuarios" ("idUsuario")
 );
 CREATE TABLE "Horarios" (
   "idHorario" INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -909,8 +855,7 @@ CREATE TABLE "HorasExtras" (
   "Factor" float NULL,
   "Descripcion" nvarchar NULL,
   "HorasASumar" float NULL,
-  "FK_HorasExtras_HorariosPersonas" int NULL,
-  FOREIGN KEY ("FK_HorasExtras_HorariosPersonas") REFERENCES "HorariosPersonas" ("idHorarioPersona")
+  FOREIGN KEY ("idHorariosPersonas") REFERENCES "HorariosPersonas" ("idHorarioPersona")
 );
 CREATE TABLE "HorasMes" (
   "idHorasMes" INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -944,8 +889,7 @@ CREATE TABLE "IncidenciasControlHorario" (
   "Codigo" nvarchar NULL,
   "NumeroMaximoOcurrenciaHoras" float NULL,
   "HorasACompensar" float NULL,
-  "FK_IncidenciasControlHorario_Enumeraciones" int NULL,
-  FOREIGN KEY ("FK_IncidenciasControlHorario_Enumeraciones") REFERENCES "Enumeraciones" ("idEnumeracion")
+  FOREIGN KEY ("idTipo") REFERENCES "Enumeraciones" ("idEnumeracion")
 );
 CREATE TABLE "InventarioArchivo" (
   "idInventarioArchivo" INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -1087,9 +1031,8 @@ CREATE TABLE "Provincias" (
   "CodigoProvincia" nvarchar NOT NULL,
   "Nombre" nvarchar NULL,
   "idColegio" int NULL,
-  "FK_Provincias_Enumeraciones" int NULL,
   PRIMARY KEY ("CodigoProvincia"),
-  FOREIGN KEY ("FK_Provincias_Enumeraciones") REFERENCES "Enumeraciones" ("idEnumeracion")
+  FOREIGN KEY ("idColegio") REFERENCES "Enumeraciones" ("idEnumeracion")
 );
 CREATE TABLE "PublicacionesWeb" (
   "idPublicacionWeb" INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -1124,14 +1067,10 @@ CREATE TABLE "PublicacionesWeb" (
   "PermitirNoResidentes" bit NOT NULL,
   "Permisos" blob NULL,
   "RequiereAltaSiColegiado" bit NOT NULL,
-  "FK_PublicacionesWeb_Ficheros" int NULL,
-  "FK_PublicacionesWeb_Ficheros1" int NULL,
-  "FK_PublicacionesWeb_PublicacionesWeb" int NULL,
-  "FK_PublicacionesWeb_Usuarios" int NULL,
-  FOREIGN KEY ("FK_PublicacionesWeb_Ficheros") REFERENCES "Ficheros" ("idFichero"),
-  FOREIGN KEY ("FK_PublicacionesWeb_Ficheros1") REFERENCES "Ficheros" ("idFichero"),
-  FOREIGN KEY ("FK_PublicacionesWeb_PublicacionesWeb") REFERENCES "PublicacionesWeb" ("idPublicacionWeb"),
-  FOREIGN KEY ("FK_PublicacionesWeb_Usuarios") REFERENCES "usuarios" ("idUsuario")
+  FOREIGN KEY ("idFicheroHTML") REFERENCES "Ficheros" ("idFichero"),
+  FOREIGN KEY ("idFicheroMultimedia") REFERENCES "Ficheros" ("idFichero"),
+  FOREIGN KEY ("idPublicacionPadre") REFERENCES "PublicacionesWeb" ("idPublicacionWeb"),
+  FOREIGN KEY ("idCreador") REFERENCES "usuarios" ("idUsuario")
 );
 CREATE TABLE "RegistroEntrada" (
   "idRegistroEntrada" INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -1173,23 +1112,17 @@ CREATE TABLE "RegistroEntrada" (
   "FechaVistoDepartamento" datetime NULL,
   "idTramite" int NULL,
   "idServicio" int NULL,
-  "FK_RegistroEntrada_Anulado" int NULL,
-  "FK_RegistroEntrada_Correos" int NULL,
-  "FK_RegistroEntrada_RegistroAnterior" int NULL,
-  "FK_RegistroEntrada_RegistroCorregido" int NULL,
-  "FK_RegistroEntrada_usuarios" int NULL,
-  "FK_RegistroEntrada_usuarios1" int NULL,
-  FOREIGN KEY ("FK_RegistroEntrada_Anulado") REFERENCES "RegistroEntrada" ("idRegistroEntrada"),
+  FOREIGN KEY ("idRegistroAlQueAnula") REFERENCES "RegistroEntrada" ("idRegistroEntrada"),
   FOREIGN KEY ("idColegiado") REFERENCES "Colegiados" ("idColegiado"),
-  FOREIGN KEY ("FK_RegistroEntrada_Correos") REFERENCES "Correos" ("idCorreo"),
+  FOREIGN KEY ("idCorreoAcuseRecibo") REFERENCES "Correos" ("idCorreo"),
   FOREIGN KEY ("idComunicante") REFERENCES "Entidades" ("idEntidad"),
-  FOREIGN KEY ("FK_RegistroEntrada_RegistroAnterior") REFERENCES "RegistroEntrada" ("idRegistroEntrada"),
-  FOREIGN KEY ("FK_RegistroEntrada_RegistroCorregido") REFERENCES "RegistroEntrada" ("idRegistroEntrada"),
+  FOREIGN KEY ("idRegistroAnterior") REFERENCES "RegistroEntrada" ("idRegistroEntrada"),
+  FOREIGN KEY ("idRegistroCorregido") REFERENCES "RegistroEntrada" ("idRegistroEntrada"),
   FOREIGN KEY ("idTipoRegistroEntrada") REFERENCES "TiposRegistroEntrada" ("idTipoRegistroEntrada"),
   FOREIGN KEY ("idServicio") REFERENCES "servicioscoas" ("idServicio"),
   FOREIGN KEY ("idTramite") REFERENCES "tramites" ("idTramite"),
-  FOREIGN KEY ("FK_RegistroEntrada_usuarios") REFERENCES "usuarios" ("idUsuario"),
-  FOREIGN KEY ("FK_RegistroEntrada_usuarios1") REFERENCES "usuarios" ("idUsuario")
+  FOREIGN KEY ("idUsuarioRegistro") REFERENCES "usuarios" ("idUsuario"),
+  FOREIGN KEY ("idUsuarioModificador") REFERENCES "usuarios" ("idUsuario")
 );
 CREATE TABLE "RegistroSalida" (
   "idRegistroSalida" INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -1227,27 +1160,22 @@ CREATE TABLE "RegistroSalida" (
   "idTramite" int NULL,
   "CodigoVerificacionSeguro" nvarchar NULL,
   "idPlantilla" int NULL,
-  "FK_RegistroSalida_RegistroAnterior" int NULL,
-  "FK_RegistroSalida_RegistroAnulado" int NULL,
-  "FK_RegistroSalida_RegistroCorregido" int NULL,
   "FK_RegistroSalida_RegistroSalida" int NULL,
-  "FK_RegistroSalida_usuarios" int NULL,
-  "FK_RegistroSalida_usuarios1" int NULL,
   FOREIGN KEY ("idAgrupacion") REFERENCES "Agrupaciones" ("idAgrupacion"),
   FOREIGN KEY ("idColegiado") REFERENCES "Colegiados" ("idColegiado"),
   FOREIGN KEY ("idCorreo") REFERENCES "Correos" ("idCorreo"),
   FOREIGN KEY ("idDepartamento") REFERENCES "Departamentos" ("idDepartamento"),
   FOREIGN KEY ("idEntidad") REFERENCES "Entidades" ("idEntidad"),
   FOREIGN KEY ("idPersona") REFERENCES "Personas" ("idPersona"),
-  FOREIGN KEY ("FK_RegistroSalida_RegistroAnterior") REFERENCES "RegistroSalida" ("idRegistroSalida"),
-  FOREIGN KEY ("FK_RegistroSalida_RegistroAnulado") REFERENCES "RegistroSalida" ("idRegistroSalida"),
-  FOREIGN KEY ("FK_RegistroSalida_RegistroCorregido") REFERENCES "RegistroSalida" ("idRegistroSalida"),
+  FOREIGN KEY ("idRegistroAnterior") REFERENCES "RegistroSalida" ("idRegistroSalida"),
+  FOREIGN KEY ("idRegistroAlQueAnula") REFERENCES "RegistroSalida" ("idRegistroSalida"),
+  FOREIGN KEY ("idRegistroCorregido") REFERENCES "RegistroSalida" ("idRegistroSalida"),
   FOREIGN KEY ("FK_RegistroSalida_RegistroSalida") REFERENCES "RegistroSalida" ("idRegistroSalida"),
   FOREIGN KEY ("idTipoRegistroSalida") REFERENCES "TiposRegistroSalida" ("idTipoRegistroSalida"),
   FOREIGN KEY ("idPlantilla") REFERENCES "plantillas" ("idPlantilla"),
   FOREIGN KEY ("idTramite") REFERENCES "tramites" ("idTramite"),
-  FOREIGN KEY ("FK_RegistroSalida_usuarios") REFERENCES "usuarios" ("idUsuario"),
-  FOREIGN KEY ("FK_RegistroSalida_usuarios1") REFERENCES "usuarios" ("idUsuario")
+  FOREIGN KEY ("idUsuarioRegistro") REFERENCES "usuarios" ("idUsuario"),
+  FOREIGN KEY ("idUsuarioModificador") REFERENCES "usuarios" ("idUsuario")
 );
 CREATE TABLE "Relojes" (
   "idReloj" INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -1274,10 +1202,8 @@ CREATE TABLE "SesionControlHorario" (
   "FechaHoraInicio" datetime NULL,
   "IdTipo" int NULL,
   "idTurno" int NULL,
-  "FK_SesionControlHorario_EnumeracionesTipo" int NULL,
-  "FK_SesionControlHorario_EnumeracionesTurno" int NULL,
-  FOREIGN KEY ("FK_SesionControlHorario_EnumeracionesTipo") REFERENCES "Enumeraciones" ("idEnumeracion"),
-  FOREIGN KEY ("FK_SesionControlHorario_EnumeracionesTurno") REFERENCES "Enumeraciones" ("idEnumeracion")
+  FOREIGN KEY ("IdTipo") REFERENCES "Enumeraciones" ("idEnumeracion"),
+  FOREIGN KEY ("idTurno") REFERENCES "Enumeraciones" ("idEnumeracion")
 );
 CREATE TABLE "Sesiones" (
   "idSesion" INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -1373,28 +1299,17 @@ CREATE TABLE "Sociedades" (
   "idTipoDireccion4" int NULL,
   "PendienteValidacion" bit NOT NULL,
   "ProvinciaResidencia" nvarchar NULL,
-  "FK_Sociedades_CIASeguro" int NULL,
-  "FK_Sociedades_ColegioResidencia" int NULL,
-  "FK_Sociedades_E03_TipoDomicilio1" int NULL,
-  "FK_Sociedades_E04_TipoDomicilio2" int NULL,
-  "FK_Sociedades_E05_TipoDomicilio3" int NULL,
-  "FK_Sociedades_E06_TipoDomicilio4" int NULL,
-  "FK_Sociedades_E12_TipoDireccion1" int NULL,
-  "FK_Sociedades_E13_TipoDireccion2" int NULL,
-  "FK_Sociedades_E14_TipoDireccion3" int NULL,
-  "FK_Sociedades_E15_TipoDireccion4" int NULL,
-  "FK_Sociedades_TipoDomicilio" int NULL,
-  FOREIGN KEY ("FK_Sociedades_CIASeguro") REFERENCES "Enumeraciones" ("idEnumeracion"),
-  FOREIGN KEY ("FK_Sociedades_ColegioResidencia") REFERENCES "Enumeraciones" ("idEnumeracion"),
-  FOREIGN KEY ("FK_Sociedades_E03_TipoDomicilio1") REFERENCES "Enumeraciones" ("idEnumeracion"),
-  FOREIGN KEY ("FK_Sociedades_E04_TipoDomicilio2") REFERENCES "Enumeraciones" ("idEnumeracion"),
-  FOREIGN KEY ("FK_Sociedades_E05_TipoDomicilio3") REFERENCES "Enumeraciones" ("idEnumeracion"),
-  FOREIGN KEY ("FK_Sociedades_E06_TipoDomicilio4") REFERENCES "Enumeraciones" ("idEnumeracion"),
-  FOREIGN KEY ("FK_Sociedades_E12_TipoDireccion1") REFERENCES "Enumeraciones" ("idEnumeracion"),
-  FOREIGN KEY ("FK_Sociedades_E13_TipoDireccion2") REFERENCES "Enumeraciones" ("idEnumeracion"),
-  FOREIGN KEY ("FK_Sociedades_E14_TipoDireccion3") REFERENCES "Enumeraciones" ("idEnumeracion"),
-  FOREIGN KEY ("FK_Sociedades_E15_TipoDireccion4") REFERENCES "Enumeraciones" ("idEnumeracion"),
-  FOREIGN KEY ("FK_Sociedades_TipoDomicilio") REFERENCES "Enumeraciones" ("idEnumeracion")
+  FOREIGN KEY ("idCiaSeguro") REFERENCES "Enumeraciones" ("idEnumeracion"),
+  FOREIGN KEY ("idColegioResidencia") REFERENCES "Enumeraciones" ("idEnumeracion"),
+  FOREIGN KEY ("idTipoDomicilio1") REFERENCES "Enumeraciones" ("idEnumeracion"),
+  FOREIGN KEY ("idTipoDomicilio2") REFERENCES "Enumeraciones" ("idEnumeracion"),
+  FOREIGN KEY ("idTipoDomicilio3") REFERENCES "Enumeraciones" ("idEnumeracion"),
+  FOREIGN KEY ("idTipoDomicilio4") REFERENCES "Enumeraciones" ("idEnumeracion"),
+  FOREIGN KEY ("idTipoDireccion1") REFERENCES "Enumeraciones" ("idEnumeracion"),
+  FOREIGN KEY ("idTipoDireccion2") REFERENCES "Enumeraciones" ("idEnumeracion"),
+  FOREIGN KEY ("idTipoDireccion3") REFERENCES "Enumeraciones" ("idEnumeracion"),
+  FOREIGN KEY ("idTipoDireccion4") REFERENCES "Enumeraciones" ("idEnumeracion"),
+  FOREIGN KEY ("idTipoDomicilio") REFERENCES "Enumeraciones" ("idEnumeracion")
 );
 CREATE TABLE "Tarjetas" (
   "idTarjeta" INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -1417,8 +1332,7 @@ CREATE TABLE "TiposCategoriasPublicacionesWeb" (
   "Orden" int NOT NULL,
   "idCategoriaPadre" int NULL,
   "GrupoNewsletter" bit NOT NULL,
-  "FK_TiposCategoriasPublicacionesWeb_TiposCategoriasPublicacionesWeb" int NULL,
-  FOREIGN KEY ("FK_TiposCategoriasPublicacionesWeb_TiposCategoriasPublicacionesWeb") REFERENCES "TiposCategoriasPublicacionesWeb" ("idTipoCategoria")
+  FOREIGN KEY ("idCategoriaPadre") REFERENCES "TiposCategoriasPublicacionesWeb" ("idTipoCategoria")
 );
 CREATE TABLE "TiposDocL" (
   "idTipoDocL" INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -1462,8 +1376,7 @@ CREATE TABLE "TiposDocumentos" (
   "PrecioMinimoGR3" float NOT NULL,
   "CoeficienteFaseAnterior" float NULL,
   "Clase" int NOT NULL,
-  "FK_TiposDocumentos_gruposnotasvisado" int NULL,
-  FOREIGN KEY ("FK_TiposDocumentos_gruposnotasvisado") REFERENCES "gruposnotasvisado" ("idGrupoNota"),
+  FOREIGN KEY ("idGrupoNotasVisado") REFERENCES "gruposnotasvisado" ("idGrupoNota"),
   FOREIGN KEY ("idGrupoTrabajo") REFERENCES "GruposTrabajo" ("idGrupoTrabajo")
 );
 CREATE TABLE "TiposRegistroEntrada" (
@@ -1480,9 +1393,8 @@ CREATE TABLE "TiposRegistroEntrada" (
   "Solicita" nvarchar NULL,
   "Telefono" nvarchar NULL,
   "Email" nvarchar NULL,
-  "FK_TiposRegistroEntrada_Entidades" int NULL,
   FOREIGN KEY ("idColegiado") REFERENCES "Colegiados" ("idColegiado"),
-  FOREIGN KEY ("FK_TiposRegistroEntrada_Entidades") REFERENCES "Entidades" ("idEntidad")
+  FOREIGN KEY ("idComunicante") REFERENCES "Entidades" ("idEntidad")
 );
 CREATE TABLE "TiposRegistroSalida" (
   "idTipoRegistroSalida" INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -1538,22 +1450,15 @@ CREATE TABLE "Trabajos" (
   "FechaLibroIncidencias" datetime NULL,
   "CierreParcial" datetime NULL,
   "CierreDefinitivo" datetime NULL,
-  "FK_Trabajos_Colegiados" int NULL,
-  "FK_Trabajos_Personas" int NULL,
-  "FK_Trabajos_TipoActuacion" int NULL,
-  "FK_Trabajos_TipoAcuerdoDe" int NULL,
-  "FK_Trabajos_TipoAprobacion" int NULL,
-  "FK_Trabajos_TipoDomicilio" int NULL,
-  "FK_Trabajos_TipoPresentadoPara" int NULL,
-  FOREIGN KEY ("FK_Trabajos_Colegiados") REFERENCES "Colegiados" ("idColegiado"),
+  FOREIGN KEY ("idColegiadoCreador") REFERENCES "Colegiados" ("idColegiado"),
   FOREIGN KEY ("idGrupoTrabajo") REFERENCES "GruposTrabajo" ("idGrupoTrabajo"),
   FOREIGN KEY ("CodigoMunicipio") REFERENCES "Municipios" ("CodigoMunicipio"),
-  FOREIGN KEY ("FK_Trabajos_Personas") REFERENCES "Personas" ("idPersona"),
-  FOREIGN KEY ("FK_Trabajos_TipoActuacion") REFERENCES "Enumeraciones" ("idEnumeracion"),
-  FOREIGN KEY ("FK_Trabajos_TipoAcuerdoDe") REFERENCES "Enumeraciones" ("idEnumeracion"),
-  FOREIGN KEY ("FK_Trabajos_TipoAprobacion") REFERENCES "Enumeraciones" ("idEnumeracion"),
-  FOREIGN KEY ("FK_Trabajos_TipoDomicilio") REFERENCES "Enumeraciones" ("idEnumeracion"),
-  FOREIGN KEY ("FK_Trabajos_TipoPresentadoPara") REFERENCES "Enumeraciones" ("idEnumeracion")
+  FOREIGN KEY ("idPersonaAsignada") REFERENCES "Personas" ("idPersona"),
+  FOREIGN KEY ("idTipoActuacion") REFERENCES "Enumeraciones" ("idEnumeracion"),
+  FOREIGN KEY ("idAcuerdoDe") REFERENCES "Enumeraciones" ("idEnumeracion"),
+  FOREIGN KEY ("idTipoAprobacion") REFERENCES "Enumeraciones" ("idEnumeracion"),
+  FOREIGN KEY ("idTipoDomicilio") REFERENCES "Enumeraciones" ("idEnumeracion"),
+  FOREIGN KEY ("idPresentadoPara") REFERENCES "Enumeraciones" ("idEnumeracion")
 );
 CREATE TABLE "V_Colegiados_DP" (
   "idColegiado" int NOT NULL,
@@ -1636,9 +1541,8 @@ CREATE TABLE "adjuntoscorreos" (
   "Ruta" nvarchar NULL,
   "idFicheroAdjunto" int NULL,
   "idCorreo" int NULL,
-  "FK_adjuntoscorreos_Ficheros" int NULL,
   FOREIGN KEY ("idCorreo") REFERENCES "Correos" ("idCorreo"),
-  FOREIGN KEY ("FK_adjuntoscorreos_Ficheros") REFERENCES "Ficheros" ("idFichero")
+  FOREIGN KEY ("idFicheroAdjunto") REFERENCES "Ficheros" ("idFichero")
 );
 CREATE TABLE "aliasurls" (
   "idUrl" INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -1796,9 +1700,8 @@ CREATE TABLE "avisoscolegiados" (
   "FechaFin" datetime NULL,
   "Aviso" nvarchar NOT NULL,
   "idUsuario" int NULL,
-  "FK_avisoscolegiados_Enumeraciones" int NULL,
   FOREIGN KEY ("idColegiado") REFERENCES "Colegiados" ("idColegiado"),
-  FOREIGN KEY ("FK_avisoscolegiados_Enumeraciones") REFERENCES "Enumeraciones" ("idEnumeracion"),
+  FOREIGN KEY ("idTipo") REFERENCES "Enumeraciones" ("idEnumeracion"),
   FOREIGN KEY ("CodigoMunicipio") REFERENCES "Municipios" ("CodigoMunicipio"),
   FOREIGN KEY ("idUsuario") REFERENCES "usuarios" ("idUsuario")
 );
@@ -1813,8 +1716,7 @@ CREATE TABLE "avisossociedades" (
   "FechaFin" datetime NULL,
   "Aviso" nvarchar NOT NULL,
   "idUsuario" int NULL,
-  "FK_avisossociedades_Enumeraciones" int NULL,
-  FOREIGN KEY ("FK_avisossociedades_Enumeraciones") REFERENCES "Enumeraciones" ("idEnumeracion"),
+  FOREIGN KEY ("idTipo") REFERENCES "Enumeraciones" ("idEnumeracion"),
   FOREIGN KEY ("CodigoMunicipio") REFERENCES "Municipios" ("CodigoMunicipio"),
   FOREIGN KEY ("idSociedad") REFERENCES "Sociedades" ("idSociedad"),
   FOREIGN KEY ("idUsuario") REFERENCES "usuarios" ("idUsuario")
@@ -1875,8 +1777,7 @@ CREATE TABLE "categoriaspublicaciones" (
   "idCategoriaPublicacion" INTEGER PRIMARY KEY AUTOINCREMENT,
   "idPublicacion" int NULL,
   "idCategoria" int NULL,
-  "FK_categoriaspublicaciones_Enumeraciones" int NULL,
-  FOREIGN KEY ("FK_categoriaspublicaciones_Enumeraciones") REFERENCES "Enumeraciones" ("idEnumeracion"),
+  FOREIGN KEY ("idCategoria") REFERENCES "Enumeraciones" ("idEnumeracion"),
   FOREIGN KEY ("idPublicacion") REFERENCES "publicaciones" ("idPublicacion")
 );
 CREATE TABLE "celdasinformescontables" (
@@ -1887,8 +1788,7 @@ CREATE TABLE "celdasinformescontables" (
   "idInformeContable" int NOT NULL,
   "Observaciones" nvarchar NULL,
   "NombreCampo" nvarchar NOT NULL,
-  "FK_celdasinformescontables_informescontables" int NULL,
-  FOREIGN KEY ("FK_celdasinformescontables_informescontables") REFERENCES "informescontables" ("idInforme")
+  FOREIGN KEY ("idInformeContable") REFERENCES "informescontables" ("idInforme")
 );
 CREATE TABLE "certificadosrelacionados" (
   "idCertificado" INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -1910,8 +1810,7 @@ CREATE TABLE "certificadosrelacionados" (
   "CausaRevocacion" nvarchar NULL,
   "Observaciones" nvarchar NULL,
   "idColegiadoRelacionado" int NOT NULL,
-  "FK_certificadosrelacionados_colegiadosrelacionados" int NULL,
-  FOREIGN KEY ("FK_certificadosrelacionados_colegiadosrelacionados") REFERENCES "colegiadosrelacionados" ("idRelacion")
+  FOREIGN KEY ("idColegiadoRelacionado") REFERENCES "colegiadosrelacionados" ("idRelacion")
 );
 CREATE TABLE "citasprevias" (
   "idCita" INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -1929,9 +1828,8 @@ CREATE TABLE "citasprevias" (
   "CitaTelefonica" bit NOT NULL,
   "NumeroExpediente" nvarchar NULL,
   "Persona" nvarchar NULL,
-  "FK_citasprevias_Correos" int NULL,
   FOREIGN KEY ("idColegiado") REFERENCES "Colegiados" ("idColegiado"),
-  FOREIGN KEY ("FK_citasprevias_Correos") REFERENCES "Correos" ("idCorreo"),
+  FOREIGN KEY ("idCorreoCancelacion") REFERENCES "Correos" ("idCorreo"),
   FOREIGN KEY ("idDepartamento") REFERENCES "Departamentos" ("idDepartamento"),
   FOREIGN KEY ("idUsuario") REFERENCES "usuarios" ("idUsuario")
 );
@@ -1961,19 +1859,16 @@ CREATE TABLE "coeficientesfases" (
   "idFase" int NOT NULL,
   "Coeficiente1" float NOT NULL,
   "Coeficiente2" float NOT NULL,
-  "FK_coeficientesfases_tiposdocumentosSOLDEREL" int NULL,
   FOREIGN KEY ("idFase") REFERENCES "Fases" ("idFase"),
-  FOREIGN KEY ("FK_coeficientesfases_tiposdocumentosSOLDEREL") REFERENCES "tiposdocumentosSOLDEREL" ("idTipoDocumentosSOLDEREL")
+  FOREIGN KEY ("idTipoDocumento") REFERENCES "tiposdocumentosSOLDEREL" ("idTipoDocumentosSOLDEREL")
 );
 CREATE TABLE "colegiadosrelacionados" (
   "idRelacion" INTEGER PRIMARY KEY AUTOINCREMENT,
   "idColegiadoPadre" int NOT NULL,
   "NIFColegiadoHijo" nvarchar NOT NULL,
   "idColegiadoHijo" int NOT NULL,
-  "FK_colegiadosrelacionados_Colegiados" int NULL,
-  "FK_colegiadosrelacionados_Colegiados1" int NULL,
-  FOREIGN KEY ("FK_colegiadosrelacionados_Colegiados") REFERENCES "Colegiados" ("idColegiado"),
-  FOREIGN KEY ("FK_colegiadosrelacionados_Colegiados1") REFERENCES "Colegiados" ("idColegiado")
+  FOREIGN KEY ("idColegiadoPadre") REFERENCES "Colegiados" ("idColegiado"),
+  FOREIGN KEY ("idColegiadoHijo") REFERENCES "Colegiados" ("idColegiado")
 );
 CREATE TABLE "colegiadosssociados" (
   "idColegiadoAsociado" INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -2007,8 +1902,7 @@ CREATE TABLE "comunicacionesinternas" (
   "Fecha" datetime NOT NULL,
   "idTramite" int NULL,
   "FechaVisualizadoDepartamentos" datetime NULL,
-  "FK_comunicacionesinternas_Personas" int NULL,
-  FOREIGN KEY ("FK_comunicacionesinternas_Personas") REFERENCES "Personas" ("idPersona"),
+  FOREIGN KEY ("idPersonaOrigen") REFERENCES "Personas" ("idPersona"),
   FOREIGN KEY ("idTramite") REFERENCES "tramites" ("idTramite")
 );
 CREATE TABLE "conceptosapuntes" (
@@ -2076,16 +1970,11 @@ CREATE TABLE "consultasaarchivo" (
   "CodigoMunicipioFactura" nvarchar NULL,
   "idUbicacion" int NULL,
   "FechaAbono" datetime NULL,
-  "FK_consultasaarchivo_Enumeraciones_TipoDomicilio" int NULL,
-  "FK_consultasaarchivo_Enumeraciones_TipoDomicilioFacturacion" int NULL,
-  "FK_consultasaarchivo_Enumeraciones_Ubicacion" int NULL,
-  "FK_consultasaarchivo_Municipios" nvarchar NULL,
-  "FK_consultasaarchivo_Municipios_Fra" nvarchar NULL,
-  FOREIGN KEY ("FK_consultasaarchivo_Enumeraciones_TipoDomicilio") REFERENCES "Enumeraciones" ("idEnumeracion"),
-  FOREIGN KEY ("FK_consultasaarchivo_Enumeraciones_TipoDomicilioFacturacion") REFERENCES "Enumeraciones" ("idEnumeracion"),
-  FOREIGN KEY ("FK_consultasaarchivo_Enumeraciones_Ubicacion") REFERENCES "Enumeraciones" ("idEnumeracion"),
-  FOREIGN KEY ("FK_consultasaarchivo_Municipios") REFERENCES "Municipios" ("CodigoMunicipio"),
-  FOREIGN KEY ("FK_consultasaarchivo_Municipios_Fra") REFERENCES "Municipios" ("CodigoMunicipio"),
+  FOREIGN KEY ("idTipoDomicilio") REFERENCES "Enumeraciones" ("idEnumeracion"),
+  FOREIGN KEY ("idTipoDireccionFactura") REFERENCES "Enumeraciones" ("idEnumeracion"),
+  FOREIGN KEY ("idUbicacion") REFERENCES "Enumeraciones" ("idEnumeracion"),
+  FOREIGN KEY ("CodigoMunicipio") REFERENCES "Municipios" ("CodigoMunicipio"),
+  FOREIGN KEY ("CodigoMunicipioFactura") REFERENCES "Municipios" ("CodigoMunicipio"),
   FOREIGN KEY ("idRegistroEntrada") REFERENCES "RegistroEntrada" ("idRegistroEntrada"),
   FOREIGN KEY ("idTrabajo") REFERENCES "Trabajos" ("idTrabajo")
 );
@@ -2104,11 +1993,10 @@ CREATE TABLE "consultasweb" (
   "Cuerpo" nvarchar NULL,
   "idPersonaAsignada" int NULL,
   "Asunto" nvarchar NULL,
-  "FK_consultasweb_Personas" int NULL,
   FOREIGN KEY ("idColegiado") REFERENCES "Colegiados" ("idColegiado"),
   FOREIGN KEY ("idCorreo") REFERENCES "Correos" ("idCorreo"),
   FOREIGN KEY ("idDepartamento") REFERENCES "Departamentos" ("idDepartamento"),
-  FOREIGN KEY ("FK_consultasweb_Personas") REFERENCES "Personas" ("idPersona")
+  FOREIGN KEY ("idPersonaAsignada") REFERENCES "Personas" ("idPersona")
 );
 CREATE TABLE "contactosmunicipios" (
   "idContacto" INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -2201,21 +2089,16 @@ CREATE TABLE "datosadicionalesdocumentos" (
   "NumeroPaginasLibroOrdenes" int NOT NULL,
   "NumeroEjemplaresPapel" int NOT NULL,
   "idDocumentoQueAnula" int NULL,
-  "FK_datosadicionalesdocumentos_Documentos" int NULL,
-  "FK_datosadicionalesdocumentos_Documentos1" int NULL,
-  "FK_datosadicionalesdocumentos_Documentos2" int NULL,
-  "FK_datosadicionalesdocumentos_Documentos3" int NULL,
-  FOREIGN KEY ("FK_datosadicionalesdocumentos_Documentos") REFERENCES "Documentos" ("idDocumento"),
-  FOREIGN KEY ("FK_datosadicionalesdocumentos_Documentos1") REFERENCES "Documentos" ("idDocumento"),
-  FOREIGN KEY ("FK_datosadicionalesdocumentos_Documentos2") REFERENCES "Documentos" ("idDocumento"),
-  FOREIGN KEY ("FK_datosadicionalesdocumentos_Documentos3") REFERENCES "Documentos" ("idDocumento")
+  FOREIGN KEY ("idDocumento") REFERENCES "Documentos" ("idDocumento"),
+  FOREIGN KEY ("idDocumentoRef1") REFERENCES "Documentos" ("idDocumento"),
+  FOREIGN KEY ("idDocumentoRef2") REFERENCES "Documentos" ("idDocumento"),
+  FOREIGN KEY ("idDocumentoQueAnula") REFERENCES "Documentos" ("idDocumento")
 );
 CREATE TABLE "datospartidosjudiciales" (
   "idDatosPartidosJudiciales" INTEGER PRIMARY KEY AUTOINCREMENT,
   "idPartidoJudicial" int NOT NULL,
   "idDatosPeritos" int NOT NULL,
-  "FK_datospartidosjudiciales_datosperitos" int NULL,
-  FOREIGN KEY ("FK_datospartidosjudiciales_datosperitos") REFERENCES "datosperitos" ("idDatosPerito"),
+  FOREIGN KEY ("idDatosPeritos") REFERENCES "datosperitos" ("idDatosPerito"),
   FOREIGN KEY ("idPartidoJudicial") REFERENCES "partidosjudiciales" ("idPartidoJudicial")
 );
 CREATE TABLE "datosperitos" (
@@ -2229,11 +2112,9 @@ CREATE TABLE "datosperitos" (
   "idInscripcion" int NOT NULL,
   "idRegistroEntrada" int NULL,
   "idRegistroEntradaAnterior" int NULL,
-  "FK_datosperitos_RegistroEntrada" int NULL,
-  "FK_datosperitos_RegistroEntrada1" int NULL,
   FOREIGN KEY ("idColegiado") REFERENCES "Colegiados" ("idColegiado"),
-  FOREIGN KEY ("FK_datosperitos_RegistroEntrada") REFERENCES "RegistroEntrada" ("idRegistroEntrada"),
-  FOREIGN KEY ("FK_datosperitos_RegistroEntrada1") REFERENCES "RegistroEntrada" ("idRegistroEntrada"),
+  FOREIGN KEY ("idRegistroEntrada") REFERENCES "RegistroEntrada" ("idRegistroEntrada"),
+  FOREIGN KEY ("idRegistroEntradaAnterior") REFERENCES "RegistroEntrada" ("idRegistroEntrada"),
   FOREIGN KEY ("idInscripcion") REFERENCES "inscripcionesperitosyforenses" ("idInscripcion")
 );
 CREATE TABLE "delegacionesvotos" (
@@ -2260,10 +2141,8 @@ CREATE TABLE "delegacionesvotos" (
   "idAsamblea" int NULL,
   "idUsuario" int NOT NULL,
   "TextoOCSP" nvarchar NULL,
-  "FK_delegacionesvotos_FicheroOCSP" int NULL,
-  "FK_delegacionesvotos_FicheroPDF" int NULL,
-  FOREIGN KEY ("FK_delegacionesvotos_FicheroOCSP") REFERENCES "Ficheros" ("idFichero"),
-  FOREIGN KEY ("FK_delegacionesvotos_FicheroPDF") REFERENCES "Ficheros" ("idFichero"),
+  FOREIGN KEY ("idFicheroOCSP") REFERENCES "Ficheros" ("idFichero"),
+  FOREIGN KEY ("idFicheroPDF") REFERENCES "Ficheros" ("idFichero"),
   FOREIGN KEY ("idAsamblea") REFERENCES "asambleas" ("idAsamblea")
 );
 CREATE TABLE "desglosecontenidodocumento" (
@@ -2272,9 +2151,8 @@ CREATE TABLE "desglosecontenidodocumento" (
   "idDesgloseTipoDocumentoSOLDEREL" int NOT NULL,
   "Fecha" datetime NULL,
   "NumeroEjemplares" int NOT NULL,
-  "FK_desglosecontenidodocumento_desglosetiposdocumentoscoas" int NULL,
   FOREIGN KEY ("idDocumento") REFERENCES "Documentos" ("idDocumento"),
-  FOREIGN KEY ("FK_desglosecontenidodocumento_desglosetiposdocumentoscoas") REFERENCES "desglosetiposdocumentoscoas" ("idDesglose")
+  FOREIGN KEY ("idDesgloseTipoDocumentoSOLDEREL") REFERENCES "desglosetiposdocumentoscoas" ("idDesglose")
 );
 CREATE TABLE "desglosedocumentos" (
   "idDesgloseDocumento" INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -2321,8 +2199,7 @@ CREATE TABLE "desglosetiposdocumentoscoas" (
   "idTipoDocumentoSOLDEREL" int NOT NULL,
   "Descripcion" nvarchar NOT NULL,
   "NumeroEjemplares" int NOT NULL,
-  "FK_desglosetiposdocumentoscoas_tiposdocumentosSOLDEREL" int NULL,
-  FOREIGN KEY ("FK_desglosetiposdocumentoscoas_tiposdocumentosSOLDEREL") REFERENCES "tiposdocumentosSOLDEREL" ("idTipoDocumentosSOLDEREL")
+  FOREIGN KEY ("idTipoDocumentoSOLDEREL") REFERENCES "tiposdocumentosSOLDEREL" ("idTipoDocumentosSOLDEREL")
 );
 CREATE TABLE "desgloseusos" (
   "idDesglose" INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -2344,10 +2221,9 @@ CREATE TABLE "desgloseusos" (
   "GradoComplejidad" int NOT NULL,
   "GradoReforma" int NOT NULL,
   "CoeficienteGradoReforma" float NOT NULL,
-  "FK_desgloseusos_preciosreferencia" int NULL,
   FOREIGN KEY ("idTipoDocumento") REFERENCES "TiposDocumentos" ("idTipoDocumento"),
   FOREIGN KEY ("idCalculo") REFERENCES "calculoscostesvisado" ("idCalculo"),
-  FOREIGN KEY ("FK_desgloseusos_preciosreferencia") REFERENCES "preciosreferencia" ("idPrecio")
+  FOREIGN KEY ("idPrecioReferencia") REFERENCES "preciosreferencia" ("idPrecio")
 );
 CREATE TABLE "destinatarioscomunicacioninterna" (
   "idDestinatarioCI" INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -2394,8 +2270,7 @@ CREATE TABLE "detallesliquidaciones" (
   "idConcepto" int NOT NULL,
   "Descripcion" nvarchar NOT NULL,
   "Importe" float NULL,
-  "FK_detallesliquidaciones_Enumeraciones" int NULL,
-  FOREIGN KEY ("FK_detallesliquidaciones_Enumeraciones") REFERENCES "Enumeraciones" ("idEnumeracion"),
+  FOREIGN KEY ("idConcepto") REFERENCES "Enumeraciones" ("idEnumeracion"),
   FOREIGN KEY ("idLiquidacion") REFERENCES "liquidaciones" ("idLiquidacion")
 );
 CREATE TABLE "detallesmovimientoscaja" (
@@ -2410,9 +2285,8 @@ CREATE TABLE "detallesmovimientoscaja" (
   "DatosHP" nvarchar NULL,
   "ImporteEntrada" float NOT NULL,
   "ImporteSalida" float NOT NULL,
-  "FK_detallesmovimientoscaja_FacturasRecibidas" int NULL,
   FOREIGN KEY ("idDocumento") REFERENCES "Documentos" ("idDocumento"),
-  FOREIGN KEY ("FK_detallesmovimientoscaja_FacturasRecibidas") REFERENCES "FacturasRecibidas" ("idFactura"),
+  FOREIGN KEY ("idFacturaRecibida") REFERENCES "FacturasRecibidas" ("idFactura"),
   FOREIGN KEY ("idClave") REFERENCES "clavescaja" ("idClave"),
   FOREIGN KEY ("idFacturaEmitida") REFERENCES "facturasemitidas" ("idFactura"),
   FOREIGN KEY ("idMovimientoCaja") REFERENCES "movimientoscaja" ("idMovimiento")
@@ -2424,8 +2298,7 @@ CREATE TABLE "direcciones" (
   "CodigoPostal" nvarchar NULL,
   "CodigoMunicipio" nvarchar NULL,
   "idTipo" int NOT NULL,
-  "FK_direcciones_enumeraciones" int NULL,
-  FOREIGN KEY ("FK_direcciones_enumeraciones") REFERENCES "Enumeraciones" ("idEnumeracion"),
+  FOREIGN KEY ("idTipo") REFERENCES "Enumeraciones" ("idEnumeracion"),
   FOREIGN KEY ("CodigoMunicipio") REFERENCES "Municipios" ("CodigoMunicipio")
 );
 CREATE TABLE "documentosadjuntos" (
@@ -2459,10 +2332,8 @@ CREATE TABLE "duplicidades" (
   "FechaComprobacion" datetime NULL,
   "FechaLimiteRespuesta" datetime NULL,
   "FechaParalizacion" datetime NULL,
-  "FK_duplicidades_Trabajos" int NULL,
-  "FK_duplicidades_Trabajos1" int NULL,
-  FOREIGN KEY ("FK_duplicidades_Trabajos") REFERENCES "Trabajos" ("idTrabajo"),
-  FOREIGN KEY ("FK_duplicidades_Trabajos1") REFERENCES "Trabajos" ("idTrabajo")
+  FOREIGN KEY ("idTrabajo") REFERENCES "Trabajos" ("idTrabajo"),
+  FOREIGN KEY ("idTrabajoDuplicado") REFERENCES "Trabajos" ("idTrabajo")
 );
 CREATE TABLE "ejercicioscontables" (
   "idEjercicio" INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -2517,9 +2388,8 @@ CREATE TABLE "estadoscolegio" (
   "PermiteRecalculo" bit NOT NULL,
   "Color" int NOT NULL,
   "Estilo" int NOT NULL,
-  "FK_estadoscolegio_estadoscolegio" int NULL,
   FOREIGN KEY ("idPermiso") REFERENCES "permisos" ("idPermiso"),
-  FOREIGN KEY ("FK_estadoscolegio_estadoscolegio") REFERENCES "estadoscolegio" ("idEstadoColegio")
+  FOREIGN KEY ("idAccionSiguiente") REFERENCES "estadoscolegio" ("idEstadoColegio")
 );
 CREATE TABLE "estadostramitacioneslicencias" (
   "idEstado" INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -2530,10 +2400,8 @@ CREATE TABLE "estadostramitacioneslicenciassiguientes" (
   "idEstadoTLSiguiente" INTEGER PRIMARY KEY AUTOINCREMENT,
   "idEstadoPadre" int NOT NULL,
   "idEstadoHijo" int NOT NULL,
-  "FK_estadostramitacioneslicencias_estadostramitacioneslicencias1" int NULL,
-  "FK_estadostramitacioneslicenciassiguientes_estadostramitacioneslicencias" int NULL,
-  FOREIGN KEY ("FK_estadostramitacioneslicencias_estadostramitacioneslicencias1") REFERENCES "estadostramitacioneslicencias" ("idEstado"),
-  FOREIGN KEY ("FK_estadostramitacioneslicenciassiguientes_estadostramitacioneslicencias") REFERENCES "estadostramitacioneslicencias" ("idEstado")
+  FOREIGN KEY ("idEstadoPadre") REFERENCES "estadostramitacioneslicencias" ("idEstado"),
+  FOREIGN KEY ("idEstadoHijo") REFERENCES "estadostramitacioneslicencias" ("idEstado")
 );
 CREATE TABLE "estructurasdocumentos" (
   "idDocumento" INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -2545,8 +2413,7 @@ CREATE TABLE "etiquetaspublicacionesweb" (
   "idEtiqueta" INTEGER PRIMARY KEY AUTOINCREMENT,
   "idPublicacion" int NOT NULL,
   "Etiqueta" nvarchar NOT NULL,
-  "FK_etiquetaspublicacionesweb_PublicacionesWeb" int NULL,
-  FOREIGN KEY ("FK_etiquetaspublicacionesweb_PublicacionesWeb") REFERENCES "PublicacionesWeb" ("idPublicacionWeb")
+  FOREIGN KEY ("idPublicacion") REFERENCES "PublicacionesWeb" ("idPublicacionWeb")
 );
 CREATE TABLE "excepcioneshorariosdepartamentos" (
   "idExcepcionHorario" INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -2569,11 +2436,9 @@ CREATE TABLE "expedientescolegiados" (
   "Fecha" datetime NULL,
   "idColegiado" int NULL,
   "FechaFin" datetime NULL,
-  "FK_expedientescolegiados_E00_TipoColegiado" int NULL,
-  "FK_expedientescolegiados_E01_Subtipo" int NULL,
   FOREIGN KEY ("idColegiado") REFERENCES "Colegiados" ("idColegiado"),
-  FOREIGN KEY ("FK_expedientescolegiados_E00_TipoColegiado") REFERENCES "Enumeraciones" ("idEnumeracion"),
-  FOREIGN KEY ("FK_expedientescolegiados_E01_Subtipo") REFERENCES "Enumeraciones" ("idEnumeracion")
+  FOREIGN KEY ("idTipo") REFERENCES "Enumeraciones" ("idEnumeracion"),
+  FOREIGN KEY ("idSubtipo") REFERENCES "Enumeraciones" ("idEnumeracion")
 );
 CREATE TABLE "extractosbancarios" (
   "idExtracto" INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -2632,19 +2497,14 @@ CREATE TABLE "facturasemitidas" (
   "idPais" int NULL,
   "idAplicacion" int NULL,
   "Aplicacion" int NOT NULL,
-  "FK_facturasemitidas_Enumeraciones" int NULL,
-  "FK_facturasemitidas_Enumeraciones1" int NULL,
-  "FK_facturasemitidas_enumeraciones2_pais" int NULL,
-  "FK_facturasemitidas_facturasemitidas" int NULL,
-  "FK_facturasemitidas_seriesfacturas" int NULL,
   FOREIGN KEY ("idDocumento") REFERENCES "Documentos" ("idDocumento"),
-  FOREIGN KEY ("FK_facturasemitidas_Enumeraciones") REFERENCES "Enumeraciones" ("idEnumeracion"),
-  FOREIGN KEY ("FK_facturasemitidas_Enumeraciones1") REFERENCES "Enumeraciones" ("idEnumeracion"),
+  FOREIGN KEY ("idTipo") REFERENCES "Enumeraciones" ("idEnumeracion"),
+  FOREIGN KEY ("idTipoDomicilio") REFERENCES "Enumeraciones" ("idEnumeracion"),
   FOREIGN KEY ("CodigoMunicipio") REFERENCES "Municipios" ("CodigoMunicipio"),
   FOREIGN KEY ("idAsiento") REFERENCES "asientos" ("idAsiento"),
-  FOREIGN KEY ("FK_facturasemitidas_enumeraciones2_pais") REFERENCES "Enumeraciones" ("idEnumeracion"),
-  FOREIGN KEY ("FK_facturasemitidas_facturasemitidas") REFERENCES "facturasemitidas" ("idFactura"),
-  FOREIGN KEY ("FK_facturasemitidas_seriesfacturas") REFERENCES "seriesfacturas" ("idSerie")
+  FOREIGN KEY ("idPais") REFERENCES "Enumeraciones" ("idEnumeracion"),
+  FOREIGN KEY ("idFacturaRectificativa") REFERENCES "facturasemitidas" ("idFactura"),
+  FOREIGN KEY ("idSerieFactura") REFERENCES "seriesfacturas" ("idSerie")
 );
 CREATE TABLE "fasescostesvisado" (
   "idFase" INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -2697,13 +2557,11 @@ CREATE TABLE "gestionesdocumentos" (
   "FechaConfirmacion" datetime NULL,
   "FechaAnulacion" datetime NULL,
   "ValorNumerico1" float NULL,
-  "FK_gestionesdocumentos_Ficheros" int NULL,
-  "FK_gestionesdocumentos_Ficheros1" int NULL,
   "FK_gestionesdocumentos_gestionesdocumentos" int NULL,
   FOREIGN KEY ("idCorreo") REFERENCES "Correos" ("idCorreo"),
   FOREIGN KEY ("idDocumento") REFERENCES "Documentos" ("idDocumento"),
-  FOREIGN KEY ("FK_gestionesdocumentos_Ficheros") REFERENCES "Ficheros" ("idFichero"),
-  FOREIGN KEY ("FK_gestionesdocumentos_Ficheros1") REFERENCES "Ficheros" ("idFichero"),
+  FOREIGN KEY ("idFichero") REFERENCES "Ficheros" ("idFichero"),
+  FOREIGN KEY ("idFicheroAcredito") REFERENCES "Ficheros" ("idFichero"),
   FOREIGN KEY ("FK_gestionesdocumentos_gestionesdocumentos") REFERENCES "gestionesdocumentos" ("idGestion"),
   FOREIGN KEY ("idUsuario") REFERENCES "usuarios" ("idUsuario")
 );
@@ -2718,9 +2576,8 @@ CREATE TABLE "gestionesexpediente" (
   "FormaComunicacion" int NULL,
   "idFichero" int NULL,
   "idCorreo" int NULL,
-  "FK_gestionesexpediente_Enumeraciones" int NULL,
   FOREIGN KEY ("idCorreo") REFERENCES "Correos" ("idCorreo"),
-  FOREIGN KEY ("FK_gestionesexpediente_Enumeraciones") REFERENCES "Enumeraciones" ("idEnumeracion"),
+  FOREIGN KEY ("Tipo") REFERENCES "Enumeraciones" ("idEnumeracion"),
   FOREIGN KEY ("idFichero") REFERENCES "Ficheros" ("idFichero"),
   FOREIGN KEY ("idTrabajo") REFERENCES "Trabajos" ("idTrabajo"),
   FOREIGN KEY ("idUsuario") REFERENCES "usuarios" ("idUsuario")
@@ -2739,14 +2596,12 @@ CREATE TABLE "gestionestramites" (
   "CausaError" nvarchar NULL,
   "FK_gestionestramites_Tipostramites" int NULL,
   "FK_gestionestramites_estadostramitacioneslicencias" int NULL,
-  "FK_gestionestramites_usuarios" int NULL,
-  "FK_gestionestramites_usuarios1" int NULL,
   FOREIGN KEY ("FK_gestionestramites_Tipostramites") REFERENCES "tiposgestionestramites" ("idTipoGestion"),
   FOREIGN KEY ("FK_gestionestramites_estadostramitacioneslicencias") REFERENCES "estadostramitacioneslicencias" ("idEstado"),
   FOREIGN KEY ("idTipoActuacion") REFERENCES "tiposactuacionestramites" ("idTipoActuacion"),
   FOREIGN KEY ("idTramite") REFERENCES "tramites" ("idTramite"),
-  FOREIGN KEY ("FK_gestionestramites_usuarios") REFERENCES "usuarios" ("idUsuario"),
-  FOREIGN KEY ("FK_gestionestramites_usuarios1") REFERENCES "usuarios" ("idUsuario")
+  FOREIGN KEY ("idUsuarioCreacion") REFERENCES "usuarios" ("idUsuario"),
+  FOREIGN KEY ("idUsuarioFinalizacion") REFERENCES "usuarios" ("idUsuario")
 );
 CREATE TABLE "gruposcostesvisado" (
   "idGrupo" INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -2767,8 +2622,7 @@ CREATE TABLE "gruposusuarios" (
   "idGrupo" INTEGER PRIMARY KEY AUTOINCREMENT,
   "Descripcion" nvarchar NULL,
   "idGrupoMenu" int NULL,
-  "FK_gruposusuarios_gruposmenus" int NULL,
-  FOREIGN KEY ("FK_gruposusuarios_gruposmenus") REFERENCES "gruposmenus" ("idGruposMenus")
+  FOREIGN KEY ("idGrupoMenu") REFERENCES "gruposmenus" ("idGruposMenus")
 );
 CREATE TABLE "gruposusuariosaetas" (
   "idGrupo" INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -2785,13 +2639,10 @@ CREATE TABLE "historicoestadostramites" (
   "FechaAviso1" datetime NULL,
   "FechaAviso2" datetime NULL,
   "FechaAviso3" datetime NULL,
-  "FK_historicoestadostramites_Correos" int NULL,
-  "FK_historicoestadostramites_Correos1" int NULL,
-  "FK_historicoestadostramites_Correos2" int NULL,
   "FK_historicoestadostramites_historicoestadostramites" int NULL,
-  FOREIGN KEY ("FK_historicoestadostramites_Correos") REFERENCES "Correos" ("idCorreo"),
-  FOREIGN KEY ("FK_historicoestadostramites_Correos1") REFERENCES "Correos" ("idCorreo"),
-  FOREIGN KEY ("FK_historicoestadostramites_Correos2") REFERENCES "Correos" ("idCorreo"),
+  FOREIGN KEY ("idCorreoAviso1") REFERENCES "Correos" ("idCorreo"),
+  FOREIGN KEY ("idCorreoAviso2") REFERENCES "Correos" ("idCorreo"),
+  FOREIGN KEY ("idCorreoAviso3") REFERENCES "Correos" ("idCorreo"),
   FOREIGN KEY ("FK_historicoestadostramites_historicoestadostramites") REFERENCES "historicoestadostramites" ("idHistoricoEstado"),
   FOREIGN KEY ("idTramite") REFERENCES "tramites" ("idTramite"),
   FOREIGN KEY ("idUsuario") REFERENCES "usuarios" ("idUsuario")
@@ -2845,12 +2696,10 @@ CREATE TABLE "liquidaciones" (
   "idFacturaDto" int NULL,
   "FechaLiquidacion" datetime NOT NULL,
   "FechaContabilizacion" datetime NULL,
-  "FK_liquidaciones_facturasemitidas" int NULL,
-  "FK_liquidaciones_movimientoscaja" int NULL,
   FOREIGN KEY ("idAsiento") REFERENCES "asientos" ("idAsiento"),
-  FOREIGN KEY ("FK_liquidaciones_facturasemitidas") REFERENCES "facturasemitidas" ("idFactura"),
+  FOREIGN KEY ("idFacturaDto") REFERENCES "facturasemitidas" ("idFactura"),
   FOREIGN KEY ("idMinuta") REFERENCES "minutas" ("idMinuta"),
-  FOREIGN KEY ("FK_liquidaciones_movimientoscaja") REFERENCES "movimientoscaja" ("idMovimiento"),
+  FOREIGN KEY ("idMovimientoCaja") REFERENCES "movimientoscaja" ("idMovimiento"),
   FOREIGN KEY ("idTalon") REFERENCES "talones" ("idTalon")
 );
 CREATE TABLE "logsaccesos" (
@@ -2881,8 +2730,7 @@ CREATE TABLE "menus" (
   "idPermiso" int NULL,
   "Desplegado" bit NOT NULL,
   "TipoPermiso" int NOT NULL,
-  "menus_Menus_GruposMenus" int NULL,
-  FOREIGN KEY ("menus_Menus_GruposMenus") REFERENCES "gruposmenus" ("idGruposMenus"),
+  FOREIGN KEY ("idGrupoMenu") REFERENCES "gruposmenus" ("idGruposMenus"),
   FOREIGN KEY ("idPermiso") REFERENCES "permisos" ("idPermiso")
 );
 CREATE TABLE "minutas" (
@@ -2904,10 +2752,9 @@ CREATE TABLE "minutas" (
   "FechaLiquidacion" datetime NULL,
   "CIF" nvarchar NOT NULL,
   "RazonSocial" nvarchar NOT NULL,
-  "FK_minutas_Entidades" int NULL,
   FOREIGN KEY ("idColegiado") REFERENCES "Colegiados" ("idColegiado"),
   FOREIGN KEY ("idDocumento") REFERENCES "Documentos" ("idDocumento"),
-  FOREIGN KEY ("FK_minutas_Entidades") REFERENCES "Entidades" ("idEntidad")
+  FOREIGN KEY ("idPropiedad") REFERENCES "Entidades" ("idEntidad")
 );
 CREATE TABLE "movimientosbancarios" (
   "idMovimientoBancario" INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -2921,9 +2768,8 @@ CREATE TABLE "movimientosbancarios" (
   "ReferenciaBanco" nvarchar NOT NULL,
   "Detalle" nvarchar NOT NULL,
   "idConciliacion" int NULL,
-  "FK_movimientosbancarios_extractosbancarios" int NULL,
   FOREIGN KEY ("idConciliacion") REFERENCES "conciliacionesbancarias" ("idConciliacion"),
-  FOREIGN KEY ("FK_movimientosbancarios_extractosbancarios") REFERENCES "extractosbancarios" ("idExtracto")
+  FOREIGN KEY ("idExtractoBancario") REFERENCES "extractosbancarios" ("idExtracto")
 );
 CREATE TABLE "movimientoscaja" (
   "idMovimiento" INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -2954,10 +2800,8 @@ CREATE TABLE "newsletter" (
   "IncluirPie" bit NOT NULL,
   "IncluirMargenes" bit NOT NULL,
   "QuitarFecha" bit NOT NULL,
-  "FK_newsletter_Ficheros_HTML" int NULL,
-  "FK_newsletter_Ficheros_ListaEmails" int NULL,
-  FOREIGN KEY ("FK_newsletter_Ficheros_HTML") REFERENCES "Ficheros" ("idFichero"),
-  FOREIGN KEY ("FK_newsletter_Ficheros_ListaEmails") REFERENCES "Ficheros" ("idFichero")
+  FOREIGN KEY ("idFicheroHTML") REFERENCES "Ficheros" ("idFichero"),
+  FOREIGN KEY ("idFicheroListaEmails") REFERENCES "Ficheros" ("idFichero")
 );
 CREATE TABLE "notasvisado" (
   "idNota" INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -2974,13 +2818,10 @@ CREATE TABLE "notasvisado" (
   "EsNotaVisadoHP" bit NOT NULL,
   "FechaIncorporacion" datetime NOT NULL,
   "idCorreoComunicacion" int NULL,
-  "FK_notasvisado_Correos" int NULL,
-  "FK_notasvisado_usuarios" int NULL,
-  "FK_notasvisado_usuarios1" int NULL,
-  FOREIGN KEY ("FK_notasvisado_Correos") REFERENCES "Correos" ("idCorreo"),
+  FOREIGN KEY ("idCorreoComunicacion") REFERENCES "Correos" ("idCorreo"),
   FOREIGN KEY ("idDocumento") REFERENCES "Documentos" ("idDocumento"),
-  FOREIGN KEY ("FK_notasvisado_usuarios") REFERENCES "usuarios" ("idUsuario"),
-  FOREIGN KEY ("FK_notasvisado_usuarios1") REFERENCES "usuarios" ("idUsuario")
+  FOREIGN KEY ("idUsuario") REFERENCES "usuarios" ("idUsuario"),
+  FOREIGN KEY ("idUsuarioResuelve") REFERENCES "usuarios" ("idUsuario")
 );
 CREATE TABLE "notificaciones" (
   "idNotificacion" INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -3063,10 +2904,8 @@ CREATE TABLE "pagostelematicos" (
   "TipoPago" int NOT NULL,
   "FechaConfirmacionNavegador" datetime NULL,
   "RespuestaPasarelaNavegador" nvarchar NULL,
-  "FK_pagostelematicos_Correos" int NULL,
-  "FK_pagostelematicos_Enumeraciones" int NULL,
-  FOREIGN KEY ("FK_pagostelematicos_Correos") REFERENCES "Correos" ("idCorreo"),
-  FOREIGN KEY ("FK_pagostelematicos_Enumeraciones") REFERENCES "Enumeraciones" ("idEnumeracion")
+  FOREIGN KEY ("idEmailAviso") REFERENCES "Correos" ("idCorreo"),
+  FOREIGN KEY ("idTipoDomicilio") REFERENCES "Enumeraciones" ("idEnumeracion")
 );
 CREATE TABLE "participanteselecciones" (
   "idParticipante" INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -3081,14 +2920,11 @@ CREATE TABLE "participanteselecciones" (
   "idResguardoRecepcionVoto" int NULL,
   "VerificacionDigitalForzada" bit NOT NULL,
   "PersonaQueEntregaVoto" nvarchar NULL,
-  "FK_participanteselecciones_Ficheros" int NULL,
-  "FK_participanteselecciones_solicitudesvotosporcorreo" int NULL,
-  "FK_participanteselecciones_usuarios" int NULL,
   FOREIGN KEY ("idColegiado") REFERENCES "Colegiados" ("idColegiado"),
-  FOREIGN KEY ("FK_participanteselecciones_Ficheros") REFERENCES "Ficheros" ("idFichero"),
+  FOREIGN KEY ("idResguardoRecepcionVoto") REFERENCES "Ficheros" ("idFichero"),
   FOREIGN KEY ("idEleccion") REFERENCES "elecciones" ("idEleccion"),
-  FOREIGN KEY ("FK_participanteselecciones_solicitudesvotosporcorreo") REFERENCES "solicitudesvotosporcorreo" ("idSolicitud"),
-  FOREIGN KEY ("FK_participanteselecciones_usuarios") REFERENCES "usuarios" ("idUsuario")
+  FOREIGN KEY ("idSolicitudElectronica") REFERENCES "solicitudesvotosporcorreo" ("idSolicitud"),
+  FOREIGN KEY ("idRecibidoPor") REFERENCES "usuarios" ("idUsuario")
 );
 CREATE TABLE "partidosjudiciales" (
   "idPartidoJudicial" INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -3101,8 +2937,7 @@ CREATE TABLE "permisos" (
   "CodigoPermiso" nvarchar NULL,
   "Descripcion" nvarchar NULL,
   "idTipo" int NULL,
-  "FK_permisos_Enumeraciones" int NULL,
-  FOREIGN KEY ("FK_permisos_Enumeraciones") REFERENCES "Enumeraciones" ("idEnumeracion")
+  FOREIGN KEY ("idTipo") REFERENCES "Enumeraciones" ("idEnumeracion")
 );
 CREATE TABLE "peticionesverifactu" (
   "idPeticion" INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -3124,12 +2959,10 @@ CREATE TABLE "plantillas" (
   "TipoListado" bit NULL,
   "idPermiso" int NULL,
   "idFichero" int NULL,
-  "plantillas_plantillas_grupos" int NULL,
-  "plantillas_plantillas_tipo" int NULL,
   FOREIGN KEY ("idFichero") REFERENCES "Ficheros" ("idFichero"),
-  FOREIGN KEY ("plantillas_plantillas_grupos") REFERENCES "Enumeraciones" ("idEnumeracion"),
+  FOREIGN KEY ("idGrupo") REFERENCES "Enumeraciones" ("idEnumeracion"),
   FOREIGN KEY ("idPermiso") REFERENCES "permisos" ("idPermiso"),
-  FOREIGN KEY ("plantillas_plantillas_tipo") REFERENCES "Enumeraciones" ("idEnumeracion")
+  FOREIGN KEY ("idTipo") REFERENCES "Enumeraciones" ("idEnumeracion")
 );
 CREATE TABLE "plantillastiposactuacionestramites" (
   "idPlantilla" INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -3149,8 +2982,7 @@ CREATE TABLE "preciosreferencia" (
   "idPadre" int NULL,
   "EsGrupo" bit NOT NULL,
   "GruposPermitidos" nvarchar NULL,
-  "FK_preciosreferencia_preciosreferencia" int NULL,
-  FOREIGN KEY ("FK_preciosreferencia_preciosreferencia") REFERENCES "preciosreferencia" ("idPrecio")
+  FOREIGN KEY ("idPadre") REFERENCES "preciosreferencia" ("idPrecio")
 );
 CREATE TABLE "procesos" (
   "idProceso" INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -3161,8 +2993,7 @@ CREATE TABLE "procesos" (
   "idFichero" int NULL,
   "Observaciones" nvarchar NULL,
   "Orden" int NOT NULL,
-  "FK_procesos_Enumeraciones" int NULL,
-  FOREIGN KEY ("FK_procesos_Enumeraciones") REFERENCES "Enumeraciones" ("idEnumeracion"),
+  FOREIGN KEY ("idTipo") REFERENCES "Enumeraciones" ("idEnumeracion"),
   FOREIGN KEY ("idFichero") REFERENCES "Ficheros" ("idFichero")
 );
 CREATE TABLE "proveedores" (
@@ -3186,9 +3017,8 @@ CREATE TABLE "proveedores" (
   "CuentaContable" nvarchar NULL,
   "IBAN" nvarchar NULL,
   "CodigoMunicipio" nvarchar NULL,
-  "FK_proveedores_TipoDomicilio" int NULL,
   FOREIGN KEY ("CodigoMunicipio") REFERENCES "Municipios" ("CodigoMunicipio"),
-  FOREIGN KEY ("FK_proveedores_TipoDomicilio") REFERENCES "Enumeraciones" ("idEnumeracion")
+  FOREIGN KEY ("idTipoDomicilio") REFERENCES "Enumeraciones" ("idEnumeracion")
 );
 CREATE TABLE "prueba" (
   "idTrabajo" int NOT NULL,
@@ -3255,12 +3085,9 @@ CREATE TABLE "publicaciones" (
   "Prioridad" int NOT NULL,
   "FormaOrdenacion" int NOT NULL,
   "MenuTransparente" bit NOT NULL,
-  "FK_publicaciones_Ficheros" int NULL,
-  "FK_publicaciones_Ficheros1" int NULL,
-  "FK_publicaciones_publicaciones1" int NULL,
-  FOREIGN KEY ("FK_publicaciones_Ficheros") REFERENCES "Ficheros" ("idFichero"),
-  FOREIGN KEY ("FK_publicaciones_Ficheros1") REFERENCES "Ficheros" ("idFichero"),
-  FOREIGN KEY ("FK_publicaciones_publicaciones1") REFERENCES "publicaciones" ("idPublicacion"),
+  FOREIGN KEY ("idFicheroHTML") REFERENCES "Ficheros" ("idFichero"),
+  FOREIGN KEY ("idFicheroMultimedia") REFERENCES "Ficheros" ("idFichero"),
+  FOREIGN KEY ("idPublicacionPadre") REFERENCES "publicaciones" ("idPublicacion"),
   FOREIGN KEY ("idUsuario") REFERENCES "usuarios" ("idUsuario")
 );
 CREATE TABLE "pureba3" (
@@ -3327,9 +3154,8 @@ CREATE TABLE "registrossalidarelacionados" (
   "idRegistroRelacionado" INTEGER PRIMARY KEY AUTOINCREMENT,
   "idTramiteIniciador" int NOT NULL,
   "idRegistroSalida" int NOT NULL,
-  "FK_registrossalidarelacionados_tramites" int NULL,
   FOREIGN KEY ("idRegistroSalida") REFERENCES "RegistroSalida" ("idRegistroSalida"),
-  FOREIGN KEY ("FK_registrossalidarelacionados_tramites") REFERENCES "tramites" ("idTramite")
+  FOREIGN KEY ("idTramiteIniciador") REFERENCES "tramites" ("idTramite")
 );
 CREATE TABLE "registrosverifactu" (
   "idRegistro" INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -3346,23 +3172,18 @@ CREATE TABLE "registrosverifactu" (
   "OtrosDatos" nvarchar NULL,
   "idRegistroCorreccion" int NULL,
   "idBloque" int NOT NULL,
-  "FK_registrosverifactu_registrocorreccion" int NULL,
-  "FK_registrosverifactu_registroverifactuanterior" int NULL,
-  "FK_registrosverifactu_respuestaverifactu" int NULL,
   FOREIGN KEY ("idFactura") REFERENCES "facturasemitidas" ("idFactura"),
-  FOREIGN KEY ("FK_registrosverifactu_registrocorreccion") REFERENCES "registrosverifactu" ("idRegistro"),
-  FOREIGN KEY ("FK_registrosverifactu_registroverifactuanterior") REFERENCES "registrosverifactu" ("idRegistro"),
-  FOREIGN KEY ("FK_registrosverifactu_respuestaverifactu") REFERENCES "peticionesverifactu" ("idPeticion")
+  FOREIGN KEY ("idRegistroCorreccion") REFERENCES "registrosverifactu" ("idRegistro"),
+  FOREIGN KEY ("idRegistroAnterior") REFERENCES "registrosverifactu" ("idRegistro"),
+  FOREIGN KEY ("idRespuestaVerifactu") REFERENCES "peticionesverifactu" ("idPeticion")
 );
 CREATE TABLE "relacionesentredocumentos" (
   "idRelacion" INTEGER PRIMARY KEY AUTOINCREMENT,
   "idDocumentoPadre" int NOT NULL,
   "idDocumentoHijo" int NOT NULL,
   "Tipo" int NOT NULL,
-  "FK_relacionesentredocumentos_DocumentoHijo" int NULL,
-  "FK_relacionesentredocumentos_DocumentoPadre" int NULL,
-  FOREIGN KEY ("FK_relacionesentredocumentos_DocumentoHijo") REFERENCES "Documentos" ("idDocumento"),
-  FOREIGN KEY ("FK_relacionesentredocumentos_DocumentoPadre") REFERENCES "Documentos" ("idDocumento")
+  FOREIGN KEY ("idDocumentoHijo") REFERENCES "Documentos" ("idDocumento"),
+  FOREIGN KEY ("idDocumentoPadre") REFERENCES "Documentos" ("idDocumento")
 );
 CREATE TABLE "seriesfacturas" (
   "idSerie" INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -3383,8 +3204,7 @@ CREATE TABLE "seriesfacturas" (
   "NumeroDigitos" int NOT NULL,
   "NumeroCaracteresSerieYAnno" int NOT NULL,
   "idSerieRectificativa" int NULL,
-  "FK_seriesfacturas_seriesfacturas" int NULL,
-  FOREIGN KEY ("FK_seriesfacturas_seriesfacturas") REFERENCES "seriesfacturas" ("idSerie")
+  FOREIGN KEY ("idSerieRectificativa") REFERENCES "seriesfacturas" ("idSerie")
 );
 CREATE TABLE "servicioscoas" (
   "idServicio" INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -3400,10 +3220,9 @@ CREATE TABLE "servicioscoas" (
   "Email" nvarchar NULL,
   "idAplicacionRelacionada" int NULL,
   "OtrosParametros" nvarchar NULL,
-  "FK_servicioscoas_Ficheros" int NULL,
   FOREIGN KEY ("idColegiado") REFERENCES "Colegiados" ("idColegiado"),
   FOREIGN KEY ("idEntidad") REFERENCES "Entidades" ("idEntidad"),
-  FOREIGN KEY ("FK_servicioscoas_Ficheros") REFERENCES "Ficheros" ("idFichero")
+  FOREIGN KEY ("idFicheroDatos") REFERENCES "Ficheros" ("idFichero")
 );
 CREATE TABLE "situacionestramites" (
   "idSituacion" INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -3428,12 +3247,9 @@ CREATE TABLE "solicitudesvotosporcorreo" (
   "SolicitaRecogidaDocumentacionPresencial" bit NOT NULL,
   "idFicheroResultadoValidacion" int NULL,
   "SolicitudPresencial" bit NOT NULL,
-  "FK_solicitudesvotosporcorreo_FicheroOCSP" int NULL,
-  "FK_solicitudesvotosporcorreo_FicheroPDF" int NULL,
-  "FK_solicitudesvotosporcorreo_Ficheros" int NULL,
-  FOREIGN KEY ("FK_solicitudesvotosporcorreo_FicheroOCSP") REFERENCES "Ficheros" ("idFichero"),
-  FOREIGN KEY ("FK_solicitudesvotosporcorreo_FicheroPDF") REFERENCES "Ficheros" ("idFichero"),
-  FOREIGN KEY ("FK_solicitudesvotosporcorreo_Ficheros") REFERENCES "Ficheros" ("idFichero"),
+  FOREIGN KEY ("idFicheroOCSP") REFERENCES "Ficheros" ("idFichero"),
+  FOREIGN KEY ("idFicheroPDF") REFERENCES "Ficheros" ("idFichero"),
+  FOREIGN KEY ("idFicheroResultadoValidacion") REFERENCES "Ficheros" ("idFichero"),
   FOREIGN KEY ("idEleccion") REFERENCES "elecciones" ("idEleccion")
 );
 CREATE TABLE "subgrupocostesvisado" (
@@ -3542,10 +3358,8 @@ CREATE TABLE "talones" (
   "idFacturaRecibida" int NULL,
   "idRegistroSalida" int NULL,
   "idProveedor" int NULL,
-  "FK_talones_Enumeraciones" int NULL,
-  "FK_talones_FacturasRecibidas" int NULL,
-  FOREIGN KEY ("FK_talones_Enumeraciones") REFERENCES "Enumeraciones" ("idEnumeracion"),
-  FOREIGN KEY ("FK_talones_FacturasRecibidas") REFERENCES "FacturasRecibidas" ("idFactura"),
+  FOREIGN KEY ("idTipo") REFERENCES "Enumeraciones" ("idEnumeracion"),
+  FOREIGN KEY ("idFacturaRecibida") REFERENCES "FacturasRecibidas" ("idFactura"),
   FOREIGN KEY ("idRegistroSalida") REFERENCES "RegistroSalida" ("idRegistroSalida"),
   FOREIGN KEY ("idAsiento") REFERENCES "asientos" ("idAsiento"),
   FOREIGN KEY ("idCaja") REFERENCES "cajas" ("idCaja"),
@@ -3561,18 +3375,15 @@ CREATE TABLE "tiposactuacionestramites" (
   "EstadoTramite" int NOT NULL,
   "idSituacionTramite" int NOT NULL,
   "FK_tiposactuacionestramites_estadostramitacioneslicencias" int NULL,
-  "FK_tiposactuacionestramites_estadostramites" int NULL,
-  "FK_tiposactuacionestramites_situacionestramites" int NULL,
   FOREIGN KEY ("FK_tiposactuacionestramites_estadostramitacioneslicencias") REFERENCES "estadostramitacioneslicencias" ("idEstado"),
-  FOREIGN KEY ("FK_tiposactuacionestramites_estadostramites") REFERENCES "situacionestramites" ("idSituacion"),
-  FOREIGN KEY ("FK_tiposactuacionestramites_situacionestramites") REFERENCES "situacionestramites" ("idSituacion")
+  FOREIGN KEY ("EstadoTramite") REFERENCES "situacionestramites" ("idSituacion"),
+  FOREIGN KEY ("idSituacionTramite") REFERENCES "situacionestramites" ("idSituacion")
 );
 CREATE TABLE "tiposactuacionestramitessiguientes" (
   "idTipoActuacionSiguiente" INTEGER PRIMARY KEY AUTOINCREMENT,
   "idTipoActuacionPadre" int NOT NULL,
   "idTipoActuacionHijo" int NOT NULL,
-  "FK_tiposactuacionestramitessiguientes_tiposactuacionestramites" int NULL,
-  FOREIGN KEY ("FK_tiposactuacionestramitessiguientes_tiposactuacionestramites") REFERENCES "tiposactuacionestramites" ("idTipoActuacion")
+  FOREIGN KEY ("idTipoActuacionPadre") REFERENCES "tiposactuacionestramites" ("idTipoActuacion")
 );
 CREATE TABLE "tiposdocumentosSOLDEREL" (
   "idTipoDocumentosSOLDEREL" INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -3627,12 +3438,9 @@ CREATE TABLE "tiposdocumentosSOLDEREL" (
   "CoefSE" float NOT NULL,
   "Obsoleto" bit NOT NULL,
   "GruposPermitidos" nvarchar NULL,
-  "FK_tiposdocumentosSOLDEREL_Fases" int NULL,
-  "FK_tiposdocumentosSOLDEREL_fasescostesvisado" int NULL,
-  "FK_tiposdocumentosSOLDEREL_subgrupocostesvisado" int NULL,
-  FOREIGN KEY ("FK_tiposdocumentosSOLDEREL_Fases") REFERENCES "Fases" ("idFase"),
-  FOREIGN KEY ("FK_tiposdocumentosSOLDEREL_fasescostesvisado") REFERENCES "fasescostesvisado" ("idFase"),
-  FOREIGN KEY ("FK_tiposdocumentosSOLDEREL_subgrupocostesvisado") REFERENCES "subgrupocostesvisado" ("idSubgrupo")
+  FOREIGN KEY ("idFase") REFERENCES "Fases" ("idFase"),
+  FOREIGN KEY ("idFaseCV") REFERENCES "fasescostesvisado" ("idFase"),
+  FOREIGN KEY ("idSubgrupoCV") REFERENCES "subgrupocostesvisado" ("idSubgrupo")
 );
 CREATE TABLE "tiposgestionestramites" (
   "idTipoGestion" INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -3696,23 +3504,17 @@ CREATE TABLE "tramitacioneslicencias" (
   "UsoDelEdificio" nvarchar NOT NULL,
   "idTipoUltimaGestion" int NULL,
   "RequiereSupervisionVisado" bit NOT NULL,
-  "FK_tramitacioneslicencias_Enumeraciones_00_TipoDomicilio" int NULL,
-  "FK_tramitacioneslicencias_Enumeraciones_03_TipoDomicilioSolicitante" int NULL,
-  "FK_tramitacioneslicencias_Enumeraciones_04_PaisSolicitante" int NULL,
-  "FK_tramitacioneslicencias_Municipios" nvarchar NULL,
-  "FK_tramitacioneslicencias_Municipios_Sol" nvarchar NULL,
   "FK_tramitacioneslicencias_estadostramitacioneslicencias" int NULL,
-  "FK_tramitacioneslicencias_tiposactuacionestramites" int NULL,
-  FOREIGN KEY ("FK_tramitacioneslicencias_Enumeraciones_00_TipoDomicilio") REFERENCES "Enumeraciones" ("idEnumeracion"),
-  FOREIGN KEY ("FK_tramitacioneslicencias_Enumeraciones_03_TipoDomicilioSolicitante") REFERENCES "Enumeraciones" ("idEnumeracion"),
-  FOREIGN KEY ("FK_tramitacioneslicencias_Enumeraciones_04_PaisSolicitante") REFERENCES "Enumeraciones" ("idEnumeracion"),
-  FOREIGN KEY ("FK_tramitacioneslicencias_Municipios") REFERENCES "Municipios" ("CodigoMunicipio"),
-  FOREIGN KEY ("FK_tramitacioneslicencias_Municipios_Sol") REFERENCES "Municipios" ("CodigoMunicipio"),
+  FOREIGN KEY ("idTipoDomicilio") REFERENCES "Enumeraciones" ("idEnumeracion"),
+  FOREIGN KEY ("idTipoDireccionNotificaciones") REFERENCES "Enumeraciones" ("idEnumeracion"),
+  FOREIGN KEY ("idPaisSolicitante") REFERENCES "Enumeraciones" ("idEnumeracion"),
+  FOREIGN KEY ("CodigoMunicipio") REFERENCES "Municipios" ("CodigoMunicipio"),
+  FOREIGN KEY ("CodigoMunicipioNotificaciones") REFERENCES "Municipios" ("CodigoMunicipio"),
   FOREIGN KEY ("idTrabajo") REFERENCES "Trabajos" ("idTrabajo"),
   FOREIGN KEY ("idTramite") REFERENCES "tramites" ("idTramite"),
   FOREIGN KEY ("FK_tramitacioneslicencias_estadostramitacioneslicencias") REFERENCES "estadostramitacioneslicencias" ("idEstado"),
   FOREIGN KEY ("idFactura") REFERENCES "facturasemitidas" ("idFactura"),
-  FOREIGN KEY ("FK_tramitacioneslicencias_tiposactuacionestramites") REFERENCES "tiposactuacionestramites" ("idTipoActuacion")
+  FOREIGN KEY ("idTipoUltimaGestion") REFERENCES "tiposactuacionestramites" ("idTipoActuacion")
 );
 CREATE TABLE "tramites" (
   "idTramite" INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -3740,9 +3542,8 @@ CREATE TABLE "usosdesglosedocumentos" (
   "CoefSE" float NULL,
   "DtoRefPEM" float NOT NULL,
   "ImporteDtoRefPEM" float NOT NULL,
-  "FK_usosdesglosedocumentos_preciosreferencia" int NULL,
   FOREIGN KEY ("idDesglose") REFERENCES "desglosedocumentos" ("idDesgloseDocumento"),
-  FOREIGN KEY ("FK_usosdesglosedocumentos_preciosreferencia") REFERENCES "preciosreferencia" ("idPrecio")
+  FOREIGN KEY ("idPrecioReferencia") REFERENCES "preciosreferencia" ("idPrecio")
 );
 CREATE TABLE "usuarios" (
   "idUsuario" INTEGER PRIMARY KEY AUTOINCREMENT,

@@ -7,8 +7,7 @@ Public Class AccesoYPermisosTests
         c.Nombre = "Ana"
         c.Apellidos = "Ruiz"
         c.HashContrasenna = Hash
-        c.TipoColegiado = Enumeraciones.CreateEnumeraciones(0, "Residente", False)
-        c.TipoColegiado.Codigo = "TIPCOL.RE"
+        c.idTipoColegiado = BaseDatos.Enumeracion(bd, "TIPCOL.RE", "Residente")
         bd.Colegiados.AddObject(c)
         bd.SaveChanges()
         bd.clavesacceso.AddObject(clavesacceso.Createclavesacceso(0, Now.AddDays(-DiasClave), c.idColegiado, clavesacceso.TipoClaveAccesoEnum.COLEGIADO, Hash))
@@ -151,17 +150,18 @@ Public Class AccesoYPermisosTests
             Dim No = NuevoPermiso(bd, "PROC.NO")
             Autoriza(bd, u, Si, True)
             Autoriza(bd, u, No, False)
-            For Each x In {New With {.D = "Libre", .T = 1, .O = 3, .P = CType(Nothing, Integer?)},
-                           New With {.D = "Permitido", .T = 1, .O = 1, .P = CType(Si.idPermiso, Integer?)},
-                           New With {.D = "Vedado", .T = 1, .O = 2, .P = CType(No.idPermiso, Integer?)},
-                           New With {.D = "OtroTipo", .T = 2, .O = 0, .P = CType(Nothing, Integer?)}}
+            Dim Tipo = BaseDatos.Enumeracion(bd, "TPROC.A"), Otro = BaseDatos.Enumeracion(bd, "TPROC.B")
+            For Each x In {New With {.D = "Libre", .T = Tipo, .O = 3, .P = CType(Nothing, Integer?)},
+                           New With {.D = "Permitido", .T = Tipo, .O = 1, .P = CType(Si.idPermiso, Integer?)},
+                           New With {.D = "Vedado", .T = Tipo, .O = 2, .P = CType(No.idPermiso, Integer?)},
+                           New With {.D = "OtroTipo", .T = Otro, .O = 0, .P = CType(Nothing, Integer?)}}
                 Dim pr = procesos.Createprocesos(0, x.D, x.T, x.O)
                 pr.idPermiso = x.P
                 bd.procesos.AddObject(pr)
             Next
             bd.SaveChanges()
             Utilidades.dsc.idUsuario = u.idUsuario
-            Dim l As List(Of procesos) = procesos.ObtieneProcesos(bd, 1)
+            Dim l As List(Of procesos) = procesos.ObtieneProcesos(bd, Tipo)
             Utilidades.dsc.idUsuario = 0
             Assert.Equal({"Permitido", "Libre"}, l.Select(Function(x) x.Descripcion).ToArray())
         End Using

@@ -48,4 +48,22 @@ Public Module BaseDatos
         Return Utilidades.NuevoContextoBRISATRA(ConEventos, Aplicacion, aw)
     End Function
 
+    ''' <summary>
+    ''' The id of the Enumeraciones row of that code, added and saved if missing: the real tables hold the
+    ''' types, street kinds and countries that other rows point at by id, and so does the stand-in. Id gives
+    ''' the row an id that the library names (Trabajos.TipoActuacionEnum...).
+    ''' </summary>
+    Public Function Enumeracion(bd As BRISATRAEntities, Codigo As String, Optional Descripcion As String = Nothing, Optional Id As Integer? = Nothing) As Integer
+        Dim e = bd.Enumeraciones.FirstOrDefault(Function(x) x.Codigo = Codigo)
+        If e IsNot Nothing Then Return e.idEnumeracion
+        If Id.HasValue Then
+            bd.ExecuteStoreCommand("INSERT INTO Enumeraciones (idEnumeracion, Codigo, Descripcion, Oculto) VALUES ({0}, {1}, {2}, 0)", Id, Codigo, If(Descripcion, Codigo))
+            Return Id.Value
+        End If
+        e = New Enumeraciones With {.Codigo = Codigo, .Descripcion = If(Descripcion, Codigo)}
+        bd.Enumeraciones.AddObject(e)
+        bd.SaveChanges()
+        Return e.idEnumeracion
+    End Function
+
 End Module

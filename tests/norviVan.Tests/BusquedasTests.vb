@@ -6,6 +6,7 @@ Public Class BusquedasTests
     Private e1 As Entidades
     Private t1, t2 As Trabajos
     Private d1, d2, d3 As Documentos
+    Private Actuacion, Calle As Integer
 
     ''' <summary>
     ''' Two works in Murcia: t1 (24/000123, Calle Mayor) with d1 (pending, 10-3-2024 18:00, architect
@@ -14,6 +15,8 @@ Public Class BusquedasTests
     ''' </summary>
     Private Sub Siembra()
         bd = BaseDatos.NuevoContexto()
+        Actuacion = BaseDatos.Enumeracion(bd, "TIPTRA.VISADO", "Visado", Trabajos.TipoActuacionEnum.VISADO)
+        Calle = BaseDatos.Enumeracion(bd, "TDOM.CL", "Calle")
         Dim prov As New Provincias With {.CodigoProvincia = "30", .Nombre = "MURCIA"}
         Dim mun As New Municipios With {.CodigoMunicipio = "30030", .Nombre = "Murcia", .Provincias = prov}
         bd.AddToMunicipios(mun)
@@ -40,7 +43,7 @@ Public Class BusquedasTests
 
     Private Function Trabajo(Expediente As String, NTL As String, Domicilio As String, Clase As String) As Trabajos
         Dim t As New Trabajos With {.NumeroExpediente = Expediente, .NTL = NTL, .Domicilio = Domicilio, .ClaseTrabajo = Clase,
-                                    .DescripcionTrabajo = "Obra " & Clase, .CodigoMunicipio = "30030", .idTipoActuacion = 1, .FechaCreacion = New Date(2024, 1, 15)}
+                                    .DescripcionTrabajo = "Obra " & Clase, .CodigoMunicipio = "30030", .idTipoActuacion = Actuacion, .idTipoDomicilio = Calle, .FechaCreacion = New Date(2024, 1, 15)}
         bd.AddToTrabajos(t)
         Return t
     End Function
@@ -138,6 +141,10 @@ Public Class BusquedasTests
             d.FicherosColegiados.Add(New FicherosColegiados With {.NumeroFichero = 2, .HashFichBase1 = "", .HashFichBase2 = "", .FechaTraspasoAHP = New Date(2024, 5, 1)})
         Next
         d2.notasvisado.Add(New notasvisado With {.Descripcion = "Nota", .Fecha = Today, .FechaIncorporacion = Today})
+        Dim p As New Personas With {.DocumentoIdentidad = "", .Apellidos = "Gil", .Nombre = "Eva"}
+        bd.AddToPersonas(p)
+        bd.SaveChanges()
+        t1.idPersonaAsignada = p.idPersona
         bd.SaveChanges()
         Dim r = DocumentosExtendidos.ObtieneDocumentosExtendidosEnviadosEnListadoPendienteAbono(bd, New Date(2024, 3, 10), New Date(2024, 4, 1))
         ' d2 has a visado note; d3's step is on the (included) end day.
@@ -150,6 +157,7 @@ Public Class BusquedasTests
         Assert.Equal(Of Date?)(New Date(2024, 5, 1), de.FechaEntrada)
         Assert.Equal("Murcia", de.Municipio)
         Assert.Equal("24/000123", de.NumeroExpediente)
+        Assert.Equal("Gil, Eva", de.PersonaAsignada)
     End Sub
 
     Private Function Vista(d As Documentos, Arquitectos As String, Promotores As String) As v_documentos_completos
@@ -234,15 +242,11 @@ Public Class BusquedasTests
     <Fact>
     Public Sub ObtieneTrabajos1Arq_TrabajosSinExpedienteConSusPromotores()
         Siembra()
-        Dim visado As New Enumeraciones With {.Codigo = "TIPTRA.VISADO", .Descripcion = "Visado"}
-        bd.AddToEnumeraciones(visado)
-        bd.SaveChanges()
         Dim t3 = Trabajo(Nothing, Nothing, "Calle Sol 1", "Vivienda")
-        t3.idTipoActuacion = visado.idEnumeracion
         Dim d = Documento(t3, Nothing, New Date(2024, 5, 1), 2, c1)
         d.Propiedades.Add(New Propiedades With {.Entidades = e1, .idEntidad = e1.idEntidad, .Participacion = 100})
         Dim t4 = Trabajo(Nothing, Nothing, "Calle Luna 2", "Local")
-        t4.idTipoActuacion = visado.idEnumeracion : t4.idColegiadoCreador = c1.idColegiado
+        t4.idColegiadoCreador = c1.idColegiado
         bd.SaveChanges()
         Dim r = Trabajos1Aqr.ObtieneTrabajos1Arq(bd, True, c1.idColegiado, False)
         Assert.Equal(Ids({t3, t4}, Function(x) x.idTrabajo), Ids(r, Function(x) x.idTrabajo))
@@ -274,6 +278,7 @@ Public Class BusquedasTests
         Assert.Equal("tramitador", pendientes.UsuarioGestion)
         Assert.Equal("Promociones Sur SL", pendientes.Promotores)
         Assert.Equal("García López, Ana", pendientes.Arquitectos)
+        Assert.Equal("Calle", pendientes.TipoDomicilio)
         Dim todos = TrabajosGUMA.ObtieneTrabajosGUMA(bd, True)
         Assert.Equal(Ids(todos, Function(x) x.idTrabajo), Ids({t1, t2}, Function(x) x.idTrabajo))
         Assert.Equal(Of Date?)(New Date(2024, 4, 2), todos.Single(Function(x) x.idTrabajo = t2.idTrabajo).FechaSolicitud)
@@ -287,6 +292,7 @@ Public Class BusquedasTests
         Assert.Equal("24/000123", r.NumeroExpediente)
         Assert.Equal("Promociones Sur SL", r.Promotores)
         Assert.Equal("MURCIA", r.Provincia)
+        Assert.Equal("Calle", r.TipoDomicilio)
     End Sub
 
     <Fact>
@@ -299,11 +305,16 @@ Public Class BusquedasTests
         d1.Estructura = tsl5.Utilidades.Serializar(New List(Of FicheroDocumento) From {
             New FicheroDocumento With {.idEstructura = 4, .Apartado = "A", .Descripcion = "Memoria", .NombreFichero = "memoria.pdf"},
             New FicheroDocumento With {.idEstructura = 5, .Apartado = "B", .Descripcion = "Planos", .NombreFichero = " "}})
-        d1.gestionesdocumentos.Add(New gestionesdocumentos With {.TipoGestion = 1, .idEstructura = 4, .FechaCreacion = Today, .FechaRealizacion = New Date(2024, 3, 12)})
+        Dim justifica As New Ficheros With {.NombreFichero = "justifica.pdf"}, acredita As New Ficheros With {.NombreFichero = "acredita.pdf"}
+        bd.AddToFicheros(justifica) : bd.AddToFicheros(acredita)
+        bd.SaveChanges()
+        d1.gestionesdocumentos.Add(New gestionesdocumentos With {.TipoGestion = 1, .idEstructura = 4, .FechaCreacion = Today, .FechaRealizacion = New Date(2024, 3, 12),
+                                                                 .idFichero = justifica.idFichero, .idFicheroAcredito = acredita.idFichero})
         bd.SaveChanges()
         Dim lista = bd.Trabajos.First(Function(x) x.idTrabajo = t1.idTrabajo).DocumentosTramitacionGUMA
         Assert.Equal(2, lista.Count)
         Assert.Equal("Memoria", lista(0).DescripcionDocumento)
+        Assert.Equal({"justifica.pdf", "acredita.pdf"}, {lista(0).FicheroJustificante, lista(0).FicheroAcredito})
         Assert.Equal(Of Date?)(New Date(2024, 3, 12), lista(0).FechaTramitacion)
         Assert.Equal("ROJO", lista(0).ColorEstado)
         Assert.Equal("Proyecto básico", lista(1).DescripcionDocumento)

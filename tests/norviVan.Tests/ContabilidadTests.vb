@@ -95,11 +95,13 @@ Public Class ContabilidadTests
             Dim extracto = extractosbancarios.Createextractosbancarios(0, 0, #12/1/2024#, #12/31/2024#, 0, #1/2/2025#, 0, 900)
             extracto.cajas = caja : extracto.usuarios = u
             bd.AddToextractosbancarios(extracto)
+            bd.SaveChanges()
             Dim diciembre = New conciliacionesbancarias With {.FechaConciliacion = #12/31/2024#, .cajas = caja, .Año = 2024, .Mes = 12}
             Dim enero = New conciliacionesbancarias With {.FechaConciliacion = #1/31/2025#, .cajas = caja, .Año = 2025, .Mes = 1}
             Dim Movimiento = Function(Fecha As Date, Importe As Double, c As conciliacionesbancarias)
-                                 Dim m = movimientosbancarios.Createmovimientosbancarios(0, 0, Fecha, Fecha, "01", "", Importe, "", "", "")
-                                 m.extractosbancarios = extracto : m.conciliacionesbancarias = c
+                                 Dim m = movimientosbancarios.Createmovimientosbancarios(0, extracto.idExtracto, Fecha, Fecha, "01", "", Importe, "", "", "")
+                                 m.conciliacionesbancarias = c
+                                 bd.AddTomovimientosbancarios(m)
                                  Return m
                              End Function
             Movimiento(#12/10/2024#, 1000, diciembre)
@@ -136,21 +138,23 @@ Public Class ContabilidadTests
         End Using
     End Sub
 
+    ''' <summary>A saved series: the invoices hold it by its id, as the tables do.</summary>
     Private Shared Function Serie(bd As BRISATRAEntities, Codigo As String, Optional EsPrefactura As Boolean = False) As seriesfacturas
         Dim s = seriesfacturas.Createseriesfacturas(0, Codigo, 0, True, Codigo, "700", EsPrefactura, False, 0, False, 5, 5)
         bd.AddToseriesfacturas(s)
+        bd.SaveChanges()
         Return s
     End Function
 
     Private Shared Function Emitida(bd As BRISATRAEntities, s As seriesfacturas, NIF As String, Fecha As Date, Total As Double, Optional Municipio As Municipios = Nothing) As facturasemitidas
-        Dim f = facturasemitidas.Createfacturasemitidas(0, "F", Fecha, 0, NIF, "Cliente " & NIF, "", "", "", "", "", 0, 0, 0, 0, 0, 0, 0, 0, 0, Total, 0, 0, 0, 0, "", "", 0, 0, 0, 0)
-        f.FechaFactura = Fecha : f.seriesfacturas = s : f.Municipios = Municipio
+        Dim f = facturasemitidas.Createfacturasemitidas(0, "F", Fecha, BaseDatos.Enumeracion(bd, "TFAC.FA"), NIF, "Cliente " & NIF, "", "", "", "", "", 0, 0, 0, 0, 0, 0, 0, 0, 0, Total, 0, 0, 0, 0, "", "", 0, s.idSerie, 0, 0)
+        f.FechaFactura = Fecha : f.Municipios = Municipio
         bd.AddTofacturasemitidas(f)
         Return f
     End Function
 
-    Private Shared Function Recibida(bd As BRISATRAEntities, CIF As String, Fecha As Date, Total As Double) As FacturasRecibidas
-        Dim f = New FacturasRecibidas With {.Codigo = "02.0001", .RazonSocial = "Proveedor " & CIF, .NumeroFactura = "R1", .CIF = CIF,
+    Private Shared Function Recibida(bd As BRISATRAEntities, s As seriesfacturas, CIF As String, Fecha As Date, Total As Double) As FacturasRecibidas
+        Dim f = New FacturasRecibidas With {.Codigo = "02.0001", .RazonSocial = "Proveedor " & CIF, .NumeroFactura = "R1", .CIF = CIF, .idSerieFactura = s.idSerie,
             .FechaFactura = Fecha, .FechaRegistro = Fecha, .TotalFactura = Total, .proveedores = proveedores.Createproveedores(0)}
         bd.AddToFacturasRecibidas(f)
         Return f
@@ -167,8 +171,9 @@ Public Class ContabilidadTests
             Emitida(bd, sea, "B11111111", #6/30/2024 12:00:00 PM#, 1005.07)
             Emitida(bd, Serie(bd, "PRE", True), "B11111111", #8/1/2024#, 5000)
             Emitida(bd, sea, "B11111111", #12/31/2023 11:00:00 PM#, 9000)
-            Recibida(bd, "B11111111", #9/30/2024 10:00:00 AM#, 3000)
-            Recibida(bd, "B11111111", #11/2/2024#, 5.06)
+            Dim rec = Serie(bd, "REC")
+            Recibida(bd, rec, "B11111111", #9/30/2024 10:00:00 AM#, 3000)
+            Recibida(bd, rec, "B11111111", #11/2/2024#, 5.06)
             bd.SaveChanges()
 
             Dim m = Contabilidad.Mod347.Obtiene347(bd, 2024, "B11111111")
@@ -193,8 +198,9 @@ Public Class ContabilidadTests
                 Emitida(bd, sea, "B22222222", #12/31/2024 11:00:00 AM#, 600, sevilla)
                 Emitida(bd, sea, "B44444444", #5/5/2024#, 3000)
                 Emitida(bd, Serie(bd, "OTR"), "B55555555", #5/5/2024#, 9000)
-                Recibida(bd, "A33333333", #4/10/2024#, 3005.06)
-                Recibida(bd, "A66666666", #4/10/2024#, 8000).IRPF = 150
+                Dim rec = Serie(bd, "REC")
+                Recibida(bd, rec, "A33333333", #4/10/2024#, 3005.06)
+                Recibida(bd, rec, "A66666666", #4/10/2024#, 8000).IRPF = 150
                 bd.SaveChanges()
                 Modelo347.GeneraFichero347(bd, fichero, 2024)
             End Using

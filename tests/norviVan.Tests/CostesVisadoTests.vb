@@ -103,13 +103,21 @@ Public Class CostesVisadoTests
         For Each e In {"CAJA.IVAFEM|IVA¡FEM¡21", "VIS.AÑOACTP|24", "VIS.MODCOL24|1,5"}
             bd.AddToEnumeraciones(New Enumeraciones With {.Codigo = e.Split("|"c)(0), .Descripcion = e.Split("|"c)(1)})
         Next
+        ' The document type holds its phase and the subgroup with the fixed price by id, as the tables do.
+        Dim Grupo As New gruposcostesvisado With {.Codigo = "9", .Descripcion = ""}
+        Dim Fase As New Fases With {.CodigoFase = "PB"}
+        bd.AddTogruposcostesvisado(Grupo) : bd.AddToFases(Fase)
+        bd.SaveChanges()
+        Dim Subgrupo As New subgrupocostesvisado With {.idGrupo = Grupo.idGrupo, .Codigo = "9.1", .Descripcion = "", .PrecioFijo = 300}
+        bd.AddTosubgrupocostesvisado(Subgrupo)
+        bd.SaveChanges()
         Dim Trabajo As New Trabajos
-        Dim Tipo As New tiposdocumentosSOLDEREL With {.Descripcion = "Tasa fija", .PrecioFijo = 300}
+        Dim Tipo As New tiposdocumentosSOLDEREL With {.Descripcion = "Tasa fija", .idFase = Fase.idFase, .idSubgrupoCV = Subgrupo.idSubgrupo}
         Dim Anterior = NuevoDocumento(bd, Trabajo, Tipo, True, 100)
         bd.SaveChanges()
         Dim Doc = NuevoDocumento(bd, Trabajo, Tipo, False, 0)
-        Doc.idDocumentoRef1 = Anterior.idDocumento
-        Doc.idTipoDocumentoSOLDEREL = Tipo.idTipoDocumentosSOLDEREL
+        bd.SaveChanges()
+        bd.AddTodatosadicionalesdocumentos(New datosadicionalesdocumentos With {.idDocumento = Doc.idDocumento, .idDocumentoRef1 = Anterior.idDocumento})
         Dim cc = Doc.calculoscostesvisado.First
         cc.desglosedocumentos.Add(New desglosedocumentos With {.tiposdocumentosSOLDEREL = Tipo, .idTipoDocumentoSOLDEREL = Tipo.idTipoDocumentosSOLDEREL, .TipoHonorario = "", .Fases = "", .Mision = "", .Parametros = "", .TarifaHonorarios = "", .Conjunto = "", .CoefcienteMinMay = "", .Observaciones = ""})
         bd.SaveChanges()

@@ -17,8 +17,10 @@ Public Class DatosEntidadesTests
         Return e
     End Function
 
-    Private Shared Function Factura(Serie As seriesfacturas, Numero As String, Nif As String, Fecha As Date?) As facturasemitidas
-        Return New facturasemitidas With {.NumeroFactura = Numero, .NIF = Nif, .FechaFactura = Fecha, .FechaEmision = Today, .seriesfacturas = Serie,
+    ''' <summary>An invoice of a saved series, held by its ids as the table holds it.</summary>
+    Private Shared Function Factura(bd As BRISATRAEntities, Serie As seriesfacturas, Numero As String, Nif As String, Fecha As Date?) As facturasemitidas
+        Return New facturasemitidas With {.NumeroFactura = Numero, .NIF = Nif, .FechaFactura = Fecha, .FechaEmision = Today, .idSerieFactura = Serie.idSerie,
+            .idTipo = BaseDatos.Enumeracion(bd, "TFAC.FA"),
             .RazonSocial = "", .Domicilio = "", .CodigoPostal = "", .Provincia = "", .Poblacion = "", .Nacion = "", .Observaciones = "", .CodigoMinuta = ""}
     End Function
 
@@ -58,13 +60,15 @@ Public Class DatosEntidadesTests
                 .ValorNumerico4 = 1
             End With
             Dim Serie As New seriesfacturas With {.Codigo = "A", .Descripcion = "", .NumeroCuentaContable = "", .Tipo = 1}
-            Dim f2024 = Factura(Serie, "A/2401", "1", #6/1/2024#)
+            bd.seriesfacturas.AddObject(Serie)
+            bd.SaveChanges()
+            Dim f2024 = Factura(bd, Serie, "A/2401", "1", #6/1/2024#)
             With f2024
                 .BaseImponible1 = 100 : .BaseImponible2 = 0.1 : .BaseImponible3 = 0.2
                 .ImporteIVA1 = 21 : .ImporteIVA2 = 0.15 : .ImporteIVA3 = 0.05
                 .CuotaIRPF = 15 : .TotalFactura = 106.5 : .ImportePagado = 100
             End With
-            Dim f2025 = Factura(Serie, "A/2501", "1", #3/1/2025#)
+            Dim f2025 = Factura(bd, Serie, "A/2501", "1", #3/1/2025#)
             f2025.BaseImponible1 = 10
             f2025.registrosverifactu.Add(New registrosverifactu With {.FechaGeneracion = Now, .Estado = 1})
             f2025.registrosverifactu.Add(New registrosverifactu With {.FechaGeneracion = Now, .Estado = 2})
@@ -97,16 +101,18 @@ Public Class DatosEntidadesTests
             bd.SaveChanges()
 
             Dim col As New Colegiados With {.NIF = "1234567L", .NumeroColegiado = "7", .RazonSocial = "Ana", .CamposPublicos = {CByte(37)},
-                .Domicilio1 = "", .idTipoDireccion2 = est1.idEnumeracion, .Enumeraciones4 = calle, .Domicilio2 = "Mayor 5", .Poblacion2 = "Alcalá", .Provincia2 = "Madrid"}
-            Dim soc As New Sociedades With {.NIF = "B1", .Domicilio = "Sede", .idTipoDireccion2 = est1.idEnumeracion, .Enumeraciones7 = est1,
+                .Domicilio1 = "", .idTipoDireccion2 = est1.idEnumeracion, .idTipoDomicilio2 = calle.idEnumeracion, .Domicilio2 = "Mayor 5", .Poblacion2 = "Alcalá", .Provincia2 = "Madrid"}
+            Dim soc As New Sociedades With {.NIF = "B1", .Domicilio = "Sede", .idTipoDireccion2 = est1.idEnumeracion,
                 .Domicilio2 = "Real 2", .CodigoPostal2 = "28330", .Poblacion2 = "Madrid", .Provincia2 = "Madrid"}
             bd.Colegiados.AddObject(col)
             bd.Sociedades.AddObject(soc)
             Dim Cuotas As New seriesfacturas With {.Codigo = "C", .Descripcion = "", .NumeroCuentaContable = "", .Tipo = 1}
             Dim Otras As New seriesfacturas With {.Codigo = "O", .Descripcion = "", .NumeroCuentaContable = "", .Tipo = 2}
-            Dim Pagada = Factura(Cuotas, "C/2", "1234567L", Today)
+            bd.seriesfacturas.AddObject(Cuotas) : bd.seriesfacturas.AddObject(Otras)
+            bd.SaveChanges()
+            Dim Pagada = Factura(bd, Cuotas, "C/2", "1234567L", Today)
             Pagada.FechaPago = Today
-            For Each f In {Factura(Cuotas, "C/1", "1234567L", Today), Pagada, Factura(Otras, "O/1", "1234567L", Today), Factura(Cuotas, "C/3", "B1", Today)}
+            For Each f In {Factura(bd, Cuotas, "C/1", "1234567L", Today), Pagada, Factura(bd, Otras, "O/1", "1234567L", Today), Factura(bd, Cuotas, "C/3", "B1", Today)}
                 bd.facturasemitidas.AddObject(f)
             Next
             bd.SaveChanges()

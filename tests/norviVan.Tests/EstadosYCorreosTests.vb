@@ -9,6 +9,7 @@ Public Class EstadosYCorreosTests
     Private Shared Function PreparaDocumento(idTipoActuacion As Integer, ParamArray Emails As String()) As Integer
         GetType(estadoscolegio).GetField("_ListadoEstadosCOAS", BindingFlags.NonPublic Or BindingFlags.Static).SetValue(Nothing, Nothing)
         Using bd = BaseDatos.NuevoContexto()
+            BaseDatos.Enumeracion(bd, "TIPTRA." & CType(idTipoActuacion, Trabajos.TipoActuacionEnum).ToString, Nothing, idTipoActuacion)
             For Each c In Estados
                 bd.estadoscolegio.AddObject(estadoscolegio.Createestadoscolegio(0, c, c, 0, 0, False, 0, 0))
             Next

@@ -2,7 +2,8 @@
 Public Class PagosTests
 
     Private Shared Function Paga(Origen As pagostelematicos.OrigenPagoEnum, idAplicacion As Integer, Optional CIF As String = " 11111111h ", Optional Importe As Double = 120.5) As pagostelematicos
-        Return pagostelematicos.GeneraPagoTelematico(Origen, "REF-1", CIF, "Ruiz, Ana", "15001", 1, "Real 1", "A Coruña", "A Coruña", " Ana@Correo.ES ", "600000000",
+        Dim Calle = BaseDatos.Enumeracion(Utilidades.NuevoContextoBRISATRA(), "TDOM.CL")
+        Return pagostelematicos.GeneraPagoTelematico(Origen, "REF-1", CIF, "Ruiz, Ana", "15001", Calle, "Real 1", "A Coruña", "A Coruña", " Ana@Correo.ES ", "600000000",
                                                      Importe, idAplicacion, pagostelematicos.TipoAplicacionEnum.DOCUMENTOS, pagostelematicos.TipoPagoEnum.TARJETA)
     End Function
 
@@ -42,7 +43,10 @@ Public Class PagosTests
     Public Sub Movimientos_de_caja_y_facturas_del_documento_pagado()
         Dim bd = BaseDatos.NuevoContexto()
         Dim doc = NuevoDocumento(bd)
-        Dim f As New facturasemitidas With {.NumeroFactura = "F-1", .FechaEmision = Now, .NIF = "", .RazonSocial = "", .Domicilio = "", .CodigoPostal = "",
+        Dim Serie As New seriesfacturas With {.Codigo = "FE", .Descripcion = "", .NumeroCuentaContable = ""}
+        bd.AddToseriesfacturas(Serie)
+        bd.SaveChanges()
+        Dim f As New facturasemitidas With {.NumeroFactura = "F-1", .idSerieFactura = Serie.idSerie, .idTipo = BaseDatos.Enumeracion(bd, "TFAC.FA"), .FechaEmision = Now, .NIF = "", .RazonSocial = "", .Domicilio = "", .CodigoPostal = "",
                                             .Provincia = "", .Poblacion = "", .Nacion = "", .Observaciones = "", .CodigoMinuta = ""}
         Dim m As New movimientoscaja With {.Codigo = "C-1", .Fecha = Now, .cajas = New cajas With {.Descripcion = "", .Codigo = "C"}}
         Dim clave As New clavescaja

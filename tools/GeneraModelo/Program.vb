@@ -27,19 +27,182 @@ Module Program
         Public ColsB As New List(Of String)           ' many-to-many: columns holding B's key in the link table
     End Class
 
-    ' Foreign-key pairings that the name rule misses and a job needs: relationship -> dependent property.
+    ' Foreign-key pairings that the name rules (see LeeRelaciones) miss: relationship -> dependent property, each checked
+    ' against the class and the code that reads the navigation. Where only the relationship names tell two or more
+    ' of them apart (Enumeraciones/Enumeraciones1, usuarios/usuarios1...), they take the columns in the order the
+    ' class declares them, as notasvisado.CreadaPor/ResueltaPor read idUsuario/idUsuarioResuelve; but
+    ' publicaciones.FicheroImagen reads Ficheros1, so there and in PublicacionesWeb Ficheros1 is idFicheroMultimedia.
+    ' FK_Documentos_Enumeraciones is idOtrasFases: idEstado holds Estados.EstadosDocumento values.
+    ' FK_FacturasRecibidas_usuarios is idUsuarioListoParaFirma: idUsuario is a Double.
     ReadOnly Emparejamientos As New Dictionary(Of String, String) From {
-        {"FK_Documentos_tiposdocumentosSOLDEREL", "idTipoDocumentoSOLDEREL"},
-        {"FK_desglosedocumentos_tiposdocumentosSOLDEREL", "idTipoDocumentoSOLDEREL"},
-        {"FK_desglosedocumentos_calculoscostesvisado", "idCalculoCostesVisado"},
-        {"FK_usosdesglosedocumentos_desglosedocumentos", "idDesglose"},
-        {"FK_Documentos_estadoscolegio", "idEstadoActual"},
-        {"FK_historicosestados_estados", "idEstado"},
-        {"FK_historicosestados_accionsiguiente", "idAccionSiguiente"},
+        {"ArqInter_Entidades", "idSdad"},
+        {"FK_adjuntoscorreos_Ficheros", "idFicheroAdjunto"},
+        {"FK_Asistencias_IncidenciasControlHorario", "idIncidenciaControlHorario"},
+        {"FK_Asociados_TipoAsociado", "idTipo"},
+        {"FK_avisoscolegiados_Enumeraciones", "idTipo"},
+        {"FK_avisossociedades_Enumeraciones", "idTipo"},
+        {"FK_categoriapublicaciones_tipoCategoria", "idcategoria"},
+        {"FK_categoriaspublicaciones_Enumeraciones", "idCategoria"},
+        {"FK_celdasinformescontables_informescontables", "idInformeContable"},
+        {"FK_certificadosrelacionados_colegiadosrelacionados", "idColegiadoRelacionado"},
+        {"FK_citasprevias_Correos", "idCorreoCancelacion"},
+        {"FK_coeficientesfases_tiposdocumentosSOLDEREL", "idTipoDocumento"},
+        {"FK_Colegiados_F01_Foto", "idFicheroFoto"},
+        {"FK_Colegiados_F02_FirmaAbreviada", "idFicheroFirma"},
+        {"FK_Colegiados_F03_FirmaCompleta", "idFicheroFirmaC"},
+        {"FK_Colegiados_Provincias", "CodigoProvinciaResidencia"},
+        {"FK_colegiadosrelacionados_Colegiados", "idColegiadoPadre"},
+        {"FK_colegiadosrelacionados_Colegiados1", "idColegiadoHijo"},
+        {"FK_comunicacionesinternas_Personas", "idPersonaOrigen"},
+        {"FK_Consultas_Personas", "idPersonaAsignada"},
+        {"FK_Consultas_Usuarios", "idUsuarioAlta"},
+        {"FK_consultasaarchivo_Enumeraciones_TipoDomicilioFacturacion", "idTipoDireccionFactura"},
+        {"FK_consultasaarchivo_Municipios", "CodigoMunicipio"},
+        {"FK_consultasaarchivo_Municipios_Fra", "CodigoMunicipioFactura"},
+        {"FK_consultasweb_Personas", "idPersonaAsignada"},
         {"FK_Correos_Ficheros", "idFicheroAdjunto"},
-        {"FK_RegistroEntrada_Entidades", "idComunicante"},
+        {"FK_datosadicionalesdocumentos_Documentos", "idDocumento"},
+        {"FK_datosadicionalesdocumentos_Documentos1", "idDocumentoRef1"},
+        {"FK_datosadicionalesdocumentos_Documentos2", "idDocumentoRef2"},
+        {"FK_datosadicionalesdocumentos_Documentos3", "idDocumentoQueAnula"},
+        {"FK_datosperitos_RegistroEntrada1", "idRegistroEntradaAnterior"},
+        {"FK_Departamentos_Departamentos", "idDepartamentoPadre"},
+        {"FK_DescargasOrganismos_usuariossaetas", "idUsuarioSaetas"},
+        {"FK_desglosecontenidodocumento_desglosetiposdocumentoscoas", "idDesgloseTipoDocumentoSOLDEREL"},
+        {"FK_desglosedocumentos_calculoscostesvisado", "idCalculoCostesVisado"},
+        {"FK_desglosedocumentos_tiposdocumentosSOLDEREL", "idTipoDocumentoSOLDEREL"},
+        {"FK_desglosetiposdocumentoscoas_tiposdocumentosSOLDEREL", "idTipoDocumentoSOLDEREL"},
+        {"FK_desgloseusos_preciosreferencia", "idPrecioReferencia"},
+        {"FK_detallesliquidaciones_Enumeraciones", "idConcepto"},
+        {"FK_detallesmovimientoscaja_facturasemitidas", "idFacturaEmitida"},
+        {"FK_detallesmovimientoscaja_FacturasRecibidas", "idFacturaRecibida"},
         {"FK_detallesmovimientoscaja_movimientoscaja", "idMovimientoCaja"},
-        {"FK_detallesmovimientoscaja_facturasemitidas", "idFacturaEmitida"}}
+        {"FK_direcciones_enumeraciones", "idTipo"},
+        {"FK_Documentos_Documentos", "idDocumentoOriginal"},
+        {"FK_Documentos_Enumeraciones", "idOtrasFases"},
+        {"FK_Documentos_estadoscolegio", "idEstadoActual"},
+        {"FK_Documentos_tiposdocumentosSOLDEREL", "idTipoDocumentoSOLDEREL"},
+        {"FK_duplicidades_Trabajos", "idTrabajo"},
+        {"FK_duplicidades_Trabajos1", "idTrabajoDuplicado"},
+        {"FK_Entidades_Colegiados", "idColegiadoAlta"},
+        {"FK_Entidades_ColegioResidencia", "idColegioResidenciaSdad"},
+        {"FK_estadoscolegio_estadoscolegio", "idAccionSiguiente"},
+        {"FK_estadostramitacioneslicencias_estadostramitacioneslicencias1", "idEstadoPadre"},
+        {"FK_estadostramitacioneslicenciassiguientes_estadostramitacioneslicencias", "idEstadoHijo"},
+        {"FK_EstructuraDocumentoBase_EstructuraDocumentoBase", "idPadre"},
+        {"FK_etiquetaspublicacionesweb_PublicacionesWeb", "idPublicacion"},
+        {"FK_expedientescolegiados_E00_TipoColegiado", "idTipo"},
+        {"FK_facturasemitidas_Enumeraciones", "idTipo"},
+        {"FK_facturasemitidas_Enumeraciones1", "idTipoDomicilio"},
+        {"FK_facturasemitidas_enumeraciones2_pais", "idPais"},
+        {"FK_facturasemitidas_facturasemitidas", "idFacturaRectificativa"},
+        {"FK_facturasemitidas_seriesfacturas", "idSerieFactura"},
+        {"FK_FacturasRecibidas_seriesfacturas", "idSerieFactura"},
+        {"FK_FacturasRecibidas_usuarios", "idUsuarioListoParaFirma"},
+        {"FK_FacturasRecibidas_usuariosAdtvo", "idUsuarioVBAdministrativo"},
+        {"FK_FacturasRecibidas_usuarioTesorero", "idUsuarioVBTesorero"},
+        {"FK_Ficheros_FicherosColegio", "idFicheroAcuseRecibo"},
+        {"FK_FicherosColegiados_Colegiados", "idColegiadoEnviador"},
+        {"FK_FicherosColegiados_Enumeraciones", "idTipoFichero"},
+        {"FK_FicherosColegiados_Enumeraciones1", "idEstado"},
+        {"FK_FicherosColegiados_Ficheros", "idFicheroAcuseRecibo"},
+        {"FK_FicherosColegio_Enumeraciones", "idTipoFichero"},
+        {"FK_Firmantes_FicherosGenerados", "idFicheroGenerado"},
+        {"FK_FirmantesRegistro_cuentascorreo", "idCuentaCorreo"},
+        {"FK_gestionesdocumentos_Ficheros", "idFichero"},
+        {"FK_gestionesdocumentos_Ficheros1", "idFicheroAcredito"},
+        {"FK_gestionesexpediente_Enumeraciones", "Tipo"},
+        {"FK_gestionestramites_usuarios", "idUsuarioCreacion"},
+        {"FK_gestionestramites_usuarios1", "idUsuarioFinalizacion"},
+        {"FK_GruposTrabajo_Enumeraciones", "idTipoActuacion"},
+        {"FK_gruposusuarios_gruposmenus", "idGrupoMenu"},
+        {"FK_historicoestadostramites_Correos", "idCorreoAviso1"},
+        {"FK_historicoestadostramites_Correos1", "idCorreoAviso2"},
+        {"FK_historicoestadostramites_Correos2", "idCorreoAviso3"},
+        {"FK_historicosestados_accionsiguiente", "idAccionSiguiente"},
+        {"FK_historicosestados_estados", "idEstado"},
+        {"FK_HistoricoWeb_Usuarios", "idLoginWeb"},
+        {"FK_IncidenciasControlHorario_Enumeraciones", "idTipo"},
+        {"FK_liquidaciones_facturasemitidas", "idFacturaDto"},
+        {"FK_liquidaciones_movimientoscaja", "idMovimientoCaja"},
+        {"FK_minutas_Entidades", "idPropiedad"},
+        {"FK_movimientosbancarios_extractosbancarios", "idExtractoBancario"},
+        {"FK_newsletter_Ficheros_HTML", "idFicheroHTML"},
+        {"FK_newsletter_Ficheros_ListaEmails", "idFicheroListaEmails"},
+        {"FK_notasvisado_Correos", "idCorreoComunicacion"},
+        {"FK_notasvisado_usuarios", "idUsuario"},
+        {"FK_notasvisado_usuarios1", "idUsuarioResuelve"},
+        {"FK_pagostelematicos_Correos", "idEmailAviso"},
+        {"FK_pagostelematicos_Enumeraciones", "idTipoDomicilio"},
+        {"FK_participanteselecciones_Ficheros", "idResguardoRecepcionVoto"},
+        {"FK_participanteselecciones_solicitudesvotosporcorreo", "idSolicitudElectronica"},
+        {"FK_participanteselecciones_usuarios", "idRecibidoPor"},
+        {"FK_permisos_Enumeraciones", "idTipo"},
+        {"FK_preciosreferencia_preciosreferencia", "idPadre"},
+        {"FK_procesos_Enumeraciones", "idTipo"},
+        {"FK_Provincias_Enumeraciones", "idColegio"},
+        {"FK_publicaciones_Ficheros", "idFicheroHTML"},
+        {"FK_publicaciones_Ficheros1", "idFicheroMultimedia"},
+        {"FK_publicaciones_publicaciones1", "idPublicacionPadre"},
+        {"FK_PublicacionesWeb_Ficheros", "idFicheroHTML"},
+        {"FK_PublicacionesWeb_Ficheros1", "idFicheroMultimedia"},
+        {"FK_PublicacionesWeb_PublicacionesWeb", "idPublicacionPadre"},
+        {"FK_PublicacionesWeb_Usuarios", "idCreador"},
+        {"FK_RegistroEntrada_Anulado", "idRegistroAlQueAnula"},
+        {"FK_RegistroEntrada_Correos", "idCorreoAcuseRecibo"},
+        {"FK_RegistroEntrada_Entidades", "idComunicante"},
+        {"FK_RegistroEntrada_usuarios", "idUsuarioRegistro"},
+        {"FK_RegistroEntrada_usuarios1", "idUsuarioModificador"},
+        {"FK_RegistroSalida_RegistroAnulado", "idRegistroAlQueAnula"},
+        {"FK_RegistroSalida_usuarios", "idUsuarioRegistro"},
+        {"FK_RegistroSalida_usuarios1", "idUsuarioModificador"},
+        {"FK_registrossalidarelacionados_tramites", "idTramiteIniciador"},
+        {"FK_registrosverifactu_registroverifactuanterior", "idRegistroAnterior"},
+        {"FK_seriesfacturas_seriesfacturas", "idSerieRectificativa"},
+        {"FK_servicioscoas_Ficheros", "idFicheroDatos"},
+        {"FK_SesionControlHorario_EnumeracionesTipo", "IdTipo"},
+        {"FK_SesionControlHorario_EnumeracionesTurno", "idTurno"},
+        {"FK_solicitudesvotosporcorreo_Ficheros", "idFicheroResultadoValidacion"},
+        {"FK_talones_Enumeraciones", "idTipo"},
+        {"FK_talones_FacturasRecibidas", "idFacturaRecibida"},
+        {"FK_tiposactuacionestramites_estadostramites", "EstadoTramite"},
+        {"FK_tiposactuacionestramites_situacionestramites", "idSituacionTramite"},
+        {"FK_tiposactuacionestramitessiguientes_tiposactuacionestramites", "idTipoActuacionPadre"},
+        {"FK_TiposCategoriasPublicacionesWeb_TiposCategoriasPublicacionesWeb", "idCategoriaPadre"},
+        {"FK_TiposDocumentos_gruposnotasvisado", "idGrupoNotasVisado"},
+        {"FK_tiposdocumentosSOLDEREL_Fases", "idFase"},
+        {"FK_tiposdocumentosSOLDEREL_fasescostesvisado", "idFaseCV"},
+        {"FK_tiposdocumentosSOLDEREL_subgrupocostesvisado", "idSubgrupoCV"},
+        {"FK_TiposRegistroEntrada_Entidades", "idComunicante"},
+        {"FK_Trabajos_Colegiados", "idColegiadoCreador"},
+        {"FK_Trabajos_Personas", "idPersonaAsignada"},
+        {"FK_Trabajos_TipoAcuerdoDe", "idAcuerdoDe"},
+        {"FK_Trabajos_TipoPresentadoPara", "idPresentadoPara"},
+        {"FK_tramitacioneslicencias_Enumeraciones_03_TipoDomicilioSolicitante", "idTipoDireccionNotificaciones"},
+        {"FK_tramitacioneslicencias_Municipios", "CodigoMunicipio"},
+        {"FK_tramitacioneslicencias_Municipios_Sol", "CodigoMunicipioNotificaciones"},
+        {"FK_tramitacioneslicencias_tiposactuacionestramites", "idTipoUltimaGestion"},
+        {"FK_usosdesglosedocumentos_desglosedocumentos", "idDesglose"},
+        {"FK_usosdesglosedocumentos_preciosreferencia", "idPrecioReferencia"},
+        {"menus_Menus_GruposMenus", "idGrupoMenu"},
+        {"plantillas_plantillas_grupos", "idGrupo"},
+        {"plantillas_plantillas_tipo", "idTipo"}}
+
+    ' Relationships that stay independent associations on a column named after the relationship: the class holds no
+    ' scalar that can carry them.
+    ReadOnly SinColumna As New Dictionary(Of String, String) From {
+        {"FK_compulsas_compulsas", "one-to-one of the table with itself on its own key: no other column holds it"},
+        {"FK_FacturasRecibidas_FacturasRecibidas", "one-to-one of the table with itself on its own key: no other column holds it"},
+        {"FK_gestionesdocumentos_gestionesdocumentos", "one-to-one of the table with itself on its own key: no other column holds it"},
+        {"FK_historicoestadostramites_historicoestadostramites", "one-to-one of the table with itself on its own key: no other column holds it"},
+        {"FK_RegistroSalida_RegistroSalida", "one-to-one of the table with itself on its own key: no other column holds it"},
+        {"FK_subgrupocostesvisado_subgrupocostesvisado1", "one-to-one of the table with itself on its own key: no other column holds it"},
+        {"FK_estructurasdocumentos_Documentos", "one-to-one on estructurasdocumentos' own key idDocumento, which this tool makes an identity"},
+        {"FK_gestionestramites_Tipostramites", "gestionestramites holds no column for the management type"},
+        {"FK_gestionestramites_estadostramitacioneslicencias", "gestionestramites holds no column for the state"},
+        {"FK_tiposactuacionestramites_estadostramitacioneslicencias", "no column for the state: idTipoGestion is the management type, EstadoTramite a situation"},
+        {"FK_tramitacioneslicencias_estadostramitacioneslicencias", "tramitacioneslicencias holds no column for the state"},
+        {"FK_usuarios_Tema", "usuarios holds no column for the theme"}}
 
     Dim Entidades As New List(Of Type)
     Dim Complejos As New List(Of Type)
@@ -208,20 +371,27 @@ Module Program
         End If
         If Not bien Then Return False
 
-        ' foreign-key associations: the dependent has exactly one non-key property named like the principal's single key
+        ' foreign-key associations on the dependent's non-key property of the principal key's type that the explicit table
+        ' names, else that the relationship name names after the dependent's table, the principal's and a code
+        ' (FK_Colegiados_E01_TipoColegiado -> idTipoColegiado), else that is named like the principal's single key
         Dim candidato As New Dictionary(Of Relacion, PropertyInfo)
         For Each r In Relaciones.Where(Function(x) Not x.MuchosAMuchos AndAlso x.B.Mult = RelationshipMultiplicity.Many)
-            If Emparejamientos.ContainsKey(r.Nombre) Then
-                candidato(r) = Escalares(r.B.Tipo).Single(Function(p) p.Name = Emparejamientos(r.Nombre))
-                Continue For
-            End If
             Dim k = Claves(r.A.Tipo)
             If k.Count <> 1 Then Continue For
-            Dim c = Escalares(r.B.Tipo).Where(Function(p) Not p.GetCustomAttribute(Of EdmScalarPropertyAttribute)().EntityKeyProperty AndAlso
-                                                  String.Equals(p.Name, k(0).Name, StringComparison.OrdinalIgnoreCase) AndAlso
-                                                  Base(p.PropertyType) Is Base(k(0).PropertyType)).ToList()
+            Dim props = Escalares(r.B.Tipo).Where(Function(p) Not p.GetCustomAttribute(Of EdmScalarPropertyAttribute)().EntityKeyProperty AndAlso
+                                                      Base(p.PropertyType) Is Base(k(0).PropertyType)).ToList()
+            If Emparejamientos.ContainsKey(r.Nombre) Then
+                Dim e = props.FirstOrDefault(Function(p) p.Name = Emparejamientos(r.Nombre))
+                If e Is Nothing Then Console.WriteLine("error: {0}: {1}.{2} is no non-key property of the type of {3}.{4}", r.Nombre, r.B.Tipo.Name, Emparejamientos(r.Nombre), r.A.Tipo.Name, k(0).Name) : bien = False
+                candidato(r) = e
+                Continue For
+            End If
+            Dim m = RegularExpressions.Regex.Match(r.Nombre, "^(FK_)?" & r.B.Tipo.Name & "_(" & r.A.Tipo.Name & "_)?(([A-Z]?[0-9][0-9]|XX)_)?(.+)$", RegularExpressions.RegexOptions.IgnoreCase)
+            Dim c = props.Where(Function(p) m.Success AndAlso String.Equals(p.Name, "id" & m.Groups(5).Value, StringComparison.OrdinalIgnoreCase)).ToList()
+            If c.Count = 0 Then c = props.Where(Function(p) String.Equals(p.Name, k(0).Name, StringComparison.OrdinalIgnoreCase)).ToList()
             If c.Count = 1 Then candidato(r) = c(0)
         Next
+        If Not bien Then Return False
         For Each par In candidato
             Dim r = par.Key
             Dim todos = candidato.Where(Function(o) o.Value Is par.Value).Select(Function(o) o.Key.Nombre).ToList()
@@ -232,6 +402,9 @@ Module Program
             r.Fk = par.Value
             ' all dependent properties non-nullable: EF requires the principal end to be One
             If Not Anulable(r.Fk) Then r.A.Mult = RelationshipMultiplicity.One
+        Next
+        For Each r In Relaciones.Where(Function(x) Not x.MuchosAMuchos AndAlso (x.Fk Is Nothing) <> SinColumna.ContainsKey(x.Nombre))
+            Console.WriteLine("warning: {0} is {1}", r.Nombre, If(r.Fk Is Nothing, "an independent association not named in SinColumna", "paired with " & r.Fk.Name & " but named in SinColumna"))
         Next
 
         ' independent associations: column(s) named after the relationship
