@@ -1,9 +1,9 @@
 ''' <summary>Job J16: payments.</summary>
 Public Class PagosTests
 
-    Private Shared Function Paga(Origen As pagostelematicos.OrigenPagoEnum, idAplicacion As Integer, Optional CIF As String = " 11111111h ", Optional Importe As Double = 120.5) As pagostelematicos
+    Private Shared Function Paga(Origen As pagostelematicos.OrigenPagoEnum, idAplicacion As Integer, Optional CIF As String = " 11111111h ", Optional Importe As Double = 120.5, Optional Referencia As String = "REF-1") As pagostelematicos
         Dim Calle = BaseDatos.Enumeracion(Utilidades.NuevoContextoBRISATRA(), "TDOM.CL")
-        Return pagostelematicos.GeneraPagoTelematico(Origen, "REF-1", CIF, "Ruiz, Ana", "15001", Calle, "Real 1", "A Coruña", "A Coruña", " Ana@Correo.ES ", "600000000",
+        Return pagostelematicos.GeneraPagoTelematico(Origen, Referencia, CIF, "Ruiz, Ana", "15001", Calle, "Real 1", "A Coruña", "A Coruña", " Ana@Correo.ES ", "600000000",
                                                      Importe, idAplicacion, pagostelematicos.TipoAplicacionEnum.DOCUMENTOS, pagostelematicos.TipoPagoEnum.TARJETA)
     End Function
 
@@ -33,6 +33,9 @@ Public Class PagosTests
         bd.SaveChanges()
         Assert.Equal("PENDIENTE PROCESADO", g.DescripcionEstado)
         Dim ex = Assert.ThrowsAny(Of Exception)(Function() Paga(pagostelematicos.OrigenPagoEnum.PAGO_DOCUMENTO_VISADO, 7))
+        Assert.True(PKICOAS.TSException.Es(ex.InnerException, "ERROR_COMUN.PAGO_REALIZADO_PREVIAMENTE", PKICOAS.TSException.ModoBusquedaEnum.Normal))
+        ' The reference is stored upper-cased; the server's collation still finds it in lower case.
+        ex = Assert.ThrowsAny(Of Exception)(Function() Paga(pagostelematicos.OrigenPagoEnum.PAGO_DOCUMENTO_VISADO, 7, Referencia:="ref-1"))
         Assert.True(PKICOAS.TSException.Es(ex.InnerException, "ERROR_COMUN.PAGO_REALIZADO_PREVIAMENTE", PKICOAS.TSException.ModoBusquedaEnum.Normal))
         ' A generic payment with the same reference is not checked.
         Paga(pagostelematicos.OrigenPagoEnum.PAGO_GENERICO, 7)

@@ -650,7 +650,7 @@ Module Program
                            If c(3) Then
                                lineas.Add(String.Format("  ""{0}"" INTEGER PRIMARY KEY AUTOINCREMENT", c(0)))
                            Else
-                               lineas.Add(String.Format("  ""{0}"" {1}{2}", c(0), If(c(1) = "decimal", "decimal(18,4)", c(1)), If(c(2), " NULL", " NOT NULL")))
+                               lineas.Add(String.Format("  ""{0}"" {1}{2}", c(0), If(c(1) = "decimal", "decimal(18,4)", If(c(1) = "nvarchar", "nvarchar COLLATE NOCASE", c(1))), If(c(2), " NULL", " NOT NULL")))
                            End If
                        Next
                        If Not cols.Any(Function(c) c(3)) Then lineas.Add("  PRIMARY KEY (" & String.Join(", ", claves.Select(Function(k) """" & k & """")) & ")")
