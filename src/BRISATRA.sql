@@ -2386,10 +2386,10 @@ CREATE TABLE "estadostramitacioneslicenciassiguientes" (
   FOREIGN KEY ("idEstadoHijo") REFERENCES "estadostramitacioneslicencias" ("idEstado")
 );
 CREATE TABLE "estructurasdocumentos" (
-  "idDocumento" INTEGER PRIMARY KEY AUTOINCREMENT,
+  "idDocumento" int NOT NULL,
   "Estructura" nvarchar COLLATE NOCASE NOT NULL,
-  "FK_estructurasdocumentos_Documentos" int NULL,
-  FOREIGN KEY ("FK_estructurasdocumentos_Documentos") REFERENCES "Documentos" ("idDocumento")
+  PRIMARY KEY ("idDocumento"),
+  FOREIGN KEY ("idDocumento") REFERENCES "Documentos" ("idDocumento")
 );
 CREATE TABLE "etiquetaspublicacionesweb" (
   "idEtiqueta" INTEGER PRIMARY KEY AUTOINCREMENT,

@@ -197,12 +197,14 @@ Module Program
         {"FK_historicoestadostramites_historicoestadostramites", "one-to-one of the table with itself on its own key: no other column holds it"},
         {"FK_RegistroSalida_RegistroSalida", "one-to-one of the table with itself on its own key: no other column holds it"},
         {"FK_subgrupocostesvisado_subgrupocostesvisado1", "one-to-one of the table with itself on its own key: no other column holds it"},
-        {"FK_estructurasdocumentos_Documentos", "one-to-one on estructurasdocumentos' own key idDocumento, which this tool makes an identity"},
         {"FK_gestionestramites_Tipostramites", "gestionestramites holds no column for the management type"},
         {"FK_gestionestramites_estadostramitacioneslicencias", "gestionestramites holds no column for the state"},
         {"FK_tiposactuacionestramites_estadostramitacioneslicencias", "no column for the state: idTipoGestion is the management type, EstadoTramite a situation"},
         {"FK_tramitacioneslicencias_estadostramitacioneslicencias", "tramitacioneslicencias holds no column for the state"},
         {"FK_usuarios_Tema", "usuarios holds no column for the theme"}}
+
+    ' One-to-one relationships held on the dependent's own key (an estructurasdocumentos row has its document's id).
+    ReadOnly EnClavePropia As New HashSet(Of String) From {"FK_estructurasdocumentos_Documentos"}
 
     ' Relationships whose dependents the database deletes with their principal.
     ReadOnly EnCascada As New HashSet(Of String) From {"FK_Bloqueos_Sesiones"}
@@ -343,7 +345,7 @@ FROM ""Colegiados"""}}
 
     Function EsIdentidad(t As Type) As Boolean
         Dim k = Claves(t)
-        Return k.Count = 1 AndAlso {GetType(Integer), GetType(Long), GetType(Short)}.Contains(k(0).PropertyType)
+        Return k.Count = 1 AndAlso {GetType(Integer), GetType(Long), GetType(Short)}.Contains(k(0).PropertyType) AndAlso Not Relaciones.Any(Function(r) r.Fk Is k(0))
     End Function
 
     ' ---------- relationships ----------
@@ -388,7 +390,7 @@ FROM ""Colegiados"""}}
                 Dim x = r.A : r.A = r.B : r.B = x
             End If
             r.MuchosAMuchos = r.A.Mult = RelationshipMultiplicity.Many
-            If r.A.Mult <> RelationshipMultiplicity.Many AndAlso r.B.Mult <> RelationshipMultiplicity.Many Then
+            If r.A.Mult <> RelationshipMultiplicity.Many AndAlso r.B.Mult <> RelationshipMultiplicity.Many AndAlso Not EnClavePropia.Contains(r.Nombre) Then
                 Console.WriteLine("note: {0} is one-to-one ({1} - {2}): independent association, column in {2}", r.Nombre, r.A.Tipo.Name, r.B.Tipo.Name)
             End If
             Relaciones.Add(r)
@@ -430,6 +432,10 @@ FROM ""Colegiados"""}}
             r.Fk = par.Value
             ' all dependent properties non-nullable: EF requires the principal end to be One
             If Not Anulable(r.Fk) Then r.A.Mult = RelationshipMultiplicity.One
+        Next
+        For Each r In Relaciones.Where(Function(x) EnClavePropia.Contains(x.Nombre))
+            r.Fk = Claves(r.B.Tipo).Single()
+            r.A.Mult = RelationshipMultiplicity.One
         Next
         For Each r In Relaciones.Where(Function(x) Not x.MuchosAMuchos AndAlso (x.Fk Is Nothing) <> SinColumna.ContainsKey(x.Nombre))
             Console.WriteLine("warning: {0} is {1}", r.Nombre, If(r.Fk Is Nothing, "an independent association not named in SinColumna", "paired with " & r.Fk.Name & " but named in SinColumna"))
@@ -557,13 +563,13 @@ FROM ""Colegiados"""}}
         Return l
     End Function
 
-    ' store-side constraints: {name, principal table, principal columns, dependent table, dependent columns, nullable}
+    ' store-side constraints: {name, principal table, principal columns, dependent table, dependent columns, nullable[, dependent multiplicity]}
     Function Restricciones() As List(Of Object())
         Dim l As New List(Of Object())
         For Each r In Relaciones
             Dim ka = Claves(r.A.Tipo).Select(Function(p) p.Name).ToList()
             If r.Fk IsNot Nothing Then
-                l.Add(New Object() {r.Nombre, r.A.Tipo.Name, ka, r.B.Tipo.Name, New List(Of String) From {r.Fk.Name}, Anulable(r.Fk)})
+                l.Add(New Object() {r.Nombre, r.A.Tipo.Name, ka, r.B.Tipo.Name, New List(Of String) From {r.Fk.Name}, Anulable(r.Fk), If(EnClavePropia.Contains(r.Nombre), "0..1", "*")})
             ElseIf Not r.MuchosAMuchos Then
                 l.Add(New Object() {r.Nombre, r.A.Tipo.Name, ka, r.B.Tipo.Name, r.ColsA, True})
             Else
@@ -609,7 +615,7 @@ FROM ""Colegiados"""}}
         For Each c In rs
             s.AppendFormat("  <Association Name=""{0}"">", c(0)).AppendLine()
             s.AppendFormat("    <End Role=""{0}"" Type=""{1}.{0}"" Multiplicity=""{2}""{3}", c(1), NsAlmacen, If(c(5), "0..1", "1"), Cascada(c(0))).AppendLine()
-            s.AppendFormat("    <End Role=""{0}"" Type=""{1}.{2}"" Multiplicity=""*"" />", RolDep(c), NsAlmacen, c(3)).AppendLine()
+            s.AppendFormat("    <End Role=""{0}"" Type=""{1}.{2}"" Multiplicity=""{3}"" />", RolDep(c), NsAlmacen, c(3), If(c.Length > 6, c(6), "*")).AppendLine()
             s.AppendLine("    <ReferentialConstraint>")
             s.AppendFormat("      <Principal Role=""{0}"">{1}</Principal>", c(1), String.Concat(CType(c(2), List(Of String)).Select(Function(x) "<PropertyRef Name=""" & x & """ />"))).AppendLine()
             s.AppendFormat("      <Dependent Role=""{0}"">{1}</Dependent>", RolDep(c), String.Concat(CType(c(4), List(Of String)).Select(Function(x) "<PropertyRef Name=""" & x & """ />"))).AppendLine()
