@@ -204,9 +204,202 @@ Namespace tsl5
                 SQLiteFunction.RegisterFunction(GetType(FuncionGETDATE))
                 SQLiteFunction.RegisterFunction(GetType(FuncionSYSDATETIME))
                 SQLiteFunction.RegisterFunction(GetType(FuncionCONNECTIONPROPERTY))
+                AddHandler SQLiteConnection.Changed, AddressOf ConexionCambiada
                 FuncionesRegistradas = True
             End SyncLock
         End Sub
+
+        ''' <summary>
+        ''' The server's table-valued functions: each is the SELECT that gives its rows, whose parameters are the
+        ''' function's arguments in the order they first appear (SQLite numbers them so).
+        ''' </summary>
+        Private Shared ReadOnly FuncionesTabla As New Dictionary(Of String, String) From {
+            {"FacturasColegiadoEntreFechas", "SELECT f.idFactura, f.NumeroFactura, f.RazonSocial, f.NIF, c.idColegiado, f.BaseImponible1, f.BaseImponible2, f.BaseImponible3, " &
+                "f.ImporteIVA1, f.ImporteIVA2, f.ImporteIVA3, f.TotalFactura, f.FechaFactura, f.FechaEmision FROM facturasemitidas f JOIN Colegiados c ON c.NIF = f.NIF " &
+                "WHERE f.FechaEmision BETWEEN @fechaIni AND @fechaFin AND f.NIF = @NIF"},
+            {"f_documentos_completos", "SELECT *, EstadoSOLDEREL AS EstadoCOAS, PendienteRevisionSOLDEREL AS PendienteRevisionCOAS, idTipoDocumentoSOLDEREL AS idTipoDocumentoCOAS " &
+                "FROM v_documentos_completos WHERE @PendienteCOAS IS NULL OR PendienteRevisionSOLDEREL = @PendienteCOAS"}}
+
+        Private Shared ReadOnly Modulos As New Dictionary(Of SQLiteConnection, List(Of SQLiteModule))
+
+        ''' <summary>
+        ''' When a connection opens, each table-valued function becomes a virtual table of its temp schema, which
+        ''' FROM Name(arguments) reaches; a database without the tables gets none. When it closes, its modules are
+        ''' disposed (left to the finalizer, they crash Mono).
+        ''' </summary>
+        Private Shared Sub ConexionCambiada(sender As Object, e As ConnectionEventArgs)
+            Dim cn = TryCast(sender, SQLiteConnection)
+            If cn Is Nothing Then Return
+            If e.EventType = SQLiteConnectionEventType.Opened Then
+                Dim l As New List(Of SQLiteModule)
+                For Each f In FuncionesTabla
+                    Dim m As New FuncionTabla(f.Key, f.Value, cn)
+                    l.Add(m)
+                    cn.CreateModule(m)
+                    Try
+                        Using cmd As New SQLiteCommand(String.Format("CREATE VIRTUAL TABLE temp.""{0}"" USING ""{0}""", f.Key), cn)
+                            cmd.ExecuteNonQuery()
+                        End Using
+                    Catch ex As SQLiteException When ex.ResultCode = SQLiteErrorCode.Error
+                    End Try
+                Next
+                SyncLock Modulos
+                    Modulos(cn) = l
+                End SyncLock
+            ElseIf e.EventType = SQLiteConnectionEventType.Closed Then
+                Dim l As List(Of SQLiteModule) = Nothing
+                SyncLock Modulos
+                    If Modulos.TryGetValue(cn, l) Then Modulos.Remove(cn)
+                End SyncLock
+                If l IsNot Nothing Then l.ForEach(Sub(m) m.Dispose())
+            End If
+        End Sub
+
+        ''' <summary>
+        ''' A table-valued function as a SQLite module: its columns are those of its SELECT, then one hidden column
+        ''' per argument, named "@argument" as no result column can be; FROM Name(a, b) makes them equality
+        ''' constraints, which BestIndex hands to Filter, which runs the SELECT with them.
+        ''' </summary>
+        Private Class FuncionTabla
+            Inherits SQLiteModuleNoop
+
+            Private ReadOnly Sql As String
+            Private ReadOnly Argumentos As String()
+            Private ReadOnly Conexion As SQLiteConnection  ' the callbacks' connection objects are bare handles that run no reader
+
+            Public Sub New(Nombre As String, Sql As String, Conexion As SQLiteConnection)
+                MyBase.New(Nombre)
+                Me.Sql = Sql
+                Me.Conexion = Conexion
+                Argumentos = Regex.Matches(Sql, "@\w+").Cast(Of Match).Select(Function(m) m.Value).Distinct.ToArray
+            End Sub
+
+            Private Class Tabla
+                Inherits SQLiteVirtualTable
+                Public Columnas As Integer
+                Public Sub New(Argumentos As String())
+                    MyBase.New(Argumentos)
+                End Sub
+            End Class
+
+            Private Class Cursor
+                Inherits SQLiteVirtualTableCursor
+                Public Filas As New List(Of Object())
+                Public Fila As Integer
+                Public Valores As Object()
+                Public Sub New(Tabla As SQLiteVirtualTable)
+                    MyBase.New(Tabla)
+                End Sub
+            End Class
+
+            Private Function Consulta(Valores As Object()) As SQLiteCommand
+                Dim cmd As New SQLiteCommand(Sql, Conexion)
+                For i = 0 To Argumentos.Length - 1
+                    cmd.Parameters.AddWithValue(Argumentos(i), Valores(i))
+                Next
+                Return cmd
+            End Function
+
+            Public Overrides Function Create(connection As SQLiteConnection, pClientData As IntPtr, arguments As String(), ByRef table As SQLiteVirtualTable, ByRef [error] As String) As SQLiteErrorCode
+                Dim columnas As New List(Of String)
+                Using cmd = Consulta(Argumentos.Select(Function(a) CObj(DBNull.Value)).ToArray), r = cmd.ExecuteReader(CommandBehavior.SchemaOnly)
+                    For i = 0 To r.FieldCount - 1
+                        columnas.Add(String.Format("""{0}"" {1}", r.GetName(i), r.GetDataTypeName(i)))
+                    Next
+                End Using
+                table = New Tabla(arguments) With {.Columnas = columnas.Count}
+                columnas.AddRange(Argumentos.Select(Function(a) String.Format("""{0}"" HIDDEN", a)))
+                Return DeclareTable(connection, "CREATE TABLE x(" & String.Join(", ", columnas) & ")", [error])
+            End Function
+
+            Public Overrides Function Connect(connection As SQLiteConnection, pClientData As IntPtr, arguments As String(), ByRef table As SQLiteVirtualTable, ByRef [error] As String) As SQLiteErrorCode
+                Return Create(connection, pClientData, arguments, table, [error])
+            End Function
+
+            ''' <summary>The first usable equality on each argument column goes to Filter; bit i of IndexNumber: argument i is given.</summary>
+            Public Overrides Function BestIndex(table As SQLiteVirtualTable, index As SQLiteIndex) As SQLiteErrorCode
+                Dim columnas = CType(table, Tabla).Columnas, n = 0
+                For a = 0 To Argumentos.Length - 1
+                    For i = 0 To index.Inputs.Constraints.Length - 1
+                        Dim c = index.Inputs.Constraints(i)
+                        If c.iColumn = columnas + a AndAlso c.usable <> 0 AndAlso c.op = SQLiteIndexConstraintOp.EqualTo Then
+                            n += 1
+                            index.Outputs.ConstraintUsages(i).argvIndex = n
+                            index.Outputs.ConstraintUsages(i).omit = 1
+                            index.Outputs.IndexNumber = index.Outputs.IndexNumber Or (1 << a)
+                            Exit For
+                        End If
+                    Next
+                Next
+                index.Outputs.EstimatedCost = 1
+                Return SQLiteErrorCode.Ok
+            End Function
+
+            Public Overrides Function Open(table As SQLiteVirtualTable, ByRef cursor As SQLiteVirtualTableCursor) As SQLiteErrorCode
+                cursor = New Cursor(table)
+                Return SQLiteErrorCode.Ok
+            End Function
+
+            Public Overrides Function Close(cursor As SQLiteVirtualTableCursor) As SQLiteErrorCode
+                cursor.Dispose()
+                Return SQLiteErrorCode.Ok
+            End Function
+
+            Public Overrides Function Filter(cursor As SQLiteVirtualTableCursor, indexNumber As Integer, indexString As String, values As SQLiteValue()) As SQLiteErrorCode
+                Dim c = CType(cursor, Cursor), k = 0
+                c.Valores = New Object(Argumentos.Length - 1) {}
+                For a = 0 To Argumentos.Length - 1
+                    c.Valores(a) = DBNull.Value
+                    If (indexNumber And (1 << a)) <> 0 Then c.Valores(a) = values(k).GetObject : k += 1
+                Next
+                c.Filas.Clear()
+                c.Fila = 0
+                Using cmd = Consulta(c.Valores), r = cmd.ExecuteReader
+                    While r.Read
+                        Dim fila(r.FieldCount - 1) As Object
+                        r.GetValues(fila)
+                        c.Filas.Add(fila)
+                    End While
+                End Using
+                Return SQLiteErrorCode.Ok
+            End Function
+
+            Public Overrides Function [Next](cursor As SQLiteVirtualTableCursor) As SQLiteErrorCode
+                CType(cursor, Cursor).Fila += 1
+                Return SQLiteErrorCode.Ok
+            End Function
+
+            Public Overrides Function Eof(cursor As SQLiteVirtualTableCursor) As Boolean
+                Dim c = CType(cursor, Cursor)
+                Return c.Fila >= c.Filas.Count
+            End Function
+
+            Public Overrides Function RowId(cursor As SQLiteVirtualTableCursor, ByRef rowId_ As Long) As SQLiteErrorCode
+                rowId_ = CType(cursor, Cursor).Fila
+                Return SQLiteErrorCode.Ok
+            End Function
+
+            ''' <summary>A value as SQLite stores it: dates as the provider's ISO 8601 text, Booleans as 0/1.</summary>
+            Public Overrides Function Column(cursor As SQLiteVirtualTableCursor, context As SQLiteContext, index As Integer) As SQLiteErrorCode
+                Dim c = CType(cursor, Cursor), columnas = CType(cursor.Table, Tabla).Columnas
+                Dim v = If(index < columnas, c.Filas(c.Fila)(index), c.Valores(index - columnas))
+                If v Is Nothing OrElse IsDBNull(v) Then
+                    context.SetNull()
+                ElseIf TypeOf v Is Date Then
+                    context.SetString(CDate(v).ToString("yyyy-MM-dd HH:mm:ss.FFFFFFF", Globalization.CultureInfo.InvariantCulture))
+                ElseIf TypeOf v Is Byte() Then
+                    context.SetBlob(CType(v, Byte()))
+                ElseIf TypeOf v Is String Then
+                    context.SetString(CStr(v))
+                ElseIf TypeOf v Is Double OrElse TypeOf v Is Single OrElse TypeOf v Is Decimal Then
+                    context.SetDouble(Convert.ToDouble(v))
+                Else
+                    context.SetInt64(Convert.ToInt64(v))
+                End If
+                Return SQLiteErrorCode.Ok
+            End Function
+
+        End Class
 
         <SQLiteFunction(Name:="GETDATE", Arguments:=0, FuncType:=FunctionType.Scalar)>
         Private Class FuncionGETDATE

@@ -293,6 +293,7 @@ Module Program
             s.AppendFormat("      <End Role=""{0}"" EntitySet=""{1}"" />", r.B.Rol, r.B.Tipo.Name).AppendLine()
             s.AppendLine("    </AssociationSet>")
         Next
+        s.Append(ImportacionesCsdl())
         s.AppendLine("  </EntityContainer>")
         For Each t In Entidades
             s.AppendFormat("  <EntityType Name=""{0}"">", t.Name).AppendLine()
@@ -415,6 +416,7 @@ Module Program
             s.AppendLine("    </ReferentialConstraint>")
             s.AppendLine("  </Association>")
         Next
+        s.Append(FuncionesSsdl())
         s.AppendLine("</Schema>")
         Return s.ToString()
     End Function
@@ -460,6 +462,7 @@ Module Program
             End If
             s.AppendLine("    </AssociationSetMapping>")
         Next
+        s.Append(ImportacionesMsl())
         s.AppendLine("  </EntityContainerMapping>")
         s.AppendLine("</Mapping>")
         Return s.ToString()
@@ -495,5 +498,123 @@ Module Program
             crea(r.Nombre, Enlace(r), r.ColsA.Concat(r.ColsB).ToList())
         Next
         Return s.ToString().Replace(vbCrLf, vbLf)
+    End Function
+
+    ' ---------- function imports (J24) ----------
+
+    Class Importacion
+        Public Nombre As String                       ' the import, named as its wrapper
+        Public Procedimiento As String                ' the store function: the name without its number
+        Public Parametros As List(Of String())        ' {name as the wrapper's ObjectParameter, conceptual type, store type}
+        Public Filas As Type                          ' complex type of the rows; Nothing where the wrapper returns a row count
+        Public Componible As Boolean                  ' a table-valued function (EdmFunction)
+    End Class
+
+    ReadOnly Meses As String() = {"Enero", "Febrero", "Marzo", "Abril", "Mayo", "Junio", "Julio", "Agosto", "Septiembre", "Octubre", "Noviembre", "Diciembre"}
+
+    ' The context's procedure and function wrappers: its methods that call ExecuteFunction or carry EdmFunction.
+    Function Importaciones() As List(Of Importacion)
+        Dim ctx = Entidades(0).Assembly.GetType(Entidades(0).Namespace & "." & Contenedor)
+        Dim l As New List(Of Importacion)
+        For Each m In ctx.GetMethods(BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.DeclaredOnly).OrderBy(Function(x) x.Name, StringComparer.Ordinal)
+            Dim il = CodigoIl(m), f = m.GetCustomAttribute(Of EdmFunctionAttribute)()
+            If f Is Nothing AndAlso Not il.Contains("ExecuteFunction") Then Continue For
+            l.Add(New Importacion With {.Nombre = m.Name, .Procedimiento = RegularExpressions.Regex.Replace(m.Name, "\d+$", ""), .Componible = f IsNot Nothing,
+                  .Filas = If(m.ReturnType.IsGenericType, m.ReturnType.GetGenericArguments()(0), Nothing),
+                  .Parametros = m.GetParameters().Select(Function(p) New String() {il.First(Function(x) String.Equals(x, p.Name, StringComparison.OrdinalIgnoreCase))}.Concat(Tipos(p.ParameterType)).ToArray()).ToList()})
+        Next
+        Return l
+    End Function
+
+    ' The strings (ldstr) and the names of the methods called (call, callvirt) in a method's IL. A byte that only
+    ' looks like one of those opcodes resolves to nothing, or to a text that is not asked for.
+    Function CodigoIl(m As MethodInfo) As List(Of String)
+        Dim b = m.GetMethodBody().GetILAsByteArray(), l As New List(Of String)
+        For i = 0 To b.Length - 5
+            Try
+                If b(i) = &H72 Then l.Add(m.Module.ResolveString(BitConverter.ToInt32(b, i + 1)))
+                If b(i) = &H28 OrElse b(i) = &H6F Then l.Add(m.Module.ResolveMethod(BitConverter.ToInt32(b, i + 1)).Name)
+            Catch ex As ArgumentException
+            End Try
+        Next
+        Return l
+    End Function
+
+    ' The body of each procedure on the SQLite stand-in, written from its name, parameters, result and tables.
+    ' A diagram's owner, when none is given, is principal 1: the database owner (dbo), the one user of a file database.
+    Function Cuerpo(procedimiento As String) As String
+        Dim donde = " WHERE name = @diagramname AND principal_id = IFNULL(@owner_id, 1)"
+        Select Case procedimiento
+            Case "sp_creatediagram"
+                Return "INSERT INTO sysdiagrams (name, principal_id, version, definition) SELECT @diagramname, IFNULL(@owner_id, 1), @version, @definition WHERE NOT EXISTS (SELECT 1 FROM sysdiagrams" & donde & ")"
+            Case "sp_alterdiagram" : Return "UPDATE sysdiagrams SET version = IFNULL(@version, version), definition = @definition" & donde
+            Case "sp_dropdiagram" : Return "DELETE FROM sysdiagrams" & donde
+            Case "sp_renamediagram"
+                Return "UPDATE sysdiagrams SET name = @new_diagramname" & donde & " AND NOT EXISTS (SELECT 1 FROM sysdiagrams" & donde.Replace("@diagramname", "@new_diagramname") & ")"
+            Case "sp_helpdiagramdefinition" : Return "SELECT version, definition FROM sysdiagrams" & donde
+            Case "sp_helpdiagrams"
+                Return "SELECT (SELECT replace(replace(file, rtrim(file, replace(file, '/', '')), ''), '.db', '') FROM pragma_database_list WHERE name = 'main') AS Database, name AS Name, diagram_id AS ID, " &
+                       "CASE principal_id WHEN 1 THEN 'dbo' END AS Owner, principal_id AS OwnerID FROM sysdiagrams WHERE (@diagramname IS NULL OR name = @diagramname) AND (@owner_id IS NULL OR principal_id = @owner_id) ORDER BY Owner, Name"
+            Case "sp_upgraddiagrams" : Return "SELECT 0"  ' no diagrams of an older version (dtproperties) to upgrade
+            Case "ActualizaCuenta"
+                Dim mes = Function(lado As String, i As Integer) String.Format("{0}{1} = {0}{1} + CASE CAST(strftime('%m', @Fecha) AS INTEGER) WHEN {2} THEN IFNULL(@Factor * @Importe{0}, 0) ELSE 0 END", lado, Meses(i), i + 1)
+                Return "UPDATE cuentas SET " & String.Join(", ", Enumerable.Range(0, 12).SelectMany(Function(i) {mes("Debe", i), mes("Haber", i)})) &
+                       ", TotalDebe = TotalDebe + IFNULL(@Factor * @ImporteDebe, 0), TotalHaber = TotalHaber + IFNULL(@Factor * @ImporteHaber, 0) WHERE idCuenta = @idCta"
+            Case "ActualizaPresupuestoCI_NoUtilizada", "ActualizaPresupuestoCuenta_NoUtilizada"
+                Return "UPDATE cuentas SET " & String.Join(", ", Meses.Select(Function(m) String.Format("Presupuesto{0} = @Presupuesto{0} * @Factor", m))) & " WHERE idCuenta = @idCta"
+            Case "TruncarReducirLog" : Return "PRAGMA wal_checkpoint(TRUNCATE)"  ' the log of a SQLite file is its WAL
+        End Select
+        Throw New NotSupportedException("no body for the procedure " & procedimiento)
+    End Function
+
+    Function ImportacionesCsdl() As String
+        Dim s As New StringBuilder
+        For Each i In Importaciones()
+            s.AppendFormat("    <FunctionImport Name=""{0}""{1}{2}>", i.Nombre, If(i.Filas Is Nothing, "", String.Format(" ReturnType=""Collection({0}.{1})""", Ns, i.Filas.Name)),
+                           If(i.Componible, " IsComposable=""true""", "")).AppendLine()
+            For Each p In i.Parametros
+                s.AppendFormat("      <Parameter Name=""{0}"" Mode=""In"" Type=""{1}"" />", p(0), p(1)).AppendLine()
+            Next
+            s.AppendLine("    </FunctionImport>")
+        Next
+        Return s.ToString()
+    End Function
+
+    Function FuncionesSsdl() As String  ' one store function per distinct procedure
+        Dim s As New StringBuilder
+        For Each i In Importaciones().GroupBy(Function(x) x.Procedimiento).Select(Function(g) g.First())
+            s.AppendFormat("  <Function Name=""{0}"" IsComposable=""{1}"" BuiltIn=""false"" Aggregate=""false"" NiladicFunction=""false"" ParameterTypeSemantics=""AllowImplicitConversion"">",
+                           i.Procedimiento, i.Componible.ToString().ToLower()).AppendLine()
+            If i.Componible Then  ' the stand-in's SQLite module of the same name (stubs/tsl5.vb) gives the rows
+                s.AppendLine("    <ReturnType><CollectionType><RowType>")
+                For Each p In Escalares(i.Filas)
+                    s.AppendFormat("      <Property Name=""{0}"" Type=""{1}"" Nullable=""{2}"" />", p.Name, Tipos(p.PropertyType)(1), Anulable(p).ToString().ToLower()).AppendLine()
+                Next
+                s.AppendLine("    </RowType></CollectionType></ReturnType>")
+            Else
+                s.AppendFormat("    <CommandText>{0}</CommandText>", Security.SecurityElement.Escape(Cuerpo(i.Procedimiento))).AppendLine()
+            End If
+            For Each p In i.Parametros
+                s.AppendFormat("    <Parameter Name=""{0}"" Type=""{1}"" Mode=""In"" />", p(0), p(2)).AppendLine()
+            Next
+            s.AppendLine("  </Function>")
+        Next
+        Return s.ToString()
+    End Function
+
+    Function ImportacionesMsl() As String
+        Dim s As New StringBuilder
+        For Each i In Importaciones()
+            s.AppendFormat("    <FunctionImportMapping FunctionImportName=""{0}"" FunctionName=""{1}.{2}"">", i.Nombre, NsAlmacen, i.Procedimiento).AppendLine()
+            If i.Filas IsNot Nothing Then
+                s.AppendFormat("      <ResultMapping><ComplexTypeMapping TypeName=""{0}.{1}"">", Ns, i.Filas.Name).AppendLine()
+                For Each p In Escalares(i.Filas)
+                    s.AppendFormat("        <ScalarProperty Name=""{0}"" ColumnName=""{0}"" />", p.Name).AppendLine()
+                Next
+                s.AppendLine("      </ComplexTypeMapping></ResultMapping>")
+            End If
+            s.AppendLine("    </FunctionImportMapping>")
+        Next
+        Return s.ToString()
     End Function
 End Module
