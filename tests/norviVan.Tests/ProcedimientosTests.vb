@@ -31,6 +31,22 @@ Public Class ProcedimientosTests
     End Sub
 
     <Fact>
+    Public Sub TruncarReducirLogVaciaElLogDentroDeLaTransaccionDeEntityFramework()
+        Using bd = BaseDatos.NuevoContexto()
+            bd.CommandTimeout = 5
+            bd.Connection.Open()
+            bd.ExecuteStoreQuery(Of String)("PRAGMA journal_mode=WAL").ToList()
+            bd.AddToColegiados(New Colegiados With {.NIF = "11111111H", .NumeroColegiado = "1", .RazonSocial = "Ana"})
+            bd.SaveChanges()
+            Dim wal As New FileInfo(Path.Combine(Utilidades.ObtieneCBD().Servidor, "BRISATRA.db-wal"))
+            Assert.NotEqual(0L, wal.Length)
+            bd.TruncarReducirLog("BRISATRA", "BRISATRA_log")
+            wal.Refresh()
+            Assert.Equal(0L, wal.Length)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub FacturasDeUnColegiadoEntreFechasSeComponenConUnWhere()
         Using bd = BaseDatos.NuevoContexto()
             bd.AddToColegiados(New Colegiados With {.NIF = "11111111H", .NumeroColegiado = "1", .RazonSocial = "Ana"})

@@ -776,7 +776,9 @@ FROM ""Colegiados"""}}
                        ", TotalDebe = TotalDebe + IFNULL(@Factor * @ImporteDebe, 0), TotalHaber = TotalHaber + IFNULL(@Factor * @ImporteHaber, 0) WHERE idCuenta = @idCta"
             Case "ActualizaPresupuestoCI_NoUtilizada", "ActualizaPresupuestoCuenta_NoUtilizada"
                 Return "UPDATE cuentas SET " & String.Join(", ", Meses.Select(Function(m) String.Format("Presupuesto{0} = @Presupuesto{0} * @Factor", m))) & " WHERE idCuenta = @idCta"
-            Case "TruncarReducirLog" : Return "PRAGMA wal_checkpoint(TRUNCATE)"  ' the log of a SQLite file is its WAL
+            ' The log of a SQLite file is its WAL. SQLite checkpoints outside a transaction only, and Entity Framework 6 runs a
+            ' function import in one (EnsureTransactionsForFunctionsAndCommands): that one, empty, is ended first and begun again.
+            Case "TruncarReducirLog" : Return "COMMIT; PRAGMA wal_checkpoint(TRUNCATE); BEGIN"
         End Select
         Throw New NotSupportedException("no body for the procedure " & procedimiento)
     End Function
