@@ -237,6 +237,7 @@ FROM ""Colegiados"""}}
     Dim Entidades As New List(Of Type)
     Dim Complejos As New List(Of Type)
     Dim Relaciones As New List(Of Relacion)
+    Dim Importadas As List(Of Importacion)
     Dim DirDll As String
 
     Function Main(args As String()) As Integer
@@ -264,6 +265,7 @@ FROM ""Colegiados"""}}
             If ct IsNot Nothing Then Complejos.Add(t) : Comprueba(t, ct.NamespaceName, ct.Name)
         Next
         If Not LeeRelaciones() Then Return 2
+        Importadas = Importaciones()
         Dim src = args(1)
         Escribe(Path.Combine(src, "BRISATRA.Relaciones.vb"), Atributos())
         Escribe(Path.Combine(src, "BRISATRA.csdl"), Csdl())
@@ -570,7 +572,7 @@ FROM ""Colegiados"""}}
         For Each r In Relaciones
             Dim ka = Claves(r.A.Tipo).Select(Function(p) p.Name).ToList()
             If r.Fk IsNot Nothing Then
-                l.Add(New Object() {r.Nombre, r.A.Tipo.Name, ka, r.B.Tipo.Name, New List(Of String) From {r.Fk.Name}, Anulable(r.Fk), If(EnClavePropia.Contains(r.Nombre), "0..1", "*")})
+                l.Add(New Object() {r.Nombre, r.A.Tipo.Name, ka, r.B.Tipo.Name, New List(Of String) From {r.Fk.Name}, Anulable(r.Fk), Mult(r.B.Mult)})
             ElseIf Not r.MuchosAMuchos Then
                 l.Add(New Object() {r.Nombre, r.A.Tipo.Name, ka, r.B.Tipo.Name, r.ColsA, True})
             Else
@@ -785,7 +787,7 @@ FROM ""Colegiados"""}}
 
     Function ImportacionesCsdl() As String
         Dim s As New StringBuilder
-        For Each i In Importaciones()
+        For Each i In Importadas
             s.AppendFormat("    <FunctionImport Name=""{0}""{1}{2}>", i.Nombre, If(i.Filas Is Nothing, "", String.Format(" ReturnType=""Collection({0}.{1})""", Ns, i.Filas.Name)),
                            If(i.Componible, " IsComposable=""true""", "")).AppendLine()
             For Each p In i.Parametros
@@ -798,7 +800,7 @@ FROM ""Colegiados"""}}
 
     Function FuncionesSsdl() As String  ' one store function per distinct procedure
         Dim s As New StringBuilder
-        For Each i In Importaciones().GroupBy(Function(x) x.Procedimiento).Select(Function(g) g.First())
+        For Each i In Importadas.GroupBy(Function(x) x.Procedimiento).Select(Function(g) g.First())
             s.AppendFormat("  <Function Name=""{0}"" IsComposable=""{1}"" BuiltIn=""false"" Aggregate=""false"" NiladicFunction=""false"" ParameterTypeSemantics=""AllowImplicitConversion"">",
                            i.Procedimiento, i.Componible.ToString().ToLower()).AppendLine()
             If i.Componible Then  ' the stand-in's SQLite module of the same name (stubs/tsl5.vb) gives the rows
@@ -820,7 +822,7 @@ FROM ""Colegiados"""}}
 
     Function ImportacionesMsl() As String
         Dim s As New StringBuilder
-        For Each i In Importaciones()
+        For Each i In Importadas
             s.AppendFormat("    <FunctionImportMapping FunctionImportName=""{0}"" FunctionName=""{1}.{2}"">", i.Nombre, NsAlmacen, i.Procedimiento).AppendLine()
             If i.Filas IsNot Nothing Then
                 s.AppendFormat("      <ResultMapping><ComplexTypeMapping TypeName=""{0}.{1}"">", Ns, i.Filas.Name).AppendLine()
