@@ -81,14 +81,14 @@ Partial Class ArqInter
 
             Dim VE As FicherosColegiados = Nothing
 
-            ' Matches any file already transferred (FechaTraspasoAHP set) where this colegiado
-            ' appears as a signer with HaFirmado. With Option Strict Off the Boolean result
+            ' Takes the most recently transferred file (FechaTraspasoAHP set) and checks that this
+            ' colegiado appears there as a signer with HaFirmado. With Option Strict Off the Boolean result
             ' becomes the text "True" or "False".
             VE = (From x In Me.Documentos.FicherosColegiados
-                  Where (x.FechaTraspasoAHP.HasValue _
-                      And (From y In x.Firmantes Where y.idColegiado = Me.idColegiado And y.HaFirmado).Any)).FirstOrDefault
+                  Where x.FechaTraspasoAHP.HasValue
+                  Order By x.FechaTraspasoAHP Descending).FirstOrDefault
 
-            Return VE IsNot Nothing
+            Return VE IsNot Nothing AndAlso (From y In VE.Firmantes Where y.idColegiado = Me.idColegiado And y.HaFirmado).Any
 
         End Get
     End Property
