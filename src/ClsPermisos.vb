@@ -22,7 +22,7 @@ Public Class PermisosPublicacionesWeb
     Public Shared Function CompruebaListadoPermisos() As List(Of PermisosPublicacionesWeb)
         Try
             SyncLock osync
-                Dim _contexto As BRISATRAEntities = Utilidades.NuevoContextoBRISATRA(False, Nothing, Nothing)
+                Using _contexto As BRISATRAEntities = Utilidades.NuevoContextoBRISATRA(False, Nothing, Nothing)
                 ' Rows with an empty URL or no Permisos are skipped; the query runs when the For
                 ' Each starts.
                 Dim _resultado = From x In _contexto.PublicacionesWeb Where x.URL IsNot Nothing AndAlso x.URL <> "" AndAlso x.Permisos IsNot Nothing Select x.URL, x.Permisos, x.RequiereAltaSiColegiado
@@ -37,6 +37,7 @@ Public Class PermisosPublicacionesWeb
                                  )
                 Next
                 Return _listado
+                End Using
             End SyncLock
         Catch ex As Exception
             ' The message stays the same and the original exception becomes InnerException.
@@ -129,11 +130,12 @@ Public Class PermisosPorId
     Public Shared Function CompruebaListadoPermisosPorId() As List(Of PermisosPorId)
         Try
             SyncLock osync
-                Dim _contexto As BRISATRAEntities = Utilidades.NuevoContextoBRISATRA(False, Nothing, Nothing)
+                Using _contexto As BRISATRAEntities = Utilidades.NuevoContextoBRISATRA(False, Nothing, Nothing)
                 ' ToList runs the query first, so CStr and indexing happen in memory.
                 Dim _resultado = (From x In _contexto.PublicacionesWeb Where x.Permisos IsNot Nothing Select id = x.idPublicacionWeb, Permiso = x.Permisos, RequiereAltaColegiado = x.RequiereAltaSiColegiado).ToList
                 Dim _listado As List(Of PermisosPorId) = (From x In _resultado Select New PermisosPorId With {.id = CStr(x.id), .Permiso = x.Permiso(0), .RequiereAltaColegiado = x.RequiereAltaColegiado}).ToList
                 Return _listado
+                End Using
             End SyncLock
         Catch ex As Exception
             Throw New Exception(ex.Message, ex)
