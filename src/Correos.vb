@@ -984,10 +984,10 @@ Partial Public Class Correos
 
             Dim itmFicheroCapturaPantalla As New Ficheros
             With itmFicheroCapturaPantalla
-                ' "hh" is the 12-hour clock with no AM/PM marker, so 01:05:09 and 13:05:09 both
-                ' give "010509" for the time part. The extension is always ".jpg", whatever format
+                ' "HH" is the 24-hour clock, so 01:05:09 and 13:05:09 give "010509" and "130509"
+                ' for the time part. The extension is always ".jpg", whatever format
                 ' the bytes are in.
-                .NombreFichero = "CapturaPantallaError_" & Now.ToString("yyyyMMddhhmmss") & ".jpg"
+                .NombreFichero = "CapturaPantallaError_" & Now.ToString("yyyyMMddHHmmss") & ".jpg"
                 .Fichero = CapturaPantallaError
                 .idTipo = idTipoFicheroCapturaPantalla
             End With
@@ -1043,7 +1043,7 @@ Partial Public Class Correos
 
             Dim itmFicheroCapturaPantalla As New Ficheros
             With itmFicheroCapturaPantalla
-                .NombreFichero = "CapturaPantallaError_" & Now.ToString("yyyyMMddhhmmss") & ".jpg"
+                .NombreFichero = "CapturaPantallaError_" & Now.ToString("yyyyMMddHHmmss") & ".jpg"
                 .Fichero = CapturaPantallaError
                 .idTipo = idTipoFicheroCapturaPantalla
             End With
