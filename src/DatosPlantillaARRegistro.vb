@@ -44,9 +44,9 @@ Public Class DatosPlantillaARRegistro
             If MunicipioFactura <> "" Then
                 If ProvinciaFactura <> MunicipioFactura Then
                     ' The outer Trim drops the leading space left by an empty postal code.
-                    Return (CodigoPostalFactura.Trim & " " & MunicipioFactura & " (" & ProvinciaFactura & ")").Trim
+                    Return (If(CodigoPostalFactura, "").Trim & " " & MunicipioFactura & " (" & ProvinciaFactura & ")").Trim
                 Else
-                    Return (CodigoPostalFactura.Trim & " " & MunicipioFactura).Trim
+                    Return (If(CodigoPostalFactura, "").Trim & " " & MunicipioFactura).Trim
                 End If
             Else
                 Return ""
