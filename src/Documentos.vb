@@ -1504,13 +1504,14 @@ Public Class Documentos
     Private _FicherosDelDocumento As List(Of FicheroDocumento)
     Public Property FicherosDelDocumento As List(Of FicheroDocumento)
         Get
-            ' Any exception in the getter returns Nothing, including one from reading a navigation
-            ' property that is not loaded. Because the cache stays Nothing after a failure, the
-            ' next read tries again.
+            ' An exception in the getter, such as one from deserializing Estructura, returns
+            ' Nothing. Because the cache stays Nothing after a failure, the next read tries again.
             Try
-                Select Case CType(TiposDocumentos.Clase, TiposDocumentos.ClaseTipoDocumentoEnum)
-                    Case TiposDocumentos.ClaseTipoDocumentoEnum.ADHESION_GUMA
-                End Select
+                If TiposDocumentos IsNot Nothing Then
+                    Select Case CType(TiposDocumentos.Clase, TiposDocumentos.ClaseTipoDocumentoEnum)
+                        Case TiposDocumentos.ClaseTipoDocumentoEnum.ADHESION_GUMA
+                    End Select
+                End If
 
                 ' With an empty Estructura the cache is never filled, and the getter keeps
                 ' returning Nothing.
