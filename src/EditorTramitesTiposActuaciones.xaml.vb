@@ -108,6 +108,6 @@ Partial Public Class EditorTramitesTiposActuaciones
 
         ' The filter is replaced on every selection change and compares against the row captured
         ' above.
-        usercontrolTiposActTramitesSiguientes.udcsiguiente.FiltroControlada = Function(s) s.idTipoActuacionSiguiente = currenttramitesdocs.idTipoActuacion
+        usercontrolTiposActTramitesSiguientes.udcsiguiente.FiltroControlada = Function(s) currenttramitesdocs IsNot Nothing AndAlso s.idTipoActuacionSiguiente = currenttramitesdocs.idTipoActuacion
     End Sub
 End Class
