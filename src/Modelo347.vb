@@ -9,8 +9,9 @@ Public Class Modelo347
   ''' </summary>
   Public Shared Sub GeneraFichero347(ByVal bd As BRISATRAEntities, ByVal NombreFichero As String, ByVal Ejercicio As Integer)
 
+    Dim sw As IO.StreamWriter = Nothing
     Try
-      Dim sw = IO.File.CreateText(NombreFichero)
+      sw = IO.File.CreateText(NombreFichero)
 
       ' The range runs from 1 January to 31 December of Ejercicio, and both ends are included, up
       ' to the last instant of 31 December.
@@ -398,6 +399,8 @@ Public Class Modelo347
       ' Any failure is rethrown with the same message, and the original exception is kept as the
       ' inner exception.
       Throw New Exception(ex.Message, ex)
+    Finally
+      If sw IsNot Nothing Then sw.Dispose()
     End Try
   End Sub
   ''' <summary>
