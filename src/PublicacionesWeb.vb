@@ -751,9 +751,9 @@ Public Class PublicacionesWeb
                     ' children of one parent collapse into a single entry.
                     If li.TiposCategoriasPublicacionesWeb.idCategoriaPadre IsNot Nothing Then de = li.TiposCategoriasPublicacionesWeb.TiposCategoriasPublicacionesWeb2.Descripcion
                     ' Every entry in cats ends with a comma, so the check looks for the
-                    ' description followed by a comma. The first occurrence decides the position
-                    ' in the list.
-                    If Not cats.Contains(de & ",") Then cats &= de & ","
+                    ' description between commas, with a comma put in front of cats. The first
+                    ' occurrence decides the position in the list.
+                    If Not ("," & cats).Contains("," & de & ",") Then cats &= de & ","
                 Next
                 ' The collection may be non-empty while no category is visible. In that case cats
                 ' stays "" and only the title is returned.
@@ -781,7 +781,7 @@ Public Class PublicacionesWeb
                 For Each li As CategoriaPublicacionesWeb In lst
                     Dim de As String = li.TiposCategoriasPublicacionesWeb.Descripcion
                     If li.TiposCategoriasPublicacionesWeb.idCategoriaPadre IsNot Nothing Then de = li.TiposCategoriasPublicacionesWeb.TiposCategoriasPublicacionesWeb2.Descripcion
-                    If Not cats.Contains(de & ",") Then cats &= de & ","
+                    If Not ("," & cats).Contains("," & de & ",") Then cats &= de & ","
                 Next
                 If cats = "" Then
                     ' cats is "" here, so this returns the empty string, the same result as having
