@@ -1226,7 +1226,7 @@ Public Class RegistroEntrada
             If m.Count > 0 Then
                 ' A separate context is needed because querying bd itself would return the tracked
                 ' instance with its pending edits, not the stored row.
-                Dim bd2 As BRISATRAEntities = Utilidades.NuevaConexion(False, False, Nothing)
+                Using bd2 As BRISATRAEntities = Utilidades.NuevaConexion(False, False, Nothing)
                 For Each entrada As System.Data.Entity.Core.Objects.ObjectStateEntry In m
                     Dim r As RegistroEntrada = CType(entrada.Entity, RegistroEntrada)
                     Dim tmp As RegistroEntrada
@@ -1243,6 +1243,7 @@ Public Class RegistroEntrada
                     Logs.GeneraLog(bd2, "DESTINATARIOSRE", tmp.idRegistroEntrada, l, "REGISTRO_COMPLETO", tsl5.Utilidades.Serializar(tmp.DestinatariosRegEnt.ToList), False)
                     Logs.GeneraLog(bd2, "ARCHIVOSADJUNTOSRE", tmp.idRegistroEntrada, l, "REGISTRO_COMPLETO", tsl5.Utilidades.Serializar(tmp.archivosadjuntosre.ToList), False)
                 Next
+                End Using
             End If
         Catch ex As Exception
             ' No exception leaves this method. Exceptions matching "ERROR_GENERICO.*" are dropped
