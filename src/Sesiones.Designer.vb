@@ -201,6 +201,7 @@ Public Class Sesiones
             End If
         Catch ex As Exception
             Debug.WriteLine(ex.Message)
+            Throw
         End Try
     End Sub
 
@@ -270,7 +271,7 @@ Public Class Sesiones
             Dim idRegistroBloqueado As Integer = uc.idRegistroAplicacionActual.Split(".")(1)
             Dim bdc As BRISATRAEntities = NuevaConexion(bdSOLDEREL, False)
             Dim bloqs As List(Of Bloqueos) = bdc.Bloqueos.Where(Function(x) x.idRegistroBloqueado = idRegistroBloqueado AndAlso x.Aplicacion = apl).OrderByDescending(Function(x) x.VersionBloqueada).ToList
-            Dim oBloqPropioBD As Bloqueos = bloqs.FirstOrDefault
+            Dim oBloqPropioBD As Bloqueos = bloqs.FirstOrDefault(Function(x) x.idSesion = Utilidades.idSesion)
             'Ojo que vamos ordenador de mayor a menor. Por tanto el mio es el del final
             Dim VersionDelOtroBloqueo As Bloqueos = bloqs.Where(Function(x) x.idSesion <> Utilidades.idSesion).FirstOrDefault
             If oBloqPropioBD Is Nothing Then 'versión local no coincide con versión BD
