@@ -1682,10 +1682,10 @@ Public Class Sociedades
                             ' A linked Colegiados row takes precedence. Otherwise the name comes
                             ' from Entidades, which must then be set or the next line throws.
                             If Administrador.Colegiados IsNot Nothing Then
-                                ' RazonSocial is placed between the tags exactly as stored.
-                                RS &= "<p>" & Administrador.Colegiados.RazonSocial & "</p>"
+                                ' RazonSocial is HTML-encoded before it is placed between the tags.
+                                RS &= "<p>" & System.Net.WebUtility.HtmlEncode(Administrador.Colegiados.RazonSocial) & "</p>"
                             Else
-                                RS &= "<p>" & Administrador.Entidades.RazonSocial & "</p>"
+                                RS &= "<p>" & System.Net.WebUtility.HtmlEncode(Administrador.Entidades.RazonSocial) & "</p>"
                             End If
 
 
