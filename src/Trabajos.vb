@@ -310,7 +310,7 @@ Partial Public Class Trabajos
     ''' </summary>
     Public Shared Function ObtieneNumeroExpedienteRegistro() As String
         Dim resuelto As String
-        Dim contexto As BRISATRAEntities = Utilidades.NuevaConexion(False, False, Nothing)
+        Using contexto As BRISATRAEntities = Utilidades.NuevaConexion(False, False, Nothing)
         Dim inicioregistro = String.Concat("R", Today.Year Mod 100, "/")
         Dim registroactual = contexto.Trabajos.Where(Function(x) x.NumeroExpediente IsNot Nothing AndAlso x.idTipoActuacion = TipoActuacionEnum.REGISTRO AndAlso x.NumeroExpediente.StartsWith(inicioregistro)).OrderByDescending(Function(x) x.NumeroExpediente).FirstOrDefault
         If registroactual Is Nothing Then
@@ -319,6 +319,7 @@ Partial Public Class Trabajos
             ' The part after "/" must parse as an integer, or CInt throws.
             resuelto = String.Concat(inicioregistro, (CInt(registroactual.NumeroExpediente.Split("/")(1)) + 1).ToString.PadLeft(5, "0"))
         End If
+        End Using
 
         Return resuelto
     End Function
