@@ -42,9 +42,9 @@ Public Class TrabajosLOD
         Select Case Estado
             Case EstadoLODEnum.PENDIENTE_COMUNICACIÓN_CSCAE
                 q = q.Where(Function(x) x.FechaRealizacion.HasValue = False)
-            ' Only FechaConfirmacion is checked, so records not yet communicated also appear here.
+            ' Only records already communicated and not yet confirmed appear here.
             Case EstadoLODEnum.PENDIENTE_CONFIRMACIÓN_CSCAE
-                q = q.Where(Function(x) x.FechaConfirmacion.HasValue = False)
+                q = q.Where(Function(x) x.FechaRealizacion.HasValue AndAlso x.FechaConfirmacion.HasValue = False)
             Case EstadoLODEnum.CONFIRMADO_POR_CSCAE
                 q = q.Where(Function(x) x.FechaConfirmacion.HasValue)
             ' Any other value applies no state filter and returns every record.

@@ -305,7 +305,7 @@ Public Class BusquedasTests
         Dim lod1 = bd.gestionesdocumentos.Single(Function(x) x.TipoGestion = 2 AndAlso x.idDocumento = d1.idDocumento).idGestion
         Dim lod2 = bd.gestionesdocumentos.Single(Function(x) x.TipoGestion = 2 AndAlso x.idDocumento = d2.idDocumento).idGestion
         Assert.Equal(lod1.ToString, LOD(TrabajosLOD.EstadoLODEnum.PENDIENTE_COMUNICACIÓN_CSCAE))
-        Assert.Equal(lod1 & "," & lod2, LOD(TrabajosLOD.EstadoLODEnum.PENDIENTE_CONFIRMACIÓN_CSCAE))
+        Assert.Equal(lod2.ToString, LOD(TrabajosLOD.EstadoLODEnum.PENDIENTE_CONFIRMACIÓN_CSCAE))
         Dim r = TrabajosLOD.ObtieneTrabajosLOD(bd, TrabajosLOD.EstadoLODEnum.PENDIENTE_COMUNICACIÓN_CSCAE).Single
         Assert.Equal("24/000123", r.NumeroExpediente)
         Assert.Equal("Promociones Sur SL", r.Promotores)
