@@ -157,6 +157,7 @@ Public Class Utilidades
     ''' </summary>
     Public Shared Function AhoraSqlServer(Optional bd As BRISATRAEntities = Nothing) As Date
         Dim Fecha As DateTime
+        Dim propio As Boolean = bd Is Nothing
 
         Try
             If bd Is Nothing Then
@@ -166,6 +167,8 @@ Public Class Utilidades
             Return Fecha
         Catch ex As Exception
             Return Now
+        Finally
+            If propio AndAlso bd IsNot Nothing Then bd.Dispose()
         End Try
     End Function
 
@@ -477,9 +480,11 @@ Public Class Utilidades
     Public Shared Sub GeneraRegistroCorreoExcepcionSinErrores(bd As BRISATRAEntities,
                                                ex As Exception,
                                               Rutina As String)
+        Dim propio As Boolean = False
         Try
             If Not PKICOAS.TSException.Es(ex, "ERROR_SIMPLE.*") Then
                 bd = NuevaConexion()
+                propio = True
                 Dim cuerpo As String = "Error en " & Rutina
                 Dim excepcion As String = "Tipo excepción: " & ex.ToString & vbCrLf
                 Dim se As Exception = ex
@@ -496,6 +501,8 @@ Public Class Utilidades
                 Correos.CreaRegistroEmail(bd, cuenta, "alertas@soporte.example", "Mensaje Automático. Error en " & Rutina, cuerpo)
             End If
         Catch
+        Finally
+            If propio AndAlso bd IsNot Nothing Then bd.Dispose()
         End Try
     End Sub
     ''' <summary>
@@ -507,10 +514,12 @@ Public Class Utilidades
                                                     Rutina As String,
                                                     Optional FicheroImagen() As Byte = Nothing,
                                                     Optional ProgramaOrigen As String = "")
+        Dim propio As Boolean = False
         Try
             If Not PKICOAS.TSException.Es(ex, "ERROR_SIMPLE.*") Then
                 If bd Is Nothing Then
                     bd = NuevaConexion()
+                    propio = True
                 End If
                 Dim cuerpo As String
                 If ProgramaOrigen = "" Then
@@ -538,12 +547,14 @@ Public Class Utilidades
                 End If
 
                 Dim cuenta = (From c In bd.cuentascorreo Where c.Codigo = "DEFECTO").First
-                Correos.CreaRegistroEmailAdjuntoByteArray(bd, cuenta, "alertas@soporte.example", "Mensaje Automático. Error en " & Rutina, cuerpo, FicheroImagen, "CapturaError-" & Now.ToString("yyyyMMddhhmmss") & ".jpg", "Error en GestionSOLDEREL")
+                Correos.CreaRegistroEmailAdjuntoByteArray(bd, cuenta, "alertas@soporte.example", "Mensaje Automático. Error en " & Rutina, cuerpo, FicheroImagen, "CapturaError-" & Now.ToString("yyyyMMddHHmmss") & ".jpg", "Error en GestionSOLDEREL")
             End If
 
         Catch ex2 As Exception
             ' The catch writes the original exception's message, not the one raised while logging.
             Debug.WriteLine(ex.Message & "  en GeneraRegistroCorreoExcepcion")
+        Finally
+            If propio AndAlso bd IsNot Nothing Then bd.Dispose()
         End Try
     End Sub
 
