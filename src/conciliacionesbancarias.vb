@@ -28,7 +28,7 @@ Partial Public Class conciliacionesbancarias
         End Get
         Set(ByVal value As Nullable(Of Integer))
             _Año = value
-            If _Mes IsNot Nothing Then
+            If _Año IsNot Nothing AndAlso _Mes IsNot Nothing Then
                 ' The period is rebuilt only once both year and month are set. FechaFin is the
                 ' month's last day, so month 2 of a leap year ends on day 29.
                 FechaInicio = New DateTime(_Año.Value, _Mes.Value, 1)
@@ -51,7 +51,7 @@ Partial Public Class conciliacionesbancarias
         End Get
         Set(ByVal value As Nullable(Of Integer))
             _Mes = value
-            If _Año IsNot Nothing Then
+            If _Año IsNot Nothing AndAlso _Mes IsNot Nothing Then
                 FechaInicio = New DateTime(_Año.Value, _Mes.Value, 1)
                 FechaFin = New DateTime(_Año.Value, _Mes.Value, Date.DaysInMonth(_Año.Value, _Mes.Value))
             End If
