@@ -1268,7 +1268,11 @@ Public Class cuentas
     Public Shared Function CreaCuenta(bd As BRISATRAEntities, NumeroCuenta As String, Ejercicio As ejercicioscontables, ByRef CuentaDesconocida As Boolean) As cuentas
         ' Ejercicio must not be Nothing. The same number may exist in other years, and only this
         ' year's row counts here.
-        Dim cuentaBD As cuentas = bd.cuentas.FirstOrDefault(Function(x) x.NumeroCuenta = NumeroCuenta And x.idEjercicio = Ejercicio.idEjercicio)
+        ' Accounts added to this context but not yet saved are looked at first.
+        Dim cuentaBD As cuentas = bd.ObjectStateManager.GetObjectStateEntries(EntityState.Added).Select(Function(x) x.Entity).OfType(Of cuentas)().FirstOrDefault(Function(x) x.NumeroCuenta = NumeroCuenta And x.idEjercicio = Ejercicio.idEjercicio)
+        If cuentaBD Is Nothing Then
+            cuentaBD = bd.cuentas.FirstOrDefault(Function(x) x.NumeroCuenta = NumeroCuenta And x.idEjercicio = Ejercicio.idEjercicio)
+        End If
 
         If cuentaBD Is Nothing Then
             'Cuenta No Existe    
