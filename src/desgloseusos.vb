@@ -417,7 +417,7 @@ Public Class desgloseusos
             ' Shared field for the life of the application domain. Rows added or edited in
             ' Enumeraciones later are not seen until the process restarts.
             If _ListadoGradosReforma Is Nothing Then
-                Dim bd = Utilidades.NuevaConexion(Utilidades.bdSOLDEREL, False)
+                Using bd = Utilidades.NuevaConexion(Utilidades.bdSOLDEREL, False)
 
                 ' The Grupo filter is an exact equality match, so "GRAC" does not pick up the
                 ' "GRACA" rows. ToList runs the query, including the Order By, in the database
@@ -427,6 +427,7 @@ Public Class desgloseusos
                 ' order. If ValorNumerico1 holds fractions, CInt rounds half to even, so 2.5 gives
                 ' 2 and 3.5 gives 4.
                 _ListadoGradosReforma = (From x In lE Select New tsl5.DescripcionValor With {.Descripcion = x.Descripcion, .Valor = CInt(x.ValorNumerico1)}).ToList()
+                End Using
             End If
             ' Every caller receives the same List instance. Adding, removing or reordering items
             ' changes the list for all later callers. An empty query result is cached as an empty
@@ -441,12 +442,13 @@ Public Class desgloseusos
             ' Same caching rule as ListadoGradosReforma: load once, keep for the life of the
             ' process, and share the instance with every caller.
             If _ListadoGradosComplejidad Is Nothing Then
-                Dim bd = Utilidades.NuevaConexion(Utilidades.bdSOLDEREL, False)
+                Using bd = Utilidades.NuevaConexion(Utilidades.bdSOLDEREL, False)
 
                 ' The Grupo filter is an exact match on "GRAC". Rows of "GRACA" go to
                 ' ListadoGradosComplejidadAnexos instead.
                 Dim lE = (From x In bd.Enumeraciones Where x.GruposEnumeraciones.Grupo = "GRAC" Order By x.ValorNumerico1).ToList()
                 _ListadoGradosComplejidad = (From x In lE Select New tsl5.DescripcionValor With {.Descripcion = x.Descripcion, .Valor = CInt(x.ValorNumerico1)}).ToList()
+                End Using
             End If
             Return _ListadoGradosComplejidad
         End Get
@@ -458,12 +460,13 @@ Public Class desgloseusos
             ' Same caching rule as the other grade lists, kept in a cache separate from
             ' ListadoGradosComplejidad.
             If _ListadoGradosComplejidadAnexos Is Nothing Then
-                Dim bd = Utilidades.NuevaConexion(Utilidades.bdSOLDEREL, False)
+                Using bd = Utilidades.NuevaConexion(Utilidades.bdSOLDEREL, False)
 
                 ' The Grupo filter is an exact match on "GRACA", so rows of "GRAC" are not
                 ' included here.
                 Dim lE = (From x In bd.Enumeraciones Where x.GruposEnumeraciones.Grupo = "GRACA" Order By x.ValorNumerico1).ToList()
                 _ListadoGradosComplejidadAnexos = (From x In lE Select New tsl5.DescripcionValor With {.Descripcion = x.Descripcion, .Valor = CInt(x.ValorNumerico1)}).ToList()
+                End Using
             End If
             Return _ListadoGradosComplejidadAnexos
         End Get
