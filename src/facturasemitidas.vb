@@ -97,7 +97,7 @@ Partial Public Class facturasemitidas
 
             Else
                 Dim ValidateURI = TestValidate
-                Return ValidateURI + "?nif=" + Enumeraciones.CIFEmpresa + "&numserie=" + Me.NumeroFactura + "&fecha=" + CDate(Me.FechaFactura).ToString("dd-MM-yyyy") + "&importe=" + Math.Round(Me.TotalFacturaSinIRPF, 2, MidpointRounding.AwayFromZero).ToString(CultureInfo.InvariantCulture)
+                Return ValidateURI + "?nif=" + Enumeraciones.CIFEmpresa + "&numserie=" + Me.NumeroFactura + "&fecha=" + "&importe=" + Math.Round(Me.TotalFacturaSinIRPF, 2, MidpointRounding.AwayFromZero).ToString(CultureInfo.InvariantCulture)
             End If
         End Get
     End Property
