@@ -44,7 +44,7 @@ Partial Public Class notificaciones
     ''' </summary>
     Public Shared Function GeneraNotificacionTramite(ByVal idTramite As Integer, ByVal NuevoEstado As Integer) As Integer
         Try
-            Dim NuevaConexion As BRISATRAEntities = Utilidades.NuevaConexion(False, False, Nothing)
+            Using NuevaConexion As BRISATRAEntities = Utilidades.NuevaConexion(False, False, Nothing)
             Dim ElTramite = NuevaConexion.tramites.FirstOrDefault(Function(x) x.idTramite = idTramite)
             Dim contadorsinnotificar As Integer = 0
             If ElTramite IsNot Nothing Then
@@ -121,6 +121,7 @@ Partial Public Class notificaciones
                 NuevaConexion.SaveChanges()
             End If
             Return contadorsinnotificar
+            End Using
         Catch ex As Exception
             ' Keeps the message and passes the original exception as the inner one.
             Throw New Exception(ex.Message, ex)
