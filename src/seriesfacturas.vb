@@ -490,7 +490,8 @@ Public Class seriesfacturas
     Private Shared _ListadoSeries As List(Of String)
     Public Shared ReadOnly Property ListadoSeries As List(Of String)
         Get
-            ' All series codes are loaded once per process, including series with a FechaBaja.
+            ' All series codes are loaded once per process, including series with a FechaBaja, and
+            ' codes added later are appended when first requested.
             ' ObtieneNumeroFactura locks on these string instances, so the list must keep the same
             ' objects for as long as it is in use.
             If _ListadoSeries Is Nothing Then
@@ -500,6 +501,24 @@ Public Class seriesfacturas
             Return _ListadoSeries
         End Get
     End Property
+
+    Private Shared ReadOnly _BloqueoListadoSeries As New Object
+
+    Private Shared Function CodigoSerieBloqueo(Serie As String) As String
+        Dim Existente = ListadoSeries.FirstOrDefault(Function(x) x = Serie)
+        If Existente IsNot Nothing Then Return Existente
+        SyncLock _BloqueoListadoSeries
+            Dim Lista As New List(Of String)(ListadoSeries)
+            Existente = Lista.FirstOrDefault(Function(x) x = Serie)
+            If Existente IsNot Nothing Then Return Existente
+            Dim db As BRISATRAEntities = Utilidades.NuevaConexion(False, False, Nothing)
+            For Each Nuevo In (From x In db.seriesfacturas Select x.Codigo).ToList
+                If Not Lista.Contains(Nuevo) Then Lista.Add(Nuevo)
+            Next
+            _ListadoSeries = Lista
+            Return Lista.First(Function(x) x = Serie)
+        End SyncLock
+    End Function
 
 
     ''' <summary>
@@ -511,9 +530,9 @@ Public Class seriesfacturas
         Try
             ' The lock is taken on the string instance held in the cached ListadoSeries, so calls
             ' for the same code in this process run one at a time, while different codes don't
-            ' block each other. First throws when Serie is not in the list, and the list is loaded
-            ' only once per process.
-            SyncLock ListadoSeries.First(Function(x) x = Serie)
+            ' block each other. A code missing from the list is looked up again in the database,
+            ' and it throws only when the series does not exist there.
+            SyncLock CodigoSerieBloqueo(Serie)
                 Dim db As BRISATRAEntities = Utilidades.NuevaConexion(False, False, Nothing)
                 Dim objSerie = (From x In db.seriesfacturas Where x.Codigo = Serie).FirstOrDefault
                 If objSerie Is Nothing Then Throw New Exception("No existe la serie de factura " & Serie)
@@ -580,7 +599,7 @@ Public Class seriesfacturas
             If TipoVerifactu.HasValue AndAlso TipoVerifactu.Value > 0 Then
                 ' Usamos el descriptor para diferenciarlas.
                 Dim TipoVerifactu_ = Enumeraciones.ListaTiposVerifactu.FirstOrDefault(Function(x) x.ValorEntero1 = Me.TipoVerifactu.Value)
-                Return TipoVerifactu_.Descripcion.Contains("R")
+                Return TipoVerifactu_ IsNot Nothing AndAlso TipoVerifactu_.Descripcion.Contains("R")
             Else
                 Return False
             End If
