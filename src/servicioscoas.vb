@@ -354,7 +354,7 @@ Public Class servicioscoas
     ''' save.
     ''' </summary>
     Public Shared Sub GeneraServicioPagoTramite(idTramite As Integer, TipoPago As Integer, FechaPago As Date)
-        Dim bd As BRISATRAEntities = Utilidades.NuevaConexion(False, False, Nothing)
+        Using bd As BRISATRAEntities = Utilidades.NuevaConexion(False, False, Nothing)
         Dim sl As New servicioscoas
         ' The entity is added before its properties are set. It is already in the Added state, so
         ' the assignments below are included in the insert.
@@ -374,6 +374,7 @@ Public Class servicioscoas
         ' Any failure to insert propagates to the caller, and nothing is queued. This method does
         ' not retry.
         bd.SaveChanges()
+        End Using
     End Sub
 
 End Class
