@@ -107,7 +107,7 @@ Partial Public Class tramites
                                      Where x.comunicacionesinternas.idTramite.HasValue _
                                      AndAlso x.FechaVistoDepartamento.HasValue = False
                                      Select New DatosIdentificativosTramites With {.idTramite = x.comunicacionesinternas.idTramite.Value, .idDepartamento = x.idDepartamento, .idPersona = x.idPersona}).ToList()
-                Dim clavesTramites = dclavesTramites_Departamento.Union(dclavesTramites_Funcionario).ToList()
+                Dim clavesTramites = dclavesTramites_Departamento.Union(dclavesTramites_Funcionario).GroupBy(Function(x) New With {Key x.idTramite, Key x.idDepartamento, Key x.idPersona}).Select(Function(g) g.First()).ToList()
                 ' This list is only used for Contains, so a repeated id does no harm.
                 Dim lIdTramites_departamento = (From x In clavesTramites Select x.idTramite).ToList()
 

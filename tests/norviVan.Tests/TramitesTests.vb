@@ -131,9 +131,9 @@ Public Class TramitesTests
 
         Dim l = tramites.ObtieneListaTramites(Utilidades.NuevoContextoBRISATRA())
         Assert.All(l, Sub(x) Assert.Equal(e.Tramite.idTramite, x.idTramite))
-        ' The entry's person and Visado, then the memo's Visado.
-        Assert.Equal(New Integer?() {e.Persona.idPersona, Nothing, Nothing}, l.Select(Function(x) x.idPersona))
-        Assert.Equal(New Integer?() {Nothing, e.Visado.idDepartamento, e.Visado.idDepartamento}, l.Select(Function(x) x.idDepartamento))
+        ' The entry's person and Visado; the memo's Visado is the same key and is listed once.
+        Assert.Equal(New Integer?() {e.Persona.idPersona, Nothing}, l.Select(Function(x) x.idPersona))
+        Assert.Equal(New Integer?() {Nothing, e.Visado.idDepartamento}, l.Select(Function(x) x.idDepartamento))
     End Sub
 
     Private Shared Function LeeNotificaciones(bd As BRISATRAEntities, Tipo As notificaciones.TipoNotificacionEnum) As List(Of notificaciones)
