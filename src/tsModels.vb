@@ -211,11 +211,11 @@ Public Class logsaccesos
                         ' every instance for the life of the process. Rows added to the database
                         ' afterwards are not found, and the property returns "" for them.
                         If ListaColegiados Is Nothing Then
-                            With Utilidades.NuevoContextoBRISATRA(False, Nothing, Nothing)
+                            Using ctx = Utilidades.NuevoContextoBRISATRA(False, Nothing, Nothing)
                                 ' Display text is "Apellidos, Nombre". For example, Apellidos
                                 ' "Ruiz" and Nombre "Ana" give "Ruiz, Ana".
-                                ListaColegiados = .Colegiados.Select(Function(x) New DescripcionValor With {.Descripcion = x.Apellidos & ", " & x.Nombre, .Valor = x.idColegiado}).ToList
-                            End With
+                                ListaColegiados = ctx.Colegiados.Select(Function(x) New DescripcionValor With {.Descripcion = x.Apellidos & ", " & x.Nombre, .Valor = x.idColegiado}).ToList
+                            End Using
                         End If
                         ' Only the first match is used; if the list holds the same id twice, the
                         ' later entries are never returned.
@@ -224,9 +224,9 @@ Public Class logsaccesos
                         Return ""
                     Else
                         If ListaUsuarios Is Nothing Then
-                            With Utilidades.NuevoContextoBRISATRA(False, Nothing, Nothing)
-                                ListaUsuarios = .usuarios.Select(Function(x) New DescripcionValor With {.Descripcion = x.Nombre, .Valor = x.idUsuario}).ToList
-                            End With
+                            Using ctx = Utilidades.NuevoContextoBRISATRA(False, Nothing, Nothing)
+                                ListaUsuarios = ctx.usuarios.Select(Function(x) New DescripcionValor With {.Descripcion = x.Nombre, .Valor = x.idUsuario}).ToList
+                            End Using
                         End If
                         Dim re2 = ListaUsuarios.FirstOrDefault(Function(x) x.Valor = Me.idUsuario)
                         If re2 IsNot Nothing Then Return re2.Descripcion
@@ -254,6 +254,7 @@ Public Class logsaccesos
     Public Shared Sub GeneraLog(Tipo As logsaccesos.TipoAccesoEnum, Usuario As String, idUsuario As Integer?, ErrorAutenticacion As Boolean, ip As String, Optional bd As BRISATRAEntities = Nothing)
         ' Every failure is swallowed: a missing context, a constraint violation or a failed
         ' SaveChanges never reaches the caller, and the access is simply not logged.
+        Dim propio As Boolean = bd Is Nothing
         Try
 
             ' A fresh context is created only when the caller passes none.
@@ -282,6 +283,8 @@ Public Class logsaccesos
             bd.SaveChanges()
 
         Catch ex As Exception
+        Finally
+            If propio AndAlso bd IsNot Nothing Then bd.Dispose()
         End Try
     End Sub
 
