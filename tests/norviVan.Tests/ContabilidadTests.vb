@@ -42,6 +42,7 @@ Public Class ContabilidadTests
             Dim nueva = cuentas.CreaCuenta(bd, "5720000009", e24, desconocida)
             Assert.True(desconocida)
             Assert.Equal("** DESCONOCIDA CREADA AUTOMATICAMENTE **", nueva.Denominacion)
+            Assert.Same(nueva, cuentas.CreaCuenta(bd, "5720000009", e24, desconocida))
             Assert.True(nueva.EsCuentaFinal)
             Assert.False(cuentas.CreaCuenta(bd, "572", e24, desconocida).EsCuentaFinal)
             bd.SaveChanges()

@@ -84,6 +84,7 @@ Public Class DatosEntidadesTests
             Assert.False(f2024.QRVisible)
             Assert.Equal(facturasemitidas.Prod & "?nif=Q2800000A&numserie=A/2501&fecha=01-03-2025&importe=10", f2025.EnlaceQR)
             Assert.True(f2025.QRVisible)
+            Assert.Equal(facturasemitidas.TestValidate & "?nif=Q2800000A&numserie=A/2502&fecha=&importe=0", Factura(bd, Serie, "A/2502", "1", Nothing).EnlaceQR)
             Assert.Equal(facturasemitidas.EstadoVerifactuEnum.SIN_REGISTROS, f2024.EstadoVerifactu)
             Assert.Equal("ACEPTADO CON ERRORES", f2025.DescripcionEstadoVerifactu)
         End Using
