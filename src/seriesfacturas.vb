@@ -466,8 +466,9 @@ Public Class seriesfacturas
             ' Nothing compares equal to "", so the first call loads it. First throws if no
             ' Enumeraciones row has code CONF.SFR. The value is trimmed.
             If _SerieFacturaRegistro = "" Then
-                Dim db As BRISATRAEntities = Utilidades.NuevaConexion(False, False, Nothing)
+                Using db As BRISATRAEntities = Utilidades.NuevaConexion(False, False, Nothing)
                 _SerieFacturaRegistro = (From x In db.Enumeraciones Where x.Codigo = "CONF.SFR").First.ValorAlfabetico1.Trim
+                End Using
             End If
             Return _SerieFacturaRegistro
 
@@ -479,8 +480,9 @@ Public Class seriesfacturas
         Get
             ' Same rules as SerieFacturaRegistro, for the row with code CONF.SFT.
             If _SerieFacturaTramite = "" Then
-                Dim db As BRISATRAEntities = Utilidades.NuevaConexion(False, False, Nothing)
+                Using db As BRISATRAEntities = Utilidades.NuevaConexion(False, False, Nothing)
                 _SerieFacturaTramite = (From x In db.Enumeraciones Where x.Codigo = "CONF.SFT").First.ValorAlfabetico1.Trim
+                End Using
             End If
             Return _SerieFacturaTramite
 
@@ -495,8 +497,9 @@ Public Class seriesfacturas
             ' ObtieneNumeroFactura locks on these string instances, so the list must keep the same
             ' objects for as long as it is in use.
             If _ListadoSeries Is Nothing Then
-                Dim db As BRISATRAEntities = Utilidades.NuevaConexion(False, False, Nothing)
+                Using db As BRISATRAEntities = Utilidades.NuevaConexion(False, False, Nothing)
                 _ListadoSeries = (From x In db.seriesfacturas Select x.Codigo).ToList
+                End Using
             End If
             Return _ListadoSeries
         End Get
@@ -511,10 +514,11 @@ Public Class seriesfacturas
             Dim Lista As New List(Of String)(ListadoSeries)
             Existente = Lista.FirstOrDefault(Function(x) x = Serie)
             If Existente IsNot Nothing Then Return Existente
-            Dim db As BRISATRAEntities = Utilidades.NuevaConexion(False, False, Nothing)
+            Using db As BRISATRAEntities = Utilidades.NuevaConexion(False, False, Nothing)
             For Each Nuevo In (From x In db.seriesfacturas Select x.Codigo).ToList
                 If Not Lista.Contains(Nuevo) Then Lista.Add(Nuevo)
             Next
+            End Using
             _ListadoSeries = Lista
             Return Lista.First(Function(x) x = Serie)
         End SyncLock
@@ -533,7 +537,7 @@ Public Class seriesfacturas
             ' block each other. A code missing from the list is looked up again in the database,
             ' and it throws only when the series does not exist there.
             SyncLock CodigoSerieBloqueo(Serie)
-                Dim db As BRISATRAEntities = Utilidades.NuevaConexion(False, False, Nothing)
+                Using db As BRISATRAEntities = Utilidades.NuevaConexion(False, False, Nothing)
                 Dim objSerie = (From x In db.seriesfacturas Where x.Codigo = Serie).FirstOrDefault
                 If objSerie Is Nothing Then Throw New Exception("No existe la serie de factura " & Serie)
                 ' Numbers are only produced for series whose ExportarAHP is True. Any other series
@@ -568,6 +572,7 @@ Public Class seriesfacturas
                     UltimoNumeroFactura = Serie & "/" & (CInt(UltimaFactura.NumeroFactura.Split("/"c)(1)) + 1)
                 End If
                 Return UltimoNumeroFactura
+                End Using
             End SyncLock
         Catch ex As Exception
             ' Every failure is rethrown as a plain Exception with the same message and the
