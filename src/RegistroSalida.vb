@@ -1344,7 +1344,7 @@ Public Class RegistroSalida
                 ' A second context is used so the query below reads the row as it is still stored
                 ' in the database. Querying bd would return the tracked object that already holds
                 ' the edited values, and the log would lose the previous state.
-                Dim bd2 = Utilidades.NuevaConexion(False, False, Nothing)
+                Using bd2 = Utilidades.NuevaConexion(False, False, Nothing)
                 For Each smodifiedEntity As ObjectStateEntry In modifiedEntities
                     ' The edited entity is used only for its key. Everything that gets logged is
                     ' taken from registroYaExiste, the stored copy loaded through bd2.
@@ -1376,6 +1376,7 @@ Public Class RegistroSalida
                                        tsl5.Utilidades.Serializar(registroYaExiste.Correos), False)
                     End If
                 Next
+                End Using
             End If
         Catch ex As Exception
             ' Exceptions whose TSException code matches the wildcard pattern "ERROR_GENERICO.*"
