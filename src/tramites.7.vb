@@ -127,7 +127,7 @@ Partial Public Class tramites
     Private Shared Sub GeneraLogTramite(ByVal lid As List(Of Integer), ByVal ModoSuperusuario As Boolean)
         ' The snapshot is read through bd2 rather than bd, so it comes from what bd2 loads, not
         ' from bd's tracked objects.
-        Dim bd2 = Utilidades.NuevaConexion(False, False, Nothing)
+        Using bd2 = Utilidades.NuevaConexion(False, False, Nothing)
         For Each idTrabn In lid
             Dim idTr = idTrabn
             ' A procedure that bd2 cannot find, such as a deleted one, gets no log.
@@ -152,6 +152,7 @@ Partial Public Class tramites
                 End If
             End If
         Next
+        End Using
     End Sub
 
 End Class
