@@ -1740,12 +1740,13 @@ Public Class Enumeraciones
             ' ValorAlfabetico1 is null or empty, the cache never counts as filled, and every read
             ' opens a new context and queries again.
             If _CIFEmpresa = "" Then
-                Dim Contexto As BRISATRAEntities = Utilidades.NuevaConexion(False, False, Nothing)
+                Using Contexto As BRISATRAEntities = Utilidades.NuevaConexion(False, False, Nothing)
                 ' First throws InvalidOperationException when no row has Codigo "CONF.EMP". If
                 ' several rows match, whichever the database returns first is used, because there
                 ' is no ordering.
                 _CIFEmpresa = (From x In Contexto.Enumeraciones
                                Where x.Codigo = "CONF.EMP").First.ValorAlfabetico1
+                End Using
             End If
 
             Return _CIFEmpresa
