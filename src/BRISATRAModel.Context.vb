@@ -49,7 +49,7 @@ Partial Public Class BRISATRAEntities
     Friend Shared Sub GenerarRegistroEnlaceAW(sender As Object, e As EventArgs)
         Try
             Dim bd As BRISATRAEntities = sender
-            Dim renlace As BRISATRAEntities = Utilidades.NuevaConexion(False, False, Nothing)
+            Using renlace As BRISATRAEntities = Utilidades.NuevaConexion(False, False, Nothing)
             ' The entity set names are lowered before comparing, so the set name's casing does not
             ' matter.
             Dim entradas = From x In bd.ObjectStateManager.GetObjectStateEntries(EntityState.Added Or EntityState.Deleted Or EntityState.Modified)
@@ -79,6 +79,7 @@ Partial Public Class BRISATRAEntities
                 ' failure stay written.
                 renlace.SaveChanges()
             Next
+            End Using
         Catch ex As Exception
             ' Errors matching ERROR_GENERICO.* are dropped here, and any other error is passed to
             ' ErrorNoControlado.
