@@ -168,14 +168,14 @@ Public Class Sesiones
     Shared Sub TerminaSesion()
         Try
             If Utilidades.idSesion > 0 Then
-                Dim bdl As BRISATRAEntities
-                bdl = NuevaConexion(bdSOLDEREL, False)
+                Using bdl As BRISATRAEntities = NuevaConexion(bdSOLDEREL, False)
                 Dim ses As Sesiones = bdl.Sesiones.FirstOrDefault(Function(x) x.idSesion = Utilidades.idSesion)
                 If ses IsNot Nothing Then
                     bdl.DeleteObject(ses)
                     bdl.SaveChanges()
                     Return
                 End If
+                End Using
             End If
         Catch ex As Exception
             Debug.WriteLine("Terminando Sesion " & ex.Message)
@@ -185,8 +185,7 @@ Public Class Sesiones
     Shared Sub CreaOActualizaSesion()
         Try
             'FechaAutenticacion
-            Dim db As BRISATRAEntities
-            db = NuevaConexion(bdSOLDEREL, False)
+            Using db As BRISATRAEntities = NuevaConexion(bdSOLDEREL, False)
             Dim ahoraSRV As Date = tsl5.bbdd.AhoraSqlServer(db)
             If Utilidades.idSesion = 0 OrElse db.Sesiones.Any(Function(x) x.idSesion = Utilidades.idSesion) = False Then
                 Dim ip As String = db.ExecuteStoreQuery(Of String)("Select CONNECTIONPROPERTY('client_net_address') AS client_net_address").First()
@@ -199,6 +198,7 @@ Public Class Sesiones
                 ses.FechaAutenticacion = ahoraSRV
                 db.SaveChanges()
             End If
+            End Using
         Catch ex As Exception
             Debug.WriteLine(ex.Message)
             Throw
@@ -295,9 +295,10 @@ Public Class Sesiones
         Try
             If uc.BloqueoActivo IsNot Nothing Then
                 Dim BloqueoABorrar As Bloqueos = uc.BloqueoActivo.Bloqueo
-                Dim _db As BRISATRAEntities = NuevaConexion(bdSOLDEREL, False)
+                Using _db As BRISATRAEntities = NuevaConexion(bdSOLDEREL, False)
                 _db.Bloqueos.DeleteObject(_db.Bloqueos.First(Function(x) x.idBloqueo = BloqueoABorrar.idBloqueo))
                 _db.SaveChanges()
+                End Using
             End If
         Catch ex As Exception
             Debug.WriteLine(ex.Message)
@@ -305,7 +306,8 @@ Public Class Sesiones
     End Sub
 
     Public Shared Sub EliminaSesionesMuertas()
-        Dim db2 As BRISATRAEntities = NuevaConexion(False, False, Nothing)
+        Using db2 As BRISATRAEntities = NuevaConexion(False, False, Nothing)
         db2.ExecuteStoreCommand("DELETE FROM SESIONES WHERE FechaAutenticacion<{0}", Today.AddDays(-1))
+        End Using
     End Sub
 End Class
