@@ -1,5 +1,0 @@
-Imports System.Data.Entity
-Imports System.Linq.Dynamic.Core
-
-Partial Public Class BRISATRAEntities
-End Class
