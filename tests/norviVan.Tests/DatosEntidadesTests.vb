@@ -25,7 +25,7 @@ Public Class DatosEntidadesTests
     End Function
 
     <Fact>
-    Public Sub J17_MunicipioPorCodigoPostalPrefijoYPalabras()
+    Public Sub MunicipioPorCodigoPostalPrefijoYPalabras()
         Using bd = BaseDatos.NuevoContexto()
             bd.Provincias.AddObject(New Provincias With {.CodigoProvincia = "28", .Nombre = "Madrid"})
             For Each m In {({"28005", "Alcalá de Henares"}), ({"28079", "Madrid"}), ({"28132", "San Martín de la Vega"})}
@@ -49,7 +49,7 @@ Public Class DatosEntidadesTests
     End Sub
 
     <Fact>
-    Public Sub J18_ImportesEstadoVerifactuYEnlaceQR()
+    Public Sub ImportesEstadoVerifactuYEnlaceQR()
         Using bd = BaseDatos.NuevoContexto()
             VaciaCache("_LConfsi", "_CIFEmpresa")
             Dim emp = Enu(bd, "CONF.EMP", "Empresa")
@@ -90,7 +90,7 @@ Public Class DatosEntidadesTests
     End Sub
 
     <Fact>
-    Public Sub J19_DireccionCamposPublicosYCuotasDeColegiadoYSociedad()
+    Public Sub DireccionCamposPublicosYCuotasDeColegiadoYSociedad()
         Using bd = BaseDatos.NuevoContexto()
             VaciaCache("_ListadoTiposDireccion")
             Dim tdco As New GruposEnumeraciones With {.Grupo = "TDCO"}
@@ -133,7 +133,7 @@ Public Class DatosEntidadesTests
     End Sub
 
     <Fact>
-    Public Sub J22_RutaDelFicheroDeLaNota()
+    Public Sub RutaDelFicheroDeLaNota()
         Dim Raiz = Path.Combine(Path.GetTempPath(), "nv16-" & Guid.NewGuid.ToString("N")) & "\"
         Try
             Using bd = BaseDatos.NuevoContexto()
@@ -150,7 +150,7 @@ Public Class DatosEntidadesTests
     End Sub
 
     <Fact>
-    Public Sub J23_CodigoDeVotoYColegiadoDeLaSolicitud()
+    Public Sub CodigoDeVotoYColegiadoDeLaSolicitud()
         Using bd = BaseDatos.NuevoContexto()
             Dim col As New Colegiados With {.NIF = "1234567L", .NumeroColegiado = "7", .RazonSocial = "García, Ana", .Nombre = "Ana", .Apellidos = "García"}
             Dim Elecciones = Enumerable.Range(1, 2).Select(Function(i) New elecciones With {.Descripcion = "E" & i, .NIFAutenticidadCOAS = "", .SHA256FicheroPlantilla = "",
@@ -177,7 +177,7 @@ Public Class DatosEntidadesTests
     End Sub
 
     <Fact>
-    Public Sub J25_FNTablaPorTramosYExcesoSobreElUltimo()
+    Public Sub FNTablaPorTramosYExcesoSobreElUltimo()
         Using bd = BaseDatos.NuevoContexto()
             Dim t As New tablas With {.Codigo = "HON", .Descripcion = "", .Tipo = "", .CoefCasoLimite = "", .Factor = 1000, .TipoRedondeo = 1}
             t.valorestablas.Add(New valorestablas With {.MasDe = 0, .Hasta = 100, .ValorOFormula = "150.25"})
