@@ -1,4 +1,4 @@
-''' <summary>J5 (clavesacceso.LoginSolderel and the access records) and J6 (permisos, procesos).</summary>
+''' <summary>clavesacceso.LoginSolderel and the access records, and permisos, procesos.</summary>
 Public Class AccesoYPermisosTests
 
     ''' <summary>Member 1234 (NIF 11111111H), resident, with an access key DiasClave days old.</summary>

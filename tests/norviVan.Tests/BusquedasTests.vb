@@ -1,4 +1,4 @@
-''' <summary>J10 (document searches) and J11 (lists and searches of works), on rows each test adds.</summary>
+''' <summary>Document searches, and lists and searches of works, on rows each test adds.</summary>
 Public Class BusquedasTests
 
     Private bd As BRISATRAEntities
@@ -69,7 +69,7 @@ Public Class BusquedasTests
         GetType(DocumentosExtendidos).GetField("_idEstadoPartec", BindingFlags.NonPublic Or BindingFlags.Static).SetValue(Nothing, 0)
     End Sub
 
-#Region "J10"
+#Region "Document searches"
 
     Private Function Buscar(Texto As String, Optional Inicio As Date? = Nothing, Optional Fin As Date? = Nothing, Optional idColegiado As Integer? = Nothing,
                             Optional Estados As List(Of Object) = Nothing, Optional Todos As Boolean = True) As List(Of DocumentosExtendidos)
@@ -239,7 +239,7 @@ Public Class BusquedasTests
 
 #End Region
 
-#Region "J11"
+#Region "Lists and searches of works"
 
     <Fact>
     Public Sub ObtieneTrabajosExtendidos_ReferenciasTextoYFiltros()

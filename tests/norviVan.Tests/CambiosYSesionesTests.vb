@@ -1,5 +1,5 @@
 ''' <summary>
-''' J3: the logs a context with events writes when it saves. J4: sessions and record locks.
+''' The logs a context with events writes when it saves; sessions and record locks.
 ''' </summary>
 Public Class CambiosYSesionesTests
 

@@ -1,6 +1,6 @@
 ''' <summary>
-''' Jobs J13 (accounts, balances, budget, entries, bank reconciliation) and J14 (form 347 figures
-''' and file), through the library's own calls on rows added with the context.
+''' Accounts, balances, budget, entries, bank reconciliation, and form 347 figures and file,
+''' through the library's own calls on rows added with the context.
 ''' </summary>
 Public Class ContabilidadTests
 

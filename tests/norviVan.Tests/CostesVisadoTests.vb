@@ -1,4 +1,4 @@
-''' <summary>Job J7: visado costs (CalculoCostesVisado and its helpers).</summary>
+''' <summary>Visado costs (CalculoCostesVisado and its helpers).</summary>
 Public Class CostesVisadoTests
 
     Private Shared Function Precio(Codigo As String, Coeficiente As Double, Importe As Double) As preciosreferencia

@@ -1,6 +1,6 @@
 ''' <summary>
-''' Jobs J17 (municipalities), J18 (invoices, Verifactu, QR link), J19 (entity data shown to users),
-''' J22 (visado-note path), J23 (votes), J25 (tabulated values), and the faults of issue 16.
+''' Municipalities, invoices (Verifactu, QR link), entity data shown to users, the visado-note path,
+''' votes, tabulated values, and a few faults.
 ''' </summary>
 Public Class DatosEntidadesTests
 

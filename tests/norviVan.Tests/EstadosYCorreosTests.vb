@@ -1,5 +1,5 @@
 ''' <summary>
-''' Jobs J8 (historicosestados.CreaNuevoEstado) and J9 (the Correos queue and the error reports).
+''' historicosestados.CreaNuevoEstado, and the Correos queue and the error reports.
 ''' </summary>
 Public Class EstadosYCorreosTests
 

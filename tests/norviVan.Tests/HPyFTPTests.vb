@@ -1,4 +1,4 @@
-''' <summary>J20 (HP synchronisation requests, HP macros over HTTP) and J21 (FTP server settings).</summary>
+''' <summary>HP synchronisation requests, HP macros over HTTP, and FTP server settings.</summary>
 Public Class HPyFTPTests
 
     <Fact>

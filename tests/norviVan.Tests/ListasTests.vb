@@ -1,4 +1,4 @@
-''' <summary>J28 (cached lookup lists) and J27 (the notices data set).</summary>
+''' <summary>Cached lookup lists and the notices data set.</summary>
 Public Class ListasTests
 
     Private Shared Sub Vacia(t As Type, Nombre As String)

@@ -1,4 +1,4 @@
-''' <summary>J1 (settings and a context) and J2 (typed sets, navigation properties, SaveChanges).</summary>
+''' <summary>Settings and a context; typed sets, navigation properties, SaveChanges.</summary>
 Public Class ModeloTests
 
     <Fact>

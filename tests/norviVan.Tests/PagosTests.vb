@@ -1,4 +1,4 @@
-''' <summary>Job J16: payments.</summary>
+''' <summary>Payments.</summary>
 Public Class PagosTests
 
     Private Shared Function Paga(Origen As pagostelematicos.OrigenPagoEnum, idAplicacion As Integer, Optional CIF As String = " 11111111h ", Optional Importe As Double = 120.5, Optional Referencia As String = "REF-1") As pagostelematicos

@@ -1,5 +1,5 @@
 ''' <summary>
-''' J24: the context's procedure and function wrappers, run on the stand-in (procedure bodies as SQLite
+''' The context's procedure and function wrappers, run on the stand-in (procedure bodies as SQLite
 ''' command text, the table-valued functions as SQLite modules).
 ''' </summary>
 Public Class ProcedimientosTests

@@ -1,4 +1,4 @@
-''' <summary>Job J15: procedures (tramites), their communicants, recipients, register timeline, lists and notifications.</summary>
+''' <summary>Procedures (tramites), their communicants, recipients, register timeline, lists and notifications.</summary>
 Public Class TramitesTests
 
     Private Class Expediente
