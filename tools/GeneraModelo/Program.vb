@@ -1,5 +1,5 @@
 ''' <summary>
-''' Writes the model metadata of norviVan from its compiled entity classes (see DESIGN.md, "Entity Framework"):
+''' Writes the model metadata of norviVan from its compiled entity classes:
 ''' BRISATRA.Relaciones.vb (EdmSchema and EdmRelationship attributes), BRISATRA.csdl/.ssdl/.msl and BRISATRA.sql.
 ''' Usage: mono GeneraModelo.exe path/norviVan.dll path/src
 ''' </summary>
@@ -716,7 +716,7 @@ FROM ""Colegiados"""}}
         Return s.ToString().Replace(vbCrLf, vbLf)
     End Function
 
-    ' ---------- function imports (J24) ----------
+    ' ---------- function imports ----------
 
     Class Importacion
         Public Nombre As String                       ' the import, named as its wrapper
