@@ -693,8 +693,7 @@ Public Class FirmantesRegistro
     Public Property idPersona_Nulable As Integer?
         Get
             ' Always returns a value. An unset idPersona appears as 0, never as Nothing.
-            Dim num As Integer? = New Integer?(Me.idPersona)
-            Return num
+            Return New Integer?(Me.idPersona)
         End Get
         Set(value As Integer?)
             ' Assigning Nothing leaves idPersona unchanged and raises no change notification. Only

@@ -385,8 +385,7 @@ Partial Public Class BRISATRAEntities
             ' context's own connection, so the result is the address the server sees, not
             ' necessarily the user's machine address. First throws when no row comes back, and
             ' that case falls into the catch below.
-            Dim ip As String = Me.ExecuteStoreQuery(Of String)("select CONNECTIONPROPERTY('client_net_address') AS client_net_address").First
-            Return ip
+            Return Me.ExecuteStoreQuery(Of String)("select CONNECTIONPROPERTY('client_net_address') AS client_net_address").First
         Catch ex As Exception
             ' Every failure, including a closed connection or missing permission, ends here with
             ' this fixed marker, never an exception. Callers that need to tell "unknown" apart

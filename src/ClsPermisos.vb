@@ -133,8 +133,7 @@ Public Class PermisosPorId
                 Using _contexto As BRISATRAEntities = Utilidades.NuevoContextoBRISATRA(False, Nothing, Nothing)
                 ' ToList runs the query first, so CStr and indexing happen in memory.
                 Dim _resultado = (From x In _contexto.PublicacionesWeb Where x.Permisos IsNot Nothing Select id = x.idPublicacionWeb, Permiso = x.Permisos, RequiereAltaColegiado = x.RequiereAltaSiColegiado).ToList
-                Dim _listado As List(Of PermisosPorId) = (From x In _resultado Select New PermisosPorId With {.id = CStr(x.id), .Permiso = x.Permiso(0), .RequiereAltaColegiado = x.RequiereAltaColegiado}).ToList
-                Return _listado
+                Return (From x In _resultado Select New PermisosPorId With {.id = CStr(x.id), .Permiso = x.Permiso(0), .RequiereAltaColegiado = x.RequiereAltaColegiado}).ToList
                 End Using
             End SyncLock
         Catch ex As Exception

@@ -46,8 +46,7 @@ Public Class ColegiadoReducido
             ' The key depends only on the fixed prefix and NumeroColegiado, so the page that reads
             ' the link must build it the same way.
             Dim miClave As String = tsl5.crypt.SHA1("SALT_PLACEHOLDER." & NumeroColegiado)
-            Dim strSalida As String = "id=" & NumeroColegiado & "&cl=" & miClave
-            Return strSalida
+            Return "id=" & NumeroColegiado & "&cl=" & miClave
         End Get
     End Property
 End Class

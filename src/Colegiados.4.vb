@@ -89,8 +89,7 @@ Partial Public Class Colegiados
             ' number changes every cl.
             Dim nCL As String = tsl5.crypt.SHA1("SALT_PLACEHOLDER." & NumeroColegiado)
             ' Returns only the query string, not a full address.
-            Dim nQS As String = "id=" & NumeroColegiado & "&cl=" & nCL
-            Return nQS
+            Return "id=" & NumeroColegiado & "&cl=" & nCL
         End Get
     End Property
 

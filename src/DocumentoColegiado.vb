@@ -25,8 +25,7 @@ Public Class DocumentoColegiado
     End Property
     Public ReadOnly Property TotalFacturas As Double
         Get
-            Dim Res = Math.Round(Documento.facturasemitidas.Where(Function(x) x.NIF = Colegiado.NIF).Sum(Function(x) x.TotalFactura), 2, MidpointRounding.AwayFromZero)
-            Return Res
+            Return Math.Round(Documento.facturasemitidas.Where(Function(x) x.NIF = Colegiado.NIF).Sum(Function(x) x.TotalFactura), 2, MidpointRounding.AwayFromZero)
         End Get
     End Property
     ''' <summary>

@@ -51,8 +51,7 @@ Public Class DocumentoSerializable
     Public Function FicherosDelDocumento() As List(Of FicheroDocumento)
         If Documento IsNot Nothing AndAlso Documento.Estructura.NothingAVacio <> "" Then
             Try
-                Dim Contenido = deserializar(Documento.Estructura, GetType(List(Of FicheroDocumento)))
-                Return Contenido
+                Return deserializar(Documento.Estructura, GetType(List(Of FicheroDocumento)))
             Catch ex As Exception
                 Return Nothing
             End Try

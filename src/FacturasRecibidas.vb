@@ -2049,8 +2049,7 @@ Partial Public Class FacturasRecibidas
         Get
             ' Widening from Int32 means the getter always has a value; a new object reads 0, never
             ' Nothing.
-            Dim _id As Nullable(Of Int32) = idProveedor
-            Return _id
+            Return idProveedor
         End Get
         Set(value As Nullable(Of Int32))
             ' Nothing is ignored rather than stored, because idProveedor is a non-nullable Int32.

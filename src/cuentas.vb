@@ -972,8 +972,7 @@ Public Class cuentas
         ' Only lines posted directly to this account count here, not those of its sub-accounts.
         ' Entries dated exactly on Fecha are included, and the Date comparison includes the time
         ' part. With no matching lines the sum is 0, and the result is not rounded.
-        Dim saldo As Double = Me.apuntes.Where(Function(x) x.asientos.Fecha <= Fecha).Sum(Function(x) x.Debe - x.Haber)
-        Return saldo
+        Return Me.apuntes.Where(Function(x) x.asientos.Fecha <= Fecha).Sum(Function(x) x.Debe - x.Haber)
     End Function
 
     Public Sub New()

@@ -49,8 +49,7 @@ Partial Public Class facturasemitidas
 
             ' Every "/" becomes "-", so "A/2401" is saved as "A-2401.pdf".
             Dim fichero As String = NumeroFactura.Replace("/", "-")
-            Dim sret As String = Ruta & fichero & ".pdf"
-            Return sret
+            Return Ruta & fichero & ".pdf"
         End Get
     End Property
 
@@ -166,8 +165,7 @@ Partial Public Class facturasemitidas
             End If
 
             Dim fichero As String = NumeroFactura.Replace("/", "-")
-            Dim sret As String = Ruta & fichero & ".fraf"
-            Return sret
+            Return Ruta & fichero & ".fraf"
         End Get
     End Property
     ''' <summary>
