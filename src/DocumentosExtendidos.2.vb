@@ -24,7 +24,7 @@ Partial Public Class DocumentosExtendidos
 
                 ' Yields one row per document, however many matching steps it has.
                 Dim ListadoPendientes = (From l In bd.gestionesdocumentos
-                                         Where l.FechaCreacion >= FechaInicio AndAlso l.FechaCreacion < FechaFin AndAlso l.TipoGestion = 6
+                                         Where l.FechaCreacion >= FechaInicio AndAlso l.FechaCreacion < FechaFin AndAlso l.TipoGestion = gestionesdocumentos.TiposGestionesENUM.ENVIO_EN_LISTADO_PENDIENTES_ABONO
                                          Group l By l.idDocumento Into FechaGestion = Min(l.FechaCreacion) Join d In bd.Documentos On idDocumento Equals d.idDocumento Select New With {.Documento = d, .FechaGestion = FechaGestion}).AsQueryable
 
                 Dim tr = ListadoPendientes.Select(Function(x) New With {.FechaGestion = x.FechaGestion, .NumeroExpedienteDocumento = x.Documento.NumeroExpedienteDocumento,

@@ -158,7 +158,7 @@ Partial Public Class Trabajos
     Public ReadOnly Property DocumentosTramitacionGUMA As List(Of DocumentoTramitacionGUMA)
         Get
             Dim listadocumentosGUMA As New List(Of DocumentoTramitacionGUMA)
-            Dim atodos = 1
+            Dim atodos As Integer = gestionesdocumentos.TiposGestionesENUM.ENVIO_A_GUMA
 
             ' Documents without idTipoDocumento are left out, because TiposDocumentos.Codigo is
             ' read from every document.

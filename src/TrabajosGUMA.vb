@@ -45,7 +45,7 @@ Public Class TrabajosGUMA
     End Property
 
     Public Shared Function ObtieneTrabajosGUMA(bd As BRISATRAEntities, IncluirYaTramitados As Boolean) As List(Of TrabajosGUMA)
-        Dim bdQ = bd.gestionesdocumentos.Where(Function(x) x.TipoGestion = 1 And x.Documentos.NumeroExpedienteDocumento IsNot Nothing)
+        Dim bdQ = bd.gestionesdocumentos.Where(Function(x) x.TipoGestion = gestionesdocumentos.TiposGestionesENUM.ENVIO_A_GUMA And x.Documentos.NumeroExpedienteDocumento IsNot Nothing)
 
         ' Materialized before the IncluirYaTramitados filter, so the last handler comes from every
         ' completed step of the job's documents, not only the pending ones. Moving it below that

@@ -37,7 +37,7 @@ Public Class TrabajosLOD
         End Get
     End Property
     Public Shared Function ObtieneTrabajosLOD(bd As norviVan.BRISATRAEntities, Estado As Integer) As List(Of TrabajosLOD)
-        Dim tipoGestionLOD As Integer = 2
+        Dim tipoGestionLOD As Integer = gestionesdocumentos.TiposGestionesENUM.ENVIO_LIBRO_ORDENES_A_CSCAE
         Dim q = bd.gestionesdocumentos.Where(Function(x) x.TipoGestion = tipoGestionLOD AndAlso x.FechaAnulacion = Nothing)
         Select Case Estado
             Case EstadoLODEnum.PENDIENTE_COMUNICACIÓN_CSCAE

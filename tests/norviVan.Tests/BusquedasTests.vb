@@ -144,7 +144,7 @@ Public Class BusquedasTests
         Dim enviado As New estadoscolegio With {.Codigo = "ENV", .Descripcion = "Enviado", .Color = 3}
         For Each d In {d1, d2, d3}
             d.estadoscolegio = enviado
-            d.gestionesdocumentos.Add(New gestionesdocumentos With {.TipoGestion = 6, .FechaCreacion = d.FechaEntrada.Value})
+            d.gestionesdocumentos.Add(New gestionesdocumentos With {.TipoGestion = gestionesdocumentos.TiposGestionesENUM.ENVIO_EN_LISTADO_PENDIENTES_ABONO, .FechaCreacion = d.FechaEntrada.Value})
             d.FicherosColegiados.Add(New FicherosColegiados With {.NumeroFichero = 1, .HashFichBase1 = "", .HashFichBase2 = "", .FechaTraspasoAHP = New Date(2024, 3, 1)})
             d.FicherosColegiados.Add(New FicherosColegiados With {.NumeroFichero = 2, .HashFichBase1 = "", .HashFichBase2 = "", .FechaTraspasoAHP = New Date(2024, 5, 1)})
         Next
@@ -282,13 +282,13 @@ Public Class BusquedasTests
         bd.SaveChanges()
         Dim guma As New TiposDocumentos With {.Codigo = "AD.GUMA", .Descripcion = "Adhesión GUMA"}
         d3.TiposDocumentos = guma
-        d1.gestionesdocumentos.Add(New gestionesdocumentos With {.TipoGestion = 1, .FechaCreacion = New Date(2024, 3, 11)})
-        d2.gestionesdocumentos.Add(New gestionesdocumentos With {.TipoGestion = 1, .FechaCreacion = New Date(2024, 3, 21), .FechaRealizacion = New Date(2024, 3, 22), .idUsuario = u.idUsuario})
-        d3.gestionesdocumentos.Add(New gestionesdocumentos With {.TipoGestion = 1, .FechaCreacion = New Date(2024, 4, 2), .FechaRealizacion = New Date(2024, 4, 3)})
+        d1.gestionesdocumentos.Add(New gestionesdocumentos With {.TipoGestion = gestionesdocumentos.TiposGestionesENUM.ENVIO_A_GUMA, .FechaCreacion = New Date(2024, 3, 11)})
+        d2.gestionesdocumentos.Add(New gestionesdocumentos With {.TipoGestion = gestionesdocumentos.TiposGestionesENUM.ENVIO_A_GUMA, .FechaCreacion = New Date(2024, 3, 21), .FechaRealizacion = New Date(2024, 3, 22), .idUsuario = u.idUsuario})
+        d3.gestionesdocumentos.Add(New gestionesdocumentos With {.TipoGestion = gestionesdocumentos.TiposGestionesENUM.ENVIO_A_GUMA, .FechaCreacion = New Date(2024, 4, 2), .FechaRealizacion = New Date(2024, 4, 3)})
         ' LOD: d1 pending, d2 communicated, d3 cancelled.
-        d1.gestionesdocumentos.Add(New gestionesdocumentos With {.TipoGestion = 2, .FechaCreacion = New Date(2024, 3, 11)})
-        d2.gestionesdocumentos.Add(New gestionesdocumentos With {.TipoGestion = 2, .FechaCreacion = New Date(2024, 3, 21), .FechaRealizacion = New Date(2024, 3, 22)})
-        d3.gestionesdocumentos.Add(New gestionesdocumentos With {.TipoGestion = 2, .FechaCreacion = New Date(2024, 4, 2), .FechaAnulacion = New Date(2024, 4, 3)})
+        d1.gestionesdocumentos.Add(New gestionesdocumentos With {.TipoGestion = gestionesdocumentos.TiposGestionesENUM.ENVIO_LIBRO_ORDENES_A_CSCAE, .FechaCreacion = New Date(2024, 3, 11)})
+        d2.gestionesdocumentos.Add(New gestionesdocumentos With {.TipoGestion = gestionesdocumentos.TiposGestionesENUM.ENVIO_LIBRO_ORDENES_A_CSCAE, .FechaCreacion = New Date(2024, 3, 21), .FechaRealizacion = New Date(2024, 3, 22)})
+        d3.gestionesdocumentos.Add(New gestionesdocumentos With {.TipoGestion = gestionesdocumentos.TiposGestionesENUM.ENVIO_LIBRO_ORDENES_A_CSCAE, .FechaCreacion = New Date(2024, 4, 2), .FechaAnulacion = New Date(2024, 4, 3)})
         bd.SaveChanges()
 
         Dim pendientes = TrabajosGUMA.ObtieneTrabajosGUMA(bd, False).Single
@@ -302,8 +302,8 @@ Public Class BusquedasTests
         Assert.Equal(Of Date?)(New Date(2024, 4, 2), todos.Single(Function(x) x.idTrabajo = t2.idTrabajo).FechaSolicitud)
 
         Dim LOD = Function(e As Integer) Ids(TrabajosLOD.ObtieneTrabajosLOD(bd, e), Function(x) x.idGestion)
-        Dim lod1 = bd.gestionesdocumentos.Single(Function(x) x.TipoGestion = 2 AndAlso x.idDocumento = d1.idDocumento).idGestion
-        Dim lod2 = bd.gestionesdocumentos.Single(Function(x) x.TipoGestion = 2 AndAlso x.idDocumento = d2.idDocumento).idGestion
+        Dim lod1 = bd.gestionesdocumentos.Single(Function(x) x.TipoGestion = gestionesdocumentos.TiposGestionesENUM.ENVIO_LIBRO_ORDENES_A_CSCAE AndAlso x.idDocumento = d1.idDocumento).idGestion
+        Dim lod2 = bd.gestionesdocumentos.Single(Function(x) x.TipoGestion = gestionesdocumentos.TiposGestionesENUM.ENVIO_LIBRO_ORDENES_A_CSCAE AndAlso x.idDocumento = d2.idDocumento).idGestion
         Assert.Equal(lod1.ToString, LOD(TrabajosLOD.EstadoLODEnum.PENDIENTE_COMUNICACIÓN_CSCAE))
         Assert.Equal(lod2.ToString, LOD(TrabajosLOD.EstadoLODEnum.PENDIENTE_CONFIRMACIÓN_CSCAE))
         Dim r = TrabajosLOD.ObtieneTrabajosLOD(bd, TrabajosLOD.EstadoLODEnum.PENDIENTE_COMUNICACIÓN_CSCAE).Single
@@ -326,7 +326,7 @@ Public Class BusquedasTests
         Dim justifica As New Ficheros With {.NombreFichero = "justifica.pdf"}, acredita As New Ficheros With {.NombreFichero = "acredita.pdf"}
         bd.AddToFicheros(justifica) : bd.AddToFicheros(acredita)
         bd.SaveChanges()
-        d1.gestionesdocumentos.Add(New gestionesdocumentos With {.TipoGestion = 1, .idEstructura = 4, .FechaCreacion = Today, .FechaRealizacion = New Date(2024, 3, 12),
+        d1.gestionesdocumentos.Add(New gestionesdocumentos With {.TipoGestion = gestionesdocumentos.TiposGestionesENUM.ENVIO_A_GUMA, .idEstructura = 4, .FechaCreacion = Today, .FechaRealizacion = New Date(2024, 3, 12),
                                                                  .idFichero = justifica.idFichero, .idFicheroAcredito = acredita.idFichero})
         bd.SaveChanges()
         Dim lista = bd.Trabajos.First(Function(x) x.idTrabajo = t1.idTrabajo).DocumentosTramitacionGUMA
