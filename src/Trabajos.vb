@@ -158,7 +158,7 @@ Partial Public Class Trabajos
     Public ReadOnly Property DocumentosTramitacionGUMA As List(Of DocumentoTramitacionGUMA)
         Get
             Dim listadocumentosGUMA As New List(Of DocumentoTramitacionGUMA)
-            Dim atodos As Integer = gestionesdocumentos.TiposGestionesENUM.ENVIO_A_GUMA
+            Dim tipoGestionGUMA As Integer = gestionesdocumentos.TiposGestionesENUM.ENVIO_A_GUMA
 
             ' Documents without idTipoDocumento are left out, because TiposDocumentos.Codigo is
             ' read from every document.
@@ -183,10 +183,10 @@ Partial Public Class Trabajos
                                             ' is no gestion and the tramitacion fields stay unset.
                                             If fichdoc.idEstructura > 0 Then
                                                 gestdoc = contexto.gestionesdocumentos.FirstOrDefault(Function(x) x.idDocumento = documento.idDocumento And
-                                                x.TipoGestion = atodos And x.idEstructura = fichdoc.idEstructura)
+                                                x.TipoGestion = tipoGestionGUMA And x.idEstructura = fichdoc.idEstructura)
                                             Else
                                                 If fichdoc.Apartado IsNot Nothing Then
-                                                    gestdoc = contexto.gestionesdocumentos.FirstOrDefault(Function(x) x.idDocumento = documento.idDocumento And x.TipoGestion = atodos And x.Apartado = fichdoc.Apartado)
+                                                    gestdoc = contexto.gestionesdocumentos.FirstOrDefault(Function(x) x.idDocumento = documento.idDocumento And x.TipoGestion = tipoGestionGUMA And x.Apartado = fichdoc.Apartado)
                                                 Else
                                                     gestdoc = Nothing
                                                 End If
@@ -234,7 +234,7 @@ Partial Public Class Trabajos
                         Else
                             Dim nuev As New DocumentoTramitacionGUMA
                             With nuev
-                                Dim definitiva = contexto.gestionesdocumentos.FirstOrDefault(Function(x) x.idDocumento = documento.idDocumento And x.TipoGestion = atodos)
+                                Dim definitiva = contexto.gestionesdocumentos.FirstOrDefault(Function(x) x.idDocumento = documento.idDocumento And x.TipoGestion = tipoGestionGUMA)
                                 .GestionDocumento = definitiva
                                 If Not definitiva Is Nothing Then
                                     .FechaTramitacion = definitiva.FechaRealizacion
