@@ -91,19 +91,19 @@ Public Class Utilidades
     ''' SavingChanges handlers or Aplicacion are attached.
     ''' </summary>
     Public Shared Function NuevaConexion(ByVal bd As BBDD, Optional ByVal AbrirConexion As Boolean = False) As BRISATRAEntities
-        Dim norviVan As BRISATRAEntities
+        Dim contexto As BRISATRAEntities
         Try
-            norviVan = Conectar(bd.Servidor, bd.DataBase, bd.Usuario, bd.Password, bd.Puerto, , AbrirConexion)
+            contexto = Conectar(bd.Servidor, bd.DataBase, bd.Usuario, bd.Password, bd.Puerto, , AbrirConexion)
             If ip = "" Then
-                norviVan.ip = norviVan.ObtieneIPCliente()
+                contexto.ip = contexto.ObtieneIPCliente()
             Else
-                norviVan.ip = ip
+                contexto.ip = ip
             End If
-            norviVan.CommandTimeout = 600
+            contexto.CommandTimeout = 600
             If ip = "" Then
-                ip = norviVan.ip
+                ip = contexto.ip
             End If
-            Return norviVan
+            Return contexto
         Catch ex As Exception
             Throw New Exception(ex.Message, ex)
         End Try
