@@ -4,8 +4,8 @@ Partial Public Class Fases
         Get
             ' Filled on first read only, so later table changes are not picked up.
             If lf Is Nothing Then
-                Dim CRM As BRISATRAEntities = NuevaConexion(bdSOLDEREL, False)
-                lf = (From x In CRM.Fases Order By x.CodigoFase).ToList
+                Dim bd As BRISATRAEntities = NuevaConexion(bdSOLDEREL, False)
+                lf = (From x In bd.Fases Order By x.CodigoFase).ToList
             End If
             Return lf
         End Get
