@@ -12,13 +12,13 @@ Partial Public Class Colegiados
     ''' </summary>
     Public ReadOnly Property DireccionPrincipal_Poblacion As String
         Get
-            Dim _MBContext As BRISATRAEntities = CType(Me.ObtieneContexto(), BRISATRAEntities)
+            Dim contexto As BRISATRAEntities = CType(Me.ObtieneContexto(), BRISATRAEntities)
             Dim Tipo_Est_Correspondencia, Tipo_Est_Noriginal, Tipo_Est_Ampliada As Integer
             ' First throws if no Enumeraciones row has this code, so reading the property fails
             ' when any of the three codes is missing. Each read runs three queries.
-            Tipo_Est_Correspondencia = (From x In _MBContext.Enumeraciones Where x.Codigo = "TDCO.ESTCOR").First.idEnumeracion
-            Tipo_Est_Noriginal = (From x In _MBContext.Enumeraciones Where x.Codigo = "TDCO.EST1").First.idEnumeracion
-            Tipo_Est_Ampliada = (From x In _MBContext.Enumeraciones Where x.Codigo = "TDCO.EST2").First.idEnumeracion
+            Tipo_Est_Correspondencia = (From x In contexto.Enumeraciones Where x.Codigo = "TDCO.ESTCOR").First.idEnumeracion
+            Tipo_Est_Noriginal = (From x In contexto.Enumeraciones Where x.Codigo = "TDCO.EST1").First.idEnumeracion
+            Tipo_Est_Ampliada = (From x In contexto.Enumeraciones Where x.Codigo = "TDCO.EST2").First.idEnumeracion
             DireccionPrincipal_Poblacion = "No consta"
             ' A lower slot wins even when a later slot also qualifies. The null check comes before
             ' the comparisons.
@@ -43,11 +43,11 @@ Partial Public Class Colegiados
     ''' </summary>
     Public ReadOnly Property DireccionPrincipal_Provincia As String
         Get
-            Dim _MBContext As BRISATRAEntities = CType(Me.ObtieneContexto(), BRISATRAEntities)
+            Dim contexto As BRISATRAEntities = CType(Me.ObtieneContexto(), BRISATRAEntities)
             Dim Tipo_Est_Correspondencia, Tipo_Est_Noriginal, Tipo_Est_Ampliada As Integer
-            Tipo_Est_Correspondencia = (From x In _MBContext.Enumeraciones Where x.Codigo = "TDCO.ESTCOR").First.idEnumeracion
-            Tipo_Est_Noriginal = (From x In _MBContext.Enumeraciones Where x.Codigo = "TDCO.EST1").First.idEnumeracion
-            Tipo_Est_Ampliada = (From x In _MBContext.Enumeraciones Where x.Codigo = "TDCO.EST2").First.idEnumeracion
+            Tipo_Est_Correspondencia = (From x In contexto.Enumeraciones Where x.Codigo = "TDCO.ESTCOR").First.idEnumeracion
+            Tipo_Est_Noriginal = (From x In contexto.Enumeraciones Where x.Codigo = "TDCO.EST1").First.idEnumeracion
+            Tipo_Est_Ampliada = (From x In contexto.Enumeraciones Where x.Codigo = "TDCO.EST2").First.idEnumeracion
             DireccionPrincipal_Provincia = "No consta"
             If idTipoDireccion1 IsNot Nothing AndAlso NothingAVacio(Domicilio1) <> "" AndAlso (idTipoDireccion1 = Tipo_Est_Correspondencia OrElse idTipoDireccion1 = Tipo_Est_Noriginal OrElse idTipoDireccion1 = Tipo_Est_Ampliada) Then
                 DireccionPrincipal_Provincia = Provincia1
@@ -69,13 +69,13 @@ Partial Public Class Colegiados
     ''' </summary>
     Public ReadOnly Property TieneDireccionPublica As Boolean
         Get
-            Dim _MBContext As BRISATRAEntities = CType(Me.ObtieneContexto(), BRISATRAEntities)
+            Dim contexto As BRISATRAEntities = CType(Me.ObtieneContexto(), BRISATRAEntities)
             Dim Tipo_Est_Correspondencia, Tipo_Est_Noriginal, Tipo_Est_Ampliada As Integer
             ' These lookups still throw when a code is missing, even though the result depends
             ' only on slots 1 and 2.
-            Tipo_Est_Correspondencia = (From x In _MBContext.Enumeraciones Where x.Codigo = "TDCO.ESTCOR").First.idEnumeracion
-            Tipo_Est_Noriginal = (From x In _MBContext.Enumeraciones Where x.Codigo = "TDCO.EST1").First.idEnumeracion
-            Tipo_Est_Ampliada = (From x In _MBContext.Enumeraciones Where x.Codigo = "TDCO.EST2").First.idEnumeracion
+            Tipo_Est_Correspondencia = (From x In contexto.Enumeraciones Where x.Codigo = "TDCO.ESTCOR").First.idEnumeracion
+            Tipo_Est_Noriginal = (From x In contexto.Enumeraciones Where x.Codigo = "TDCO.EST1").First.idEnumeracion
+            Tipo_Est_Ampliada = (From x In contexto.Enumeraciones Where x.Codigo = "TDCO.EST2").First.idEnumeracion
             Dim DireccionPrincipal_Provincia As String = ""
             If idTipoDireccion1 IsNot Nothing AndAlso idTipoDireccion2 IsNot Nothing AndAlso idTipoDireccion1 = idTipoDireccion2 Then
                 Return False
