@@ -87,7 +87,7 @@ Public Class TrabajosGUMA
                        }).ToList
 
 
-        Dim bdQFechreaxlicitud = bdQ.Where(Function(x) x.Documentos.TiposDocumentos.Codigo = "AD.GUMA").Select(Function(x) New With {
+        Dim bdQFechaSolicitud = bdQ.Where(Function(x) x.Documentos.TiposDocumentos.Codigo = "AD.GUMA").Select(Function(x) New With {
                         .Fecha = x.FechaCreacion,
                         .idTrabajo = x.Documentos.idTrabajo
                         }).ToList
@@ -116,7 +116,7 @@ Public Class TrabajosGUMA
 
             ' No ordering is applied, so with several AD.GUMA documents any one of their dates may
             ' be taken.
-            Dim bdF = bdQFechreaxlicitud.FirstOrDefault(Function(x) x.idTrabajo = bdT.idTrabajo)
+            Dim bdF = bdQFechaSolicitud.FirstOrDefault(Function(x) x.idTrabajo = bdT.idTrabajo)
             If bdF IsNot Nothing Then
                 bdT.FechaSolicitud = bdF.Fecha
             End If
