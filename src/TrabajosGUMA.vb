@@ -51,7 +51,7 @@ Public Class TrabajosGUMA
         ' completed step of the job's documents, not only the pending ones. Moving it below that
         ' filter would change UsuarioGestion.
         Dim bdQGestiones = bdQ.Select(Function(x) x.Documentos).SelectMany(Function(x) x.gestionesdocumentos).Where(Function(x) x.FechaRealizacion IsNot Nothing AndAlso x.idUsuario IsNot Nothing)
-        Dim bdPromotoresColegiados = bdQGestiones.Select(Function(x) New With {
+        Dim bdGestionesRealizadas = bdQGestiones.Select(Function(x) New With {
                         .idTrabajo = x.Documentos.idTrabajo,
                         .idUsuario = x.idUsuario,
                         .FechaRealizacion = x.FechaRealizacion
@@ -122,10 +122,10 @@ Public Class TrabajosGUMA
             End If
 
             ' The step with the latest FechaRealizacion decides the handler.
-            Dim bdPC = bdPromotoresColegiados.Where(Function(x) x.idTrabajo = bdT.idTrabajo).OrderByDescending(Function(x) x.FechaRealizacion).FirstOrDefault
+            Dim bdGR = bdGestionesRealizadas.Where(Function(x) x.idTrabajo = bdT.idTrabajo).OrderByDescending(Function(x) x.FechaRealizacion).FirstOrDefault
             ' idUsuario is never Nothing here because the step query keeps only rows with a user.
             ' First throws if that id is missing from usuarios.
-            If bdPC IsNot Nothing Then bdT.UsuarioGestion = bdUsuarios.First(Function(x) x.idUsuario = bdPC.idUsuario.Value).Usuario
+            If bdGR IsNot Nothing Then bdT.UsuarioGestion = bdUsuarios.First(Function(x) x.idUsuario = bdGR.idUsuario.Value).Usuario
 
         Next
 
