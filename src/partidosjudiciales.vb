@@ -13,9 +13,9 @@ Partial Public Class partidosjudiciales
     End Property
 
     Public Function RellenaPartidoJudicialInscripcion(Inscripcion As inscripcionesperitosyforenses) As PartidoJudicialInscripcion
-        Dim rrr As New PartidoJudicialInscripcion With {.PartidoJudicial = Me, .Inscripcion = Inscripcion}
+        Dim resultado As New PartidoJudicialInscripcion With {.PartidoJudicial = Me, .Inscripcion = Inscripcion}
         ' Keeps only this district's experts from the given inscription.
-        rrr.Colegiados = datospartidosjudiciales.Where(Function(x) x.datosperitos.idInscripcion = Inscripcion.idInscripcion).Select(Function(x) x.datosperitos).ToList
-        Return rrr
+        resultado.Colegiados = datospartidosjudiciales.Where(Function(x) x.datosperitos.idInscripcion = Inscripcion.idInscripcion).Select(Function(x) x.datosperitos).ToList
+        Return resultado
     End Function
 End Class
