@@ -82,16 +82,16 @@ Partial Public Class tramites
 
     Friend Shared Sub GuardandoCambios(ByVal bd As BRISATRAEntities)
         'metemos un log en todos los trámites dado de alta, modificado o borrado
-        Dim ObjectContext = bd.ObjectStateManager
+        Dim GestorEstados = bd.ObjectStateManager
         ' Procedures are picked up directly only when Modified; added or deleted ones reach the
         ' log only through a changed register entry or internal message that points to them.
-        Dim Itramites = ObjectContext.GetObjectStateEntries(EntityState.Modified).
+        Dim Itramites = GestorEstados.GetObjectStateEntries(EntityState.Modified).
             Where(Function(x) x.EntitySet.Name.ToLower = "tramites")
-        Dim IRegEnt = ObjectContext.GetObjectStateEntries(EntityState.Modified Or EntityState.Deleted Or EntityState.Added).
+        Dim IRegEnt = GestorEstados.GetObjectStateEntries(EntityState.Modified Or EntityState.Deleted Or EntityState.Added).
             Where(Function(x) x.EntitySet.Name.ToLower = "registroentrada")
-        Dim IRegSal = ObjectContext.GetObjectStateEntries(EntityState.Modified Or EntityState.Deleted Or EntityState.Added).
+        Dim IRegSal = GestorEstados.GetObjectStateEntries(EntityState.Modified Or EntityState.Deleted Or EntityState.Added).
             Where(Function(x) x.EntitySet.Name.ToLower = "registrosalida")
-        Dim Icomuinter = ObjectContext.GetObjectStateEntries(EntityState.Modified Or EntityState.Deleted Or EntityState.Added).
+        Dim Icomuinter = GestorEstados.GetObjectStateEntries(EntityState.Modified Or EntityState.Deleted Or EntityState.Added).
             Where(Function(x) x.EntitySet.Name.ToLower = "comunicacionesinternas")
         Dim lidT As New List(Of Integer)
         Try
