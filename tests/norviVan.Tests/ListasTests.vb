@@ -30,7 +30,7 @@ Public Class ListasTests
 
         Assert.Equal({"Calle"}, Enumeraciones.ListadoTiposDomicilio.Select(Function(x) x.Descripcion))
         Assert.Equal({"Baja", "Media"}, desgloseusos.ListadoGradosReforma.Select(Function(x) x.Descripcion))
-        Assert.Equal({1, 2}, desgloseusos.ListadoGradosReforma.Select(Function(x) CInt(x.Valor)))
+        Assert.Equal({1, 2}, desgloseusos.ListadoGradosReforma.Select(Function(x) x.Valor))
         Assert.Equal({"AN", "PE"}, Fases.ListadoFases.Select(Function(x) x.CodigoFase))
         Assert.Equal("Proyecto", BRISATRAEntities.ListaTiposDocumentos().Single().Descripcion)
 
