@@ -62,13 +62,13 @@ Partial Public Class BRISATRAEntities
                         Case "tramites"
                             ' Aplicacion codes: tramites is 1, registroentrada is 2 and
                             ' registrosalida is 3.
-                            .Aplicacion = 1
+                            .Aplicacion = norviVan.logsaplicaciones.AplicacionesEnum.TRAMITES
                             .idAplicacion = CType(entrada.Entity, tramites).idTramite
                         Case "registrosalida"
-                            .Aplicacion = 3
+                            .Aplicacion = norviVan.logsaplicaciones.AplicacionesEnum.REGISTROSALIDA
                             .idAplicacion = CType(entrada.Entity, RegistroSalida).idRegistroSalida
                         Case "registroentrada"
-                            .Aplicacion = 2
+                            .Aplicacion = norviVan.logsaplicaciones.AplicacionesEnum.REGISTROENTRADA
                             .idAplicacion = CType(entrada.Entity, RegistroEntrada).idRegistroEntrada
                     End Select
                     .idAcceso = bd.AW.idAcceso
