@@ -1099,7 +1099,7 @@ Partial Public Class ejercicioscontables
             ' store, so it sees only what the collection holds when enumerated. It returns Nothing
             ' when no entry has Tipo 0. If several do, the first one enumerated wins, and this
             ' code sets no order.
-            Return Me.asientos.FirstOrDefault(Function(x) x.Tipo = 0)
+            Return Me.asientos.FirstOrDefault(Function(x) x.Tipo = norviVan.asientos.TipoAsiento.APERTURA)
         End Get
     End Property
 
@@ -1107,7 +1107,7 @@ Partial Public Class ejercicioscontables
         Get
             ' Same lookup as AsientoApertura but for Tipo 99, with the same in-memory search and
             ' the same Nothing result when no entry matches.
-            Return Me.asientos.FirstOrDefault(Function(x) x.Tipo = 99)
+            Return Me.asientos.FirstOrDefault(Function(x) x.Tipo = norviVan.asientos.TipoAsiento.REGULARIZACION)
         End Get
     End Property
 

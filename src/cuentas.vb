@@ -948,7 +948,7 @@ Public Class cuentas
         Get
             ' The first entry of the fiscal year with Tipo 99 is treated as the closing entry.
             ' Without one, the plain TotalSaldo is returned.
-            Dim asientoCierre As asientos = Me.ejercicioscontables.asientos.FirstOrDefault(Function(x) x.Tipo = 99)
+            Dim asientoCierre As asientos = Me.ejercicioscontables.asientos.FirstOrDefault(Function(x) x.Tipo = asientos.TipoAsiento.REGULARIZACION)
             If asientoCierre Is Nothing Then
                 Return Me.TotalSaldo
             Else
