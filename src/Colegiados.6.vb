@@ -133,7 +133,7 @@ Partial Public Class Colegiados
                 Dim ctx As BRISATRAEntities = Me.ObtieneContexto
                 ' Counts this NIF's invoices in series of Tipo 1 that have no payment date. Errors
                 ' return 0, so 0 does not prove nothing is pending.
-                Dim Temp As List(Of facturasemitidas) = (From X In ctx.facturasemitidas Where X.NIF = Me.NIF AndAlso X.FechaPago.HasValue = False AndAlso X.seriesfacturas.Tipo = 1).ToList
+                Dim Temp As List(Of facturasemitidas) = (From X In ctx.facturasemitidas Where X.NIF = Me.NIF AndAlso X.FechaPago.HasValue = False AndAlso X.seriesfacturas.Tipo = seriesfacturas.TipoFacturaEnum.CUOTAS_COLEGIALES).ToList
                 Return Temp.Count
             Catch ex As Exception
                 Return 0

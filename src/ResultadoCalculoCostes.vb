@@ -45,7 +45,7 @@ Public Class ResultadoCalculoCostes
                 c3.Valor = PrimeraLetraFraseMayusculasSinArticulos(DatosCalculo.Municipio.Nombre.ToLower)
                 l.Add(c3)
             End If
-            If DatosCalculo.GradoReformado <> 0 Then
+            If DatosCalculo.GradoReformado <> CalculoCostesVisado.GradoReformadoEnum.NO_ES_REFORMADO Then
                 Dim c4 As New ConceptoCalculo
                 c4.Descripcion = "Reformado del Proyecto:"
                 c4.Valor = PrimeraLetraFraseMayusculasSinArticulos(DatosCalculo.GradoReformado.ToString.Replace("_", " ").ToLower)

@@ -1651,7 +1651,7 @@ Public Class Sociedades
                 ' whatever NIF holds now and includes every invoice carrying that NIF. All
                 ' matching rows are loaded into a list before counting, and the query runs again
                 ' on every read.
-                lst = (From X In db.facturasemitidas Where X.NIF = Me.NIF And X.FechaPago.HasValue = False And X.seriesfacturas.Tipo = 1 ).ToList
+                lst = (From X In db.facturasemitidas Where X.NIF = Me.NIF And X.FechaPago.HasValue = False And X.seriesfacturas.Tipo = seriesfacturas.TipoFacturaEnum.CUOTAS_COLEGIALES ).ToList
                 Return lst.Count
             Catch ex As Exception
                 ' Any exception raised while getting the context or running the query yields 0, so

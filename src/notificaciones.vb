@@ -181,7 +181,7 @@ Partial Public Class notificaciones
 
     Public ReadOnly Property DescripcionEstado() As String
         Get
-            If Me.EstadoNuevo = 0 Then Return ""
+            If Me.EstadoNuevo = EstadoNotificacionEnum.SIN_ESTADO Then Return ""
             ' For example, TRÁMITE_PENDIENTE_ABONO shows as "TRÁMITE PENDIENTE ABONO". A value not
             ' in the enum shows as its number.
             Return CType(Me.EstadoNuevo, EstadoNotificacionEnum).ToString.Replace("_", " ")

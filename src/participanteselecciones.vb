@@ -63,7 +63,7 @@ Partial Public Class participanteselecciones
             Dim NifSinLetras = Nif.PadLeft(9, "0"c)
             ' A request in state 1 or 3 takes precedence; otherwise the newest request by
             ' idSolicitud decides.
-            Dim st As solicitudesvotosporcorreo = elecciones.solicitudesvotosporcorreo.FirstOrDefault(Function(X) (X.CIFFirmantePDF = Nif Or X.CIFFirmantePDF = NifSinLetras) And (X.Estado = 1 Or X.Estado = 3))
+            Dim st As solicitudesvotosporcorreo = elecciones.solicitudesvotosporcorreo.FirstOrDefault(Function(X) (X.CIFFirmantePDF = Nif Or X.CIFFirmantePDF = NifSinLetras) And (X.Estado = EstadoSolicitudVotoENUM.CORRECTO_VALIDADO_AUTOMATICAMENTE Or X.Estado = EstadoSolicitudVotoENUM.CORRECTO_VALIDADO_MANUALMENTE))
             If st IsNot Nothing Then
                 Return CType(st.Estado, EstadoSolicitudVotoENUM)
             End If

@@ -4,7 +4,7 @@ Partial Public Class tramites
     Inherits EntityObject
 
     Public Function DatosConsultaArchivo() As consultasaarchivo
-        If Me.Tipo = 2 Then
+        If Me.Tipo = TipoTramiteEnum.CONSULTAS_A_ARCHIVO Then
             Dim registros As EntityCollection(Of RegistroEntrada) = Me.RegistroEntrada
             ' Returns the first entry, in collection order, that has any consultation.
             Dim registro As RegistroEntrada = registros.Where(Function(x) x.consultasaarchivo.Any()).FirstOrDefault()
