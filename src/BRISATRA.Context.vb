@@ -420,7 +420,7 @@ Public Class historicosestados
 
    ' If Trabajos is Nothing, the ?. comparison yields Nothing, which If treats as False, so no
    ' emails are created.
-   If CodigoNuevoEstado = "REGISTRO" AndAlso doc.Trabajos?.idTipoActuacion = 3 Then
+   If CodigoNuevoEstado = "REGISTRO" AndAlso doc.Trabajos?.idTipoActuacion = Trabajos.TipoActuacionEnum.REGISTRO Then
     Dim html As String = $"<p><b>Nº DE REGISTRO:</b>{doc.NumeroExpedienteDocumento.ToString()} </p><p><b>DESCRIPCIÓN:</b>{doc.Trabajos.DescripcionTrabajo}</p><br>" & "<p>En referencia al registro del documento indicado en el encabezamiento, te informo que tienes a tu disposición dicho trabajo registrado. Puedes descargarlo desde la aplicación ClienteSOLDEREL.</p><br>" & "<p>Un cordial saludo.</p>"
     ' Each architect in ArqInter gets the same html. If ArqInter is empty, no account lookup or
     ' email call happens.

@@ -1407,14 +1407,14 @@ Public Class Documentos
                         ' is read only when idTipoDocumento has a value. If idTipoActuacion is
                         ' empty, the comparison yields Nothing, which If treats as False, so the
                         ' registration wording is used.
-                        If Trabajos.idTipoActuacion = 1 And Not (idTipoDocumento.HasValue AndAlso TiposDocumentos.Codigo = "COMUN.ENCARGO PROF.") Then Return "PENDIENTE VISADO"
+                        If Trabajos.idTipoActuacion = Trabajos.TipoActuacionEnum.VISADO And Not (idTipoDocumento.HasValue AndAlso TiposDocumentos.Codigo = "COMUN.ENCARGO PROF.") Then Return "PENDIENTE VISADO"
                         Return "PENDIENTE REGISTRO"
                     Case 8 : Return "CAJA"
                     Case 9
-                        If Trabajos.idTipoActuacion = 1 And Not (idTipoDocumento.HasValue AndAlso TiposDocumentos.Codigo = "COMUN.ENCARGO PROF.") Then Return "VISADO"
+                        If Trabajos.idTipoActuacion = Trabajos.TipoActuacionEnum.VISADO And Not (idTipoDocumento.HasValue AndAlso TiposDocumentos.Codigo = "COMUN.ENCARGO PROF.") Then Return "VISADO"
                         Return "REGISTRADO"
                     Case 12
-                        If Trabajos.idTipoActuacion = 1 And Not (idTipoDocumento.HasValue AndAlso TiposDocumentos.Codigo = "COMUN.ENCARGO PROF.") Then Return "VISADO (SIN FIC. FIRMADO)"
+                        If Trabajos.idTipoActuacion = Trabajos.TipoActuacionEnum.VISADO And Not (idTipoDocumento.HasValue AndAlso TiposDocumentos.Codigo = "COMUN.ENCARGO PROF.") Then Return "VISADO (SIN FIC. FIRMADO)"
                         Return "REGISTRADO (SIN FIC. FIRMADO)"
                     Case 10 : Return "PENDIENTE POR NOTA VISADO"
                     Case 11
@@ -1585,7 +1585,7 @@ Public Class Documentos
                 ' For works whose idTipoActuacion is 3, any advance payment reference counts as
                 ' fully paid. Without one, the whole ImporteGastos is pending. An empty
                 ' idTipoActuacion fails this test and takes the other branch.
-                If Trabajos.idTipoActuacion = 3 Then
+                If Trabajos.idTipoActuacion = Trabajos.TipoActuacionEnum.REGISTRO Then
                     If NothingAVacio(ReferenciaPagoAnticipado) <> "" Then
                         Return 0
                     Else
@@ -1778,7 +1778,7 @@ Public Class Documentos
     ''' returns the Documentos of each such relation.
     ''' </summary>
     Function DocumentosQueAnula() As List(Of Documentos)
-        Return relacionesentredocumentos1.Where(Function(x) x.Tipo = 3).Select(Function(x) x.Documentos).ToList
+        Return relacionesentredocumentos1.Where(Function(x) x.Tipo = norviVan.relacionesentredocumentos.TipoRelacionEntreDocumentosEnum.ANULACION).Select(Function(x) x.Documentos).ToList
     End Function
 
 
