@@ -70,8 +70,8 @@ Public Class DatosEntidadesTests
             End With
             Dim f2025 = Factura(bd, Serie, "A/2501", "1", #3/1/2025#)
             f2025.BaseImponible1 = 10
-            f2025.registrosverifactu.Add(New registrosverifactu With {.FechaGeneracion = Now, .Estado = 1})
-            f2025.registrosverifactu.Add(New registrosverifactu With {.FechaGeneracion = Now, .Estado = 2})
+            f2025.registrosverifactu.Add(New registrosverifactu With {.FechaGeneracion = Now, .Estado = facturasemitidas.EstadoVerifactuEnum.CORRECTO})
+            f2025.registrosverifactu.Add(New registrosverifactu With {.FechaGeneracion = Now, .Estado = facturasemitidas.EstadoVerifactuEnum.ACEPTADO_CON_ERRORES})
             bd.facturasemitidas.AddObject(f2024)
             bd.facturasemitidas.AddObject(f2025)
             bd.SaveChanges()
@@ -107,7 +107,7 @@ Public Class DatosEntidadesTests
             bd.Colegiados.AddObject(col)
             bd.Sociedades.AddObject(soc)
             Dim ai As New ArqInter With {.Colegiados = col, .Documentos = New Documentos With {.ReferenciaPagoAnticipado = "", .ReferenciaPagoAnticipadoAsignada = "", .Trabajos = New Trabajos}}
-            Dim Cuotas As New seriesfacturas With {.Codigo = "C", .Descripcion = "", .NumeroCuentaContable = "", .Tipo = 1}
+            Dim Cuotas As New seriesfacturas With {.Codigo = "C", .Descripcion = "", .NumeroCuentaContable = "", .Tipo = seriesfacturas.TipoFacturaEnum.CUOTAS_COLEGIALES}
             Dim Otras As New seriesfacturas With {.Codigo = "O", .Descripcion = "", .NumeroCuentaContable = "", .Tipo = 2}
             bd.seriesfacturas.AddObject(Cuotas) : bd.seriesfacturas.AddObject(Otras)
             bd.SaveChanges()
@@ -157,7 +157,7 @@ Public Class DatosEntidadesTests
                 .NombreCampoNumeroColegiado = "", .NombreCampoNombreColegiado = "", .NombreCampoEnvioPresencial = "", .ValorCampoEnvioPresencial = "", .CorreoCopiaOculta = ""}).ToList
             Dim p1 As New participanteselecciones With {.Colegiados = col, .elecciones = Elecciones(0)}
             Dim p2 As New participanteselecciones With {.Colegiados = col, .elecciones = Elecciones(1)}
-            Dim s As New solicitudesvotosporcorreo With {.CIFFirmantePDF = "01234567L", .Estado = 3, .TextoOCSP = "", .elecciones = Elecciones(0)}
+            Dim s As New solicitudesvotosporcorreo With {.CIFFirmantePDF = "01234567L", .Estado = EstadoSolicitudVotoENUM.CORRECTO_VALIDADO_MANUALMENTE, .TextoOCSP = "", .elecciones = Elecciones(0)}
             bd.participanteselecciones.AddObject(p1)
             bd.participanteselecciones.AddObject(p2)
             bd.solicitudesvotosporcorreo.AddObject(s)
