@@ -1,6 +1,6 @@
 ''' <summary>
-''' Jobs J17 (municipalities), J18 (invoices, Verifactu, QR link), J19 (entity data shown to users),
-''' J22 (visado-note path), J23 (votes), J25 (tabulated values), and the faults of issue 16.
+''' Municipalities, invoices (Verifactu, QR link), entity data shown to users, the visado-note path,
+''' votes, tabulated values, and a few faults.
 ''' </summary>
 Public Class DatosEntidadesTests
 
@@ -25,7 +25,7 @@ Public Class DatosEntidadesTests
     End Function
 
     <Fact>
-    Public Sub J17_MunicipioPorCodigoPostalPrefijoYPalabras()
+    Public Sub MunicipioPorCodigoPostalPrefijoYPalabras()
         Using bd = BaseDatos.NuevoContexto()
             bd.Provincias.AddObject(New Provincias With {.CodigoProvincia = "28", .Nombre = "Madrid"})
             For Each m In {({"28005", "Alcalá de Henares"}), ({"28079", "Madrid"}), ({"28132", "San Martín de la Vega"})}
@@ -49,7 +49,7 @@ Public Class DatosEntidadesTests
     End Sub
 
     <Fact>
-    Public Sub J18_ImportesEstadoVerifactuYEnlaceQR()
+    Public Sub ImportesEstadoVerifactuYEnlaceQR()
         Using bd = BaseDatos.NuevoContexto()
             VaciaCache("_LConfsi", "_CIFEmpresa")
             Dim emp = Enu(bd, "CONF.EMP", "Empresa")
@@ -70,8 +70,8 @@ Public Class DatosEntidadesTests
             End With
             Dim f2025 = Factura(bd, Serie, "A/2501", "1", #3/1/2025#)
             f2025.BaseImponible1 = 10
-            f2025.registrosverifactu.Add(New registrosverifactu With {.FechaGeneracion = Now, .Estado = 1})
-            f2025.registrosverifactu.Add(New registrosverifactu With {.FechaGeneracion = Now, .Estado = 2})
+            f2025.registrosverifactu.Add(New registrosverifactu With {.FechaGeneracion = Now, .Estado = facturasemitidas.EstadoVerifactuEnum.CORRECTO})
+            f2025.registrosverifactu.Add(New registrosverifactu With {.FechaGeneracion = Now, .Estado = facturasemitidas.EstadoVerifactuEnum.ACEPTADO_CON_ERRORES})
             bd.facturasemitidas.AddObject(f2024)
             bd.facturasemitidas.AddObject(f2025)
             bd.SaveChanges()
@@ -91,7 +91,7 @@ Public Class DatosEntidadesTests
     End Sub
 
     <Fact>
-    Public Sub J19_DireccionCamposPublicosYCuotasDeColegiadoYSociedad()
+    Public Sub DireccionCamposPublicosYCuotasDeColegiadoYSociedad()
         Using bd = BaseDatos.NuevoContexto()
             VaciaCache("_ListadoTiposDireccion")
             Dim tdco As New GruposEnumeraciones With {.Grupo = "TDCO"}
@@ -108,7 +108,7 @@ Public Class DatosEntidadesTests
             bd.Colegiados.AddObject(col)
             bd.Sociedades.AddObject(soc)
             Dim ai As New ArqInter With {.Colegiados = col, .Documentos = New Documentos With {.ReferenciaPagoAnticipado = "", .ReferenciaPagoAnticipadoAsignada = "", .Trabajos = New Trabajos}}
-            Dim Cuotas As New seriesfacturas With {.Codigo = "C", .Descripcion = "", .NumeroCuentaContable = "", .Tipo = 1}
+            Dim Cuotas As New seriesfacturas With {.Codigo = "C", .Descripcion = "", .NumeroCuentaContable = "", .Tipo = seriesfacturas.TipoFacturaEnum.CUOTAS_COLEGIALES}
             Dim Otras As New seriesfacturas With {.Codigo = "O", .Descripcion = "", .NumeroCuentaContable = "", .Tipo = 2}
             bd.seriesfacturas.AddObject(Cuotas) : bd.seriesfacturas.AddObject(Otras)
             bd.SaveChanges()
@@ -134,7 +134,7 @@ Public Class DatosEntidadesTests
     End Sub
 
     <Fact>
-    Public Sub J22_RutaDelFicheroDeLaNota()
+    Public Sub RutaDelFicheroDeLaNota()
         Dim Raiz = Path.Combine(Path.GetTempPath(), "nv16-" & Guid.NewGuid.ToString("N")) & "\"
         Try
             Using bd = BaseDatos.NuevoContexto()
@@ -151,14 +151,14 @@ Public Class DatosEntidadesTests
     End Sub
 
     <Fact>
-    Public Sub J23_CodigoDeVotoYColegiadoDeLaSolicitud()
+    Public Sub CodigoDeVotoYColegiadoDeLaSolicitud()
         Using bd = BaseDatos.NuevoContexto()
             Dim col As New Colegiados With {.NIF = "1234567L", .NumeroColegiado = "7", .RazonSocial = "García, Ana", .Nombre = "Ana", .Apellidos = "García"}
             Dim Elecciones = Enumerable.Range(1, 2).Select(Function(i) New elecciones With {.Descripcion = "E" & i, .NIFAutenticidadCOAS = "", .SHA256FicheroPlantilla = "",
                 .NombreCampoNumeroColegiado = "", .NombreCampoNombreColegiado = "", .NombreCampoEnvioPresencial = "", .ValorCampoEnvioPresencial = "", .CorreoCopiaOculta = ""}).ToList
             Dim p1 As New participanteselecciones With {.Colegiados = col, .elecciones = Elecciones(0)}
             Dim p2 As New participanteselecciones With {.Colegiados = col, .elecciones = Elecciones(1)}
-            Dim s As New solicitudesvotosporcorreo With {.CIFFirmantePDF = "01234567L", .Estado = 3, .TextoOCSP = "", .elecciones = Elecciones(0)}
+            Dim s As New solicitudesvotosporcorreo With {.CIFFirmantePDF = "01234567L", .Estado = EstadoSolicitudVotoENUM.CORRECTO_VALIDADO_MANUALMENTE, .TextoOCSP = "", .elecciones = Elecciones(0)}
             bd.participanteselecciones.AddObject(p1)
             bd.participanteselecciones.AddObject(p2)
             bd.solicitudesvotosporcorreo.AddObject(s)
@@ -178,7 +178,7 @@ Public Class DatosEntidadesTests
     End Sub
 
     <Fact>
-    Public Sub J25_FNTablaPorTramosYExcesoSobreElUltimo()
+    Public Sub FNTablaPorTramosYExcesoSobreElUltimo()
         Using bd = BaseDatos.NuevoContexto()
             Dim t As New tablas With {.Codigo = "HON", .Descripcion = "", .Tipo = "", .CoefCasoLimite = "", .Factor = 1000, .TipoRedondeo = 1}
             t.valorestablas.Add(New valorestablas With {.MasDe = 0, .Hasta = 100, .ValorOFormula = "150.25"})
