@@ -272,7 +272,7 @@ Public Class Sesiones
             Dim bdc As BRISATRAEntities = NuevaConexion(bdSOLDEREL, False)
             Dim bloqs As List(Of Bloqueos) = bdc.Bloqueos.Where(Function(x) x.idRegistroBloqueado = idRegistroBloqueado AndAlso x.Aplicacion = apl).OrderByDescending(Function(x) x.VersionBloqueada).ToList
             Dim oBloqPropioBD As Bloqueos = bloqs.FirstOrDefault(Function(x) x.idSesion = Utilidades.idSesion)
-            'Ojo que vamos ordenador de mayor a menor. Por tanto el mio es el del final
+            'El propio se busca por la sesión; el de otra sesión es el de versión más alta
             Dim VersionDelOtroBloqueo As Bloqueos = bloqs.Where(Function(x) x.idSesion <> Utilidades.idSesion).FirstOrDefault
             If oBloqPropioBD Is Nothing Then 'versión local no coincide con versión BD
                 'Asigno la versión que esté bloqueada o bien la inicial
