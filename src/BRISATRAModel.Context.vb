@@ -49,7 +49,7 @@ Partial Public Class BRISATRAEntities
     Friend Shared Sub GenerarRegistroEnlaceAW(sender As Object, e As EventArgs)
         Try
             Dim bd As BRISATRAEntities = sender
-            Dim renlace As BRISATRAEntities = Utilidades.NuevaConexion(False, False, Nothing)
+            Using renlace As BRISATRAEntities = Utilidades.NuevaConexion(False, False, Nothing)
             ' The entity set names are lowered before comparing, so the set name's casing does not
             ' matter.
             Dim entradas = From x In bd.ObjectStateManager.GetObjectStateEntries(EntityState.Added Or EntityState.Deleted Or EntityState.Modified)
@@ -62,13 +62,13 @@ Partial Public Class BRISATRAEntities
                         Case "tramites"
                             ' Aplicacion codes: tramites is 1, registroentrada is 2 and
                             ' registrosalida is 3.
-                            .Aplicacion = 1
+                            .Aplicacion = norviVan.logsaplicaciones.AplicacionesEnum.TRAMITES
                             .idAplicacion = CType(entrada.Entity, tramites).idTramite
                         Case "registrosalida"
-                            .Aplicacion = 3
+                            .Aplicacion = norviVan.logsaplicaciones.AplicacionesEnum.REGISTROSALIDA
                             .idAplicacion = CType(entrada.Entity, RegistroSalida).idRegistroSalida
                         Case "registroentrada"
-                            .Aplicacion = 2
+                            .Aplicacion = norviVan.logsaplicaciones.AplicacionesEnum.REGISTROENTRADA
                             .idAplicacion = CType(entrada.Entity, RegistroEntrada).idRegistroEntrada
                     End Select
                     .idAcceso = bd.AW.idAcceso
@@ -79,6 +79,7 @@ Partial Public Class BRISATRAEntities
                 ' failure stay written.
                 renlace.SaveChanges()
             Next
+            End Using
         Catch ex As Exception
             ' Errors matching ERROR_GENERICO.* are dropped here, and any other error is passed to
             ' ErrorNoControlado.

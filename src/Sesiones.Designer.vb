@@ -168,14 +168,14 @@ Public Class Sesiones
     Shared Sub TerminaSesion()
         Try
             If Utilidades.idSesion > 0 Then
-                Dim bdl As BRISATRAEntities
-                bdl = NuevaConexion(bdSOLDEREL, False)
+                Using bdl As BRISATRAEntities = NuevaConexion(bdSOLDEREL, False)
                 Dim ses As Sesiones = bdl.Sesiones.FirstOrDefault(Function(x) x.idSesion = Utilidades.idSesion)
                 If ses IsNot Nothing Then
                     bdl.DeleteObject(ses)
                     bdl.SaveChanges()
                     Return
                 End If
+                End Using
             End If
         Catch ex As Exception
             Debug.WriteLine("Terminando Sesion " & ex.Message)
@@ -185,8 +185,7 @@ Public Class Sesiones
     Shared Sub CreaOActualizaSesion()
         Try
             'FechaAutenticacion
-            Dim db As BRISATRAEntities
-            db = NuevaConexion(bdSOLDEREL, False)
+            Using db As BRISATRAEntities = NuevaConexion(bdSOLDEREL, False)
             Dim ahoraSRV As Date = tsl5.bbdd.AhoraSqlServer(db)
             If Utilidades.idSesion = 0 OrElse db.Sesiones.Any(Function(x) x.idSesion = Utilidades.idSesion) = False Then
                 Dim ip As String = db.ExecuteStoreQuery(Of String)("Select CONNECTIONPROPERTY('client_net_address') AS client_net_address").First()
@@ -199,8 +198,10 @@ Public Class Sesiones
                 ses.FechaAutenticacion = ahoraSRV
                 db.SaveChanges()
             End If
+            End Using
         Catch ex As Exception
             Debug.WriteLine(ex.Message)
+            Throw
         End Try
     End Sub
 
@@ -270,8 +271,8 @@ Public Class Sesiones
             Dim idRegistroBloqueado As Integer = uc.idRegistroAplicacionActual.Split(".")(1)
             Dim bdc As BRISATRAEntities = NuevaConexion(bdSOLDEREL, False)
             Dim bloqs As List(Of Bloqueos) = bdc.Bloqueos.Where(Function(x) x.idRegistroBloqueado = idRegistroBloqueado AndAlso x.Aplicacion = apl).OrderByDescending(Function(x) x.VersionBloqueada).ToList
-            Dim oBloqPropioBD As Bloqueos = bloqs.FirstOrDefault
-            'Ojo que vamos ordenador de mayor a menor. Por tanto el mio es el del final
+            Dim oBloqPropioBD As Bloqueos = bloqs.FirstOrDefault(Function(x) x.idSesion = Utilidades.idSesion)
+            'El propio se busca por la sesión; el de otra sesión es el de versión más alta
             Dim VersionDelOtroBloqueo As Bloqueos = bloqs.Where(Function(x) x.idSesion <> Utilidades.idSesion).FirstOrDefault
             If oBloqPropioBD Is Nothing Then 'versión local no coincide con versión BD
                 'Asigno la versión que esté bloqueada o bien la inicial
@@ -294,9 +295,10 @@ Public Class Sesiones
         Try
             If uc.BloqueoActivo IsNot Nothing Then
                 Dim BloqueoABorrar As Bloqueos = uc.BloqueoActivo.Bloqueo
-                Dim _db As BRISATRAEntities = NuevaConexion(bdSOLDEREL, False)
+                Using _db As BRISATRAEntities = NuevaConexion(bdSOLDEREL, False)
                 _db.Bloqueos.DeleteObject(_db.Bloqueos.First(Function(x) x.idBloqueo = BloqueoABorrar.idBloqueo))
                 _db.SaveChanges()
+                End Using
             End If
         Catch ex As Exception
             Debug.WriteLine(ex.Message)
@@ -304,7 +306,8 @@ Public Class Sesiones
     End Sub
 
     Public Shared Sub EliminaSesionesMuertas()
-        Dim db2 As BRISATRAEntities = NuevaConexion(False, False, Nothing)
+        Using db2 As BRISATRAEntities = NuevaConexion(False, False, Nothing)
         db2.ExecuteStoreCommand("DELETE FROM SESIONES WHERE FechaAutenticacion<{0}", Today.AddDays(-1))
+        End Using
     End Sub
 End Class

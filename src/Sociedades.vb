@@ -1651,7 +1651,7 @@ Public Class Sociedades
                 ' whatever NIF holds now and includes every invoice carrying that NIF. All
                 ' matching rows are loaded into a list before counting, and the query runs again
                 ' on every read.
-                lst = (From X In db.facturasemitidas Where X.NIF = Me.NIF And X.FechaPago.HasValue = False And X.seriesfacturas.Tipo = 1 ).ToList
+                lst = (From X In db.facturasemitidas Where X.NIF = Me.NIF And X.FechaPago.HasValue = False And X.seriesfacturas.Tipo = seriesfacturas.TipoFacturaEnum.CUOTAS_COLEGIALES ).ToList
                 Return lst.Count
             Catch ex As Exception
                 ' Any exception raised while getting the context or running the query yields 0, so
@@ -1682,10 +1682,10 @@ Public Class Sociedades
                             ' A linked Colegiados row takes precedence. Otherwise the name comes
                             ' from Entidades, which must then be set or the next line throws.
                             If Administrador.Colegiados IsNot Nothing Then
-                                ' RazonSocial is placed between the tags exactly as stored.
-                                RS &= "<p>" & Administrador.Colegiados.RazonSocial & "</p>"
+                                ' RazonSocial is HTML-encoded before it is placed between the tags.
+                                RS &= "<p>" & System.Net.WebUtility.HtmlEncode(Administrador.Colegiados.RazonSocial) & "</p>"
                             Else
-                                RS &= "<p>" & Administrador.Entidades.RazonSocial & "</p>"
+                                RS &= "<p>" & System.Net.WebUtility.HtmlEncode(Administrador.Entidades.RazonSocial) & "</p>"
                             End If
 
 

@@ -158,7 +158,7 @@ Partial Public Class Trabajos
     Public ReadOnly Property DocumentosTramitacionGUMA As List(Of DocumentoTramitacionGUMA)
         Get
             Dim listadocumentosGUMA As New List(Of DocumentoTramitacionGUMA)
-            Dim atodos = 1
+            Dim tipoGestionGUMA As Integer = gestionesdocumentos.TiposGestionesENUM.ENVIO_A_GUMA
 
             ' Documents without idTipoDocumento are left out, because TiposDocumentos.Codigo is
             ' read from every document.
@@ -183,10 +183,10 @@ Partial Public Class Trabajos
                                             ' is no gestion and the tramitacion fields stay unset.
                                             If fichdoc.idEstructura > 0 Then
                                                 gestdoc = contexto.gestionesdocumentos.FirstOrDefault(Function(x) x.idDocumento = documento.idDocumento And
-                                                x.TipoGestion = atodos And x.idEstructura = fichdoc.idEstructura)
+                                                x.TipoGestion = tipoGestionGUMA And x.idEstructura = fichdoc.idEstructura)
                                             Else
                                                 If fichdoc.Apartado IsNot Nothing Then
-                                                    gestdoc = contexto.gestionesdocumentos.FirstOrDefault(Function(x) x.idDocumento = documento.idDocumento And x.TipoGestion = atodos And x.Apartado = fichdoc.Apartado)
+                                                    gestdoc = contexto.gestionesdocumentos.FirstOrDefault(Function(x) x.idDocumento = documento.idDocumento And x.TipoGestion = tipoGestionGUMA And x.Apartado = fichdoc.Apartado)
                                                 Else
                                                     gestdoc = Nothing
                                                 End If
@@ -234,7 +234,7 @@ Partial Public Class Trabajos
                         Else
                             Dim nuev As New DocumentoTramitacionGUMA
                             With nuev
-                                Dim definitiva = contexto.gestionesdocumentos.FirstOrDefault(Function(x) x.idDocumento = documento.idDocumento And x.TipoGestion = atodos)
+                                Dim definitiva = contexto.gestionesdocumentos.FirstOrDefault(Function(x) x.idDocumento = documento.idDocumento And x.TipoGestion = tipoGestionGUMA)
                                 .GestionDocumento = definitiva
                                 If Not definitiva Is Nothing Then
                                     .FechaTramitacion = definitiva.FechaRealizacion
@@ -310,7 +310,7 @@ Partial Public Class Trabajos
     ''' </summary>
     Public Shared Function ObtieneNumeroExpedienteRegistro() As String
         Dim resuelto As String
-        Dim contexto As BRISATRAEntities = Utilidades.NuevaConexion(False, False, Nothing)
+        Using contexto As BRISATRAEntities = Utilidades.NuevaConexion(False, False, Nothing)
         Dim inicioregistro = String.Concat("R", Today.Year Mod 100, "/")
         Dim registroactual = contexto.Trabajos.Where(Function(x) x.NumeroExpediente IsNot Nothing AndAlso x.idTipoActuacion = TipoActuacionEnum.REGISTRO AndAlso x.NumeroExpediente.StartsWith(inicioregistro)).OrderByDescending(Function(x) x.NumeroExpediente).FirstOrDefault
         If registroactual Is Nothing Then
@@ -319,6 +319,7 @@ Partial Public Class Trabajos
             ' The part after "/" must parse as an integer, or CInt throws.
             resuelto = String.Concat(inicioregistro, (CInt(registroactual.NumeroExpediente.Split("/")(1)) + 1).ToString.PadLeft(5, "0"))
         End If
+        End Using
 
         Return resuelto
     End Function

@@ -45,13 +45,13 @@ Public Class TrabajosGUMA
     End Property
 
     Public Shared Function ObtieneTrabajosGUMA(bd As BRISATRAEntities, IncluirYaTramitados As Boolean) As List(Of TrabajosGUMA)
-        Dim bdQ = bd.gestionesdocumentos.Where(Function(x) x.TipoGestion = 1 And x.Documentos.NumeroExpedienteDocumento IsNot Nothing)
+        Dim bdQ = bd.gestionesdocumentos.Where(Function(x) x.TipoGestion = gestionesdocumentos.TiposGestionesENUM.ENVIO_A_GUMA And x.Documentos.NumeroExpedienteDocumento IsNot Nothing)
 
         ' Materialized before the IncluirYaTramitados filter, so the last handler comes from every
         ' completed step of the job's documents, not only the pending ones. Moving it below that
         ' filter would change UsuarioGestion.
         Dim bdQGestiones = bdQ.Select(Function(x) x.Documentos).SelectMany(Function(x) x.gestionesdocumentos).Where(Function(x) x.FechaRealizacion IsNot Nothing AndAlso x.idUsuario IsNot Nothing)
-        Dim bdPromotoresColegiados = bdQGestiones.Select(Function(x) New With {
+        Dim bdGestionesRealizadas = bdQGestiones.Select(Function(x) New With {
                         .idTrabajo = x.Documentos.idTrabajo,
                         .idUsuario = x.idUsuario,
                         .FechaRealizacion = x.FechaRealizacion
@@ -87,7 +87,7 @@ Public Class TrabajosGUMA
                        }).ToList
 
 
-        Dim bdQFechreaxlicitud = bdQ.Where(Function(x) x.Documentos.TiposDocumentos.Codigo = "AD.GUMA").Select(Function(x) New With {
+        Dim bdQFechaSolicitud = bdQ.Where(Function(x) x.Documentos.TiposDocumentos.Codigo = "AD.GUMA").Select(Function(x) New With {
                         .Fecha = x.FechaCreacion,
                         .idTrabajo = x.Documentos.idTrabajo
                         }).ToList
@@ -116,16 +116,16 @@ Public Class TrabajosGUMA
 
             ' No ordering is applied, so with several AD.GUMA documents any one of their dates may
             ' be taken.
-            Dim bdF = bdQFechreaxlicitud.FirstOrDefault(Function(x) x.idTrabajo = bdT.idTrabajo)
+            Dim bdF = bdQFechaSolicitud.FirstOrDefault(Function(x) x.idTrabajo = bdT.idTrabajo)
             If bdF IsNot Nothing Then
                 bdT.FechaSolicitud = bdF.Fecha
             End If
 
             ' The step with the latest FechaRealizacion decides the handler.
-            Dim bdPC = bdPromotoresColegiados.Where(Function(x) x.idTrabajo = bdT.idTrabajo).OrderByDescending(Function(x) x.FechaRealizacion).FirstOrDefault
+            Dim bdGR = bdGestionesRealizadas.Where(Function(x) x.idTrabajo = bdT.idTrabajo).OrderByDescending(Function(x) x.FechaRealizacion).FirstOrDefault
             ' idUsuario is never Nothing here because the step query keeps only rows with a user.
             ' First throws if that id is missing from usuarios.
-            If bdPC IsNot Nothing Then bdT.UsuarioGestion = bdUsuarios.First(Function(x) x.idUsuario = bdPC.idUsuario.Value).Usuario
+            If bdGR IsNot Nothing Then bdT.UsuarioGestion = bdUsuarios.First(Function(x) x.idUsuario = bdGR.idUsuario.Value).Usuario
 
         Next
 

@@ -37,14 +37,14 @@ Public Class TrabajosLOD
         End Get
     End Property
     Public Shared Function ObtieneTrabajosLOD(bd As norviVan.BRISATRAEntities, Estado As Integer) As List(Of TrabajosLOD)
-        Dim tipoGestionLOD As Integer = 2
+        Dim tipoGestionLOD As Integer = gestionesdocumentos.TiposGestionesENUM.ENVIO_LIBRO_ORDENES_A_CSCAE
         Dim q = bd.gestionesdocumentos.Where(Function(x) x.TipoGestion = tipoGestionLOD AndAlso x.FechaAnulacion = Nothing)
         Select Case Estado
             Case EstadoLODEnum.PENDIENTE_COMUNICACIÓN_CSCAE
                 q = q.Where(Function(x) x.FechaRealizacion.HasValue = False)
-            ' Only FechaConfirmacion is checked, so records not yet communicated also appear here.
+            ' Only records already communicated and not yet confirmed appear here.
             Case EstadoLODEnum.PENDIENTE_CONFIRMACIÓN_CSCAE
-                q = q.Where(Function(x) x.FechaConfirmacion.HasValue = False)
+                q = q.Where(Function(x) x.FechaRealizacion.HasValue AndAlso x.FechaConfirmacion.HasValue = False)
             Case EstadoLODEnum.CONFIRMADO_POR_CSCAE
                 q = q.Where(Function(x) x.FechaConfirmacion.HasValue)
             ' Any other value applies no state filter and returns every record.

@@ -91,19 +91,19 @@ Public Class Utilidades
     ''' SavingChanges handlers or Aplicacion are attached.
     ''' </summary>
     Public Shared Function NuevaConexion(ByVal bd As BBDD, Optional ByVal AbrirConexion As Boolean = False) As BRISATRAEntities
-        Dim norviVan As BRISATRAEntities
+        Dim contexto As BRISATRAEntities
         Try
-            norviVan = Conectar(bd.Servidor, bd.DataBase, bd.Usuario, bd.Password, bd.Puerto, , AbrirConexion)
+            contexto = Conectar(bd.Servidor, bd.DataBase, bd.Usuario, bd.Password, bd.Puerto, , AbrirConexion)
             If ip = "" Then
-                norviVan.ip = norviVan.ObtieneIPCliente()
+                contexto.ip = contexto.ObtieneIPCliente()
             Else
-                norviVan.ip = ip
+                contexto.ip = ip
             End If
-            norviVan.CommandTimeout = 600
+            contexto.CommandTimeout = 600
             If ip = "" Then
-                ip = norviVan.ip
+                ip = contexto.ip
             End If
-            Return norviVan
+            Return contexto
         Catch ex As Exception
             Throw New Exception(ex.Message, ex)
         End Try
@@ -157,6 +157,7 @@ Public Class Utilidades
     ''' </summary>
     Public Shared Function AhoraSqlServer(Optional bd As BRISATRAEntities = Nothing) As Date
         Dim Fecha As DateTime
+        Dim propio As Boolean = bd Is Nothing
 
         Try
             If bd Is Nothing Then
@@ -166,6 +167,8 @@ Public Class Utilidades
             Return Fecha
         Catch ex As Exception
             Return Now
+        Finally
+            If propio AndAlso bd IsNot Nothing Then bd.Dispose()
         End Try
     End Function
 
@@ -477,9 +480,11 @@ Public Class Utilidades
     Public Shared Sub GeneraRegistroCorreoExcepcionSinErrores(bd As BRISATRAEntities,
                                                ex As Exception,
                                               Rutina As String)
+        Dim propio As Boolean = False
         Try
             If Not PKICOAS.TSException.Es(ex, "ERROR_SIMPLE.*") Then
                 bd = NuevaConexion()
+                propio = True
                 Dim cuerpo As String = "Error en " & Rutina
                 Dim excepcion As String = "Tipo excepción: " & ex.ToString & vbCrLf
                 Dim se As Exception = ex
@@ -496,6 +501,8 @@ Public Class Utilidades
                 Correos.CreaRegistroEmail(bd, cuenta, "alertas@soporte.example", "Mensaje Automático. Error en " & Rutina, cuerpo)
             End If
         Catch
+        Finally
+            If propio AndAlso bd IsNot Nothing Then bd.Dispose()
         End Try
     End Sub
     ''' <summary>
@@ -507,10 +514,12 @@ Public Class Utilidades
                                                     Rutina As String,
                                                     Optional FicheroImagen() As Byte = Nothing,
                                                     Optional ProgramaOrigen As String = "")
+        Dim propio As Boolean = False
         Try
             If Not PKICOAS.TSException.Es(ex, "ERROR_SIMPLE.*") Then
                 If bd Is Nothing Then
                     bd = NuevaConexion()
+                    propio = True
                 End If
                 Dim cuerpo As String
                 If ProgramaOrigen = "" Then
@@ -538,12 +547,14 @@ Public Class Utilidades
                 End If
 
                 Dim cuenta = (From c In bd.cuentascorreo Where c.Codigo = "DEFECTO").First
-                Correos.CreaRegistroEmailAdjuntoByteArray(bd, cuenta, "alertas@soporte.example", "Mensaje Automático. Error en " & Rutina, cuerpo, FicheroImagen, "CapturaError-" & Now.ToString("yyyyMMddhhmmss") & ".jpg", "Error en GestionSOLDEREL")
+                Correos.CreaRegistroEmailAdjuntoByteArray(bd, cuenta, "alertas@soporte.example", "Mensaje Automático. Error en " & Rutina, cuerpo, FicheroImagen, "CapturaError-" & Now.ToString("yyyyMMddHHmmss") & ".jpg", "Error en GestionSOLDEREL")
             End If
 
         Catch ex2 As Exception
             ' The catch writes the original exception's message, not the one raised while logging.
             Debug.WriteLine(ex.Message & "  en GeneraRegistroCorreoExcepcion")
+        Finally
+            If propio AndAlso bd IsNot Nothing Then bd.Dispose()
         End Try
     End Sub
 

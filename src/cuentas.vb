@@ -948,7 +948,7 @@ Public Class cuentas
         Get
             ' The first entry of the fiscal year with Tipo 99 is treated as the closing entry.
             ' Without one, the plain TotalSaldo is returned.
-            Dim asientoCierre As asientos = Me.ejercicioscontables.asientos.FirstOrDefault(Function(x) x.Tipo = 99)
+            Dim asientoCierre As asientos = Me.ejercicioscontables.asientos.FirstOrDefault(Function(x) x.Tipo = asientos.TipoAsiento.REGULARIZACION)
             If asientoCierre Is Nothing Then
                 Return Me.TotalSaldo
             Else
@@ -972,8 +972,7 @@ Public Class cuentas
         ' Only lines posted directly to this account count here, not those of its sub-accounts.
         ' Entries dated exactly on Fecha are included, and the Date comparison includes the time
         ' part. With no matching lines the sum is 0, and the result is not rounded.
-        Dim saldo As Double = Me.apuntes.Where(Function(x) x.asientos.Fecha <= Fecha).Sum(Function(x) x.Debe - x.Haber)
-        Return saldo
+        Return Me.apuntes.Where(Function(x) x.asientos.Fecha <= Fecha).Sum(Function(x) x.Debe - x.Haber)
     End Function
 
     Public Sub New()
@@ -1268,7 +1267,11 @@ Public Class cuentas
     Public Shared Function CreaCuenta(bd As BRISATRAEntities, NumeroCuenta As String, Ejercicio As ejercicioscontables, ByRef CuentaDesconocida As Boolean) As cuentas
         ' Ejercicio must not be Nothing. The same number may exist in other years, and only this
         ' year's row counts here.
-        Dim cuentaBD As cuentas = bd.cuentas.FirstOrDefault(Function(x) x.NumeroCuenta = NumeroCuenta And x.idEjercicio = Ejercicio.idEjercicio)
+        ' Accounts added to this context but not yet saved are looked at first.
+        Dim cuentaBD As cuentas = bd.ObjectStateManager.GetObjectStateEntries(EntityState.Added).Select(Function(x) x.Entity).OfType(Of cuentas)().FirstOrDefault(Function(x) x.NumeroCuenta = NumeroCuenta And x.idEjercicio = Ejercicio.idEjercicio)
+        If cuentaBD Is Nothing Then
+            cuentaBD = bd.cuentas.FirstOrDefault(Function(x) x.NumeroCuenta = NumeroCuenta And x.idEjercicio = Ejercicio.idEjercicio)
+        End If
 
         If cuentaBD Is Nothing Then
             'Cuenta No Existe    

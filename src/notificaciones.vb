@@ -44,7 +44,7 @@ Partial Public Class notificaciones
     ''' </summary>
     Public Shared Function GeneraNotificacionTramite(ByVal idTramite As Integer, ByVal NuevoEstado As Integer) As Integer
         Try
-            Dim NuevaConexion As BRISATRAEntities = Utilidades.NuevaConexion(False, False, Nothing)
+            Using NuevaConexion As BRISATRAEntities = Utilidades.NuevaConexion(False, False, Nothing)
             Dim ElTramite = NuevaConexion.tramites.FirstOrDefault(Function(x) x.idTramite = idTramite)
             Dim contadorsinnotificar As Integer = 0
             If ElTramite IsNot Nothing Then
@@ -121,6 +121,7 @@ Partial Public Class notificaciones
                 NuevaConexion.SaveChanges()
             End If
             Return contadorsinnotificar
+            End Using
         Catch ex As Exception
             ' Keeps the message and passes the original exception as the inner one.
             Throw New Exception(ex.Message, ex)
@@ -180,7 +181,7 @@ Partial Public Class notificaciones
 
     Public ReadOnly Property DescripcionEstado() As String
         Get
-            If Me.EstadoNuevo = 0 Then Return ""
+            If Me.EstadoNuevo = EstadoNotificacionEnum.SIN_ESTADO Then Return ""
             ' For example, TRÁMITE_PENDIENTE_ABONO shows as "TRÁMITE PENDIENTE ABONO". A value not
             ' in the enum shows as its number.
             Return CType(Me.EstadoNuevo, EstadoNotificacionEnum).ToString.Replace("_", " ")

@@ -1,6 +1,6 @@
 ''' <summary>
-''' Jobs J13 (accounts, balances, budget, entries, bank reconciliation) and J14 (form 347 figures
-''' and file), through the library's own calls on rows added with the context.
+''' Accounts, balances, budget, entries, bank reconciliation, and form 347 figures and file,
+''' through the library's own calls on rows added with the context.
 ''' </summary>
 Public Class ContabilidadTests
 
@@ -42,6 +42,7 @@ Public Class ContabilidadTests
             Dim nueva = cuentas.CreaCuenta(bd, "5720000009", e24, desconocida)
             Assert.True(desconocida)
             Assert.Equal("** DESCONOCIDA CREADA AUTOMATICAMENTE **", nueva.Denominacion)
+            Assert.Same(nueva, cuentas.CreaCuenta(bd, "5720000009", e24, desconocida))
             Assert.True(nueva.EsCuentaFinal)
             Assert.False(cuentas.CreaCuenta(bd, "572", e24, desconocida).EsCuentaFinal)
             bd.SaveChanges()

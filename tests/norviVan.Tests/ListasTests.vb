@@ -1,4 +1,4 @@
-''' <summary>J28 (cached lookup lists) and J27 (the notices data set).</summary>
+''' <summary>Cached lookup lists and the notices data set.</summary>
 Public Class ListasTests
 
     Private Shared Sub Vacia(t As Type, Nombre As String)
@@ -30,7 +30,7 @@ Public Class ListasTests
 
         Assert.Equal({"Calle"}, Enumeraciones.ListadoTiposDomicilio.Select(Function(x) x.Descripcion))
         Assert.Equal({"Baja", "Media"}, desgloseusos.ListadoGradosReforma.Select(Function(x) x.Descripcion))
-        Assert.Equal({1, 2}, desgloseusos.ListadoGradosReforma.Select(Function(x) CInt(x.Valor)))
+        Assert.Equal({1, 2}, desgloseusos.ListadoGradosReforma.Select(Function(x) x.Valor))
         Assert.Equal({"AN", "PE"}, Fases.ListadoFases.Select(Function(x) x.CodigoFase))
         Assert.Equal("Proyecto", BRISATRAEntities.ListaTiposDocumentos().Single().Descripcion)
 
