@@ -191,58 +191,99 @@ Public Class permisos
 
     Public Shared Function ObtienePermisos(Usuario As usuarios, autorizacionesusuarios As List(Of autorizacionesusuarios), autorizacionesgrupos As List(Of autorizacionesgrupos), Codigo As String, idUsuario As Integer) As tsWPF.Permisos
         Dim Permiso As New tsWPF.Permisos
-        If Usuario.Usuario = "Rodrigo" Then
-            Permiso.Consultar = True
-            Permiso.Eliminar = True
-            Permiso.Nuevos = True
-            Permiso.Otros = True
-            Permiso.Modificar = True
-            Permiso.Impresion = True
-            Permiso.Exportar = True
-        Else
-            '   Este es el listado de permisos específico del usuario
-            Dim mispermisos = From a As autorizacionesusuarios In autorizacionesusuarios Where a.idUsuario = idUsuario And a.permisos.CodigoPermiso = Codigo
+        '   Este es el listado de permisos específico del usuario
+        Dim mispermisos = From a As autorizacionesusuarios In autorizacionesusuarios Where a.idUsuario = idUsuario And a.permisos.CodigoPermiso = Codigo
 
-            If mispermisos.Count = 0 Then
-                Dim mispermisos2 = From g As autorizacionesgrupos In autorizacionesgrupos Where g.idGrupo = Usuario.idGrupo And g.permisos.CodigoPermiso = Codigo
+        If mispermisos.Count = 0 Then
+            Dim mispermisos2 = From g As autorizacionesgrupos In autorizacionesgrupos Where g.idGrupo = Usuario.idGrupo And g.permisos.CodigoPermiso = Codigo
 
-                If mispermisos2.Count = 0 Then
+            If mispermisos2.Count = 0 Then
 
-                    Permiso.Consultar = False
-                    Permiso.Eliminar = False
-                    Permiso.Nuevos = False
-                    Permiso.Otros = False
-                    Permiso.Modificar = False
-                    Permiso.Impresion = False
-                    Permiso.Exportar = False
-                Else
-                    Permiso.Consultar = mispermisos2.First.PermitirConsultas
-                    Permiso.Eliminar = mispermisos2.First.PermitirEliminaciones
-                    Permiso.Nuevos = mispermisos2.First.PermitirNuevos
-                    Permiso.Otros = mispermisos2.First.OtrosPermisos
-                    Permiso.Modificar = mispermisos2.First.PermitirModificaciones
-                    Permiso.Impresion = mispermisos2.First.PermitirImpresiones
-                    Permiso.Exportar = mispermisos2.First.PermitirExportar
-                End If
-
+                Permiso.Consultar = False
+                Permiso.Eliminar = False
+                Permiso.Nuevos = False
+                Permiso.Otros = False
+                Permiso.Modificar = False
+                Permiso.Impresion = False
+                Permiso.Exportar = False
             Else
-
-                Permiso.Consultar = mispermisos.First.PermitirConsultas
-                Permiso.Eliminar = mispermisos.First.PermitirEliminaciones
-                Permiso.Nuevos = mispermisos.First.PermitirNuevos
-                Permiso.Otros = mispermisos.First.OtrosPermisos
-                Permiso.Modificar = mispermisos.First.PermitirModificaciones
-                Permiso.Impresion = mispermisos.First.PermitirImpresiones
-                Permiso.Exportar = mispermisos.First.PermitirExportar
+                Permiso.Consultar = mispermisos2.First.PermitirConsultas
+                Permiso.Eliminar = mispermisos2.First.PermitirEliminaciones
+                Permiso.Nuevos = mispermisos2.First.PermitirNuevos
+                Permiso.Otros = mispermisos2.First.OtrosPermisos
+                Permiso.Modificar = mispermisos2.First.PermitirModificaciones
+                Permiso.Impresion = mispermisos2.First.PermitirImpresiones
+                Permiso.Exportar = mispermisos2.First.PermitirExportar
             End If
 
+        Else
+
+            Permiso.Consultar = mispermisos.First.PermitirConsultas
+            Permiso.Eliminar = mispermisos.First.PermitirEliminaciones
+            Permiso.Nuevos = mispermisos.First.PermitirNuevos
+            Permiso.Otros = mispermisos.First.OtrosPermisos
+            Permiso.Modificar = mispermisos.First.PermitirModificaciones
+            Permiso.Impresion = mispermisos.First.PermitirImpresiones
+            Permiso.Exportar = mispermisos.First.PermitirExportar
         End If
+
         Return Permiso
     End Function
 
     Public Shared Function ObtienePermisos(bd As BRISATRAEntities, Codigo As String, idUsuario As Integer, <System.Runtime.CompilerServices.CallerFilePath> Optional Origen As String = Nothing) As tsWPF.Permisos
         Dim Permiso As New tsWPF.Permisos
-        If (From u In bd.usuarios Select u Where u.idUsuario = idUsuario).First.Usuario.ToLower = "rodrigo" Then
+        '   Vamos a comprobar qué se está buscando
+        '   Porque así va a ser más sencillo calcularlo
+        If Origen IsNot Nothing Then
+            Origen = System.IO.Path.GetFileNameWithoutExtension(Origen)
+            If Origen <> "" Then Origen = "AP." & Origen.ToUpper
+            If bd.permisos.Any(Function(x) x.CodigoPermiso = Origen) Then Codigo = Origen
+
+        End If
+        '   Obtenemos la lista de todas las autorizaciones para el usuario concreto
+        Dim autprimero = From a In bd.autorizacionesusuarios Select a Where a.permisos.CodigoPermiso = Codigo And a.idUsuario = idUsuario
+
+        If autprimero.Count = 0 Then
+            '   Si no la encontramos, buscamos por los grupos en los que está el usuario
+            Dim miUsuario = (From u In bd.usuarios Select u Where u.idUsuario = idUsuario).First
+            Dim iduser As Integer = If(miUsuario.idGrupo.HasValue, miUsuario.idGrupo, 0)
+            Dim autsegundo = From g In bd.autorizacionesgrupos Select g Where g.permisos.CodigoPermiso = Codigo And g.idGrupo = iduser
+            If autsegundo.Count = 0 Then
+                '   No tiene condiciones más que estas, os decimos que no se fijen en este formulario
+                Permiso.Consultar = False
+                Permiso.Eliminar = False
+                Permiso.Nuevos = False
+                Permiso.Otros = False
+                Permiso.Modificar = False
+                Permiso.Impresion = False
+                Permiso.Exportar = False
+            Else
+                '   SI que es posible que tenga condiciones, lo ideal sería buscar el valor adecuado
+                Permiso.Consultar = autsegundo.First.PermitirConsultas
+                Permiso.Eliminar = autsegundo.First.PermitirEliminaciones
+                Permiso.Nuevos = autsegundo.First.PermitirNuevos
+                Permiso.Otros = autsegundo.First.OtrosPermisos
+                Permiso.Modificar = autsegundo.First.PermitirModificaciones
+                Permiso.Impresion = autsegundo.First.PermitirImpresiones
+                Permiso.Exportar = autsegundo.First.PermitirExportar
+
+            End If
+        Else
+            '   Tiene condiciones, lo ideal sería buscar el valor adecuado
+            Permiso.Consultar = autprimero.First.PermitirConsultas
+            Permiso.Eliminar = autprimero.First.PermitirEliminaciones
+            Permiso.Nuevos = autprimero.First.PermitirNuevos
+            Permiso.Otros = autprimero.First.OtrosPermisos
+            Permiso.Modificar = autprimero.First.PermitirModificaciones
+            Permiso.Impresion = autprimero.First.PermitirImpresiones
+            Permiso.Exportar = autprimero.First.PermitirExportar
+        End If
+        Return Permiso
+    End Function
+    Public Shared Function ObtienePermisos(bd As BRISATRAEntities, idPermiso As Integer?, idUsuario As Integer) As tsWPF.Permisos
+        Dim Permiso As New tsWPF.Permisos
+
+        If Not idPermiso.HasValue Then
             Permiso.Consultar = True
             Permiso.Eliminar = True
             Permiso.Nuevos = True
@@ -251,22 +292,13 @@ Public Class permisos
             Permiso.Impresion = True
             Permiso.Exportar = True
         Else
-            '   Vamos a comprobar qué se está buscando
-            '   Porque así va a ser más sencillo calcularlo
-            If Origen IsNot Nothing Then
-                Origen = System.IO.Path.GetFileNameWithoutExtension(Origen)
-                If Origen <> "" Then Origen = "AP." & Origen.ToUpper
-                If bd.permisos.Any(Function(x) x.CodigoPermiso = Origen) Then Codigo = Origen
-
-            End If
+            '   No se sabe qué se está buscando
             '   Obtenemos la lista de todas las autorizaciones para el usuario concreto
-            Dim autprimero = From a In bd.autorizacionesusuarios Select a Where a.permisos.CodigoPermiso = Codigo And a.idUsuario = idUsuario
-
+            Dim autprimero = From a In bd.autorizacionesusuarios Select a Where a.permisos.idPermiso = idPermiso And a.idUsuario = idUsuario
             If autprimero.Count = 0 Then
                 '   Si no la encontramos, buscamos por los grupos en los que está el usuario
-                Dim miUsuario = (From u In bd.usuarios Select u Where u.idUsuario = idUsuario).First
-                Dim iduser As Integer = If(miUsuario.idGrupo.HasValue, miUsuario.idGrupo, 0)
-                Dim autsegundo = From g In bd.autorizacionesgrupos Select g Where g.permisos.CodigoPermiso = Codigo And g.idGrupo = iduser
+                Dim iduser As Integer = If((From u In bd.usuarios Select u Where u.idUsuario = idUsuario).First.idGrupo, 0)
+                Dim autsegundo = From g In bd.autorizacionesgrupos Select g Where g.permisos.idPermiso = idPermiso And g.idGrupo = iduser
                 If autsegundo.Count = 0 Then
                     '   No tiene condiciones más que estas, os decimos que no se fijen en este formulario
                     Permiso.Consultar = False
@@ -297,69 +329,7 @@ Public Class permisos
                 Permiso.Impresion = autprimero.First.PermitirImpresiones
                 Permiso.Exportar = autprimero.First.PermitirExportar
             End If
-        End If
-        Return Permiso
-    End Function
-    Public Shared Function ObtienePermisos(bd As BRISATRAEntities, idPermiso As Integer?, idUsuario As Integer) As tsWPF.Permisos
-        Dim Permiso As New tsWPF.Permisos
 
-        If (From u In bd.usuarios Select u Where u.idUsuario = idUsuario).First.Usuario.ToLower = "rodrigo" Then
-            Permiso.Consultar = True
-            Permiso.Eliminar = True
-            Permiso.Nuevos = True
-            Permiso.Otros = True
-            Permiso.Modificar = True
-            Permiso.Impresion = True
-            Permiso.Exportar = True
-        Else
-            If Not idPermiso.HasValue Then
-                Permiso.Consultar = True
-                Permiso.Eliminar = True
-                Permiso.Nuevos = True
-                Permiso.Otros = True
-                Permiso.Modificar = True
-                Permiso.Impresion = True
-                Permiso.Exportar = True
-            Else
-                '   No se sabe qué se está buscando
-                '   Obtenemos la lista de todas las autorizaciones para el usuario concreto
-                Dim autprimero = From a In bd.autorizacionesusuarios Select a Where a.permisos.idPermiso = idPermiso And a.idUsuario = idUsuario
-                If autprimero.Count = 0 Then
-                    '   Si no la encontramos, buscamos por los grupos en los que está el usuario
-                    Dim iduser As Integer = If((From u In bd.usuarios Select u Where u.idUsuario = idUsuario).First.idGrupo, 0)
-                    Dim autsegundo = From g In bd.autorizacionesgrupos Select g Where g.permisos.idPermiso = idPermiso And g.idGrupo = iduser
-                    If autsegundo.Count = 0 Then
-                        '   No tiene condiciones más que estas, os decimos que no se fijen en este formulario
-                        Permiso.Consultar = False
-                        Permiso.Eliminar = False
-                        Permiso.Nuevos = False
-                        Permiso.Otros = False
-                        Permiso.Modificar = False
-                        Permiso.Impresion = False
-                        Permiso.Exportar = False
-                    Else
-                        '   SI que es posible que tenga condiciones, lo ideal sería buscar el valor adecuado
-                        Permiso.Consultar = autsegundo.First.PermitirConsultas
-                        Permiso.Eliminar = autsegundo.First.PermitirEliminaciones
-                        Permiso.Nuevos = autsegundo.First.PermitirNuevos
-                        Permiso.Otros = autsegundo.First.OtrosPermisos
-                        Permiso.Modificar = autsegundo.First.PermitirModificaciones
-                        Permiso.Impresion = autsegundo.First.PermitirImpresiones
-                        Permiso.Exportar = autsegundo.First.PermitirExportar
-
-                    End If
-                Else
-                    '   Tiene condiciones, lo ideal sería buscar el valor adecuado
-                    Permiso.Consultar = autprimero.First.PermitirConsultas
-                    Permiso.Eliminar = autprimero.First.PermitirEliminaciones
-                    Permiso.Nuevos = autprimero.First.PermitirNuevos
-                    Permiso.Otros = autprimero.First.OtrosPermisos
-                    Permiso.Modificar = autprimero.First.PermitirModificaciones
-                    Permiso.Impresion = autprimero.First.PermitirImpresiones
-                    Permiso.Exportar = autprimero.First.PermitirExportar
-                End If
-
-            End If
         End If
         Return Permiso
     End Function

@@ -122,6 +122,7 @@ Public Class AccesoYPermisosTests
             Dim Propio = NuevoUsuario(bd, "luis", g.idGrupo)
             Dim DelGrupo = NuevoUsuario(bd, "eva", g.idGrupo)
             Dim SinNada = NuevoUsuario(bd, "leo")
+            Dim RodrigoSinNada = NuevoUsuario(bd, "Rodrigo")
             bd.autorizacionesgrupos.AddObject(New autorizacionesgrupos With {.gruposusuarios = g, .idGrupo = g.idGrupo, .permisos = p, .idPermiso = p.idPermiso,
                                               .PermitirConsultas = True, .PermitirModificaciones = True})
             bd.SaveChanges()
@@ -136,8 +137,10 @@ Public Class AccesoYPermisosTests
                 Assert.False(a.Modificar)
                 Dim b = Obtiene(DelGrupo)
                 Assert.True(b.Consultar AndAlso b.Modificar)
-                Dim n = Obtiene(SinNada)
-                Assert.False(n.Consultar OrElse n.Modificar)
+                For Each u In {SinNada, RodrigoSinNada}
+                    Dim n = Obtiene(u)
+                    Assert.False(n.Consultar OrElse n.Modificar)
+                Next
             Next
         End Using
     End Sub
