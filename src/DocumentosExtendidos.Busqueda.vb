@@ -87,19 +87,18 @@ Repetir:
                     Propiedades = Propiedades.Where(Function(x) x.Documentos.ArqInter.Any(Function(y) y.idColegiado = idColegiado.Value))
                     FicherosColegiados = bd.FicherosColegiados.Where(Function(x) x.Documentos.ArqInter.Any(Function(y) y.idColegiado = idColegiado.Value))
                 End If
-                If EstadosSOLDEREL IsNot Nothing Then
+                If EstadosSOLDEREL IsNot Nothing AndAlso EstadosSOLDEREL.Count > 0 Then
                     Dim condicion As String = ""
                     For Each estado As Object In EstadosSOLDEREL
                         ' This builds "idEstadoActual=1or idEstadoActual=2" once the leading "or "
-                        ' is cut off. An empty list leaves the string empty, so Substring(3)
-                        ' throws and the retry loop takes over.
+                        ' is cut off. An empty list, like Nothing, filters nothing.
                         condicion &= "or idEstadoActual=" & estado.ToString
                     Next
                     ' The state filters narrow only Documentos, and the side queries follow
                     ' through the join.
                     Documentos = tsl5.Extensiones.DynamicQueryable.Where(Documentos, condicion.Substring(3), args)
                 End If
-                If EstadosColegiado IsNot Nothing Then
+                If EstadosColegiado IsNot Nothing AndAlso EstadosColegiado.Count > 0 Then
                     Dim condicion As String = ""
                     For Each estado As Object In EstadosColegiado
                         condicion &= "or idEstado=" & estado.ToString

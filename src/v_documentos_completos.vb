@@ -639,16 +639,16 @@ Public Class v_documentos_completos
                                 ListaBusqueda = (From d In ListaBusqueda Join arq In bd.ArqInter On d.idDocumento Equals arq.idDocumento Where arq.idColegiado = idColegiadoBusqueda Select d).AsQueryable
                             End If
                             ' The items are joined into an "or" predicate for the string-based
-                            ' Where, and Substring(3) strips the leading "or ". An empty list
-                            ' makes Substring(3) throw, which fails the attempt.
-                            If EstadosSOLDEREL IsNot Nothing Then
+                            ' Where, and Substring(3) strips the leading "or ". An empty list,
+                            ' like Nothing, filters nothing.
+                            If EstadosSOLDEREL IsNot Nothing AndAlso EstadosSOLDEREL.Count > 0 Then
                                 Dim strw As String = ""
                                 For Each Item In EstadosSOLDEREL
                                     strw = strw & "or idEstadoActual=" & Item.ToString
                                 Next
                                 ListaBusqueda = ListaBusqueda.Where(strw.Substring(3), par)
                             End If
-                            If EstadosColegiado IsNot Nothing Then
+                            If EstadosColegiado IsNot Nothing AndAlso EstadosColegiado.Count > 0 Then
                                 Dim strw As String = ""
                                 For Each Item In EstadosColegiado
                                     strw = strw & "or idEstado=" & Item.ToString

@@ -115,6 +115,8 @@ Public Class BusquedasTests
         Assert.Equal(Docs(d3), Ids(Buscar("", idColegiado:=c2.idColegiado), Function(x) x.idDocumento))
         Assert.Equal(Docs(d1, d3), Ids(Buscar("", Estados:=New List(Of Object) From {7}), Function(x) x.idDocumento))
         Assert.Equal(Docs(d1, d2, d3), Ids(Buscar("", Estados:=New List(Of Object) From {7, 9}), Function(x) x.idDocumento))
+        ' Empty state lists, like Nothing, filter nothing.
+        Assert.Equal(Docs(d1, d2, d3), Ids(DocumentosExtendidos.ObtieneDocumentosExtendidos(bd, Nothing, False, Nothing, Nothing, True, Nothing, New List(Of Object), New List(Of Object), ""), Function(x) x.idDocumento))
         ' Without Incluirtodos the visado documents are left out.
         Assert.Equal(Docs(d1, d3), Ids(Buscar("", Todos:=False), Function(x) x.idDocumento))
     End Sub
@@ -195,6 +197,7 @@ Public Class BusquedasTests
         Assert.Equal(Docs(d3), Ids(BuscaVista("", idColegiado:=c2.idColegiado), Function(x) x.idDocumento))
         Assert.Equal(Docs(d2), Ids(BuscaVista("", EstadosSOLDEREL:=New List(Of Object) From {partec.idEstadoColegio}), Function(x) x.idDocumento))
         Assert.Equal(Docs(d1, d3), Ids(BuscaVista("", Estados:=New List(Of Object) From {7}), Function(x) x.idDocumento))
+        Assert.Equal(Docs(d1, d2, d3), Ids(BuscaVista("", EstadosSOLDEREL:=New List(Of Object), Estados:=New List(Of Object)), Function(x) x.idDocumento))
         Assert.Equal(Docs(d1, d2), Ids(BuscaVista("", New Date(2024, 3, 10), New Date(2024, 3, 20)), Function(x) x.idDocumento))
         Assert.Equal(Docs(d3), Ids(BuscaVista("", Pendientes:=True), Function(x) x.idDocumento))
         Assert.Equal(Docs(d1), Ids(BuscaVista("mayor promociones"), Function(x) x.idDocumento))
