@@ -37,7 +37,7 @@ Partial Public Class BRISATRAEntities
                 End Select
             Next
         Catch ex As Exception
-
+            If Not TSException.Es(ex, "ERROR_GENERICO.*", Nothing) Then Utilidades.ErrorNoControlado("BRISATRAEntities.GuardandoCambios", ex, Nothing)
         End Try
     End Sub
 
